@@ -1,0 +1,89 @@
+Partial Public Class DCTP
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents P3 As System.Windows.Forms.RadioButton
+    Public WithEvents P2 As System.Windows.Forms.RadioButton
+    Public WithEvents P0 As System.Windows.Forms.RadioButton
+
+    ''' <summary>
+    ''' Set by both the exit button and FormClosing, so it is true on every close path that runs
+    ''' either of them.
+    ''' </summary>
+    Dim formClosed As Boolean
+    Private Sub SetFormIcon(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Icon = Icon_OverValue1(Me)
+    End Sub
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        MouseDown_BackColor(Me)
+    End Sub
+    Private Sub ExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' The flag is set before Close because Close raises FormClosing synchronously, so anything
+        ' that runs during closing already sees it as true.
+        xbHandle(Me, False)
+        formClosed = True
+        ResetButtonBackColor()
+        Me.Close()
+        formClosed = True
+        ResetButtonBackColor()
+    End Sub
+    Private Sub DCTP_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+        formClosed = True
+    End Sub
+#Region "焦点"
+    ''' <summary>
+    ''' With the default False, every listed control is re-enabled. Passing True also hides the
+    ''' ControlBox, so the title-bar close button is gone while work runs.
+    ''' </summary>
+    Private Sub SetControlsBusy(Optional ByVal busy As Boolean = False)
+        GetInformationBtn.Enabled = Not busy
+        ProgressBar2.Enabled = Not busy
+        Label6.Enabled = Not busy
+        Label7.Enabled = Not busy
+        PLfdbl.Enabled = Not busy
+        Czml.Enabled = Not busy
+        Button4.Enabled = Not busy
+        Button5.Enabled = Not busy
+        Button6.Enabled = Not busy
+        GroupBox2.Enabled = Not busy
+        CheckBox4.Enabled = Not busy
+        GroupBox6.Enabled = Not busy
+        Me.ControlBox = Not busy
+    End Sub
+    ''' <summary>
+    ''' This runs only when rPZTP changes. The rPTTP branch therefore takes effect only if rPTTP is
+    ''' already checked at that moment.
+    ''' </summary>
+    Private Sub rPZTP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rPZTP.CheckedChanged
+        ' Choosing rPZTP forces P0 and disables Button2. Nothing in this handler re-enables
+        ' Button2 when rPZTP is cleared.
+        If rPZTP.Checked = True Then
+            P0.Checked = True
+            Button2.Enabled = False
+        End If
+        If rPTTP.Checked = True Then
+            Czml.Checked = True
+            nFDBL.Enabled = True
+        End If
+    End Sub
+    Private Sub HelpLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        MsgBox(我的语言_Data(14790), MsgBoxStyle.Information, 我的语言_Data(760))
+    End Sub
+    Private Sub Radio_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioFold.CheckedChanged, Radiofiles.CheckedChanged
+        ' Czml can be used only when output goes to folders.
+        If RadioFold.Checked = True Then
+            Czml.Enabled = True
+        Else
+            Czml.Enabled = False
+        End If
+    End Sub
+    Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
+        MsgBox(我的语言_Data(14790), MsgBoxStyle.Information, 我的语言_Data(760))
+    End Sub
+#End Region
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+        BackColorFadeOut(Me)
+    End Sub
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        RestoreFormDefaults(Me)
+    End Sub
+End Class

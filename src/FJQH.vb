@@ -1,0 +1,4 @@
+Partial Public Class FJQH
+    Inherits Form
+
+End Class

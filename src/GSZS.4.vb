@@ -1,0 +1,4 @@
+Partial Public Class GSZS
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,47 @@
+Imports Microsoft.VisualBasic.ControlChars
+Imports Microsoft.VisualBasic
+Imports Microsoft.Office.Interop
+
+Public Class JMJM
+    Private Sub JMJM_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Icon = CommonModule.GetFormIcon(Me)
+    End Sub
+
+    Private Sub Check1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check1.CheckedChanged
+        ' Text1 starts disabled, so a password can only be typed while Check1 is checked.
+        If Check1.CheckState = CheckState.Checked Then
+            Text1.Enabled = True
+        Else
+            Text1.Enabled = False
+        End If
+    End Sub
+
+    Private Sub Command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command1.Click
+        CUSMancan()
+    End Sub
+
+    Private Sub Command2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command2.Click
+        JMqx()
+    End Sub
+
+    ''' <summary>
+    ''' Also bound to Escape through CancelButton.
+    ''' </summary>
+    Private Sub Command3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command3.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        CommonModule.ShowHelp(Me)
+    End Sub
+
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+        ' The batch form opens modeless and switched to its second tab (index 1) before Show, so
+        ' this dialog closes first and does not stay behind it.
+        MyBase.Close()
+        Dim frm As New PLGZBMM
+        frm.TabControl1.SelectedIndex = (1)
+        frm.Show()
+    End Sub
+
+End Class

@@ -1,0 +1,152 @@
+Imports EXCEL必备工具箱
+Imports System.Runtime.InteropServices
+Imports Microsoft.VisualBasic.CompilerServices
+Imports Microsoft.Office.Interop
+
+Namespace Global.MN3wNYvhMB1q2bnWCD
+Module KeyboardPasteHook
+    Private Const WH_KEYBOARD As Integer = 2
+
+    ''' <summary>
+    ''' Kept in a module field so the delegate is not garbage-collected while the native hook still
+    ''' calls it.
+    ''' </summary>
+    Private hookCallback As KeyboardHookProc = Nothing
+    Private hookHandle As Integer
+    Private isPasting As Boolean = False
+
+    <DllImport("kernel32.dll", EntryPoint:="GetCurrentThreadId")>
+    Private Function GetCurrentThreadId() As UInteger
+    End Function
+
+    <DllImport("user32.dll", EntryPoint:="SetWindowsHookEx")>
+    Private Function SetWindowsHookEx(ByVal p0 As Integer, ByVal p1 As KeyboardHookProc, ByVal p2 As Integer, ByVal p3 As UInteger) As Integer
+    End Function
+
+    <DllImport("user32.dll", EntryPoint:="UnhookWindowsHookEx")>
+    Private Function UnhookWindowsHookEx(ByVal p0 As Integer) As Boolean
+    End Function
+
+    <DllImport("user32.dll", EntryPoint:="CallNextHookEx")>
+    Private Function CallNextHookEx(ByVal p0 As Integer, ByVal p1 As Integer, ByVal p2 As Integer, ByVal p3 As Integer) As Integer
+    End Function
+
+    Private Declare Function GetActiveWindow Lib "user32" Alias "GetActiveWindow" () As Integer
+    Private Declare Function SetActiveWindow Lib "user32" Alias "SetActiveWindow" (ByVal p0 As Integer) As Integer
+    Private Declare Function IsWindow Lib "user32" Alias "IsWindow" (ByVal p0 As Integer) As Integer
+
+    Delegate Function KeyboardHookProc(ByVal nCode As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
+
+    Public Sub StartKeyboardHook()
+        Dim threadId As UInteger
+        threadId = GetCurrentThreadId()
+        hookCallback = AddressOf KeyboardProc
+        ' The hook only sees keys for this thread, because it is given the current thread id and
+        ' no module handle.
+        hookHandle = SetWindowsHookEx(WH_KEYBOARD, hookCallback, 0, threadId)
+    End Sub
+
+    Private Function KeyboardProc(ByVal nCode As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
+        Dim lResult As Integer
+        Dim sHotKey As String
+        Dim nHotKeyCode As Integer
+        Dim A1 As Excel.Application
+        Dim rngTarget As Excel.Range
+        Dim wks_sheet As Excel.Worksheet
+        Dim formats As String()
+        Try
+            ' Any nonzero code is passed on untouched, and only code 0 is handled here.
+            If nCode <> 0 Then
+                lResult = CallNextHookEx(hookHandle, nCode, wParam, lParam)
+                Return lResult
+            End If
+
+            sHotKey = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.rF9T3aIE0CH(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(252728))
+            nHotKeyCode = 0
+
+            ' A positive lParam means bit 31 is clear, so the key is going down rather than being
+            ' released.
+            If lParam > 0 AndAlso a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.yoVK80sLx0 IsNot Nothing Then
+                ' If the window in yoVK80sLx0 is active and its parent still exists, activation is
+                ' handed back to the parent.
+                If New IntPtr(GetActiveWindow()) = a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.yoVK80sLx0.Handle AndAlso IsWindow(a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.yoVK80sLx0.ParentHandle) <> 0 Then
+                    SetActiveWindow(a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.yoVK80sLx0.ParentHandle)
+                End If
+            End If
+
+            If sHotKey <> vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(2220) Then
+                sHotKey = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.rF9T3aIE0CH(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(240910))
+                If sHotKey = "" Then
+                    sHotKey = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(23396)
+                End If
+                ' The first character is dropped and the rest is read as a number. For example,
+                ' "F5" gives 5, and 111 + 5 = 116, the virtual-key code of F5. A setting that is
+                ' not numeric makes CInt throw, and the Catch block handles it.
+                sHotKey = Right(sHotKey, Len(sHotKey) - 1)
+                nHotKeyCode = 111 + CInt(sHotKey)
+
+                If wParam = nHotKeyCode And lParam > 0 Then
+                    ' This flag blocks re-entry while a paste or message box is still running, for
+                    ' example when the key auto-repeats.
+                    If Not isPasting Then
+                        isPasting = True
+
+                        If Len(Clipboard.GetText()) = 0 Then
+                            MsgBox(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(240996), MsgBoxStyle.Information, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(760))
+                            isPasting = False
+                            ' Returning 1 consumes the key, so Excel never receives it.
+                            lResult = 1
+                            Return lResult
+                        End If
+
+                        A1 = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi
+                        If A1.Workbooks.Count > 0 Then
+                            If TypeName(A1.Selection) = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(2048) Then
+                                rngTarget = CType(NewLateBinding.LateGet(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.Selection, Nothing, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(3690), New Object() {1}, Nothing, Nothing, Nothing), Excel.Range)
+                                wks_sheet = CType(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.ActiveSheet, Excel.Worksheet)
+                                ' The range is stretched from the selection's first cell to the
+                                ' sheet's last row and column. Starting at row 3, column 2 on a
+                                ' 1,048,576-row sheet gives 1,048,574 rows.
+                                rngTarget = rngTarget.Resize(wks_sheet.Rows.Count - rngTarget.Row + 1, wks_sheet.Columns.Count - rngTarget.Column + 1)
+                                ncYfOxmwhQ3KWT4erY.rV6SI6SCvMwFpwh0Qj.wG2b60ek1m(rngTarget)
+
+                                formats = Clipboard.GetDataObject().GetFormats()
+                                ' The paste method is chosen by which formats the clipboard
+                                ' offers.
+                                If formats.Length > 0 Then
+                                    If formats.Contains(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(252776)) OrElse formats.Contains(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(252790)) OrElse formats.Contains(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(252804)) Then
+                                        NewLateBinding.LateCall(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.Selection, Nothing, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(87016), New Object() {Excel.XlPasteType.xlPasteValues}, New String() {vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(87044)}, Nothing, Nothing, True)
+                                    ElseIf formats.Contains(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(252820)) Then
+                                        NewLateBinding.LateCall(A1.ActiveSheet, Nothing, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(87016), New Object() {vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(252846), True}, New String() {vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(252858), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(252874)}, Nothing, Nothing, True)
+                                    Else
+                                        NewLateBinding.LateCall(A1.ActiveSheet, Nothing, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(87044), New Object() {}, Nothing, Nothing, Nothing, True)
+                                    End If
+                                End If
+                                ncYfOxmwhQ3KWT4erY.rV6SI6SCvMwFpwh0Qj.G7n0v3ThGP(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(240964))
+                            End If
+                        End If
+
+                        A1 = Nothing
+                        isPasting = False
+                        lResult = 1
+                        Return lResult
+                    End If
+                End If
+            End If
+        Catch ex As Exception
+            ' For other errors, the flag is cleared so later presses are not blocked, and the key
+            ' is consumed.
+            If Not (Err.Number = 0 Or Err.Number = 5) Then
+                bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.z94T3RlRqdY()
+                isPasting = False
+                lResult = 1
+                Return lResult
+            End If
+        End Try
+
+        lResult = CallNextHookEx(hookHandle, nCode, wParam, lParam)
+        Return lResult
+    End Function
+
+End Module
+End Namespace

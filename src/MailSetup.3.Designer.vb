@@ -1,0 +1,10 @@
+Partial Class MailSetup
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LinkLabel2 As LinkLabel
+    Friend WithEvents LinkLabel3 As LinkLabel
+    Friend WithEvents LinkLabel4 As LinkLabel
+    Friend WithEvents cJQ As TextBox
+    Friend WithEvents LinkLabel5 As LinkLabel
+    Friend WithEvents LinkLabel6 As LinkLabel
+End Class

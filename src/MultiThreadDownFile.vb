@@ -1,0 +1,37 @@
+Partial Public Class MultiThreadDownFile
+    Public Url As String
+    Public File As String
+    Public Finished As Boolean
+    Public ErrUri As String
+    Private WithEvents myWebclient As Net.WebClient
+    Public 图片所在网页的网址 As String = ""
+    Public Cookie As String = ""
+    Sub New()
+        Finished = False
+        ErrUri = ""
+    End Sub
+    Sub Down()
+        Try
+            ' A fresh client each call stops headers from earlier downloads carrying over.
+            myWebclient = New Net.WebClient
+            AddHandler myWebclient.DownloadFileCompleted, AddressOf myWebclient_DownloadFileCompleted
+
+            '//如果指定了所在页面，则加进请求头
+            If 图片所在网页的网址 <> "" Then
+                myWebclient.Headers.Add("Referer", 图片所在网页的网址)
+            End If
+
+            If Cookie <> "" Then
+                myWebclient.Headers.Add("Cookie", Cookie)
+            End If
+
+            myWebclient.Headers.Add("X-Placeholder-Header", "placeholder")
+
+            ' A bad Url throws here and is swallowed, so no completion event fires and Finished
+            ' stays False.
+            myWebclient.DownloadFileAsync(New Uri(Url), File)
+        Catch ex As Exception
+        End Try
+
+    End Sub
+End Class

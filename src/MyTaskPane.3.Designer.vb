@@ -1,0 +1,4 @@
+Partial Class MyTaskPane
+    Inherits System.Windows.Forms.UserControl
+
+End Class

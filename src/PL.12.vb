@@ -1,0 +1,269 @@
+Partial Public Class PL
+    Inherits System.Windows.Forms.Form
+
+    Private isLoading As Boolean
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim rng As Microsoft.Office.Interop.Excel.Range
+        Dim strcomment As String
+        ' A negative result from 检查权限(17) opens BZ instead of doing the replacement.
+        If 检查权限(17) >= 0 Then
+            Try
+                If xlApp.Workbooks.Count = 0 Then Exit Sub
+                Dim CC As Microsoft.Office.Interop.Excel.Range
+                ' The active sheet is captured before any dialog opens. The selection and sheet
+                ' scopes test protection on this sheet.
+                Dim mysheet As Microsoft.Office.Interop.Excel.Worksheet = xlApp.ActiveSheet
+                ' With no 授权信息, ZCTIP is shown and no comment is touched.
+                If 授权信息 = "" Then
+                    Dim tip As New ZCTIP
+                    tip.ShowDialog()
+                    Exit Sub
+                End If
+                If 授权信息 = "" Then Exit Sub
+                ' Both fields are cleared so that, if they are still empty after the THPZ dialog
+                ' closes, the run counts as cancelled and this window reappears.
+                THpzSource = "" : THpzObject = ""
+                ' The window is hidden while the dialog runs. Every exit after this point must
+                ' either show it again or close it, depending on chk_PLnotClosing.
+                Me.Hide()
+                Dim aa As New THPZ
+                aa.Instance(Me)
+                aa.Tag = sender.Tag
+                aa.ShowDialog()
+                If THpzSource = "" And THpzObject = "" Then Me.Show() : Exit Sub
+                With xlApp
+                    If FW1.Checked = True Then
+                        ' If the selection is a shape, chart or anything else that is not a Range,
+                        ' the run ends without a message.
+                        If TypeName(.Selection) <> "Range" Then
+                            If chk_PLnotClosing.Checked Then
+                                Me.Show()
+                            Else
+                                Close()
+                            End If
+                            Exit Sub
+
+                        End If
+                        If mysheet.ProtectContents = True Then
+                            MsgBox("表" & vbLf & "已保护", MsgBoxStyle.Information, "提示")
+                            If Me.chk_PLnotClosing.Checked Then
+                                Me.Show()
+                            Else
+                                Close()
+                            End If
+                            Exit Sub
+                        End If
+                        CC = .Selection
+                        ' HasComment returns Nothing when the range holds no comments. In that
+                        ' case nothing is changed.
+                        CC = HasComment(CC)
+                        If CC Is Nothing Then
+                            If chk_PLnotClosing.Checked Then
+                                Me.Show()
+                            Else
+                                Close()
+                            End If
+                            Exit Sub
+                        End If
+                        进度条.ProgressBar_开(CC, 0)
+                        For Each rng In CC
+                            strcomment = 获取批注文本_区分行列顺序(rng)
+                            ' Comments whose text comes back empty are not rewritten.
+                            If strcomment = "" Then GoTo 111
+                            ' All matches are replaced (start 1, count -1) and matching is
+                            ' case-sensitive. For example, replacing "note" with "memo" turns
+                            ' "Note note" into "Note memo".
+                            rng.Comment.Text(Replace(strcomment, THpzSource, THpzObject, 1, -1, CompareMethod.Binary))
+111:
+                        Next
+                    End If
+                    ' Each scope is tested separately. Because the options are radio buttons,
+                    ' normally only one of them runs.
+                    If FW2.Checked = True Then
+                        If mysheet.ProtectContents Then
+                            MsgBox("表" & vbLf & "已保护", MsgBoxStyle.Information, "提示")
+                            If chk_PLnotClosing.Checked Then
+                                Me.Show()
+                            Else
+                                Close()
+                            End If
+                            Exit Sub
+                        End If
+                        ' Only the used range is searched, so cells outside it are never visited.
+                        CC = HasComment(mysheet.UsedRange)
+                        If CC Is Nothing Then
+                            If chk_PLnotClosing.Checked Then
+                                Me.Show()
+                            Else
+                                Close()
+                            End If
+                            Exit Sub
+                        End If
+                        进度条.ProgressBar_开(CC, 0)
+                        For Each rng In CC
+                            strcomment = 获取批注文本_区分行列顺序(rng)
+                            If strcomment = "" Then GoTo 222
+                            rng.Comment.Text(Replace(strcomment, THpzSource, THpzObject, 1, -1, CompareMethod.Binary))
+222:
+                        Next
+                    End If
+                    If FW3.Checked = True Then
+                        进度条.ProgressBar_开(.ActiveWorkbook, 1)
+                        ' The first protected sheet ends the whole run. Sheets handled before it
+                        ' keep their replacements.
+                        For Each mysheet In .ActiveWorkbook.Sheets
+                            If mysheet.ProtectContents Then
+                                MsgBox("表" & mysheet.Name & vbLf & "为空白表格,未执行任何操作", MsgBoxStyle.Information, "提示") : Exit Sub
+                            End If
+                            CC = HasComment(mysheet.UsedRange)
+                            If CC IsNot Nothing Then
+                                For Each rng In CC
+                                    strcomment = 获取批注文本_区分行列顺序(rng)
+                                    If strcomment = "" Then GoTo 333
+                                    rng.Comment.Text(Replace(strcomment, THpzSource, THpzObject, 1, -1, CompareMethod.Binary))
+333:
+                                Next
+                            End If
+                        Next
+                    End If
+                End With
+                单元格_取消选中("")
+                MsgBox("替换完成", MsgBoxStyle.Information, "提示")
+                If chk_PLnotClosing.Checked = True Then
+                    Me.Show()
+                Else
+                    Close()
+                End If
+            Catch ex As Exception
+                自动关闭_错误计算_取消选中()
+                错误处理()
+            End Try
+        Else
+            Dim bzForm As New BZ
+            bzForm.Tag = sender.Tag
+            bzForm.Show()
+        End If
+    End Sub
+
+    Private Sub Label5_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        保存设置("", "帮助_批量超链接")
+        ' This window closes before the help form opens.
+        Close()
+        Dim helpForm As New TJDW
+        helpForm.Show()
+    End Sub
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs)
+        If 检查权限(17) >= 0 Then
+            Dim bb As New HFPZWZ
+            bb.Tag = sender.Tag
+            ' The scope and stay-open choices are carried over, so the next tool opens with the
+            ' same settings as this one.
+            bb.FW1.Checked = FW1.Checked
+            bb.FW2.Checked = FW2.Checked
+            bb.FW3.Checked = FW3.Checked
+            bb.chk_PLnotClosing.Checked = chk_PLnotClosing.Checked
+            Me.Hide()
+            bb.Instance(Me)
+            bb.Show()
+        Else
+            Dim bzForm As New BZ
+            bzForm.Tag = sender.Tag
+            bzForm.Show()
+        End If
+    End Sub
+
+    Private Sub Button4_Click(sender As Object, e As EventArgs)
+        Try
+            Dim bb As New GLXS
+            ' The combo index follows the chosen scope.
+            If FW1.Checked = True Then bb.CB_数值_合并文件名.SelectedIndex = 0
+            If FW2.Checked = True Then bb.CB_数值_合并文件名.SelectedIndex = 1
+            If FW2.Checked = True Then bb.CB_数值_合并文件名.SelectedIndex = 2
+            bb.Tag = sender.Tag
+            bb.chk_PLnotClosing.Checked = chk_PLnotClosing.Checked
+            Me.Hide()
+            bb.Instance(Me)
+            bb.Show()
+        Catch ex As Exception
+            自动关闭_错误计算_取消选中()
+            错误处理()
+        End Try
+    End Sub
+
+    Private Sub Button帮助_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If 检查权限(17) >= 0 Then
+            Try
+                Dim aa As New SCDYGN
+                aa.Tag = sender.Tag
+                aa.FW1.Checked = FW1.Checked
+                aa.FW2.Checked = FW2.Checked
+                aa.FW3.Checked = FW3.Checked
+                aa.chk_PLnotClosing.Checked = chk_PLnotClosing.Checked
+                Me.Hide()
+                aa.Instance(Me)
+                aa.Show()
+            Catch ex As Exception
+                自动关闭_错误计算_取消选中()
+                错误处理()
+            End Try
+        Else
+            Dim bzForm As New BZ With {.Tag = sender.Tag}
+            bzForm.Show()
+        End If
+    End Sub
+
+    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs)
+        If 检查权限(17) >= 0 Then
+            Try
+                Dim aa As New ZFCDX
+                aa.Tag = sender.Tag
+                aa.FW1.Checked = FW1.Checked
+                aa.FW2.Checked = FW2.Checked
+                aa.FW3.Checked = FW3.Checked
+                aa.chk_PLnotClosing.Checked = chk_PLnotClosing.Checked
+                Me.Hide()
+                aa.Instance(Me)
+                aa.Show()
+            Catch ex As Exception
+                自动关闭_错误计算_取消选中()
+                错误处理()
+            End Try
+        Else
+            Dim bzForm As New BZ
+            bzForm.Tag = sender.Tag
+            bzForm.Show()
+        End If
+    End Sub
+
+    Private Sub 替换单元格(ByRef rng As Microsoft.Office.Interop.Excel.Range)
+        Try
+            rng.Replace(Microsoft.VisualBasic.Left("", 1), "", Microsoft.Office.Interop.Excel.XlLookAt.xlPart)
+        Catch ex As Exception
+            自动关闭_错误计算_取消选中()
+        End Try
+    End Sub
+
+    Private Sub chk_PLnotClosing_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_PLnotClosing.CheckedChanged
+        ' Changes made while isLoading is set are not saved.
+        If isLoading = False Then
+            保存设置("默认不关闭窗体批量超链接", CStr(IIf(Me.chk_PLnotClosing.Checked, "", "")))
+        End If
+    End Sub
+
+    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs)
+        ' Changes made while isLoading is set are not saved.
+        If isLoading = False Then
+            保存设置("", CStr(TabControl1.SelectedIndex))
+        End If
+    End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs)
+        Close()
+    End Sub
+
+    Private Sub PL_Load(sender As Object, e As EventArgs)
+        微软雅黑(Me)
+    End Sub
+End Class

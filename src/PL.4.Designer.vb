@@ -1,0 +1,4 @@
+Partial Class PL
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,144 @@
+Imports Microsoft.Office.Interop
+
+Partial Public Class PL
+    Inherits System.Windows.Forms.Form
+
+    Private Sub 数据透视表_Click(sender As Object, e As EventArgs)
+        ' A negative 功能检查(17) opens BZ and skips the action. All three handlers share this check.
+        If 全局模块.功能检查(17) < 0 Then
+            Dim 单元格个数1 As New BZ
+            单元格个数1.联动主窗体(sender.FindForm)
+            单元格个数1.Show()
+            Exit Sub
+        End If
+        Try
+            Dim 数据透视表1 As New PLSCKHL
+            数据透视表1.联动主窗体(sender.FindForm)
+            数据透视表1.FW1.Checked = FW1.Checked
+            数据透视表1.FW2.Checked = FW2.Checked
+            数据透视表1.FW3.Checked = FW3.Checked
+            数据透视表1.置上层.Checked = chk_PLnotClosing.Checked
+            Me.Hide()
+            数据透视表1.Instance(Me)
+            数据透视表1.Show()
+        Catch ex As Exception
+            全局模块.设置窗体运行时防止退出时卡顿()
+        End Try
+    End Sub
+
+    Private Sub 单元格个数_Click(sender As Object, e As EventArgs)
+        Dim RR0 As Excel.Range
+        Dim TotalCells As Integer
+        Dim CharCells As Integer
+        Dim NumberCells As Integer
+        Dim FalseCells As Integer
+        If 全局模块.功能检查(17) < 0 Then
+            Dim 单元格个数1 As New BZ
+            单元格个数1.联动主窗体(sender.FindForm)
+            单元格个数1.Show()
+            Exit Sub
+        End If
+        Try
+            Dim R As Excel.Range
+            Dim s As Excel.Worksheet = CType(全局模块.ExcelApp.ActiveSheet, Excel.Worksheet)
+            Dim WBW As Excel.Application = 全局模块.ExcelApp
+            ' Each scope is tested on its own, so the totals add up across every checked option.
+            If FW1.Checked Then
+                ' Intersecting with UsedRange keeps a whole-column selection from visiting every
+                ' empty cell. When there is no overlap the result is Nothing, and the handler ends
+                ' without a message.
+                R = WBW.Intersect(CType(WBW.Selection, Excel.Range), s.UsedRange)
+                If R Is Nothing Then
+                    Exit Sub
+                End If
+                For Each RR0 In R
+                    ' By parameter position, CharCells receives the Chinese count, NumberCells the
+                    ' letters and FalseCells the digits.
+                    Call 字符统计(RR0, TotalCells, CharCells, NumberCells, FalseCells)
+                Next
+                RR0 = Nothing
+            End If
+
+            If FW2.Checked Then
+                For Each RR0 In s.UsedRange
+                    Call 字符统计(RR0, TotalCells, CharCells, NumberCells, FalseCells)
+                Next
+            End If
+
+            If FW3.Checked Then
+                ' Sheets can include chart sheets. Converting one to Worksheet throws, and the
+                ' handler ends without a message.
+                For Each s In WBW.ActiveWorkbook.Sheets
+                    For Each RR0 In s.UsedRange
+                        Call 字符统计(RR0, TotalCells, CharCells, NumberCells, FalseCells)
+                    Next
+                Next
+            End If
+
+            WBW = Nothing
+            ' The last figure is every character in no class. For example, "a1中!" gives 4 − 1 − 1
+            ' − 1 = 1.
+            MsgBox("所选择的区域内字节易失:" & CStr(TotalCells) & vbCrLf &
+                   "所有数字个数为:" & CStr(CharCells) & vbCrLf &
+                   "英文字母个数为:" & CStr(NumberCells) & vbCrLf &
+                   "空文本个数为:" & CStr(FalseCells) & vbCrLf &
+                   "汉字个数为:" & CStr(TotalCells - NumberCells - FalseCells - CharCells), vbInformation, "提示")
+            If chk_PLnotClosing.Checked Then
+                SetN3(Me)
+            Else
+                RestoreN3(Me)
+            End If
+        Catch ex As Exception
+            全局模块.设置窗体运行时防止退出时卡顿()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Adds one cell's text to the ByRef totals. J gets every character. The next three parameters,
+    ''' in order, get Chinese characters, Latin letters and digits. Characters in none of those
+    ''' classes add only to J.
+    ''' </summary>
+    Public Sub 字符统计(ByRef R As Excel.Range, ByRef J As Integer, ByRef ChineseChar As Integer, ByRef Alphabetic As Integer, ByRef Number As Integer)
+        Dim CellText, CellOnly As String
+        Dim i, CellValue As Integer
+        CellText = CStr(R.Value)
+        If InStr("", CellText, CompareMethod.Binary) > 0 Then Exit Sub
+        CellText = CStr(R.Value)
+        J = J + Len(CellText)
+        CellValue = Len(CellText)
+        For i = 1 To CellValue
+            CellOnly = Mid(CellText, i, 1)
+            ' 一-龥 spans U+4E00 to U+9FA5. Ideographs outside that range count toward J alone.
+            If CellOnly Like "[一-龥]" Then
+                ChineseChar = ChineseChar + 1
+            ElseIf CellOnly Like "[a-zA-Z]" Then
+                Alphabetic = Alphabetic + 1
+            ElseIf CellOnly Like "[0-9]" Then
+                Number = Number + 1
+            End If
+        Next
+    End Sub
+
+    Private Sub 仅选择单元格_Click(sender As Object, e As EventArgs)
+        If 全局模块.功能检查(17) < 0 Then
+            Dim 单元格个数1 As New BZ
+            单元格个数1.联动主窗体(sender.FindForm)
+            单元格个数1.Show()
+            Exit Sub
+        End If
+        Try
+            Dim 仅选择单元格1 As New ZJDYGNR
+            仅选择单元格1.联动主窗体(sender.FindForm)
+            仅选择单元格1.FW1.Checked = FW1.Checked
+            仅选择单元格1.FW2.Checked = FW2.Checked
+            仅选择单元格1.FW3.Checked = FW3.Checked
+            仅选择单元格1.全工作表.Checked = chk_PLnotClosing.Checked
+            Me.Hide()
+            仅选择单元格1.Instance(Me)
+            仅选择单元格1.Show()
+        Catch ex As Exception
+            全局模块.设置窗体运行时防止退出时卡顿()
+        End Try
+    End Sub
+
+End Class

@@ -1,0 +1,48 @@
+Partial Public Class PLGZBMC
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents Command2 As System.Windows.Forms.Button
+    Public WithEvents Check1 As System.Windows.Forms.CheckBox
+    Public WithEvents SSTab1 As System.Windows.Forms.TabControl
+    Public WithEvents _SSTab1_TabPage1 As System.Windows.Forms.TabPage
+    Public WithEvents Picture2 As System.Windows.Forms.Panel
+    Public WithEvents Asx As System.Windows.Forms.RadioButton
+    Public WithEvents Ajx As System.Windows.Forms.RadioButton
+    Public WithEvents Azx As System.Windows.Forms.TextBox
+    Public WithEvents Label6 As System.Windows.Forms.Label
+    Public WithEvents Button1 As System.Windows.Forms.Button
+    Private Sub Check1_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        ' The Indeterminate state matches neither test, so the panel keeps its current visibility.
+        If Check1.CheckState = System.Windows.Forms.CheckState.Unchecked Then
+            Picture1.Visible = False
+        End If
+        If Check1.CheckState = System.Windows.Forms.CheckState.Checked Then
+            Picture1.Visible = True
+        End If
+    End Sub
+    Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command2.Click
+        Me.Close()
+    End Sub
+    Public Function YXZ(ByVal I As Integer) As Boolean '返回：布尔型;;; 应用程序;;I.整数型,
+        Dim excel应 As Microsoft.Office.Interop.Excel.Application
+        excel应 = ExcelApp
+        For Each 表 As Microsoft.Office.Interop.Excel.Worksheet In excel应.ActiveWindow.SelectedSheets
+            If 表.Name = excel应.Sheets(I).表名 Then
+                ' The loop stops at the first match. If nothing is selected or no name matches,
+                ' the function keeps its default of False.
+                YXZ = True
+                Exit For
+            End If
+        Next
+        excel应 = Nothing
+    End Function
+    Private Sub Button1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button1.Click
+        Me.Hide()
+    End Sub
+    Private Sub SSTab1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SSTab1.SelectedIndexChanged
+        ' While 视频窗体显示中 is set, tab changes are not saved.
+        If 视频窗体显示中 Then Exit Sub
+        ' The index is stored as text, so reading it back needs a numeric conversion.
+        WriteIniString("SSTab1", CStr(SSTab1.SelectedIndex))
+    End Sub
+End Class

@@ -1,0 +1,52 @@
+Partial Public Class PLGZBMM
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GZBszxmm As System.Windows.Forms.RadioButton
+    Friend WithEvents GZBqxbh As System.Windows.Forms.RadioButton
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    ''' <summary>
+    ''' Declared Public, unlike most controls here, so code outside this form can read or change the
+    ''' new password text.
+    ''' </summary>
+    Public WithEvents GZBnewMM As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GZBMH As System.Windows.Forms.CheckBox
+    Public WithEvents GZB_SH_NameText As System.Windows.Forms.TextBox
+    Public WithEvents GZBoption3 As System.Windows.Forms.RadioButton
+    Friend WithEvents GZBnumericUpDown1 As System.Windows.Forms.NumericUpDown
+    Public WithEvents GZBoption2 As System.Windows.Forms.RadioButton
+    Public WithEvents Label16 As System.Windows.Forms.Label
+    Public WithEvents GZBoption1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents Czml As System.Windows.Forms.CheckBox
+    Friend WithEvents RadioFold As System.Windows.Forms.RadioButton
+    Friend WithEvents Radiofiles As System.Windows.Forms.RadioButton
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents RadioFold2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Radiofiles2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Czml2 As System.Windows.Forms.CheckBox
+
+    ''' <summary>
+    ''' Cancels_Click sets this to False after its call completes, so the flag still reads True
+    ''' while that call runs.
+    ''' </summary>
+    Private FormOpen As Boolean
+
+    ''' <summary>
+    ''' The flag is cleared after the call on purpose: anything that checks FormOpen during that
+    ''' call still sees the dialog as open.
+    ''' </summary>
+    Private Sub Cancels_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        hg1Jd5eyvd40pXUPRuSU(Me, bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.DNRT3OTEBQj(Me))
+        FormOpen = False
+    End Sub
+    Private Sub PLGZBMM_FormClosing(ByVal sender As Object, ByVal e As System.EventArgs)
+        jFQg1teyPDpajgCv4OOO(Me)
+    End Sub
+End Class

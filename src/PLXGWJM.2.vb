@@ -1,0 +1,28 @@
+Imports System.ComponentModel
+
+Partial Public Class PLXGWJM
+    Inherits System.Windows.Forms.Form
+
+    Private emAIqUJfwKl As Object
+
+    Sub New()
+        MyBase.New()
+        emAIqUJfwKl = True
+        WtoIrSpOdQo()
+    End Sub
+
+    <DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            ' Finalizer calls skip releasing the container.
+            If disposing AndAlso lvuIG9Pn7qb IsNot Nothing Then
+                lvuIG9Pn7qb.Dispose()
+            End If
+        Finally
+            ' In Finally so the base form is disposed even if releasing the container throws.
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    Dim lvuIG9Pn7qb As IContainer
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class PLXGWJM
+    Inherits System.Windows.Forms.Form
+
+End Class

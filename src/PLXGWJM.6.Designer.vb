@@ -1,0 +1,4 @@
+Partial Class PLXGWJM
+    Inherits System.Windows.Forms.Form
+
+End Class

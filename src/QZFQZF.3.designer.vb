@@ -1,0 +1,4 @@
+Partial Class QZFQZF
+    Inherits System.Windows.Forms.Form
+
+End Class

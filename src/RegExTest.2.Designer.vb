@@ -1,0 +1,4 @@
+Partial Class RegExTest
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class TabSetup
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,61 @@
+Imports System.Math
+Imports Microsoft.Win32
+Imports Microsoft.Office.Interop.Excel
+Imports vb = Microsoft.VisualBasic
+Partial Public Class WSJT
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Set while the window loads its values. Every handler stores nothing while it is True, so
+    ''' filling the controls does not write back to the settings.
+    ''' </summary>
+    Dim Ke0g2JD0pL As Boolean
+
+
+    Private Sub CX_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not Ke0g2JD0pL Then
+            ' Text is compared with a number, so a zero selection is never stored.
+            If CX.Text <> 0 Then
+                SettingModule.SaveValue("", CX.Text)
+            End If
+        End If
+    End Sub
+
+    Private Sub ZT_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        ' Unlike the other lists, any selection here is stored, zero included.
+        If Not Ke0g2JD0pL Then SettingModule.SaveValue("实时消息", ZT.Text)
+    End Sub
+
+    Private Sub DX_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DX.SelectedIndexChanged
+        If Not Ke0g2JD0pL Then
+            ' A zero selection is skipped, so no value is written for it.
+            If DX.Text <> 0 Then
+                SettingModule.SaveValue("启动", DX.Text)
+            End If
+        End If
+    End Sub
+
+    Private Sub JTMS_MinExcel_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not Ke0g2JD0pL Then
+            ' Checked or not, a value is stored on every change after loading.
+            If WSJT_JTMS_MinExcel.Checked Then
+                SettingModule.SaveValue("", "")
+            Else
+                SettingModule.SaveValue("", "")
+            End If
+        End If
+    End Sub
+
+    Private Sub JTMS_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not Ke0g2JD0pL Then
+            If JTMS.Checked Then
+                SettingModule.SaveValue("热键JT", "")
+            Else
+                SettingModule.SaveValue("热键JT", "")
+            End If
+        End If
+    End Sub
+
+
+End Class

@@ -1,0 +1,47 @@
+Option Strict Off
+Option Explicit On
+Imports System.Runtime.InteropServices.Marshal
+Partial Public Class XZFJ
+    Inherits System.Windows.Forms.Form
+    ''' <summary>
+    ''' While True, the check box handlers leave the mode and chkFX untouched.
+    ''' </summary>
+    Dim nolayerfrom As Boolean
+
+    Private Sub XZFJ_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        Dim frm As System.Windows.Forms.Form = Me
+        Me.Icon = Common.GetFormIcon(frm)
+        nolayerfrom = False
+    End Sub
+
+    Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command2.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Toggling 全部模糊 also selects FS3, and 全部反选 is usable only while 全部模糊 is ticked.
+    ''' </summary>
+    Private Sub CBS_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkMH.CheckedChanged
+
+        If Not nolayerfrom Then
+            FS3.Checked = True
+            chkFX.Enabled = chkMH.Checked
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Handles chkFX despite its name; toggling 全部反选 likewise selects FS3.
+    ''' </summary>
+    Private Sub FS3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkFX.CheckedChanged
+
+        If Not nolayerfrom Then
+            FS3.Checked = True
+        End If
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim frm As New BZ
+        frm.Tag = ""
+        frm.Show()
+    End Sub
+End Class
