@@ -102,6 +102,14 @@ Partial Module Module11
         My.Computer.Registry.SetValue(GetText(430228), valueName, value)
     End Sub
 
+    ''' <summary>
+    ''' Hidden-string accessor: the add-in's strings are kept out of the source and are not decoded
+    ''' here, so each call answers its own number as text.
+    ''' </summary>
+    Public Function GetText(ByVal id As Integer) As String
+        Return CStr(id)
+    End Function
+
     '获取批注
 
     Public Function GetCommentText(ByRef cell As Microsoft.Office.Interop.Excel.Range) As String
@@ -187,5 +195,15 @@ Partial Module Module11
         End Try
     End Function
 End Module
+
+' Types of the module's state holders; nothing in the add-in reads their members.
+Public Class ZBTS
+End Class
+
+Public Class StateRecord
+End Class
+
+Public Class ItemRecord
+End Class
 
 End Namespace

@@ -1,0 +1,136 @@
+Partial Class GNQ
+    Inherits Microsoft.Office.Tools.Ribbon.RibbonBase
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Public Sub New()
+        MyBase.New(Globals.Factory.GetRibbonFactory())
+        InitializeComponent()
+    End Sub
+
+    Private Sub InitializeComponent()
+        Me.Tab1 = Me.Factory.CreateRibbonTab
+        Me.GrpGJX = Me.Factory.CreateRibbonGroup
+        Me.TaskPaneToggle = Me.Factory.CreateRibbonToggleButton
+        Me.DH = Me.Factory.CreateRibbonCheckBox
+        Me.CSgroup = Me.Factory.CreateRibbonGroup
+        Me.DXgroup = Me.Factory.CreateRibbonGroup
+        Me.ZSgroup = Me.Factory.CreateRibbonGroup
+        Me.SJgroup = Me.Factory.CreateRibbonGroup
+        Me.SJformat = Me.Factory.CreateRibbonGroup
+        Me.KJgroup = Me.Factory.CreateRibbonGroup
+        Me.YJgroup = Me.Factory.CreateRibbonGroup
+        Me.WJgroup = Me.Factory.CreateRibbonGroup
+        Me.SYgroup = Me.Factory.CreateRibbonGroup
+        Me.GZBgroup = Me.Factory.CreateRibbonGroup
+        Me.ZSgroup_2 = Me.Factory.CreateRibbonGroup
+        Me.DYGCSgroup = Me.Factory.CreateRibbonGroup
+        Me.PJ = Me.Factory.CreateRibbonGroup
+        Me.Autofilter = Me.Factory.CreateRibbonGroup
+        Me.BGGgroup = Me.Factory.CreateRibbonGroup
+        Me.Tab1.SuspendLayout()
+        Me.GrpGJX.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Tab1
+        '
+        Me.Tab1.Groups.Add(Me.GrpGJX)
+        Me.Tab1.Groups.Add(Me.CSgroup)
+        Me.Tab1.Groups.Add(Me.DXgroup)
+        Me.Tab1.Groups.Add(Me.ZSgroup)
+        Me.Tab1.Groups.Add(Me.SJgroup)
+        Me.Tab1.Groups.Add(Me.SJformat)
+        Me.Tab1.Groups.Add(Me.KJgroup)
+        Me.Tab1.Groups.Add(Me.YJgroup)
+        Me.Tab1.Groups.Add(Me.WJgroup)
+        Me.Tab1.Groups.Add(Me.SYgroup)
+        Me.Tab1.Groups.Add(Me.GZBgroup)
+        Me.Tab1.Groups.Add(Me.ZSgroup_2)
+        Me.Tab1.Groups.Add(Me.DYGCSgroup)
+        Me.Tab1.Groups.Add(Me.PJ)
+        Me.Tab1.Groups.Add(Me.Autofilter)
+        Me.Tab1.Groups.Add(Me.BGGgroup)
+        Me.Tab1.Label = "GNQ"
+        Me.Tab1.Name = "Tab1"
+        '
+        'GrpGJX
+        '
+        Me.GrpGJX.Items.Add(Me.TaskPaneToggle)
+        Me.GrpGJX.Items.Add(Me.DH)
+        Me.GrpGJX.Label = "工具箱"
+        Me.GrpGJX.Name = "GrpGJX"
+        '
+        'TaskPaneToggle
+        '
+        Me.TaskPaneToggle.Label = "任务窗格"
+        Me.TaskPaneToggle.Name = "TaskPaneToggle"
+        '
+        'DH
+        '
+        Me.DH.Label = "启动时显示"
+        Me.DH.Name = "DH"
+        '
+        'groups that ZHSZ switches; the dialogs' buttons stand in them
+        '
+        Me.CSgroup.Label = "CSgroup"
+        Me.CSgroup.Name = "CSgroup"
+        Me.DXgroup.Label = "DXgroup"
+        Me.DXgroup.Name = "DXgroup"
+        Me.ZSgroup.Label = "ZSgroup"
+        Me.ZSgroup.Name = "ZSgroup"
+        Me.SJgroup.Label = "SJgroup"
+        Me.SJgroup.Name = "SJgroup"
+        Me.SJformat.Label = "SJformat"
+        Me.SJformat.Name = "SJformat"
+        Me.KJgroup.Label = "KJgroup"
+        Me.KJgroup.Name = "KJgroup"
+        Me.YJgroup.Label = "YJgroup"
+        Me.YJgroup.Name = "YJgroup"
+        Me.WJgroup.Label = "WJgroup"
+        Me.WJgroup.Name = "WJgroup"
+        Me.SYgroup.Label = "SYgroup"
+        Me.SYgroup.Name = "SYgroup"
+        Me.GZBgroup.Label = "GZBgroup"
+        Me.GZBgroup.Name = "GZBgroup"
+        Me.ZSgroup_2.Label = "ZSgroup_2"
+        Me.ZSgroup_2.Name = "ZSgroup_2"
+        Me.DYGCSgroup.Label = "DYGCSgroup"
+        Me.DYGCSgroup.Name = "DYGCSgroup"
+        Me.PJ.Label = "PJ"
+        Me.PJ.Name = "PJ"
+        Me.Autofilter.Label = "Autofilter"
+        Me.Autofilter.Name = "Autofilter"
+        Me.BGGgroup.Label = "BGGgroup"
+        Me.BGGgroup.Name = "BGGgroup"
+        '
+        'GNQ
+        '
+        Me.Name = "GNQ"
+        Me.RibbonType = "Microsoft.Excel.Workbook"
+        Me.Tabs.Add(Me.Tab1)
+        Me.Tab1.ResumeLayout(False)
+        Me.Tab1.PerformLayout()
+        Me.GrpGJX.ResumeLayout(False)
+        Me.GrpGJX.PerformLayout()
+        Me.ResumeLayout(False)
+    End Sub
+
+    Friend WithEvents Tab1 As Microsoft.Office.Tools.Ribbon.RibbonTab
+    Friend WithEvents GrpGJX As Microsoft.Office.Tools.Ribbon.RibbonGroup
+    Friend WithEvents TaskPaneToggle As Microsoft.Office.Tools.Ribbon.RibbonToggleButton
+    Friend WithEvents DH As Microsoft.Office.Tools.Ribbon.RibbonCheckBox
+    Friend WithEvents CSgroup As Microsoft.Office.Tools.Ribbon.RibbonGroup
+    Friend WithEvents DXgroup As Microsoft.Office.Tools.Ribbon.RibbonGroup
+    Friend WithEvents ZSgroup As Microsoft.Office.Tools.Ribbon.RibbonGroup
+    Friend WithEvents SJgroup As Microsoft.Office.Tools.Ribbon.RibbonGroup
+    Friend WithEvents SJformat As Microsoft.Office.Tools.Ribbon.RibbonGroup
+    Friend WithEvents KJgroup As Microsoft.Office.Tools.Ribbon.RibbonGroup
+    Friend WithEvents YJgroup As Microsoft.Office.Tools.Ribbon.RibbonGroup
+    Friend WithEvents WJgroup As Microsoft.Office.Tools.Ribbon.RibbonGroup
+    Friend WithEvents SYgroup As Microsoft.Office.Tools.Ribbon.RibbonGroup
+    Friend WithEvents GZBgroup As Microsoft.Office.Tools.Ribbon.RibbonGroup
+    Friend WithEvents ZSgroup_2 As Microsoft.Office.Tools.Ribbon.RibbonGroup
+    Friend WithEvents DYGCSgroup As Microsoft.Office.Tools.Ribbon.RibbonGroup
+    Friend WithEvents PJ As Microsoft.Office.Tools.Ribbon.RibbonGroup
+    Friend WithEvents Autofilter As Microsoft.Office.Tools.Ribbon.RibbonGroup
+    Friend WithEvents BGGgroup As Microsoft.Office.Tools.Ribbon.RibbonGroup
+End Class

@@ -1,0 +1,23 @@
+Public Class ThisAddIn
+
+    Private Sub ThisAddIn_Startup() Handles Me.Startup
+        ' The module holders are set here, so that each start (and each test) sees this Excel.
+        ExcelApp = Me.Application
+        ExcelVersion = CInt(Val(Me.Application.Version))
+        PaneControl = New MyTaskPane
+        TaskPane = Me.CustomTaskPanes.Add(PaneControl, "工作簿和工作表")
+    End Sub
+
+    Private Sub ThisAddIn_Shutdown() Handles Me.Shutdown
+    End Sub
+
+    ' The task pane lists the open workbooks and their sheets; Excel's events keep it current.
+    Private Sub Application_WorkbookChanged(ByVal Wb As Excel.Workbook) Handles Application.WorkbookOpen, Application.NewWorkbook, Application.WorkbookActivate
+        PaneControl.FillTvw()
+    End Sub
+
+    Private Sub Application_SheetActivate(ByVal Sh As Object) Handles Application.SheetActivate
+        PaneControl.FillTvw()
+    End Sub
+
+End Class

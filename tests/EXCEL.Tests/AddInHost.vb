@@ -1,0 +1,112 @@
+' Test helpers: start the add-in as stubs/Host does, and answer the modal windows that a job opens.
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Friend Module AddInHost
+    Friend App As Excel.Application
+    Friend AddIn As ThisAddIn
+
+    ''' <summary>A new Excel stand-in with the add-in loaded (as the VSTO runtime does) and one new workbook.</summary>
+    Friend Function Start() As Excel.Application
+        App = New Excel.Application
+        AddIn = New ThisAddIn(New Microsoft.Office.Tools.Excel.ApplicationFactory, Nothing)
+        AddIn.Load(App)
+        App.Workbooks.Add()
+        Return App
+    End Function
+
+    Friend ReadOnly Property Ribbon As GNQ
+        Get
+            Return EXCEL必备工具箱.Globals.Ribbons.GNQ
+        End Get
+    End Property
+
+    ' Module11 is touched only from here, after Start: Mono runs a module's initialiser when it compiles the
+    ' first method that names it, and Module11's reads Globals.ThisAddIn.
+    Friend ReadOnly Property Pane As MyTaskPane
+        Get
+            Return PaneControl
+        End Get
+    End Property
+
+    Friend ReadOnly Property PaneWindow As Microsoft.Office.Tools.CustomTaskPane
+        Get
+            Return TaskPane
+        End Get
+    End Property
+
+    Friend ReadOnly Property ModuleExcel As Excel.Application
+        Get
+            Return ExcelApp
+        End Get
+    End Property
+
+    Friend ReadOnly Property Sheet As Excel.Worksheet
+        Get
+            Return App.ActiveSheet
+        End Get
+    End Property
+
+    ''' <summary>An answer that closes the window with this result (a MsgBox button, OK or Cancel).</summary>
+    Friend Function Reply(result As DialogResult) As Action(Of Form)
+        Return Sub(f) f.DialogResult = result
+    End Function
+
+    ''' <summary>An answer that types text into the window's text box (InputBox, Application.InputBox) and presses OK.</summary>
+    Friend Function Type(text As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim box = AllControls(f).OfType(Of TextBox)().First()
+                   box.Text = text
+                   f.DialogResult = DialogResult.OK
+               End Sub
+    End Function
+
+    Friend Iterator Function AllControls(c As Control) As IEnumerable(Of Control)
+        For Each child As Control In c.Controls
+            Yield child
+            For Each grand In AllControls(child)
+                Yield grand
+            Next
+        Next
+    End Function
+
+    ''' <summary>Text of a modal window: its caption and, for a message box, its message.</summary>
+    Friend Function Describe(f As Form) As String
+        Dim field = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim msg = If(field Is Nothing, "", CStr(field.GetValue(f)))
+        Return f.Text & "|" & msg
+    End Function
+End Module
+
+''' <summary>
+''' While it lives, answers each modal window that opens with the next answer (then with OK), and records what
+''' each showed. Its timer runs inside the modal loop of the test's own thread.
+''' </summary>
+Friend Class Answering
+    Implements IDisposable
+    Private ReadOnly Answers As Queue(Of Action(Of Form))
+    Private ReadOnly Handled As New HashSet(Of Form)
+    Private WithEvents Clock As New Timer With {.Interval = 50}
+    Friend ReadOnly Seen As New List(Of String)
+
+    Friend Sub New(ParamArray answers As Action(Of Form)())
+        Me.Answers = New Queue(Of Action(Of Form))(answers)
+        Clock.Start()
+    End Sub
+
+    Private Sub Clock_Tick(sender As Object, e As EventArgs) Handles Clock.Tick
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not f.Modal OrElse Not f.Visible OrElse Handled.Contains(f) Then Continue For
+            Handled.Add(f)
+            Seen.Add(Describe(f))
+            Dim answer = If(Answers.Count > 0, Answers.Dequeue(), Reply(DialogResult.OK))
+            answer(f)
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Clock.Stop()
+        Clock.Dispose()
+    End Sub
+End Class
