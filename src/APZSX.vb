@@ -257,7 +257,7 @@ Partial Public Class APZSX
 
                 '开始筛选
                 mysheet.AutoFilterMode = False '取消已有筛选
-                BackupForUndo(mysheet.Cells(1), 0)
+                BackupRange(mysheet.Cells(1), 0)
                 If Style = "删除" Then
                     Dim rng As Excel.Range = .Range(.Cells(lineStart, 1), .Cells(lastrow, 1))
                     Dim deleteRng As Excel.Range = Nothing
@@ -363,7 +363,7 @@ Partial Public Class APZSX
                     .Columns(1).Delete()
                 End If
                 ExcelApp.ScreenUpdating = True
-                RecordUndo("完成排序")
+                SaveUndo("完成排序")
                 Me.Close()
                 MsgBox("已完成" + Style + "，点击图标可用...", vbInformation, "提示")
             End With

@@ -260,7 +260,7 @@ Partial Public Class BGHB
     End Function
 
     Friend Shared Sub RunHelper()
-        EXCEL必备工具箱.bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.z94T3RlRqdY()
+        HandleError()
     End Sub
 
     Friend Shared Sub RunHelperWith(a As Object)

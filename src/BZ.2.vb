@@ -16,7 +16,7 @@ Partial Public Class BZ
             GroupBox1.Width = TreeView1.Width
         Catch ex As Exception
             If Err.Number <> 0 Then
-                显示错误()
+                HandleError()
             End If
         End Try
     End Sub
@@ -26,7 +26,7 @@ Partial Public Class BZ
     Private Sub 检测最新版本(sender As Object, e As EventArgs)
         Dim 下载后另存为 As String
         Dim 马上启动 As Boolean
-        下载后另存为 = CStr(GetSettings("最新软件直接覆盖"))
+        下载后另存为 = CStr(ReadSetting("最新软件直接覆盖"))
         马上启动 = True
         Try
             If RadioButton2.Checked Then
@@ -39,15 +39,15 @@ Partial Public Class BZ
                 End If
             End If
             If 马上启动 Then
-                SaveSettings("新版本.__-.-.exe", "新版本.exe")
+                WriteSetting("新版本.__-.-.exe", "新版本.exe")
             Else
                 RadioButton1.Checked = True
-                SaveSettings("新版本.__-.-.exe", "")
+                WriteSetting("新版本.__-.-.exe", "")
                 MsgBox("请选择保存位置", MsgBoxStyle.Information, "提示")
             End If
         Catch ex As Exception
             If Err.Number <> 0 Then
-                显示错误()
+                HandleError()
             End If
         End Try
     End Sub
@@ -55,7 +55,7 @@ Partial Public Class BZ
     ''' Any change here clears the stored file name.
     ''' </summary>
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs)
-        SaveSettings("新版本.__-.-.exe", "")
+        WriteSetting("新版本.__-.-.exe", "")
     End Sub
     Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
         Dim 窗体 As New MHCZGN

@@ -45,9 +45,9 @@ Partial Public Class BZ
         Dim 计数 As Integer
         Dim treenode As Object
         For Each treenode In TreeView1.Nodes
-            计数 = 全局变量.ExcelApp.ActiveCell.Row
-            CallByName(全局变量.ExcelApp.Cells(计数 + 1, 1), "", CallType.Method)
-            全局变量.ExcelApp.ActiveCell.Value = treenode.Text
+            计数 = ExcelApp.ActiveCell.Row
+            CallByName(ExcelApp.Cells(计数 + 1, 1), "", CallType.Method)
+            ExcelApp.ActiveCell.Value = treenode.Text
             HQsub(treenode)
         Next
     End Sub

@@ -24,10 +24,10 @@ Public Class CCBZ
             End If
 
             Rate = Val(BZBZ.Text)
-            History = Common.CommonFunctions.ReadSetting("表格2")
+            History = ReadSetting("表格2")
             If History = "" Then
                 BZBZ.Items.Add(CStr(Rate))
-                Common.CommonFunctions.WriteSetting("表格2", CStr(Rate))
+                WriteSetting("表格2", CStr(Rate))
             Else
                 Arr = History.Split(";"c)
                 Found = False
@@ -49,14 +49,14 @@ Public Class CCBZ
                     End If
                     BZBZ.Items.Add(CStr(Rate))
                     BZBZ.Text = CStr(Rate)
-                    Common.CommonFunctions.WriteSetting("表格2", History)
+                    WriteSetting("表格2", History)
                 End If
             End If
 
             ' Both rates are stored before the period is parsed, so they are saved even when the
             ' period entry is then rejected.
-            Common.CommonFunctions.WriteSetting("表格1", CStr(Rate))
-            Common.CommonFunctions.WriteSetting("表格4", JTF.Text)
+            WriteSetting("表格1", CStr(Rate))
+            WriteSetting("表格4", JTF.Text)
 
             If InStr(B, ";") = 0 Then
                 D2 = Day(Now)
@@ -293,9 +293,9 @@ Public Class CCBZ
     ''' </summary>
     Private Sub ZM_CheckedChanged(sender As Object, e As EventArgs) Handles ZM.CheckedChanged
         If ZM.Checked = True Then
-            Common.CommonFunctions.WriteSetting("表格3", "1")
+            WriteSetting("表格3", "1")
         Else
-            Common.CommonFunctions.WriteSetting("表格3", "")
+            WriteSetting("表格3", "")
         End If
 
     End Sub
@@ -306,8 +306,8 @@ Public Class CCBZ
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         BZBZ.Items.Clear()
-        Common.CommonFunctions.WriteSetting("表格1", "")
-        Common.CommonFunctions.WriteSetting("表格2", "")
+        WriteSetting("表格1", "")
+        WriteSetting("表格2", "")
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
@@ -320,24 +320,24 @@ Public Class CCBZ
 
     Private Sub CCBZ_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim Result As String
-        Me.Icon = Common.CommonFunctions.GetFormIcon(Me)
+        Me.Icon = GetFormIcon(Me)
 
-        Result = Common.CommonFunctions.ReadSetting("表格2")
+        Result = ReadSetting("表格2")
         If Result <> "" Then
             BZBZ.Items.AddRange(Result.Split(";"c))
         End If
 
-        Result = Common.CommonFunctions.ReadSetting("表格1")
+        Result = ReadSetting("表格1")
         If Result <> "" And IsNumeric(Result) Then
             BZBZ.Text = Result
         End If
 
-        Result = Common.CommonFunctions.ReadSetting("表格3")
+        Result = ReadSetting("表格3")
         If Result = "1" Then
             ZM.Checked = True
         End If
 
-        Result = Common.CommonFunctions.ReadSetting("表格4")
+        Result = ReadSetting("表格4")
         ' A stored second rate of 0 or blank leaves JTF empty.
         If Val(Result) > 0 Then
             JTF.Text = Result

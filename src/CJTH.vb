@@ -37,7 +37,7 @@ Public Class CJTH
     End Sub
 
     Private Sub 对照表_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Icon = 公共模块.获取图标(Me)
+        Me.Icon = GetFormIcon(Me)
         DataGridView1.AllowUserToAddRows = True
         DataGridView1.ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         DataGridView1.RowHeadersWidth = 20
@@ -47,7 +47,7 @@ Public Class CJTH
     End Sub
 
     Private Sub 重定向XLS(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        MsgBox(TypeName(公共模块.ExcelApp.ActiveCell.Value))
+        MsgBox(TypeName(ExcelApp.ActiveCell.Value))
     End Sub
 
     Private Sub 多文本处理(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.CheckedChanged
@@ -88,7 +88,7 @@ Public Class CJTH
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        公共模块.显示帮助(Me)
+        ShowHelp(Me)
     End Sub
 
     ''' <summary>

@@ -10,7 +10,7 @@ Partial Class CXHBDYG
     End Sub
 
     Private Sub CXHBDYG_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Icon = GetIcon(Me)
+        Me.Icon = GetFormIcon(Me)
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -18,7 +18,7 @@ Partial Class CXHBDYG
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Call PGHELP(Me)
+        Call ShowHelp(Me)
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click

@@ -165,7 +165,7 @@ Partial Public Class CZGZB
     End Function
 
     Private Sub SaveCheckSetting(sender As Object, e As EventArgs)
-        If hwpvwUcLOK = False Then Set_SaveSetting("CZGZB_chkWJM", CStr(chkWJM.Checked))
+        If hwpvwUcLOK = False Then WriteSetting("CZGZB_chkWJM", CStr(chkWJM.Checked))
     End Sub
 
     Private Shared Function GetSheetNames(Path As String) As String()

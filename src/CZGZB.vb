@@ -22,17 +22,17 @@ Partial Public Class CZGZB
         GroupBox3.Enabled = Not flag
     End Sub
     Private Sub CZGZB_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Me.Icon = Common.GetFormIcon(Me)
+        Me.Icon = GetFormIcon(Me)
         ' Val turns non-numeric or empty text into 0, so such a setting selects the first item; a
         ' number outside the list's range makes SelectedIndex throw.
-        ComboBox1.SelectedIndex = CInt(Val(Common.ReadSetting("")))
+        ComboBox1.SelectedIndex = CInt(Val(ReadSetting("")))
         WO = False
     End Sub
     Private Sub chj(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.Close()
     End Sub
     Private Sub TS(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Common.ShowHelp(Me)
+        ShowHelp(Me)
     End Sub
 
 End Class

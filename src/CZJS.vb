@@ -1,6 +1,6 @@
 Public Class CZJS
     Private Sub CZJS_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        Me.Icon = MySkin.GetFormIcon(Me)
+        Me.Icon = GetFormIcon(Me)
     End Sub
     Private Sub Frame2_Enter(ByVal sender As Object, ByVal e As EventArgs)
     End Sub
@@ -33,6 +33,6 @@ Public Class CZJS
     Private Sub Frame1_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles Frame1.Enter
     End Sub
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button1.Click
-        MySkin.CloseForm(Me)
+        CloseForm(Me)
     End Sub
 End Class

@@ -30,7 +30,7 @@ Partial Public Class Crjgh
 #End Region
 #Region "帮助按钮"
     Private Sub Button14_Click(ByVal a As System.Object, ByVal b As System.EventArgs)
-        myMsgBox("", vbInformation, "")
+        MsgBox("", vbInformation, "")
     End Sub
 
     Private Sub Command1_Click(ByVal a As System.Object, ByVal b As System.EventArgs)
@@ -38,7 +38,7 @@ Partial Public Class Crjgh
     End Sub
 
     Private Sub Label6_Click(ByVal a As System.Object, ByVal b As System.EventArgs)
-        myMsgBox("", vbInformation, "")
+        MsgBox("", vbInformation, "")
     End Sub
 #End Region
 

@@ -11,7 +11,7 @@ Partial Public Class DCTP
     ''' </summary>
     Dim formClosed As Boolean
     Private Sub SetFormIcon(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Me.Icon = Icon_OverValue1(Me)
+        Me.Icon = GetFormIcon(Me)
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         MouseDown_BackColor(Me)

@@ -32,9 +32,9 @@ Partial Public Class DCTP
 
             SelectFiles(FW1.Checked, Czml.Checked, True, "", "")
 
-            If TypeName(FCArray) = "" Then
+            If TypeName(FileNames) = "" Then
 
-                If FCArray = False Then
+                If FileNames = False Then
 
                     Me.Activate()
 
@@ -46,7 +46,7 @@ Partial Public Class DCTP
 
             ' File entries start at index 1, so an upper bound of 0 means no Excel workbook was
             ' selected.
-            If FCArray Is Nothing OrElse UBound(FCArray, 1) = 0 Then
+            If FileNames Is Nothing OrElse UBound(FileNames, 1) = 0 Then
 
                 MsgBox("选择的文件没有任何一个是Excel工作簿。", MsgBoxStyle.Information, "")
 
@@ -120,9 +120,9 @@ Partial Public Class DCTP
 
             FBD = New System.Windows.Forms.FolderBrowserDialog
 
-            If My.Computer.FileSystem.DirectoryExists(GetSetValue("")) Then
+            If My.Computer.FileSystem.DirectoryExists(ReadSetting("")) Then
 
-                FBD.SelectedPath = GetSetValue("")
+                FBD.SelectedPath = ReadSetting("")
 
             End If
 
@@ -138,7 +138,7 @@ Partial Public Class DCTP
 
                 fP = FBD.SelectedPath
 
-                SaveSetValue("", fP)
+                WriteSetting("", fP)
 
             End If
 
@@ -162,11 +162,11 @@ Partial Public Class DCTP
 
             ' The maximum is the file count and the value rises once per file, so the bar fills on
             ' the last file.
-            ProgressBar2.Maximum = UBound(FCArray, 1)
+            ProgressBar2.Maximum = UBound(FileNames, 1)
 
-            For i As Integer = 1 To UBound(FCArray, 1)
+            For i As Integer = 1 To UBound(FileNames, 1)
 
-                fName = CStr(FCArray(i))
+                fName = CStr(FileNames(i))
 
                 ProgressBar2.Value += 1
 
@@ -228,7 +228,7 @@ Partial Public Class DCTP
 
             SetRunState(False)
 
-            FCArray = Nothing
+            FileNames = Nothing
 
             Me.Refresh()
 
@@ -256,7 +256,7 @@ Partial Public Class DCTP
 
         Catch ex As Exception
 
-            ShowError()
+            HandleError()
 
         End Try
 
@@ -322,7 +322,7 @@ Partial Public Class DCTP
 
         Catch ex As Exception
 
-            ShowError()
+            HandleError()
 
         End Try
 

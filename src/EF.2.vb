@@ -58,7 +58,7 @@ Partial Public Class EF
     End Function
 
     Friend Shared Function CallLookup(ByVal a As Object) As Object
-        Return SharedModule.GetValue(DirectCast(a, String))
+        Return ReadSetting(DirectCast(a, String))
     End Function
 
     Friend Shared Function CompareText(ByVal a As Object, ByVal b As Object, ByVal e As Boolean) As Integer
@@ -119,7 +119,7 @@ Partial Public Class EF
     End Function
 
     Friend Shared Sub CallStore(ByVal a As Object, ByVal b As Object)
-        SharedModule.SaveValue(DirectCast(a, String), DirectCast(b, String))
+        WriteSetting(DirectCast(a, String), DirectCast(b, String))
     End Sub
 
     Friend Shared Function IntegerPart(ByVal a As Single) As Single

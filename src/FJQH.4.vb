@@ -67,7 +67,7 @@ Partial Public Class FJQH
         CC = ""
         E = ""
         ' Column ranges are resolved against the active worksheet, so one must be open.
-        D = ToolModule.ExcelApp.ActiveSheet
+        D = ExcelApp.ActiveSheet
         A = S.Split(",")
         J = A.Length - 1
         For I = 0 To J
@@ -119,7 +119,7 @@ Partial Public Class FJQH
     End Function
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
-        ToolModule.CloseForm(Me)
+        CloseForm(Me)
     End Sub
 
     Private Sub CloseSelf(sender As Object, e As EventArgs)
@@ -127,7 +127,7 @@ Partial Public Class FJQH
     End Sub
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
-        ToolModule.CloseForm(Me)
+        CloseForm(Me)
     End Sub
 
 End Class

@@ -13,7 +13,7 @@ Partial Public Class FJQH
         Dim fillColor As Boolean
         Try
             Dim answer As Int32
-            Dim userApp As Excel.Application = ThisAddIn.App
+            Dim userApp As Excel.Application = ExcelApp
             Dim mysheet As Excel.Worksheet = userApp.ActiveSheet
             If TypeName(userApp.Selection) <> "" Then Exit Sub
             rng = userApp.Intersect(userApp.Selection, mysheet.UsedRange)
@@ -145,7 +145,7 @@ Partial Public Class FJQH
             ' Releases this reference to the Excel application.
             userApp = Nothing
             ShowTip("")
-            CloseT(Me)
+            CloseForm(Me)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "")
         End Try
@@ -160,7 +160,7 @@ Partial Public Class FJQH
     End Sub
 
     Private Sub ExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FY_EXIT.Click
-        CloseT(Me)
+        CloseForm(Me)
     End Sub
 
     Private Sub Ts1_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs)

@@ -2,7 +2,7 @@ Partial Class FLXS
     Inherits System.Windows.Forms.Form
 
     Private Sub FLXS_Load(sender As Object, e As EventArgs)
-        ApplyFormStyle(Me, FormStyles.GetFormStyle(Me))
+        InitFormStyle(Me)
     End Sub
 
     Private Sub GroupBox1_Enter(sender As Object, e As EventArgs)

@@ -24,14 +24,14 @@ Public Class GLXS
         I = 0
         ' Font.Color takes an OLE colour integer, not a .NET Color.
         COLORG = ColorTranslator.ToOle(YS.BackColor)
-        RG = GetSpecialRange(PA, 7)
+        RG = 取有效区域(PA, 7)
 
         If RG Is Nothing Then Exit Sub
         Dim ch As Excel.Range
         For Each ch In RG
             '获取表内容
             SC = ch.Value
-            If Not (IsNullValue(SC)) And Not (SC Is Nothing) Then
+            If Not (IsEmptyValue(SC)) And Not (SC Is Nothing) Then
                 SC2 = CStr(SC)
 
                 If IgnoreCase Then

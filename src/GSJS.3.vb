@@ -116,7 +116,7 @@ Partial Public Class GSJS
             ' TopMost is dropped so this form does not stay above whatever ReportError shows, then
             ' restored.
             TopMost = False
-            ReportError()
+            HandleError()
             TopMost = True
         End Try
     End Sub

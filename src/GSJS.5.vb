@@ -29,7 +29,7 @@ Partial Public Class GSJS
 
             With Globals.ThisAddIn.Application
                 If TypeName(.Selection) <> "=RC[-1]" Then Exit Sub
-                HH = Globals.ThisAddIn.GetSelectedRange(Nothing)
+                HH = GetSelection(Nothing)
                 Me.Hide()
                 i = MsgBox("是否进行单项计算！", vbQuestion + vbYesNo, "提示")
                 Me.Show()
@@ -38,7 +38,7 @@ Partial Public Class GSJS
                 ReStart()
                 ' The backup covers the whole used range before any cell is written. Finish runs
                 ' only after the loop; on an exception the Excel state is restored instead.
-                BackupHelper.Current.Backup(CType(.ActiveSheet, Worksheet).UsedRange, 0)
+                BackupRange(CType(.ActiveSheet, Worksheet).UsedRange, 0)
 
                 For Each rrr In HH
                     If InStr("", TypeName(rrr.Value), CompareMethod.Binary) > 0 Then
@@ -141,12 +141,12 @@ Partial Public Class GSJS
                     End If
                 Next
             End With
-            BackupHelper.Current.Finish("")
+            SaveUndo("")
             MsgBox("计算完成！", vbInformation, "提示")
         Catch ex As Exception
             TopMost = False
             RestoreExcelState()
-            ShowErrorForm(Me, True)
+            HandleError()
         End Try
     End Sub
 End Class

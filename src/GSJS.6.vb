@@ -25,13 +25,13 @@ Partial Public Class GSJS
             If Option3.Checked = True Then lx = 3
             With Xl
                 If TypeName(.Selection) <> GetResourceText(2048) Then Exit Sub
-                rng = GetTargetRange(Nothing)
+                rng = GetSelection(Nothing)
                 Call BeginDialog(Me)
                 si = MsgBox(GetText(421204), vbQuestion + vbYesNo, GetText(760))
                 Call EndDialog(Me)
                 If si = vbNo Then Exit Sub
                 Me.Close()
-                Call PrepareRange(CType(.ActiveSheet, Excel.Worksheet).UsedRange, 0)
+                Call BackupRange(CType(.ActiveSheet, Excel.Worksheet).UsedRange, 0)
                 ' Every result goes one column to the right and overwrites what is there.
                 For Each cell As Excel.Range In rng
                     If InStr(GetResourceText(382334), CStr(cell.Value)) > 0 Then

@@ -12,7 +12,7 @@ Partial Public Class GSJS
         ' is 0 and no deduction is subtracted.
         NJSvalue = NJS.SelectedIndex + 1
 
-        If Common.PublicModule.RegCode = "" Then
+        If RegCode = "" Then
             ' The form closes before the registration prompt opens, and Exit Sub stops any
             ' calculation.
             Me.Close()
@@ -20,7 +20,7 @@ Partial Public Class GSJS
             Exit Sub
         End If
 
-        If Common.PublicModule.RegCode <> "" Then
+        If RegCode <> "" Then
             Try
                 If NOption1.Checked = True Then
                     'Rem 计算应纳税所得额
@@ -53,13 +53,13 @@ Partial Public Class GSJS
                                 Sdaduce = 181920
                         End Select
                         ' Quick deduction example: 100000 × 0.1 − 2520 = 7480.
-                        Valuetax = Common.PublicModule.ExcelApp.WorksheetFunction.Round(Lesstax * Srate - Sdaduce, 2)
+                        Valuetax = ExcelApp.WorksheetFunction.Round(Lesstax * Srate - Sdaduce, 2)
                     End If
                     NText4.Text = Format(Valuetax, "")
                     NText5.Text = Format(Srate, "")
                     NText6.Text = Format(Sdaduce, "")
                     ' A negative result means more was already paid than is due.
-                    NText7.Text = Format(Valuetax - Common.PublicModule.ExcelApp.WorksheetFunction.Round(Val(Nyjgs.Text), 2), "")
+                    NText7.Text = Format(Valuetax - ExcelApp.WorksheetFunction.Round(Val(Nyjgs.Text), 2), "")
                 End If
 
                 If NOption2.Checked = True Then
@@ -89,7 +89,7 @@ Partial Public Class GSJS
                     Next i
                     ' Tax equals the largest bracket line, so the true gross is the largest
                     ' candidate: 100000 after tax with SBDK 0 gives 108311.11 (bracket 2).
-                    Maxvalue = Common.PublicModule.ExcelApp.WorksheetFunction.Max(Pre(1), Pre(2), Pre(3), Pre(4), Pre(5), Pre(6), Pre(7))
+                    Maxvalue = ExcelApp.WorksheetFunction.Max(Pre(1), Pre(2), Pre(3), Pre(4), Pre(5), Pre(6), Pre(7))
                     Res = ""
                     If Val(NText8.Text) > 0 Then
                         Res = ""

@@ -11,14 +11,14 @@ Partial Public Class GSJS
     Private Sub TXBJS_GX_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         Try
-            If Globals.ThisAddIn.RegCode = "" Then
+            If RegCode = "" Then
                 Me.Close()
                 Dim v As New ZCTIP
                 v.Show()
                 Exit Sub
             Else
 
-                If Globals.ThisAddIn.RegCode = "" Then
+                If RegCode = "" Then
                     Exit Sub
                 Else
 
@@ -48,7 +48,7 @@ Partial Public Class GSJS
                     ' A selection that is not a range, such as a shape, ends silently.
                     If TypeName(p.Selection) <> "Range" Then Exit Sub
                     Dim sl As Microsoft.Office.Interop.Excel.Range
-                    sl = Globals.ThisAddIn.GetSelection(Nothing)
+                    sl = GetSelection(Nothing)
                     If sl Is Nothing Then Exit Sub
                     Me.Hide()
 
@@ -154,7 +154,7 @@ Partial Public Class GSJS
                     Next CEL
 
                     p = Nothing
-                    提示程序(得到文字("422280"))
+                    ShowTip(得到文字("422280"))
                     MsgBox(得到文字("422304"), MsgBoxStyle.Information, 得到文字("760"))
 
                 End If
@@ -171,14 +171,14 @@ Partial Public Class GSJS
     End Sub
 
     Private Sub TXBJS_SJ1_GX_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Globals.ThisAddIn.RegCode = "" Then
+        If RegCode = "" Then
             Me.Close()
             Dim v As New ZCTIP
             v.Show()
             Exit Sub
         Else
 
-            If Globals.ThisAddIn.RegCode = "" Then
+            If RegCode = "" Then
             Else
 
                 Try

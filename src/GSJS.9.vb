@@ -21,7 +21,7 @@ Partial Public Class GSJS
             ' Any selection that is not a cell range, such as a chart or shape, ends here
             ' silently.
             If TypeName(Ws.Selection) <> "Range" Then Exit Sub
-            Selects = SelectRange(Nothing)
+            Selects = GetSelection(Nothing)
             If Selects Is Nothing Then Exit Sub
             ' The form is hidden while the question is open and shown again whatever the answer.
             ' Answering No exits before anything is written.
@@ -184,7 +184,7 @@ Partial Public Class GSJS
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        If CheckVersion(17) >= 0 Then
+        If CheckRight(17) >= 0 Then
             Call GSxk(Me)
             Call New QNYCXJ().Show()
         Else

@@ -54,7 +54,7 @@ Partial Public Class GSZS
                 .Clear()
                 .Formula = F
             End With
-            显示提示("公式已填入")
+            ShowTip("公式已填入")
         End If
         Me.Close()
     End Sub

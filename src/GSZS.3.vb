@@ -29,7 +29,7 @@ Partial Class GSZS
             Dim 单元格 As Microsoft.Office.Interop.Excel.Range = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.ActiveCell
             ' This runs before Formula is assigned, so it sees the cell as it was before the
             ' write.
-            ncYfOxmwhQ3KWT4erY.rV6SI6SCvMwFpwh0Qj.wG2b60ek1m(单元格)
+            BackupRange(单元格)
             单元格.Formula = 公式
             ' This runs only after the formula has been written to the cell.
             QAnrUyeKWET4RQd1vPti("")

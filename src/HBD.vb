@@ -56,12 +56,12 @@ Public Class HBD
         Me.Close()
     End Sub
     Private Sub Check1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Check1.Click
-        PublicModule.SaveValue("测试代码", CStr(IIf(Check1.Checked, "1", "")))
+        WriteSetting("测试代码", CStr(IIf(Check1.Checked, "1", "")))
         If Check1.Checked Then MsgBox("测试代码对当前工作表有效，代码更改后不可恢复，使用时请谨慎。", MsgBoxStyle.Information, "注意")
     End Sub
 
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click
 
-        PublicModule.CancelForm(Me)
+        CloseForm(Me)
     End Sub
 End Class

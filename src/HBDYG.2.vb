@@ -111,13 +111,13 @@ Partial Public Class HBDYG
             MsgBox("区域已合并！", MsgBoxStyle.Information, "EXCEL必备工具箱")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "EXCEL必备工具箱")
-            撤消连续操作()
+            撤销上一步操作()
         End Try
     End Sub
 
     Private Sub HBDYG_Activated(sender As Object, e As EventArgs)
         If 暂停刷新 = False Then
-            保存设置("HBDYG_SelectedTab", CStr(TabControl1.SelectedIndex))
+            WriteSetting("HBDYG_SelectedTab", CStr(TabControl1.SelectedIndex))
         End If
     End Sub
 

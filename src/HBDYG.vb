@@ -38,7 +38,7 @@ Partial Public Class HBDYG
     Private Isload As Object
 
     Private Sub HBDYG_Load(ByVal a As System.Object, ByVal b As System.EventArgs)
-        Me.Icon = FormHelper.GetIcon(Me)
+        Me.Icon = GetFormIcon(Me)
         ' SelectedIndex is zero-based, so the value 5 opens the dialog on the sixth tab.
         TabControl1.SelectedIndex = CInt(Val(Trim("5")))
         Isload = False

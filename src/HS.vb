@@ -53,7 +53,7 @@ Partial Public Class HS
     End Sub
 
     Private Sub CreateNewTab_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Call 打开帮助(Me)
+        Call ShowHelp(Me)
     End Sub
 
     Private Sub LinkLabel5_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)

@@ -4,7 +4,7 @@ Imports Microsoft.Office.Interop
 
 Public Class JMJM
     Private Sub JMJM_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Icon = CommonModule.GetFormIcon(Me)
+        Me.Icon = GetFormIcon(Me)
     End Sub
 
     Private Sub Check1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check1.CheckedChanged
@@ -32,7 +32,7 @@ Public Class JMJM
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        CommonModule.ShowHelp(Me)
+        ShowHelp(Me)
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked

@@ -8,7 +8,7 @@ Public Class KCH
             Dim sValue As String
             Dim STemp2 As Double
 
-            Me.Icon = GetAppIcon(Me)
+            Me.Icon = GetFormIcon(Me)
 
             If ExcelVersion >= 15 Then
                 FW2.Visible = True
@@ -108,7 +108,7 @@ Public Class KCH
 
     Private Sub Button1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button1.Click
         Me.Tag = "Button1"
-        UnloadForm(Me)
+        CloseForm(Me)
     End Sub
 
     Private Sub grpBK_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles grpBK.Enter

@@ -101,7 +101,7 @@ Partial Public Class LXBZ
             Me.TextBox1.Text = SelectPath
         Catch ex As Exception
             If Err.Number <> 0 Then
-                UploadError()
+                HandleError()
             End If
         End Try
     End Sub
@@ -191,7 +191,7 @@ Partial Public Class LXBZ
 
             MsgBox("操作完成，文件保存在：" & BT & "。", MsgBoxStyle.Information, "EXCEL必备工具箱")
         Catch ex As Exception
-            UploadError()
+            HandleError()
         End Try
 
     End Sub
@@ -211,7 +211,7 @@ Partial Public Class LXBZ
                 Me.CheckBox1.Checked = True
             End If
         Catch ex As Exception
-            UploadError()
+            HandleError()
         End Try
     End Sub
 End Class

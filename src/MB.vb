@@ -21,7 +21,7 @@ Partial Public Class MB
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        HelpModule.ShowHelp(Me)
+        ShowHelp(Me)
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged

@@ -14,7 +14,7 @@ Partial Public Class ML
     End Sub
 
 Private Sub ML_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Icon = ML_Path.GetIcon(Me)
+        Me.Icon = GetFormIcon(Me)
 End Sub
 
     Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
@@ -24,15 +24,15 @@ End Sub
     Private Sub Command3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command3.Click
         MAPIpwd = "1"
         ' Without a registration code this form closes before the registration prompt opens.
-        If ML_Path.RegCode = "" Then
+        If RegCode = "" Then
             Me.Close()
             Dim nextFM As New ZCTIP
             nextFM.ShowDialog()
             Exit Sub
         End If
-        If ML_Path.RegCode <> "" Then
+        If RegCode <> "" Then
             ' With no open workbook the click does nothing.
-            If ML_Path.ExcelApp.Workbooks.Count = 0 Then Exit Sub
+            If ExcelApp.Workbooks.Count = 0 Then Exit Sub
             Call 编制目录()
         End If
   End Sub
@@ -50,7 +50,7 @@ End Sub
 
     Private Sub Button2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button2.Click
         Me.Tag = ""
-        ML_Path.ShowHelp(Me)
+        ShowHelp(Me)
     End Sub
 
 End Class

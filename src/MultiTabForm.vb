@@ -50,7 +50,7 @@ Public Class MultiTabForm
                 End If
             End If
 
-            If DBGetValue("") = "" Then
+            If ReadSetting("") = "" Then
                 ' With the print button hidden, tabs start at 1 + 50 = 51, the x where PicPrint
                 ' would sit.
                 Tab起始位置 = Tab间隔宽度 + 50
@@ -249,7 +249,7 @@ Public Class MultiTabForm
         ' The lines start at Tab起始位置 + 2, so a narrower strip has nothing to draw.
         If Me.Width < Tab起始位置 Then Exit Sub
 
-        BorderCode = DBGetValue("标签边框颜色")
+        BorderCode = ReadSetting("标签边框颜色")
 
         PicBorderColor = ButtonEX.BorderColor       '默认颜色
         ' A missing, non-numeric or zero setting keeps the default, so ARGB value 0 can never be

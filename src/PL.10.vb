@@ -13,7 +13,7 @@ Partial Public Class PL
             Exit Sub
         End If
         ' A negative result opens the BZ form with the button's Tag instead of running the change.
-        If ExcelHelper.CheckLicense(17) < 0 Then
+        If CheckRight(17) < 0 Then
             Dim frm As BZ = New BZ()
             frm.Tag = sender.Tag
             frm.Show()
@@ -21,7 +21,7 @@ Partial Public Class PL
         End If
         Try
             Dim R As Range
-            Dim ash As Worksheet = CType(ExcelHelper.ExcelApp.ActiveSheet, Worksheet)
+            Dim ash As Worksheet = CType(ExcelApp.ActiveSheet, Worksheet)
             Dim strMsg As String = ""
             If FW1.Checked Then
                 strMsg = "当前工作表"
@@ -51,7 +51,7 @@ Partial Public Class PL
                 MyBase.Show()
                 Exit Sub
             End If
-            Dim App As Microsoft.Office.Interop.Excel.Application = ExcelHelper.ExcelApp
+            Dim App As Microsoft.Office.Interop.Excel.Application = ExcelApp
             If FW1.Checked Then
                 If TypeName(App.Selection) <> "Range" Then
                     Exit Sub
@@ -69,7 +69,7 @@ Partial Public Class PL
                     Me.Show()
                     Exit Sub
                 End If
-                UndoHelper.BackupRange(R, 0)
+                BackupRange(R, 0)
                 For Each c In R
                     改变批注形状(c, ir)
                 Next
@@ -82,13 +82,13 @@ Partial Public Class PL
                     Me.Show()
                     Exit Sub
                 End If
-                UndoHelper.BackupRange(ash.UsedRange, 0)
+                BackupRange(ash.UsedRange, 0)
                 For Each c In ash.UsedRange
                     改变批注形状(c, ir)
                 Next
             End If
             If FW3.Checked Then
-                UndoHelper.BackupWorkbook(App.ActiveWorkbook, 1)
+                BackupWorkbook(App.ActiveWorkbook, 1)
                 ' ash is typed as Worksheet, so a chart sheet in the workbook raises a cast error,
                 ' which is handled by the Catch below.
                 For Each ash In App.ActiveWorkbook.Sheets
@@ -109,7 +109,7 @@ Partial Public Class PL
                 Next
             End If
             App = Nothing
-            UndoHelper.SaveUndo("改变批注形状")
+            SaveUndo("改变批注形状")
             ' Shape 0 is the plain rectangle, and it gets its own message.
             If ir <> 0 Then
                 MsgBox(strMsg & "的批注测试晃动",
@@ -126,7 +126,7 @@ Partial Public Class PL
                 Me.Close()
             End If
         Catch ex As Exception
-            ExcelHelper.RestoreExcelState()
+            RestoreExcelState()
         End Try
     End Sub
 
@@ -204,7 +204,7 @@ Partial Public Class PL
     End Sub
 
     Private Sub ShowSCWBYYGS_Click(sender As Object, e As EventArgs)
-        If ExcelHelper.CheckLicense(17) >= 0 Then
+        If CheckRight(17) >= 0 Then
             ' The scope buttons and the keep-open box are copied so the next dialog works on the
             ' same scope.
             Dim F As New SCWBYYGS With {.Tag = sender.Tag}
@@ -227,7 +227,7 @@ Partial Public Class PL
             MsgBox("请先选择要设置批注的工作表。", MsgBoxStyle.Information, Globals.ThisAddIn.GetType().Name)
             Exit Sub
         End If
-        If ExcelHelper.CheckLicense(17) < 0 Then
+        If CheckRight(17) < 0 Then
             Dim frm As BZ = New BZ()
             frm.Tag = sender.Tag
             frm.Show()
@@ -243,13 +243,13 @@ Partial Public Class PL
             F.Instance(Me)
             F.Show()
         Catch ex As Exception
-            ExcelHelper.RestoreExcelState()
+            RestoreExcelState()
         End Try
     End Sub
 
 
     Private Sub Command113_Click(sender As Object, e As EventArgs) Handles Command113.Click
-        If ExcelHelper.CheckLicense(17) < 0 Then
+        If CheckRight(17) < 0 Then
             Dim frm As BZ = New BZ()
             frm.Tag = sender.Tag
             frm.Show()
@@ -266,7 +266,7 @@ Partial Public Class PL
             F.Instance(Me)
             F.Show()
         Catch ex As Exception
-            ExcelHelper.RestoreExcelState()
+            RestoreExcelState()
         End Try
 
     End Sub

@@ -34,7 +34,7 @@ Partial Public Class PL
     Private Sub 恢复链接_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' When CountH(17) is negative, the BZ dialog is shown with the button's Tag and nothing
         ' else runs.
-        If CountH(17) < 0 Then
+        If CheckRight(17) < 0 Then
             Dim frm As New BZ With {.Tag = sender.Tag}
             frm.ShowDialog()
             Exit Sub
@@ -141,7 +141,7 @@ Partial Public Class PL
             If Getscript.Checked Then 日志(Me) Else 日志_1(Me)
         Catch ex As Exception
             错误检查()
-            恢复APP()
+            RestoreExcelState()
         End Try
     End Sub
 End Class

@@ -7,7 +7,7 @@ Partial Public Class PL
         Dim rng As Microsoft.Office.Interop.Excel.Range
         Dim strcomment As String
         ' A negative result from 检查权限(17) opens BZ instead of doing the replacement.
-        If 检查权限(17) >= 0 Then
+        If CheckRight(17) >= 0 Then
             Try
                 If xlApp.Workbooks.Count = 0 Then Exit Sub
                 Dim CC As Microsoft.Office.Interop.Excel.Range
@@ -137,7 +137,7 @@ Partial Public Class PL
                 End If
             Catch ex As Exception
                 自动关闭_错误计算_取消选中()
-                错误处理()
+                HandleError()
             End Try
         Else
             Dim bzForm As New BZ
@@ -147,7 +147,7 @@ Partial Public Class PL
     End Sub
 
     Private Sub Label5_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        保存设置("", "帮助_批量超链接")
+        WriteSetting("", "帮助_批量超链接")
         ' This window closes before the help form opens.
         Close()
         Dim helpForm As New TJDW
@@ -155,7 +155,7 @@ Partial Public Class PL
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs)
-        If 检查权限(17) >= 0 Then
+        If CheckRight(17) >= 0 Then
             Dim bb As New HFPZWZ
             bb.Tag = sender.Tag
             ' The scope and stay-open choices are carried over, so the next tool opens with the
@@ -188,12 +188,12 @@ Partial Public Class PL
             bb.Show()
         Catch ex As Exception
             自动关闭_错误计算_取消选中()
-            错误处理()
+            HandleError()
         End Try
     End Sub
 
     Private Sub Button帮助_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If 检查权限(17) >= 0 Then
+        If CheckRight(17) >= 0 Then
             Try
                 Dim aa As New SCDYGN
                 aa.Tag = sender.Tag
@@ -206,7 +206,7 @@ Partial Public Class PL
                 aa.Show()
             Catch ex As Exception
                 自动关闭_错误计算_取消选中()
-                错误处理()
+                HandleError()
             End Try
         Else
             Dim bzForm As New BZ With {.Tag = sender.Tag}
@@ -215,7 +215,7 @@ Partial Public Class PL
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs)
-        If 检查权限(17) >= 0 Then
+        If CheckRight(17) >= 0 Then
             Try
                 Dim aa As New ZFCDX
                 aa.Tag = sender.Tag
@@ -228,7 +228,7 @@ Partial Public Class PL
                 aa.Show()
             Catch ex As Exception
                 自动关闭_错误计算_取消选中()
-                错误处理()
+                HandleError()
             End Try
         Else
             Dim bzForm As New BZ
@@ -248,14 +248,14 @@ Partial Public Class PL
     Private Sub chk_PLnotClosing_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_PLnotClosing.CheckedChanged
         ' Changes made while isLoading is set are not saved.
         If isLoading = False Then
-            保存设置("默认不关闭窗体批量超链接", CStr(IIf(Me.chk_PLnotClosing.Checked, "", "")))
+            WriteSetting("默认不关闭窗体批量超链接", CStr(IIf(Me.chk_PLnotClosing.Checked, "", "")))
         End If
     End Sub
 
     Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs)
         ' Changes made while isLoading is set are not saved.
         If isLoading = False Then
-            保存设置("", CStr(TabControl1.SelectedIndex))
+            WriteSetting("", CStr(TabControl1.SelectedIndex))
         End If
     End Sub
 

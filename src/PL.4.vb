@@ -8,7 +8,7 @@ Partial Public Class PL
     Private Sub PL_FH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' A negative result stops the handler before any change. The BZ form opens instead, tagged
         ' with the clicked control's text.
-        If Globals.ThisAddIn.CheckRight(17) < 0 Then
+        If CheckRight(17) < 0 Then
             Dim frm As New BZ With {.Tag = sender.Text}
             frm.Show()
             Exit Sub
@@ -26,7 +26,7 @@ Partial Public Class PL
                 If ot Is Nothing Then Exit Sub
                 ' The backup is taken before any cell is written, so undo restores the
                 ' pre-conversion values.
-                UndoHelper.Current.BackupRange(ot, 0)
+                BackupRange(ot, 0)
                 For Each i As Excel.Range In ot
                     ' Only cells whose value is text are converted. Numbers, dates, booleans,
                     ' errors and empty cells are skipped. A formula with a text result also
@@ -39,7 +39,7 @@ Partial Public Class PL
                 ot = Nothing
             End If
             If FW2.Checked Then
-                UndoHelper.Current.BackupRange(sht.UsedRange, 0)
+                BackupRange(sht.UsedRange, 0)
                 For Each i As Excel.Range In sht.UsedRange
                     If TypeName(i.Value) = "String" Then
                         '仅对文本型
@@ -48,7 +48,7 @@ Partial Public Class PL
                 Next
             End If
             If rbSht.Checked Then
-                UndoHelper.Current.BackupWorkbook(app.ActiveWorkbook, 1)
+                BackupWorkbook(app.ActiveWorkbook, 1)
                 For Each sh As Excel.Worksheet In app.ActiveWorkbook.Sheets
                     For Each i As Excel.Range In sh.UsedRange
                         If TypeName(i.Value) = "String" Then
@@ -69,12 +69,12 @@ Partial Public Class PL
         Catch ex As Exception
             ' Any exception ends the loop early; cells already converted stay converted and no
             ' completion message appears.
-            Globals.ThisAddIn.ResetStatus()
+            RestoreExcelState()
         End Try
     End Sub
 
     Private Sub PL_QJ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Globals.ThisAddIn.CheckRight(17) < 0 Then
+        If CheckRight(17) < 0 Then
             Dim frm As New BZ
             frm.Tag = sender.Text
             frm.Show()
@@ -89,7 +89,7 @@ Partial Public Class PL
                 ' Same clipping and early exit as the other handler.
                 ot = app.Intersect(app.Selection, sht.UsedRange)
                 If ot Is Nothing Then Exit Sub
-                UndoHelper.Current.BackupRange(ot, 0)
+                BackupRange(ot, 0)
                 For Each i As Excel.Range In ot
                     ' Same text-only rule as the other handler.
                     If TypeName(i.Value) = "String" Then
@@ -99,7 +99,7 @@ Partial Public Class PL
                 ot = Nothing
             End If
             If FW2.Checked Then
-                UndoHelper.Current.BackupRange(sht.UsedRange, 0)
+                BackupRange(sht.UsedRange, 0)
                 For Each i As Excel.Range In sht.UsedRange
                     If TypeName(i.Value) = "String" Then
                         i.Value = JT(i.Value)
@@ -107,7 +107,7 @@ Partial Public Class PL
                 Next
             End If
             If rbSht.Checked Then
-                UndoHelper.Current.BackupWorkbook(app.ActiveWorkbook, 1)
+                BackupWorkbook(app.ActiveWorkbook, 1)
                 For Each sh As Excel.Worksheet In app.ActiveWorkbook.Sheets
                     For Each i As Excel.Range In sh.UsedRange
                         If TypeName(i.Value) = "String" Then
@@ -125,7 +125,7 @@ Partial Public Class PL
                 Disposal(Me)
             End If
         Catch ex As Exception
-            Globals.ThisAddIn.ResetStatus()
+            RestoreExcelState()
         End Try
     End Sub
 

@@ -7,7 +7,7 @@ Partial Public Class PL
 
     Private Sub Command45_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command45.Click
         ' A negative result stops the command and shows BZ with the button's Tag instead.
-        If Pub.CheckAuthority(17) < 0 Then
+        If CheckRight(17) < 0 Then
 
             Dim n As New BZ
             n.Tag = sender.Tag
@@ -19,7 +19,7 @@ Partial Public Class PL
         Try
             Dim rng As Excel.Range
             Dim ws As Excel.Worksheet
-            Dim x1 As Excel.Application = Pub.ExcelApp
+            Dim x1 As Excel.Application = ExcelApp
             If Me.FW1.Checked Then
 
                 ' Intersect keeps the loop to used cells. It returns Nothing when the
@@ -39,7 +39,7 @@ Partial Public Class PL
 
                 ' The backup must come before any cell changes so that SaveUndo can record the
                 ' prior state.
-                UndoHelper.BackupRange(rng, 0)
+                BackupRange(rng, 0)
 
                 For Each rn As Excel.Range In rng
                     rn.ClearComments()
@@ -53,7 +53,7 @@ Partial Public Class PL
                     MsgBox("工作表已锁定，请解锁后操作", vbInformation, "提示")
                     Return
                 End If
-                UndoHelper.BackupRange(x1.ActiveSheet.UsedRange, 0)
+                BackupRange(x1.ActiveSheet.UsedRange, 0)
                 For Each rn As Excel.Range In x1.ActiveSheet.UsedRange
                     rn.ClearComments()
                 Next
@@ -64,7 +64,7 @@ Partial Public Class PL
                 ' The workbook backup is taken before any sheet is checked. A protected sheet
                 ' ends the loop with earlier sheets already cleared, and SaveUndo is not
                 ' reached.
-                UndoHelper.BackupWorkbook(x1.ActiveWorkbook, 1)
+                BackupWorkbook(x1.ActiveWorkbook, 1)
                 For Each ws In x1.ActiveWorkbook.Sheets
 
                     If ws.ProtectContents Then
@@ -84,7 +84,7 @@ Partial Public Class PL
 
 
             ' This runs only after every chosen scope finished without an early return.
-            UndoHelper.SaveUndo("开始显示批注：")
+            SaveUndo("开始显示批注：")
 
             ' When the keep-open box is checked, the dialog is activated again instead of
             ' closed.
@@ -99,7 +99,7 @@ Partial Public Class PL
             End If
         Catch ex As Exception
             ' Cells already cleared before an error stay cleared, and no undo entry is saved.
-            Pub.ShowError()
+            HandleError()
         End Try
     End Sub
 
@@ -109,7 +109,7 @@ Partial Public Class PL
 
     Private Sub Command46_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command46.Click
 
-        If Pub.CheckAuthority(17) < 0 Then
+        If CheckRight(17) < 0 Then
             Dim nX As New BZ
             nX.Tag = sender.Tag
             nX.Show()
@@ -119,7 +119,7 @@ Partial Public Class PL
         Try
             Dim r As Excel.Range
             Dim ws As Excel.Worksheet
-            Dim Excel9mical As Excel.Application = Pub.ExcelApp
+            Dim Excel9mical As Excel.Application = ExcelApp
             If Me.FW1.Checked Then
                 ' This uses the same used-range limit as deleting comments. No overlap returns
                 ' without a message.
@@ -136,7 +136,7 @@ Partial Public Class PL
                     Return
                 End If
 
-                UndoHelper.BackupRange(r, 0)
+                BackupRange(r, 0)
 
                 For Each rn As Excel.Range In r
                     rn.Hyperlinks.Delete()
@@ -152,7 +152,7 @@ Partial Public Class PL
                     Return
                 End If
 
-                UndoHelper.BackupRange(ws.UsedRange, 0)
+                BackupRange(ws.UsedRange, 0)
                 For Each rt As Excel.Range In Excel9mical.ActiveSheet.UsedRange
                     rt.Hyperlinks.Delete()
                 Next
@@ -161,7 +161,7 @@ Partial Public Class PL
             If Me.FW3.Checked Then
                 ' As with comments, the backup comes first. A protected sheet returns with
                 ' earlier sheets already stripped of hyperlinks and no SaveUndo call.
-                UndoHelper.BackupWorkbook(Excel9mical.ActiveWorkbook, 1)
+                BackupWorkbook(Excel9mical.ActiveWorkbook, 1)
                 For Each ws In Excel9mical.ActiveWorkbook.Sheets
 
                     If ws.ProtectContents Then
@@ -175,7 +175,7 @@ Partial Public Class PL
                 Next
             End If
             Excel9mical = Nothing
-            UndoHelper.SaveUndo("所有操作已成功完成！")
+            SaveUndo("所有操作已成功完成！")
             MsgBox("完成！", vbInformation, Title:="提示")
 
             If Me.chk_PLnotClosing.Checked Then
@@ -187,7 +187,7 @@ Partial Public Class PL
 
             End If
         Catch ex As Exception
-            Pub.ShowError()
+            HandleError()
         End Try
 
     End Sub
@@ -195,7 +195,7 @@ Partial Public Class PL
 #End Region
 
     Private Sub OpenTJCLJ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Pub.CheckAuthority(17) < 0 Then
+        If CheckRight(17) < 0 Then
             Dim nX As New BZ
             nX.Tag = sender.Tag
             nX.Show()
@@ -212,7 +212,7 @@ Partial Public Class PL
             s.Instance(Me)
             s.Show()
         Catch ex As Exception
-            Pub.ShowError()
+            HandleError()
         End Try
     End Sub
 

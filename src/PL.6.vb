@@ -13,7 +13,7 @@ Partial Public Class PL
         Dim PL2 As Excel.Range
         Dim PLnote2 As String
         '--------------------
-        If CheckLicense(17) < 0 Then
+        If CheckRight(17) < 0 Then
             ' When the license check fails, the button's Tag is passed on to BZ and nothing else
             ' runs.
             Dim frmBZ As New BZ With {.Tag = sender.Tag}
@@ -63,7 +63,7 @@ Partial Public Class PL
             MsgBox("新建批注(第一个条件)：" & vbCrLf & vbCrLf _
                    & "★ 仅对第一列操作。", vbInformation, "提示")
             '--------------
-            Call BackupForUndo(PLr2, 0)
+            Call BackupRange(PLr2, 0)
             '--------------
             For Each PL2 In PLr2
                 ' CStr turns an empty cell into "", so blank source cells add no comment.
@@ -94,7 +94,7 @@ Partial Public Class PL
                 Me.Close()
             End If
         Catch ex As Exception
-            ErrReport()
+            HandleError()
         End Try
     End Sub
 
@@ -107,7 +107,7 @@ Partial Public Class PL
         Dim PLnote3 As String
         Dim PLback As Boolean
         '---------------------------
-        If CheckLicense(17) < 0 Then
+        If CheckRight(17) < 0 Then
             Dim frmBZ As New BZ
             frmBZ.Tag = sender.Tag
             frmBZ.Show()
@@ -182,7 +182,7 @@ Partial Public Class PL
                     Exit Sub
                 End If
 
-                Call BackupForUndo(PLr5, 0)
+                Call BackupRange(PLr5, 0)
                 '------
 
                 '粘贴批注
@@ -216,7 +216,7 @@ Partial Public Class PL
                     Exit Sub
                 End If
 
-                Call BackupForUndo(PLr5, 0)
+                Call BackupRange(PLr5, 0)
                 '---------------------------
                 '粘贴批注
                 For Each PL3 In PLr5
@@ -234,7 +234,7 @@ Partial Public Class PL
             '-----------------------
             If PL1.Checked Then
                 '★工作簿所有表格
-                Call BackupWorkbookForUndo(xlapp3.ActiveWorkbook, 1)
+                Call BackupWorkbook(xlapp3.ActiveWorkbook, 1)
 
                 ' The workbook backup is taken once, before the loop, because every sheet may
                 ' change.
@@ -273,7 +273,7 @@ Partial Public Class PL
                 Me.Close()
             End If
         Catch ex As Exception
-            ErrReport()
+            HandleError()
         End Try
     End Sub
 

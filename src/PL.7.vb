@@ -5,7 +5,7 @@ Partial Class PL
 
     Private Sub Command52_Click(ByVal a As System.Object, ByVal b As System.EventArgs)
         ' A negative VersionCompare(17) opens BZ with the button's Tag and does nothing else.
-        If VersionCompare(17) < 0 Then GoTo 1
+        If CheckRight(17) < 0 Then GoTo 1
         GoTo 2
 1:      Dim BzForm As New BZ : BzForm.Tag = a.Tag : BzForm.Show() : Exit Sub
 2:
@@ -151,12 +151,12 @@ Partial Class PL
             ' The checkbox keeps the panel open after the run.
             If chk_PLnotClosing.Checked Then Me.Activate() Else Me.Close()
         Catch ex As Exception
-            ErCommand()
+            HandleError()
         End Try
     End Sub
 
     Private Sub Command49_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles Command49.Click
-        If VersionCompare(17) < 0 Then GoTo 1
+        If CheckRight(17) < 0 Then GoTo 1
         GoTo 2
 1:      Dim BzForm As New BZ : BzForm.Tag = a.Tag : BzForm.Show() : Exit Sub
 2:
@@ -164,20 +164,20 @@ Partial Class PL
             Dim FWf As New YSQH : FWf.RadioButton1.Checked = PL1.Checked : FWf.RadioButton2.Checked = PL2.Checked : FWf.FW3.Checked = Me.FW3.Checked : FWf.Tag = a.Tag
             FWf.chk_PLnotClosing.Checked = chk_PLnotClosing.Checked : Me.Hide() : FWf.Instance(Me) : FWf.Show()
         Catch ex As Exception
-            ErCommand()
+            HandleError()
         End Try
     End Sub
 
 
     Private Sub Command43_Click(ByVal a As System.Object, ByVal b As System.EventArgs)
-        If VersionCompare(17) < 0 Then GoTo 1
+        If CheckRight(17) < 0 Then GoTo 1
         GoTo 2
 1:      Dim BzForm As New BZ With {.Tag = a.Tag} : BzForm.Show() : Exit Sub
 2:
         Try
             Dim fwForm As New YSJSfrm : fwForm.RadioButton1.Checked = PL1.Checked : fwForm.RadioButton2.Checked = PL2.Checked : fwForm.Tag = a.Tag : fwForm.chk_PLnotClosing.Checked = chk_PLnotClosing.Checked : Me.Hide() : fwForm.Instance(Me) : fwForm.Show()
         Catch ex As Exception
-            ErCommand()
+            HandleError()
         End Try
     End Sub
 

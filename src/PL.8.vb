@@ -6,7 +6,7 @@ Partial Public Class PL
     Private Sub 填充按钮_Click(sender As Object, e As EventArgs)
         ' A negative check result opens BZ, tagged with the clicked button's name, and stops
         ' before any cell changes.
-        If Globals.ThisAddIn.功能检查(17) < 0 Then
+        If CheckRight(17) < 0 Then
             Dim 窗体 As New BZ With {.Tag = sender.Name}
             窗体.ShowDialog()
             Exit Sub
@@ -24,7 +24,7 @@ Partial Public Class PL
             Dim WB As Excel.Application = Globals.ThisAddIn.Application
             If itemstr = "复制上一行" Then
                 If Me.FW1.Checked Then
-                    Dim 区域 As Excel.Range = Globals.ThisAddIn.获取选区(Nothing)
+                    Dim 区域 As Excel.Range = GetSelection(Nothing)
                     GetAddress(区域, 0)
                     ' Cells are visited top to bottom, so a filled cell becomes the source for the
                     ' blank below it. Three blanks under "A" all end up "A".
@@ -73,7 +73,7 @@ Partial Public Class PL
             End If
             If itemstr = "向上填充" Then
                 If Me.FW1.Checked Then
-                    Dim 区域 As Excel.Range = Globals.ThisAddIn.获取选区(Nothing)
+                    Dim 区域 As Excel.Range = GetSelection(Nothing)
                     GetAddress(区域, 0)
                     向上填充(区域)
                 End If
@@ -89,7 +89,7 @@ Partial Public Class PL
                 End If
             End If
             WB = Nothing
-            Msgtip("操作完成")
+            ShowTip("操作完成")
             If Me.Cob_自动关闭入口.Checked Then
                 Me.EXIT_Click()
             Else
@@ -97,7 +97,7 @@ Partial Public Class PL
             End If
             MsgBox("..." & itemstr & "填充完成", MsgBoxStyle.Information, "注意")
         Catch ex As Exception
-            error_writelog_form()
+            HandleError()
             error_send_mail()
         End Try
     End Sub

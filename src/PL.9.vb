@@ -5,7 +5,7 @@ Partial Public Class PL
 
     Private Sub 数据透视表_Click(sender As Object, e As EventArgs)
         ' A negative 功能检查(17) opens BZ and skips the action. All three handlers share this check.
-        If 全局模块.功能检查(17) < 0 Then
+        If CheckRight(17) < 0 Then
             Dim 单元格个数1 As New BZ
             单元格个数1.联动主窗体(sender.FindForm)
             单元格个数1.Show()
@@ -32,7 +32,7 @@ Partial Public Class PL
         Dim CharCells As Integer
         Dim NumberCells As Integer
         Dim FalseCells As Integer
-        If 全局模块.功能检查(17) < 0 Then
+        If CheckRight(17) < 0 Then
             Dim 单元格个数1 As New BZ
             单元格个数1.联动主窗体(sender.FindForm)
             单元格个数1.Show()
@@ -40,8 +40,8 @@ Partial Public Class PL
         End If
         Try
             Dim R As Excel.Range
-            Dim s As Excel.Worksheet = CType(全局模块.ExcelApp.ActiveSheet, Excel.Worksheet)
-            Dim WBW As Excel.Application = 全局模块.ExcelApp
+            Dim s As Excel.Worksheet = CType(ExcelApp.ActiveSheet, Excel.Worksheet)
+            Dim WBW As Excel.Application = ExcelApp
             ' Each scope is tested on its own, so the totals add up across every checked option.
             If FW1.Checked Then
                 ' Intersecting with UsedRange keeps a whole-column selection from visiting every
@@ -120,7 +120,7 @@ Partial Public Class PL
     End Sub
 
     Private Sub 仅选择单元格_Click(sender As Object, e As EventArgs)
-        If 全局模块.功能检查(17) < 0 Then
+        If CheckRight(17) < 0 Then
             Dim 单元格个数1 As New BZ
             单元格个数1.联动主窗体(sender.FindForm)
             单元格个数1.Show()

@@ -8,9 +8,9 @@ Public Class PLFYF
         Try
 
             Dim h As System.Windows.Forms.Form = Me
-            Me.Icon = BaseX.VSTOObject.FormIcon(h)
+            Me.Icon = GetFormIcon(h)
 
-            Dim VariableAsActive As Microsoft.Office.Interop.Excel.Worksheet = BaseX.VSTOObject.Application.ActiveSheet
+            Dim VariableAsActive As Microsoft.Office.Interop.Excel.Worksheet = ExcelApp.ActiveSheet
 
             ' Last used row, even when the used range does not start at row 1: 10 used rows
             ' starting at row 3 give 12.
@@ -34,12 +34,12 @@ Public Class PLFYF
 
 
         Catch ex As Exception
-            BaseX.VSTOObject.ShowErrorMess()
+            HandleError()
         End Try
     End Sub
 
     Private Sub Label3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        BaseX.VSTOObject.FormDefaultF(Me)
+        InitFormStyle(Me)
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
@@ -48,7 +48,7 @@ Public Class PLFYF
 
     Private Sub INSERTCELL(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
-            Dim VariableAsActive As Microsoft.Office.Interop.Excel.Worksheet = CType(BaseX.VSTOObject.Application.ActiveSheet, Microsoft.Office.Interop.Excel.Worksheet)
+            Dim VariableAsActive As Microsoft.Office.Interop.Excel.Worksheet = CType(ExcelApp.ActiveSheet, Microsoft.Office.Interop.Excel.Worksheet)
 
 
             Dim strR As Integer = Convert.ToInt32(Me.nKS.Value)
@@ -65,7 +65,7 @@ Public Class PLFYF
 
             Dim col As Integer = BaseX.VSTOObject.ColumnLetterToNumber(Me.cCOL.Text)
 
-            BaseX.VSTOObject.Application.ScreenUpdating = False
+            ExcelApp.ScreenUpdating = False
 
             With VariableAsActive
                 If Me.RadioButton1.Checked Then
@@ -96,11 +96,11 @@ Public Class PLFYF
 
             End With
 
-            BaseX.VSTOObject.Application.ScreenUpdating = True
+            ExcelApp.ScreenUpdating = True
             MsgBox("按行拆分页成功完成！", MsgBoxStyle.Information, "提示")
 
         Catch ex As Exception
-            BaseX.VSTOObject.ShowErrorMess()
+            HandleError()
         End Try
     End Sub
 
@@ -129,12 +129,12 @@ Public Class PLFYF
 
         Try
 
-            Dim VariableAsActive As Microsoft.Office.Interop.Excel.Worksheet = CType(BaseX.VSTOObject.Application.ActiveSheet, Microsoft.Office.Interop.Excel.Worksheet)
+            Dim VariableAsActive As Microsoft.Office.Interop.Excel.Worksheet = CType(ExcelApp.ActiveSheet, Microsoft.Office.Interop.Excel.Worksheet)
             ' Clears every manual page break on the active sheet.
             VariableAsActive.ResetAllPageBreaks()
 
         Catch ex As Exception
-            BaseX.VSTOObject.ShowErrorMess()
+            HandleError()
         End Try
 
     End Sub

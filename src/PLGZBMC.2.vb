@@ -43,6 +43,6 @@ Partial Public Class PLGZBMC
         ' While 视频窗体显示中 is set, tab changes are not saved.
         If 视频窗体显示中 Then Exit Sub
         ' The index is stored as text, so reading it back needs a numeric conversion.
-        WriteIniString("SSTab1", CStr(SSTab1.SelectedIndex))
+        WriteSetting("SSTab1", CStr(SSTab1.SelectedIndex))
     End Sub
 End Class

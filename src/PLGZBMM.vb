@@ -43,7 +43,7 @@ Partial Public Class PLGZBMM
     ''' call still sees the dialog as open.
     ''' </summary>
     Private Sub Cancels_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        hg1Jd5eyvd40pXUPRuSU(Me, bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.DNRT3OTEBQj(Me))
+        hg1Jd5eyvd40pXUPRuSU(Me, GetFormIcon(Me))
         FormOpen = False
     End Sub
     Private Sub PLGZBMM_FormClosing(ByVal sender As Object, ByVal e As System.EventArgs)

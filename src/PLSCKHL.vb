@@ -10,7 +10,7 @@ Public Class PLSCKHL
         Return Nothing
     End Function
     Private Sub PLSCKHL2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Icon = MyICO(Me)
+        Me.Icon = GetFormIcon(Me)
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -260,7 +260,7 @@ Public Class PLSCKHL
 
             App.ScreenUpdating = True
             App = Nothing
-            Call MSG("")
+            Call ShowTip("")
             ' F is set when at least one row or column was deleted, and it picks which message
             ' appears.
             If F Then

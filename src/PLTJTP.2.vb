@@ -25,7 +25,7 @@ Partial Public Class PLTJTP
         ' The check above runs first but has no effect while loading, because nothing is written
         ' until this guard passes.
         If isLoading = True Then Exit Sub
-        Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(361230), MCZM)
+        Call WriteSetting(UserForm1.GetTextDRTP_MJ(361230), MCZM)
     End Sub
 
     Private Sub DRTP_cZML_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
@@ -33,24 +33,24 @@ Partial Public Class PLTJTP
     End Sub
 
     Private Sub DRTP_bZML_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Call Globals.ThisAddIn.InitFormStyle(Me)
+        Call InitFormStyle(Me)
     End Sub
 
     Private Sub DRTP_XSKZM_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DRTP_XSKZM.CheckedChanged
         If isLoading = True Then Exit Sub
         If (DRTP_XSKZM.Checked = False) Then
-            Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(359878), "")
+            Call WriteSetting(UserForm1.GetTextDRTP_MJ(359878), "")
             Exit Sub
         End If
-        Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(359878), UserForm1.GetTextDRTP_MJ(35362))
+        Call WriteSetting(UserForm1.GetTextDRTP_MJ(359878), UserForm1.GetTextDRTP_MJ(35362))
     End Sub
 
     Private Sub DRTP_MHPP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If isLoading = True Then Exit Sub
         If (DRTP_MHPP.Checked) Then
-            Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(359802), UserForm1.GetTextDRTP_MJ(35362))
+            Call WriteSetting(UserForm1.GetTextDRTP_MJ(359802), UserForm1.GetTextDRTP_MJ(35362))
         Else
-            Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(359802), "")
+            Call WriteSetting(UserForm1.GetTextDRTP_MJ(359802), "")
         End If
     End Sub
 
@@ -72,7 +72,7 @@ Partial Public Class PLTJTP
             lML.Visible = False
             bClearML.Visible = False
             DRTP_cZML.Visible = False
-            Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(361144), "")
+            Call WriteSetting(UserForm1.GetTextDRTP_MJ(361144), "")
         End If
     End Sub
 
@@ -88,17 +88,17 @@ Partial Public Class PLTJTP
             lML.Visible = True
             bClearML.Visible = True
             DRTP_cZML.Visible = True
-            Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(361144), UserForm1.GetTextDRTP_MJ(2220))
+            Call WriteSetting(UserForm1.GetTextDRTP_MJ(361144), UserForm1.GetTextDRTP_MJ(2220))
         End If
     End Sub
 
     Private Sub DRTP_Option1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DRTP_Option1.CheckedChanged
         If isLoading = True Then Exit Sub
         If (DRTP_Option1.Checked = False) Then
-            Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(3234), "")
+            Call WriteSetting(UserForm1.GetTextDRTP_MJ(3234), "")
             Exit Sub
         End If
-        Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(3234), UserForm1.GetTextDRTP_MJ(35362))
+        Call WriteSetting(UserForm1.GetTextDRTP_MJ(3234), UserForm1.GetTextDRTP_MJ(35362))
     End Sub
 
     ''' <summary>
@@ -108,10 +108,10 @@ Partial Public Class PLTJTP
     Private Sub DRTP_Option2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If isLoading = True Then Exit Sub
         If (DRTP_Option2.Checked = False) Then
-            Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(3178), UserForm1.GetTextDRTP_MJ(2220))
+            Call WriteSetting(UserForm1.GetTextDRTP_MJ(3178), UserForm1.GetTextDRTP_MJ(2220))
             Exit Sub
         End If
-        Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(3178), "")
+        Call WriteSetting(UserForm1.GetTextDRTP_MJ(3178), "")
     End Sub
 
     ''' <summary>
@@ -134,18 +134,18 @@ Partial Public Class PLTJTP
         End If
         If isLoading = True Then Exit Sub
         If (DRTP_Option3.Checked = False) Then
-            Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(358332), "")
+            Call WriteSetting(UserForm1.GetTextDRTP_MJ(358332), "")
             Exit Sub
         End If
-        Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(358332), UserForm1.GetTextDRTP_MJ(35362))
+        Call WriteSetting(UserForm1.GetTextDRTP_MJ(358332), UserForm1.GetTextDRTP_MJ(35362))
     End Sub
 
     Private Sub DRTP_LSDZYTS_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If isLoading = True Then Exit Sub
         If (DRTP_LSDZYTS.Checked) Then
-            Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(358446), UserForm1.GetTextDRTP_MJ(35362))
+            Call WriteSetting(UserForm1.GetTextDRTP_MJ(358446), UserForm1.GetTextDRTP_MJ(35362))
         Else
-            Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(358446), "")
+            Call WriteSetting(UserForm1.GetTextDRTP_MJ(358446), "")
         End If
     End Sub
 
@@ -156,7 +156,7 @@ Partial Public Class PLTJTP
         ' text passes through unchanged.
         If Val(MCZM) < 0 Then MCZM = UserForm1.GetTextDRTP_MJ(18296)
         If isLoading = True Then Exit Sub
-        Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(358314), MCZM)
+        Call WriteSetting(UserForm1.GetTextDRTP_MJ(358314), MCZM)
     End Sub
 
     Private Sub DRTP_KD_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -166,7 +166,7 @@ Partial Public Class PLTJTP
         ' fallback.
         If Val(MCZM) < 0 Then MCZM = UserForm1.GetTextDRTP_MJ(18296)
         If isLoading = True Then Exit Sub
-        Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(358296), MCZM)
+        Call WriteSetting(UserForm1.GetTextDRTP_MJ(358296), MCZM)
     End Sub
 
     Private Sub DRTP_SDZHB_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -183,18 +183,18 @@ Partial Public Class PLTJTP
         End If
         If isLoading = True Then Exit Sub
         If (DRTP_SDZHB.Checked) Then
-            Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(358272), "")
+            Call WriteSetting(UserForm1.GetTextDRTP_MJ(358272), "")
         Else
-            Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(358272), UserForm1.GetTextDRTP_MJ(2220))
+            Call WriteSetting(UserForm1.GetTextDRTP_MJ(358272), UserForm1.GetTextDRTP_MJ(2220))
         End If
     End Sub
 
     Private Sub DRTP_XZMLSDZ_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If isLoading = True Then Exit Sub
         If (DRTP_XZMLSDZ.Checked) Then
-            Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(358226), "")
+            Call WriteSetting(UserForm1.GetTextDRTP_MJ(358226), "")
         Else
-            Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(358226), UserForm1.GetTextDRTP_MJ(2220))
+            Call WriteSetting(UserForm1.GetTextDRTP_MJ(358226), UserForm1.GetTextDRTP_MJ(2220))
         End If
     End Sub
 
@@ -202,28 +202,28 @@ Partial Public Class PLTJTP
         ssxsChecked = DRTP_SSXS.Checked
         If isLoading = True Then Exit Sub
         If (DRTP_SSXS.Checked) Then
-            Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(358770), "")
+            Call WriteSetting(UserForm1.GetTextDRTP_MJ(358770), "")
         Else
-            Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(358770), UserForm1.GetTextDRTP_MJ(2220))
+            Call WriteSetting(UserForm1.GetTextDRTP_MJ(358770), UserForm1.GetTextDRTP_MJ(2220))
         End If
     End Sub
 
     Private Sub DRTP_Option4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If isLoading = True Then Exit Sub
         If (DRTP_Option4.Checked = False) Then
-            Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(360968), UserForm1.GetTextDRTP_MJ(2220))
+            Call WriteSetting(UserForm1.GetTextDRTP_MJ(360968), UserForm1.GetTextDRTP_MJ(2220))
             Exit Sub
         End If
-        Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(360968), "")
+        Call WriteSetting(UserForm1.GetTextDRTP_MJ(360968), "")
     End Sub
 
     Private Sub DRTP_JSBH_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If isLoading = True Then Exit Sub
         If (DRTP_JSBH.Checked = False) Then
-            Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(360930), "")
+            Call WriteSetting(UserForm1.GetTextDRTP_MJ(360930), "")
             Exit Sub
         End If
-        Call Globals.ThisAddIn.SetConfigValue(UserForm1.GetTextDRTP_MJ(360930), UserForm1.GetTextDRTP_MJ(35362))
+        Call WriteSetting(UserForm1.GetTextDRTP_MJ(360930), UserForm1.GetTextDRTP_MJ(35362))
     End Sub
 
 End Class

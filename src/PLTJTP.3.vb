@@ -20,9 +20,9 @@ Partial Public Class PLTJTP
         ' Unchecked is stored as an empty string and checked as "1"; the other option keys use the
         ' same pair of values.
         If DRTP_XSKZM.Checked = False Then
-            SettingsHelper.SaveValue("PLTJTP_XSKZM", "")
+            WriteSetting("PLTJTP_XSKZM", "")
         Else
-            SettingsHelper.SaveValue("PLTJTP_XSKZM", "1")
+            WriteSetting("PLTJTP_XSKZM", "1")
         End If
     End Sub
     Private Sub DhtLinkLabel_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
@@ -40,17 +40,17 @@ Partial Public Class PLTJTP
     Private Sub Print_Renamed_ClickClick(ByVal eventSender As System.Object, ByVal e As System.EventArgs)
         If BZWJ Then Exit Sub
         If DRTP_DBDR.Checked = False Then
-            SettingsHelper.SaveValue("PLTJTP_DBDR", "")
+            WriteSetting("PLTJTP_DBDR", "")
         Else
-            SettingsHelper.SaveValue("PLTJTP_DBDR", "1")
+            WriteSetting("PLTJTP_DBDR", "1")
         End If
     End Sub
     Private Sub DRTP_ZBDR_Click(ByVal eventSender As System.Object, ByVal e As System.EventArgs)
         If BZWJ Then Exit Sub
         If DRTP_ZBDR.Checked = True Then
-            SettingsHelper.SaveValue("PLTJTP_ZBDR", "1")
+            WriteSetting("PLTJTP_ZBDR", "1")
         Else
-            SettingsHelper.SaveValue("PLTJTP_ZBDR", "")
+            WriteSetting("PLTJTP_ZBDR", "")
         End If
     End Sub
 

@@ -78,7 +78,7 @@ Partial Public Class PLTJTP
                 DRTP_ICO.Text = ""
             End If
         End If
-        SaveConfig("DRTP_TPWZ", DRTP_TPWZ.Text)
+        WriteSetting("DRTP_TPWZ", DRTP_TPWZ.Text)
     End Sub
 
     Private Sub DRTP_BCSZML_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -89,7 +89,7 @@ Partial Public Class PLTJTP
         If s1 < 0 Then
             s1 = ""
         End If
-        SaveConfig("DRTP_XSFBL", s1)
+        WriteSetting("DRTP_XSFBL", s1)
 
     End Sub
 End Class

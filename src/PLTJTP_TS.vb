@@ -18,7 +18,7 @@ Public Class PLTJTP_TS
     End Sub
 
     Private Sub PLTJTP_TS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Icon = GetIcon(Me)
+        Me.Icon = GetFormIcon(Me)
     End Sub
 
     Private Sub 添置的_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -49,7 +49,7 @@ Public Class PLTJTP_TS
             End If
             Me.Show()
         Catch ex As Exception
-            Call Err_Report()
+            Call HandleError()
         End Try
     End Sub
     Private Sub 批量导出YS_Click(sender As Object, e As EventArgs) Handles Button1.Click
@@ -73,14 +73,14 @@ Public Class PLTJTP_TS
 
             ' SelectFiles leaves FileList as False on cancel. Otherwise it is 1-based, so an upper
             ' bound of 0 means no files.
-            If TypeName(FileList) = "Boolean" Then
-                If FileList = False Then
+            If TypeName(FileNames) = "Boolean" Then
+                If FileNames = False Then
                     Me.Show()
                     Exit Sub
                 End If
             End If
 
-            If FileList Is Nothing OrElse UBound(FileList) = 0 Then
+            If FileNames Is Nothing OrElse UBound(FileNames) = 0 Then
                 MsgBox("未选择文档", MsgBoxStyle.Information, "提示")
                 Me.Show()
                 Exit Sub
@@ -102,9 +102,9 @@ Public Class PLTJTP_TS
                 Call SetBusy(True)
 
                 ProgressBar1.Value = 0
-                ProgressBar1.Maximum = UBound(FileList)
-                For i As Integer = 1 To UBound(FileList)
-                    FullName = CStr(FileList(i))
+                ProgressBar1.Maximum = UBound(FileNames)
+                For i As Integer = 1 To UBound(FileNames)
+                    FullName = CStr(FileNames(i))
                     ProgressBar1.Value += 1
                     ' DoEvents lets a form close run FormClosing, which sets bz and stops the loop
                     ' here.
@@ -130,7 +130,7 @@ Public Class PLTJTP_TS
                             ' A failed open skips the file; this one message is skipped without a
                             ' report.
                             If Not ex.Message.Contains("保存的源值与目标值不相同") Then
-                                Call Err_Report()
+                                Call HandleError()
                             End If
                             Continue For
                         End Try
@@ -186,13 +186,13 @@ Public Class PLTJTP_TS
                 .DisplayAlerts = True
                 .EnableEvents = True
                 Call SetBusy(False)
-                FileList = Nothing
+                FileNames = Nothing
                 Me.Close()
                 Dim btm As String = "提示"
                 MsgBox(String.Format("共导入图片{0}张！", lRow) + btm, MsgBoxStyle.Information, "提示")
             End With
         Catch ex As Exception
-            Call Err_Report()
+            Call HandleError()
         End Try
     End Sub
     ''' <summary>
@@ -253,7 +253,7 @@ Public Class PLTJTP_TS
             工作表.Shapes.AddPicture(图片全名, MsoTriState.msoFalse, MsoTriState.msoTrue, CSng(单元格左边上边的位置), CSng(单元格顶部位置), CSng(单元格宽度), CSng(单元格长度)).Name = GetFileName(图片全名)
             导入图片 = True
         Catch ex As Exception
-            Call Err_Report()
+            Call HandleError()
         End Try
     End Function
 
@@ -278,7 +278,7 @@ Public Class PLTJTP_TS
                 End If
             End With
         Catch ex As Exception
-            Call Err_Report()
+            Call HandleError()
         End Try
     End Sub
 End Class

@@ -13,7 +13,7 @@ Public Class PLTZDXX
     End Function
 
     Private Sub PLTZDXX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        Icon = PublicModule.GetIcon(Me)
+        Icon = GetFormIcon(Me)
     End Sub
 
     Private Sub Command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command1.Click
@@ -49,7 +49,7 @@ Public Class PLTZDXX
 
             Dim i As Integer
             Dim ws As Excel.Worksheet
-            With PublicModule.ExcelApp
+            With ExcelApp
                 If FW1.Checked Then
                     If CBool(.ActiveSheet.ProtectContents) Then
                         MsgBox("当前表为受保护工作表,无法编辑!", MsgBoxStyle.Information, "提示")
@@ -58,7 +58,7 @@ Public Class PLTZDXX
                         selRange = .Intersect(.ActiveSheet.UsedRange, .Selection)
 
                         If Not selRange Is Nothing Then
-                            UndoHelper.BackupRange(selRange, 0)
+                            BackupRange(selRange, 0)
                             mulflag = True
                             For Each r3 In selRange
                                 Cov(r3)
@@ -71,7 +71,7 @@ Public Class PLTZDXX
                         MsgBox("当前表为受保护工作表,无法编辑!", MsgBoxStyle.Information, "提示")
                         Exit Sub
                     Else
-                        UndoHelper.BackupRange(.ActiveSheet.UsedRange, 0)
+                        BackupRange(.ActiveSheet.UsedRange, 0)
                         For Each selRange In .ActiveSheet.UsedRange
                             mulflag = True
                             Cov(selRange)
@@ -80,7 +80,7 @@ Public Class PLTZDXX
                 End If
 
                 If FW3.Checked Then
-                    UndoHelper.BackupWorkbook(.ActiveWorkbook, 1)
+                    BackupWorkbook(.ActiveWorkbook, 1)
                     For i = 1 To .ActiveWorkbook.Sheets.Count
                         ws = .ActiveWorkbook.Sheets(i)
                         If CBool(ws.ProtectContents) Then
@@ -214,7 +214,7 @@ Public Class PLTZDXX
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        PublicModule.ShowHelp(Me)
+        ShowHelp(Me)
     End Sub
 
     Private Sub CH4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CH4.Click

@@ -56,10 +56,10 @@ Partial Public Class PLXGWJM
 
     Private Sub PLXGWJM_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim TempStr As String
-        Me.Icon = GET_FORM_ICON(Me)
+        Me.Icon = GetFormIcon(Me)
         ' Val yields 0 for an empty or non-numeric setting, so the first tab is shown.
-        Me.TabWJJ.SelectedIndex = CInt(Val(GetSettingValue("356766")))
-        TempStr = GetSettingValue("8466")
+        Me.TabWJJ.SelectedIndex = CInt(Val(ReadSetting("356766")))
+        TempStr = ReadSetting("8466")
         If TempStr <> "" Then
             ' A saved folder is restored only if it still exists.
             If AppGlobals.Helper.PathExists(TempStr) Then
@@ -72,7 +72,7 @@ Partial Public Class PLXGWJM
     Private Sub TabWJJ_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If Cancel = False Then
 
-            SaveSettingValue("356766", CStr(Me.TabWJJ.SelectedIndex))
+            WriteSetting("356766", CStr(Me.TabWJJ.SelectedIndex))
 
         End If
 
@@ -93,7 +93,7 @@ Partial Public Class PLXGWJM
     End Sub
 
     Private Sub HelpMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ShowFormHelp(Me)
+        ShowHelp(Me)
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click

@@ -67,17 +67,17 @@ aa:
 
     Private Sub NewML_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewML.Click
         If NewML.Checked = True Then
-            modCaption.WriteConfig("", "")
+            WriteSetting("", "")
         Else
-            modCaption.WriteConfig("", "")
+            WriteSetting("", "")
         End If
     End Sub
 
     Private Sub SubFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SubFolder.Click
         If SubFolder.Checked = True Then
-            modCaption.WriteConfig("", "")
+            WriteSetting("", "")
         Else
-            modCaption.WriteConfig("", "")
+            WriteSetting("", "")
         End If
     End Sub
 
@@ -95,7 +95,7 @@ aa:
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        modCaption.OpenHelp(Me)
+        ShowHelp(Me)
     End Sub
 
 End Class

@@ -149,7 +149,7 @@ Partial Public Class QNYCXJ
             ' open.
             Me.Close()
         Catch ex As Exception
-            Globals.ThisAddIn.RestoreExcelState()
+            RestoreExcelState()
         End Try
     End Sub
 End Class

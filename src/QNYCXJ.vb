@@ -9,7 +9,7 @@ Partial Public Class QNYCXJ
     Dim isSetting As Boolean
 
     Private Sub QNYCXJ_Load(sender As Object, e As EventArgs)
-        Me.Icon = 主窗体.获取图标(Me)
+        Me.Icon = GetFormIcon(Me)
         isSetting = False
     End Sub
 
@@ -27,7 +27,7 @@ Partial Public Class QNYCXJ
                 检查范围 = True
             End If
         Catch ex As Exception
-            处理异常()
+            HandleError()
         End Try
     End Function
 
@@ -40,12 +40,12 @@ Partial Public Class QNYCXJ
     End Sub
 
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
-        使用帮助(Me)
+        ShowHelp(Me)
     End Sub
 
     Private Sub Label2_DoubleClick(sender As Object, e As EventArgs) Handles Button3.Click
         Try
-            添加数据到文本或者输入框(tYCJ, 表格数据处理(主窗体.ExcelApp.ActiveCell.Value))
+            添加数据到文本或者输入框(tYCJ, 表格数据处理(ExcelApp.ActiveCell.Value))
         Catch ex As Exception
             临时置于最上(Me, False)
             主窗体.激活Excel()
@@ -59,7 +59,7 @@ Partial Public Class QNYCXJ
 
     Private Sub Label2_DoubleClick_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            添加数据到文本或者输入框(tYFGZ, 表格数据处理(主窗体.ExcelApp.ActiveCell.Value))
+            添加数据到文本或者输入框(tYFGZ, 表格数据处理(ExcelApp.ActiveCell.Value))
         Catch ex As Exception
             输出调试(ex)
             临时置于最上(Me, False)
@@ -71,7 +71,7 @@ Partial Public Class QNYCXJ
 
     Private Sub Label3_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            添加数据到文本或者输入框(Me, 表格数据处理(主窗体.ExcelApp.ActiveCell.Value))
+            添加数据到文本或者输入框(Me, 表格数据处理(ExcelApp.ActiveCell.Value))
         Catch ex As Exception
             临时置于最上(Me, False)
             主窗体.激活Excel()

@@ -7,7 +7,7 @@ Partial Public Class QZFQZF
 
         Me.Location = 窗口位置(Me)
         ' Val turns a missing or non-numeric setting into 0, so the first tab opens.
-        TabControl1.SelectedIndex = CInt(Val(读取设置(页码.前缀后缀)))
+        TabControl1.SelectedIndex = CInt(Val(ReadSetting(页码.前缀后缀)))
 
         未重复 = False
 
@@ -123,7 +123,7 @@ Partial Public Class QZFQZF
 
         If Not 未重复 Then
             ' Saves the tab so Load reopens it next time.
-            Code(页码.前缀后缀, CStr(TabControl1.SelectedIndex))
+            WriteSetting(页码.前缀后缀, CStr(TabControl1.SelectedIndex))
         End If
 
     End Sub

@@ -18,7 +18,7 @@ Public Class RZZL
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Try
-            If PYJSFX.wb.Workbooks.Count = 0 Then
+            If ExcelApp.Workbooks.Count = 0 Then
                 Exit Sub
             End If
 
@@ -27,7 +27,7 @@ Public Class RZZL
             Dim rg As Object, md As String
             ' Type 8 returns a Range, or False if the user cancels, so the result is held as
             ' Object and checked below.
-            rg = PYJSFX.wb.InputBox("请选择单元格 ", "单元格选择范例", , , , , , 8)
+            rg = ExcelApp.InputBox("请选择单元格 ", "单元格选择范例", , , , , , 8)
             If TypeName(rg) = "Range" Then
                 Dim rng As Excel.Range = rg
                 ' Only the first cell of a multi-cell selection is read.
@@ -41,7 +41,7 @@ Public Class RZZL
             End If
             Me.Show()
         Catch ex As Exception
-            PYJSFX.ShowError()
+            HandleError()
         End Try
     End Sub
 

@@ -26,7 +26,7 @@ Public Class ReSizeForm
     ''' </summary>
     Public Shared Sub AutoResizeForm(ByRef mForm As Form, ByVal Scale As Single)  '这里MForm的值是窗体对象的引用（类似于指针），所以为了使得该子程序对父程序中窗体的初始值有效，所以这里需要引用传递。
         Dim info As ControlInfo
-        S_Font = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.rF9T3aIE0CH("ResizeFont")
+        S_Font = ReadSetting("ResizeFont")
         If S_Font = "" Then S_Font = "宋体"  '默认设置
         Try
             info.Left = mForm.Left   '窗体左边界
@@ -43,7 +43,7 @@ Public Class ReSizeForm
             End If
             ResizeControls(mForm, Scale)
         Catch ex As Exception
-            bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.z94T3RlRqdY()
+            HandleError()
         End Try
     End Sub
 

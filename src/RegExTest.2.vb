@@ -21,7 +21,7 @@ Partial Public Class RegExTest
     End Sub
 
     Private Sub RegExTest_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Icon = FormIconHelper.GetIcon(Me)
+        Me.Icon = GetFormIcon(Me)
         currentTree = codeRichTextBox.SelectionStart
         currentText = textRichTextBox.SelectionStart
         currentPosition = Me.textRichTextBox.Location

@@ -38,7 +38,7 @@ Partial Public Class SJSJ
                 deleteBlank = False
             End If
 
-            Dim app As Excel.Application = PublicModule.ExcelApp
+            Dim app As Excel.Application = ExcelApp
             If app.Workbooks.Count = 0 Then
                 MsgBox("", MsgBoxStyle.Information, "")
                 Exit Sub
@@ -153,15 +153,15 @@ Partial Public Class SJSJ
             Me.Hide()
             rowNo = TitleRow
             If Not currentOnly Then
-                PublicModule.SelectFiles(cWJJ.Checked, SubFolderCheck.Checked, True, "", "")
+                SelectFiles(cWJJ.Checked, SubFolderCheck.Checked, True, "", "")
                 ' A False result from SelectFiles means the file dialog was cancelled.
-                If TypeName(PublicModule.FileNames) = "" AndAlso PublicModule.FileNames = False Then
+                If TypeName(FileNames) = "" AndAlso FileNames = False Then
                     Me.Close()
                     Exit Sub
                 End If
                 ' Index 0 of FileNames is never read, because all loops start at 1. An upper bound
                 ' of 0 therefore means no file was chosen.
-                If PublicModule.FileNames Is Nothing OrElse UBound(PublicModule.FileNames, 1) = 0 Then
+                If FileNames Is Nothing OrElse UBound(FileNames, 1) = 0 Then
                     MsgBox("", MsgBoxStyle.Information, "")
                     Me.Close()
                     Exit Sub
@@ -169,10 +169,10 @@ Partial Public Class SJSJ
             Else
                 ' Put a placeholder at index 0 so the current workbook sits at index 1, matching
                 ' the layout SelectFiles produces.
-                PublicModule.FileNames = (New List(Of String) From {"", wb.FullName}).ToArray()
+                FileNames = (New List(Of String) From {"", wb.FullName}).ToArray()
             End If
 
-            openBooks = PublicModule.OpenBookNames()
+            openBooks = GetOpenWorkbookNames()
             bookName = ""
             ' These settings are restored on every exit path below, including the stop checks and
             ' the Catch block.
@@ -181,14 +181,14 @@ Partial Public Class SJSJ
             SetRunState(True)
 
             If mode = "" Then
-                For fileIndex = 1 To UBound(PublicModule.FileNames, 1)
-                    bookName = Path.GetFileName(CStr(PublicModule.FileNames(fileIndex)))
+                For fileIndex = 1 To UBound(FileNames, 1)
+                    bookName = Path.GetFileName(CStr(FileNames(fileIndex)))
                     ' Workbooks that were already open are reused and left open. Only books opened
                     ' here are closed, and they are closed without saving.
                     If openBooks.Contains(bookName) Then
                         wbk = app.Workbooks(bookName)
                     Else
-                        wbk = app.Workbooks.Open(CStr(PublicModule.FileNames(fileIndex)), False)
+                        wbk = app.Workbooks.Open(CStr(FileNames(fileIndex)), False)
                     End If
                     progress.TopMost = True
                     progress.Show()
@@ -212,9 +212,9 @@ Partial Public Class SJSJ
                         ' DoEvents lets the stop control set StopFlag while this loop runs.
                         Application.DoEvents()
                         If StopFlag Then
-                            PublicModule.ExcelApp.ScreenUpdating = True
-                            PublicModule.ExcelApp.DisplayAlerts = True
-                            PublicModule.ExcelApp.AskToUpdateLinks = True
+                            ExcelApp.ScreenUpdating = True
+                            ExcelApp.DisplayAlerts = True
+                            ExcelApp.AskToUpdateLinks = True
                             Exit Sub
                         End If
                         ' Skip the summary sheet so it never reads its own cells.
@@ -258,22 +258,22 @@ Partial Public Class SJSJ
             ' In refresh mode, the existing rows are matched to each chosen file by the book name
             ' in column 1. When a path column exists, the path in column 3 is also checked.
             If mode = "" Then
-                lastRow = PublicModule.LastRow(ws, 0)
+                lastRow = GetLastRow(ws, 0)
                 Dim rowList As New List(Of Integer)
-                For fileIndex = 1 To UBound(PublicModule.FileNames, 1)
+                For fileIndex = 1 To UBound(FileNames, 1)
                     rowList.Clear()
                     For rowNo = TitleRow + 1 To lastRow
                         bookText = CStr(ws.Cells(rowNo, 1).Value)
                         If Trim(bookText) <> "" Then
                             If bookText = "" Then
-                                If PublicModule.FileNames(fileIndex) = wb.FullName Then
+                                If FileNames(fileIndex) = wb.FullName Then
                                     rowList.Add(rowNo)
                                 End If
                             ElseIf bookText.Contains("") Then
-                                If PublicModule.FileNames(fileIndex) = bookText Then
+                                If FileNames(fileIndex) = bookText Then
                                     rowList.Add(rowNo)
                                 End If
-                            ElseIf Path.GetFileName(CStr(PublicModule.FileNames(fileIndex))) = bookText Then
+                            ElseIf Path.GetFileName(CStr(FileNames(fileIndex))) = bookText Then
                                 ' Without a path column, the file name alone decides the match.
                                 ' With a path column, an empty path matches any file with that
                                 ' name.
@@ -291,7 +291,7 @@ Partial Public Class SJSJ
                                         If Not pathText.EndsWith("") Then
                                             pathText &= ""
                                         End If
-                                        If pathText & bookText = PublicModule.FileNames(fileIndex) Then
+                                        If pathText & bookText = FileNames(fileIndex) Then
                                             rowList.Add(rowNo)
                                         End If
                                     End If
@@ -301,11 +301,11 @@ Partial Public Class SJSJ
                     Next
 
                     If rowList.Count > 0 Then
-                        bookName = Path.GetFileName(CStr(PublicModule.FileNames(fileIndex)))
+                        bookName = Path.GetFileName(CStr(FileNames(fileIndex)))
                         If openBooks.Contains(bookName) Then
                             wbk = app.Workbooks(bookName)
                         Else
-                            wbk = app.Workbooks.Open(CStr(PublicModule.FileNames(fileIndex)), False)
+                            wbk = app.Workbooks.Open(CStr(FileNames(fileIndex)), False)
                         End If
                         progress.TopMost = True
                         progress.Show()
@@ -313,9 +313,9 @@ Partial Public Class SJSJ
                         progress.JD2.Text = wbk.Name
                         Application.DoEvents()
                         If StopFlag Then
-                            PublicModule.ExcelApp.ScreenUpdating = True
-                            PublicModule.ExcelApp.DisplayAlerts = True
-                            PublicModule.ExcelApp.AskToUpdateLinks = True
+                            ExcelApp.ScreenUpdating = True
+                            ExcelApp.DisplayAlerts = True
+                            ExcelApp.AskToUpdateLinks = True
                             Exit Sub
                         End If
                         For Each rowNo In rowList
@@ -362,11 +362,11 @@ Partial Public Class SJSJ
                 dataRange = Nothing
             End If
 
-            PublicModule.ExcelApp.AskToUpdateLinks = True
-            PublicModule.ExcelApp.DisplayAlerts = True
-            PublicModule.ExcelApp.ScreenUpdating = True
+            ExcelApp.AskToUpdateLinks = True
+            ExcelApp.DisplayAlerts = True
+            ExcelApp.ScreenUpdating = True
             SetRunState(False)
-            PublicModule.FileNames = Nothing
+            FileNames = Nothing
             progress.Close()
             extraText = CStr(IIf(StartCol > 3, "", ""))
             If mode = "" Then
@@ -377,11 +377,11 @@ Partial Public Class SJSJ
             End If
             app = Nothing
         Catch ex As Exception
-            PublicModule.ExcelApp.DisplayAlerts = True
-            PublicModule.ExcelApp.AskToUpdateLinks = True
-            PublicModule.ExcelApp.DisplayAlerts = True
-            PublicModule.ExcelApp.ScreenUpdating = True
-            PublicModule.HandleError()
+            ExcelApp.DisplayAlerts = True
+            ExcelApp.AskToUpdateLinks = True
+            ExcelApp.DisplayAlerts = True
+            ExcelApp.ScreenUpdating = True
+            HandleError()
         End Try
     End Sub
 

@@ -25,7 +25,7 @@ Partial Public Class SJSJ
 
     Public Function V(ByVal R As Microsoft.Office.Interop.Excel.Range)
         ' Error cells read as blank, the same as empty ones.
-        If isnul(R.Value) = True Or TypeName(R.Value) = "Error" Then
+        If IsEmptyValue(R.Value) = True Or TypeName(R.Value) = "Error" Then
             V = vbEmpty
         Else
             V = R.Value

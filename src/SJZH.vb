@@ -325,7 +325,7 @@ x300007:
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        UndoLastChange(Me)
+        撤销上一步操作()
     End Sub
 
 End Class

@@ -18,7 +18,7 @@ Public Class SSWR
     Dim 取舍方式 As String = ""
 
     Private Sub SSWR_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Icon = 公用.公用函数.取图标(Me)
+        Me.Icon = GetFormIcon(Me)
         初始化中 = False
     End Sub
 
@@ -28,26 +28,26 @@ Public Class SSWR
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
-            If 公用.公用函数.ExcelApp.Workbooks.Count = 0 Then
+            If ExcelApp.Workbooks.Count = 0 Then
                 MsgBox("请先打开一个需要粘贴的表格，再进行粘贴", MsgBoxStyle.Critical, "友情提示")
                 Exit Sub
             End If
             Dim 值 As Object = Nothing
             Dim 公式 As String = ""
-            Dim app As Excel.Application = 公用.公用函数.ExcelApp
+            Dim app As Excel.Application = ExcelApp
             If TypeName(app.Selection) <> "Range" Then
                 MsgBox("请选择要粘贴的内容再执行({单元格})!", MsgBoxStyle.Critical, "友情提示")
                 Exit Sub
             End If
             ' Nothing means every selected cell is blank.
-            Dim 区域 As Excel.Range = 公用.公用函数.取有效区域(CType(app.Selection, Excel.Range), 7)
+            Dim 区域 As Excel.Range = 取有效区域(CType(app.Selection, Excel.Range), 7)
             If 区域 Is Nothing Then
                 MsgBox("所选区域中所有单元格均为空白，没有可粘贴的内容!", MsgBoxStyle.Critical, "友情提示")
                 Exit Sub
             End If
             ' The range is saved for undo before any cell is written.
             app.ScreenUpdating = False
-            撤销.撤销记录.保存区域(区域, 0)
+            BackupRange(区域, 0)
 
             Dim 已用地址 As New List(Of String)
             Dim 目标 As Excel.Range = Nothing
@@ -112,10 +112,10 @@ Public Class SSWR
             Next
             app.ScreenUpdating = True
             app = Nothing
-            撤销.撤销记录.记录操作("")
+            SaveUndo("")
             MsgBox("", MsgBoxStyle.Information, "友情提示")
         Catch ex As Exception
-            公用.公用函数.出错处理()
+            HandleError()
         End Try
     End Sub
 
@@ -127,7 +127,7 @@ Public Class SSWR
         Try
             Dim 位数 As Integer = 0
             Dim 结果 As Decimal
-            Dim app As Excel.Application = 公用.公用函数.ExcelApp
+            Dim app As Excel.Application = ExcelApp
             If 取舍方式 = "FS3" Then
                 Select Case 位数方式
                     Case "FW1"
@@ -171,7 +171,7 @@ Public Class SSWR
             app = Nothing
             Return 结果
         Catch ex As Exception
-            公用.公用函数.出错处理()
+            HandleError()
         End Try
     End Function
 

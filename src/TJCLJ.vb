@@ -62,9 +62,9 @@ Public Class TJCLJ
             End If
             '
             ER = False
-            rng = LYWH(rng, 7)
+            rng = 取有效区域(rng, 7)
             If rng Is Nothing Then Exit Sub
-            ZLrg(rng, 0)
+            BackupRange(rng, 0)
             For Each dx As Excel.Range In rng
                 '
                 TF = False
@@ -115,7 +115,7 @@ Public Class TJCLJ
             End If
             xlapp = Nothing
         Catch ex As Exception
-            err_1()
+            HandleError()
         End Try
     End Sub
 End Class

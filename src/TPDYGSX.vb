@@ -1,11 +1,11 @@
 Imports Excel = Microsoft.Office.Interop.Excel
 Public Class TPDYGSX
     Private Sub TPDYGSX_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Icon = PublicModule.GetFormIcon(Me)
+        Me.Icon = GetFormIcon(Me)
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        PublicModule.ShowHelp(Me)
+        ShowHelp(Me)
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
@@ -16,16 +16,16 @@ Public Class TPDYGSX
 
         Try
             Dim gou As Boolean = FW1.Checked
-            If PublicModule.ExcelApp.Workbooks.Count = 0 Then Exit Sub
-            Dim ws As Excel.Worksheet = PublicModule.ExcelApp.ActiveSheet
+            If ExcelApp.Workbooks.Count = 0 Then Exit Sub
+            Dim ws As Excel.Worksheet = ExcelApp.ActiveSheet
             Dim shc As Integer = ws.Shapes.Count
             ' Defaults to every cell; replaced by the selection only when FW1 is checked.
             Dim fwf As Excel.Range = ws.Cells
             If FW1.Checked Then
                 ' Selection may be a shape or chart rather than cells; only a Range can limit the
                 ' search.
-                If TypeName(PublicModule.ExcelApp.Selection) = "Range" Then
-                    fwf = PublicModule.ExcelApp.Selection
+                If TypeName(ExcelApp.Selection) = "Range" Then
+                    fwf = ExcelApp.Selection
                 Else
                     MsgBox("请选择一个有效单元格区域", vbInformation, "提示")
                     Exit Sub
@@ -48,7 +48,7 @@ Public Class TPDYGSX
                     If shf Is Nothing Then
                         shf = ws.Range(shs1, shs2)
                     Else
-                        shf = PublicModule.ExcelApp.Union(shf, ws.Range(shs1, shs2))
+                        shf = ExcelApp.Union(shf, ws.Range(shs1, shs2))
                     End If
                 End With
             Next
@@ -56,7 +56,7 @@ Public Class TPDYGSX
                 If gou Then
                     ' Intersect yields Nothing when no picture overlaps the selection, which leads
                     ' to the message below.
-                    If shf IsNot Nothing Then shf = PublicModule.ExcelApp.Intersect(shf, fwf)
+                    If shf IsNot Nothing Then shf = ExcelApp.Intersect(shf, fwf)
                 End If
             Else
                 shf = PublicModule.IntersectRange(fwf, shf)
@@ -68,7 +68,7 @@ Public Class TPDYGSX
                 MsgBox("选择区域中没有图片", vbInformation, "提示")
             End If
         Catch ex As Exception
-            PublicModule.HandleError()
+            HandleError()
         End Try
     End Sub
 End Class

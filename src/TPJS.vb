@@ -3,7 +3,7 @@ Imports Office = Microsoft.Office.Core
 Imports EXCEL必备工具箱.Util.Common
 Public Class TPJS
     Private Sub TPJS_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Me.Icon = GetIcon(Me)
+        Me.Icon = GetFormIcon(Me)
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
@@ -17,7 +17,7 @@ Public Class TPJS
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' A negative result opens BZ with the clicked button's text in Tag, and nothing is
         ' counted.
-        If CheckPermission(17) < 0 Then
+        If CheckRight(17) < 0 Then
             Dim frm As New BZ
             frm.Tag = sender.Text
             frm.Show()

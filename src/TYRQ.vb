@@ -3,7 +3,7 @@ Public Class TYRQ
     Dim Close2quit As Boolean
 
     Private Sub TYRQ_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Me.Icon = ThisAddIn.GetIcon(Me)
+        Me.Icon = GetFormIcon(Me)
         Close2quit = False
     End Sub
 
@@ -12,16 +12,16 @@ Public Class TYRQ
             Dim MRange As Excel.Range = Nothing
             Dim the_Sheet As Excel.Worksheet
 
-            If TypeName(ThisAddIn.Application.Selection) <> "Range" Then Exit Sub
-            If ThisAddIn.Application.Workbooks.Count = 0 Then Exit Sub
+            If TypeName(ExcelApp.Selection) <> "Range" Then Exit Sub
+            If ExcelApp.Workbooks.Count = 0 Then Exit Sub
 
-            MRange = CType(ThisAddIn.Application.Selection, Excel.Range)
+            MRange = CType(ExcelApp.Selection, Excel.Range)
             the_Sheet = MRange.Parent
 
             ' Limiting the selection to the used range keeps whole-column selections from visiting
             ' every empty row. Intersect returns Nothing when they do not overlap, which is
             ' checked below.
-            MRange = ThisAddIn.Application.Intersect(MRange, the_Sheet.UsedRange)
+            MRange = ExcelApp.Intersect(MRange, the_Sheet.UsedRange)
 
             Dim M As String = ""
             Dim IsStr As Boolean = WB.Checked
@@ -57,15 +57,15 @@ Public Class TYRQ
                 Return
             End If
             ' The backup is taken before the loop writes any cell.
-            Common.BackupRange(MRange, 0)
+            BackupRange(MRange, 0)
 
-            ThisAddIn.Application.ScreenUpdating = False
+            ExcelApp.ScreenUpdating = False
             Dim blCheck As Boolean = False
 
             '2018.6.9
             For Each rg As Excel.Range In MRange
                 Dim cValue = rg.Value
-                If ThisAddIn.IsEmptyValue(cValue) Or (TypeName(cValue) = "DBNull") Then Continue For
+                If IsEmptyValue(cValue) Or (TypeName(cValue) = "DBNull") Then Continue For
                 If chkYSDY <> "" Then
                     blCheck = False
                     If TypeName(cValue) = "String" Then
@@ -120,7 +120,7 @@ TS:
                                 End If
                             End If
                         Catch ex As Exception
-                            ThisAddIn.Closeset()
+                            RestoreExcelState()
                             Continue For
                         End Try
                     End If
@@ -192,10 +192,10 @@ TS:
                 End If
             Next
 
-            ThisAddIn.Application.ScreenUpdating = True
+            ExcelApp.ScreenUpdating = True
             Common.WBev("未发现日期")
         Catch ex As Exception
-            ThisAddIn.Closeset()
+            RestoreExcelState()
         End Try
     End Sub
 
@@ -276,7 +276,7 @@ TS:
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        ThisAddIn.ShowHelp(Me)
+        ShowHelp(Me)
     End Sub
 
     ''' <summary>

@@ -18,7 +18,7 @@ Partial Class TabSetup
     End Sub
 
     Private Sub FormInit_Handler(sender As Object, e As EventArgs)
-        FormHelper.Initialize(Me)
+        InitFormStyle(Me)
     End Sub
 
     Private Sub FormAction2_Click(sender As Object, e As EventArgs)

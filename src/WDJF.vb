@@ -6,7 +6,7 @@ Public Class WDJF
 
 
     Private Sub WDJFLoad(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
-        Me.Icon = 我的函数.GetIcon(Me)
+        Me.Icon = GetFormIcon(Me)
     End Sub
 
     Private Sub Button3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button3.Click
@@ -15,7 +15,7 @@ Public Class WDJF
 
 
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
-        我的函数.ShowHelp(Me)
+        ShowHelp(Me)
     End Sub
 
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button1.Click
@@ -35,7 +35,7 @@ Public Class WDJF
             Dim EndCol, LastCol, LastRow, EndRow, I As Integer
             Dim StepText As String = ""
             Try
-                Dim App As Excel.Application = 我的函数.ExcelApp
+                Dim App As Excel.Application = ExcelApp
                 If App.Workbooks.Count = 0 Then
                     Exit Sub
                 End If
@@ -100,8 +100,8 @@ Public Class WDJF
                             ' switched back on before leaving, or Excel would stay frozen with
                             ' alerts suppressed.
                             If FCempty Then
-                                我的函数.ExcelApp.ScreenUpdating = True
-                                我的函数.ExcelApp.DisplayAlerts = True
+                                ExcelApp.ScreenUpdating = True
+                                ExcelApp.DisplayAlerts = True
                                 Exit Sub
                             End If
                             Me.tGZB.Text = "已完成" & J & "个未使用样式的清理..."
@@ -121,8 +121,8 @@ Public Class WDJF
                     StepText = "正在操作工作表" & ChrW(8220) & Sht.Name & ChrW(8221) & "..."
                     Application.DoEvents()
                     If FCempty Then
-                        我的函数.ExcelApp.ScreenUpdating = True
-                        我的函数.ExcelApp.DisplayAlerts = True
+                        ExcelApp.ScreenUpdating = True
+                        ExcelApp.DisplayAlerts = True
                         Exit Sub
                     End If
                     ' Hidden sheets are made visible so their rows and columns can be deleted.
@@ -140,8 +140,8 @@ Public Class WDJF
                             ProgressBar2.Value += 1
                             Application.DoEvents()
                             If FCempty Then
-                                我的函数.ExcelApp.ScreenUpdating = True
-                                我的函数.ExcelApp.DisplayAlerts = True
+                                ExcelApp.ScreenUpdating = True
+                                ExcelApp.DisplayAlerts = True
                                 Exit Sub
                             End If
                             ' Comment shapes are never deleted here. Every other shape on the
@@ -164,15 +164,15 @@ Public Class WDJF
                             ProgressBar2.Value += 1
                             Application.DoEvents()
                             If FCempty Then
-                                我的函数.ExcelApp.ScreenUpdating = True
-                                我的函数.ExcelApp.DisplayAlerts = True
+                                ExcelApp.ScreenUpdating = True
+                                ExcelApp.DisplayAlerts = True
                                 Exit Sub
                             End If
                             ShapesChecked = True
                             If ShapeCells Is Nothing Then
                                 ShapeCells = Shp.TopLeftCell
                             Else
-                                ShapeCells = 我的函数.ExcelApp.Union(ShapeCells, Shp.TopLeftCell)
+                                ShapeCells = ExcelApp.Union(ShapeCells, Shp.TopLeftCell)
                             End If
                             ToDelete = False
                             If Shp.Type <> Office.MsoShapeType.msoComment Then
@@ -227,12 +227,12 @@ Public Class WDJF
                         EndRow = Sht.Cells.Rows.Count
                         EndCol = Sht.Cells.Columns.Count
                         StepText = "正在操作工作表" & ChrW(8220) & Sht.Name & ChrW(8221) & "不含数据的行"
-                        LastRow = 我的函数.GetLastRow(Sht, 0)
+                        LastRow = GetLastRow(Sht, 0)
                         ' Scans up from GetLastRow to the last row that holds a value. If
                         ' GetLastRow gives 50 and values end at row 42, rows 43 to EndRow are
                         ' deleted. If no row holds a value, LastRow keeps GetLastRow's result.
                         For I = LastRow To 1 Step -1
-                            If 我的函数.ExcelApp.WorksheetFunction.CountA(Sht.Rows(I)) > 0 Then
+                            If ExcelApp.WorksheetFunction.CountA(Sht.Rows(I)) > 0 Then
                                 LastRow = I
                                 Exit For
                             End If
@@ -244,11 +244,11 @@ Public Class WDJF
                             Sht.Rows((LastRow + 1) & ":" & EndRow).Delete()
                         End If
                         StepText = "正在操作工作表" & ChrW(8220) & Sht.Name & ChrW(8221) & "不含数据的列"
-                        LastCol = 我的函数.GetLastColumn(Sht)
+                        LastCol = GetLastColumn(Sht)
                         ' Same scan for columns. The empty columns after LastCol up to EndCol are
                         ' deleted through the EntireColumn of their row-1 cells.
                         For I = LastCol To 1 Step -1
-                            If 我的函数.ExcelApp.WorksheetFunction.CountA(Sht.Columns(I)) > 0 Then
+                            If ExcelApp.WorksheetFunction.CountA(Sht.Columns(I)) > 0 Then
                                 LastCol = I
                                 Exit For
                             End If
@@ -280,8 +280,8 @@ Public Class WDJF
                         ' sheet was left half done.
                         MsgBox("在" & ChrW(8220) & StepText & ChrW(8221) & "时出现下列错误，该工作表处理未完成。" & vbNewLine & vbNewLine & "错误号：" & Err.Number & vbNewLine & "错误信息：" & Err.Description & "。", vbInformation, "提示")
                     End If
-                    我的函数.ExcelApp.ScreenUpdating = True
-                    我的函数.ExcelApp.DisplayAlerts = True
+                    ExcelApp.ScreenUpdating = True
+                    ExcelApp.DisplayAlerts = True
                 Else
                     MsgBox("未定义的错误(" & Err.Number & ")：" & Err.Description)
                 End If
@@ -289,8 +289,8 @@ Public Class WDJF
         End If
         If TabControl1.SelectedIndex = 1 Then
             FILENAME = ""
-            InitialDir = 我的函数.ReadConfig("WDJFPath")
-            FD = 我的函数.ExcelApp.FileDialog(Office.MsoFileDialogType.msoFileDialogFilePicker)
+            InitialDir = ReadSetting("WDJFPath")
+            FD = ExcelApp.FileDialog(Office.MsoFileDialogType.msoFileDialogFilePicker)
             If My.Computer.FileSystem.DirectoryExists(InitialDir) Then
                 FD.InitialFileName = InitialDir
             End If
@@ -303,7 +303,7 @@ Public Class WDJF
                 Exit Sub
             End If
             FILENAME = FD.SelectedItems.Item(1)
-            我的函数.WriteConfig("WDJFPath", 我的函数.GetFolder(FD.SelectedItems.Item(1)))
+            WriteSetting("WDJFPath", 我的函数.GetFolder(FD.SelectedItems.Item(1)))
             FD = Nothing
             If MsgBox("确定要处理文件" & ChrW(8220) & 我的函数.GetFileName(FILENAME) & ChrW(8221) & "吗？", vbYesNo + vbQuestion, "提示") <> vbYes Then
                 Exit Sub

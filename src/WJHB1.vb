@@ -1,7 +1,7 @@
 Public Class WJHB1
     Private Sub WJHB1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            Icon = Xxx.GetIcon(Me)
+            Icon = GetFormIcon(Me)
             ' Xxx.T16 is 1-based: slot 0 is skipped and files start at index 1.
             For d As Integer = 1 To UBound(Xxx.T16)
                 List1.Items.Add(Xxx.T16(d))

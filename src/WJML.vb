@@ -130,7 +130,7 @@ Partial Public Class WJML
         If Microsoft.VisualBasic.Right(text_file, 1) <> "\" Then text_file = text_file & "\"
         FIndex = ""
         str_file = ""
-        xlsapps = Common.GlobalModule.ExcelApp
+        xlsapps = ExcelApp
         sheet2 = xlsapps.ActiveSheet
         ' The root folder itself gets no row. The test compares against the raw Text1 text, so
         ' the root must be passed exactly as typed.
@@ -207,7 +207,7 @@ Partial Public Class WJML
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Common.GlobalModule.ShowHelp(Me)
+        ShowHelp(Me)
     End Sub
 
 End Class

@@ -16,7 +16,7 @@ Partial Public Class WSJT
         If Not Ke0g2JD0pL Then
             ' Text is compared with a number, so a zero selection is never stored.
             If CX.Text <> 0 Then
-                SettingModule.SaveValue("", CX.Text)
+                WriteSetting("", CX.Text)
             End If
         End If
     End Sub
@@ -24,14 +24,14 @@ Partial Public Class WSJT
     Private Sub ZT_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         ' Unlike the other lists, any selection here is stored, zero included.
-        If Not Ke0g2JD0pL Then SettingModule.SaveValue("实时消息", ZT.Text)
+        If Not Ke0g2JD0pL Then WriteSetting("实时消息", ZT.Text)
     End Sub
 
     Private Sub DX_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DX.SelectedIndexChanged
         If Not Ke0g2JD0pL Then
             ' A zero selection is skipped, so no value is written for it.
             If DX.Text <> 0 Then
-                SettingModule.SaveValue("启动", DX.Text)
+                WriteSetting("启动", DX.Text)
             End If
         End If
     End Sub
@@ -40,9 +40,9 @@ Partial Public Class WSJT
         If Not Ke0g2JD0pL Then
             ' Checked or not, a value is stored on every change after loading.
             If WSJT_JTMS_MinExcel.Checked Then
-                SettingModule.SaveValue("", "")
+                WriteSetting("", "")
             Else
-                SettingModule.SaveValue("", "")
+                WriteSetting("", "")
             End If
         End If
     End Sub
@@ -50,9 +50,9 @@ Partial Public Class WSJT
     Private Sub JTMS_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Not Ke0g2JD0pL Then
             If JTMS.Checked Then
-                SettingModule.SaveValue("热键JT", "")
+                WriteSetting("热键JT", "")
             Else
-                SettingModule.SaveValue("热键JT", "")
+                WriteSetting("热键JT", "")
             End If
         End If
     End Sub

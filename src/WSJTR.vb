@@ -7,7 +7,7 @@ Partial Public Class WSJT
     Friend Shared Sub ForwardText(ByVal a As Object, ByVal b As Object)
         ' DirectCast throws InvalidCastException unless both arguments are String or Nothing;
         ' Nothing passes through unchanged.
-        bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.Nv6T35t4lDj(DirectCast(a, String), DirectCast(b, String))
+        WriteSetting(DirectCast(a, String), DirectCast(b, String))
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>

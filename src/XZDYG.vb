@@ -17,8 +17,8 @@ Partial Public Class XZDYG
     End Sub
 
     Private Sub 加载(ByVal a As Object, ByVal b As EventArgs) Handles Me.Load
-        Me.Icon = ThisWorkbook.窗体图标(Me)
-        onrongD = ThisWorkbook.Application.Selection
+        Me.Icon = GetFormIcon(Me)
+        onrongD = ExcelApp.Selection
         tAddress.Text = Jjn
         ToolTip1.SetToolTip(tAddress, tAddress.Text & "")
 
@@ -82,9 +82,9 @@ Partial Public Class XZDYG
                 End If
             Next
 
-            ThisWorkbook.Application.CutCopyMode = 0
+            ExcelApp.CutCopyMode = 0
             beiyong.Parent.Activate()
-            提示("完成！")
+            ShowTip("完成！")
         End If
     End Sub
 

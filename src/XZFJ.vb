@@ -10,7 +10,7 @@ Partial Public Class XZFJ
 
     Private Sub XZFJ_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         Dim frm As System.Windows.Forms.Form = Me
-        Me.Icon = Common.GetFormIcon(frm)
+        Me.Icon = GetFormIcon(frm)
         nolayerfrom = False
     End Sub
 

@@ -10,12 +10,12 @@ Public Class XZWLTP
     '多文件下载
 
     Private Sub XZWLTP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Icon = GetProgramIcon(Me)
+        Me.Icon = GetFormIcon(Me)
         '设置选中单元格地址
         Dim sSelectAddress As String
         ' This config key holds the last download folder, not a cell address. XZML_Click and
         ' Button3_Click both write a folder path to it.
-        sSelectAddress = CStr(ReadConfig("选中单元格地址"))
+        sSelectAddress = CStr(ReadSetting("选中单元格地址"))
         If sSelectAddress = "" Then Exit Sub
 
         tML.Text = sSelectAddress
@@ -31,7 +31,7 @@ Public Class XZWLTP
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
-        ShowInstructions(Me)
+        ShowHelp(Me)
 
     End Sub
 
@@ -50,9 +50,9 @@ Public Class XZWLTP
                 tML.Text = FPath
             End If
             '将文件路径记录到程序中
-            WriteConfig("选中单元格地址", FPath)
+            WriteSetting("选中单元格地址", FPath)
         Catch ex As Exception
-            If Err.Number <> 0 Then ReportError()
+            If Err.Number <> 0 Then HandleError()
         End Try
 
     End Sub
@@ -70,7 +70,7 @@ Public Class XZWLTP
                 '检查选择的保存位置是最后是不是\
                 If Strings.Right(FPath, 1) <> "\" Then FPath = FPath & "\"
                 '设置选中单元格地址
-                WriteConfig("选中单元格地址", FPath)
+                WriteSetting("选中单元格地址", FPath)
             Else
                 MsgBox("必须在第一步指定正确的文件下载存放文件夹!", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "Ehsy官网图片抓取")
                 tML.Focus()
@@ -313,7 +313,7 @@ LoopUp2:
             Process.Start("explorer.exe", FPath)
 
         Catch ex As Exception
-            ReportError()
+            HandleError()
         End Try
     End Sub
 
@@ -326,7 +326,7 @@ LoopUp2:
         Try
             MsgBox("", MsgBoxStyle.OkOnly)
         Catch ex As Exception
-            ReportError()
+            HandleError()
         End Try
 
     End Sub
@@ -335,7 +335,7 @@ LoopUp2:
         Try
             Process.Start("http://www.toolbox.example/")
         Catch ex As Exception
-            ReportError()
+            HandleError()
         End Try
     End Sub
 

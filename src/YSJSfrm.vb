@@ -12,7 +12,7 @@ Public Class YSJSfrm
     End Function
 
     Private Sub YSJSfrm_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Me.Icon = CommonModule.GetIcon(Me)
+        Me.Icon = GetFormIcon(Me)
     End Sub
 
     ''' <summary>
@@ -29,6 +29,6 @@ Public Class YSJSfrm
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        CommonModule.ShowHelp(Me)
+        ShowHelp(Me)
     End Sub
 End Class

@@ -7,7 +7,7 @@ Partial Public Class ZDCS
     Dim hasShownMsg As Boolean
 
     Private Sub ZDCS_Load(ByVal sender As Object, ByVal e As EventArgs)
-        Me.Icon = 登录界面.GetIcon(Me)
+        Me.Icon = GetFormIcon(Me)
         hasShownMsg = False
     End Sub
     Private Sub CloseForm(ByVal sender As Object, ByVal e As EventArgs)
@@ -96,7 +96,7 @@ Partial Public Class ZDCS
             If Me.DR.CheckState = CheckState.Checked Then wxbg = True Else wxbg = False
 
             canceled = False
-            With 登录界面.GetExcelApp
+            With ExcelApp
                 If N = 0 Then Exit Sub
                 If NN <= 0 Then Exit Sub
                 If TypeName(.Selection) <> MyLib.GetText(2048) Then MsgBox(MyLib.GetText(5134), MsgBoxStyle.Critical, "注意") : Me.Close() : Exit Sub
@@ -123,7 +123,7 @@ Partial Public Class ZDCS
                             If InStr(rng2.Text, "错误") > 0 Or InStr(rng2.Text, "不是数值也无法转换") > 0 Then
                                 Me.Close()
                                 MsgBox("在" & rng2.Address(False, False) & MyLib.GetText(255400), MsgBoxStyle.Information, "注意")
-                                登录界面.GetExcelApp.ScreenUpdating = True
+                                ExcelApp.ScreenUpdating = True
                                 Exit Sub
                             End If
                             ' With CF on, the displayed text is used instead of the stored value,
@@ -334,11 +334,11 @@ Partial Public Class ZDCS
                         End If
                     Next
                     ' This setting is blanked only for the Select call and then restored.
-                    s = getAltD(MyLib.GetText(255820))
+                    s = ReadSetting(MyLib.GetText(255820))
                     If s <> "" Then
-                        setAltD(MyLib.GetText(255820), "")
+                        WriteSetting(MyLib.GetText(255820), "")
                         r.Select()
-                        setAltD(MyLib.GetText(255820), s)
+                        WriteSetting(MyLib.GetText(255820), s)
                     Else
                         r.Select()
                     End If

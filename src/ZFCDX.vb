@@ -5,7 +5,7 @@ Partial Public Class ZFCDX
     End Function
 
     Private Sub ZFCDX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Icon = PublicModule.GetFormIcon(Me)
+        Me.Icon = GetFormIcon(Me)
     End Sub
 
     ''' <summary>
@@ -22,7 +22,7 @@ Partial Public Class ZFCDX
     End Sub
 
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
-        PublicModule.ShowHelp(Me)
+        ShowHelp(Me)
     End Sub
 
     ''' <summary>

@@ -14,7 +14,7 @@ Partial Public Class ZHSZ
     End Function
     Private Sub ZHSZ_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
         ' Stores the dialog's vertical position as text when it closes.
-        Globals.ThisAddIn.SaveConfig("", Me.Top.ToString())
+        WriteSetting("", Me.Top.ToString())
     End Sub
     ''' <summary>
     ''' XM and RBitem are late-bound, so the sender must expose Ie_text and name at run time. Only
@@ -24,10 +24,10 @@ Partial Public Class ZHSZ
     Sub YCribbon(ByVal XM As Object, ByVal RBitem As Object)
         If XM.Ie_text = CheckState.Checked Then
             RBitem.Enabled = False
-            Globals.ThisAddIn.SaveConfig("" & XM.name, "")
+            WriteSetting("" & XM.name, "")
         Else
             RBitem.Enabled = True
-            Globals.ThisAddIn.SaveConfig("" & XM.name, "")
+            WriteSetting("" & XM.name, "")
         End If
     End Sub
     '功能设置-工具栏以及工作簿列表
@@ -113,13 +113,13 @@ Partial Public Class ZHSZ
     Private Sub i74IpTPjQeZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LJ.Click
         With Globals.ThisAddIn.Application
             If LJ.CheckState = CheckState.Checked Then
-                Globals.ThisAddIn.SaveConfig("", "")
+                WriteSetting("", "")
                 ' With no workbook open, ActiveWorkbook is Nothing, so the caption is left alone.
                 If .Workbooks.Count > 0 Then
                     .ActiveWindow.Caption = .ActiveWorkbook.FullName
                 End If
             Else
-                Globals.ThisAddIn.SaveConfig("", "")
+                WriteSetting("", "")
                 If .Workbooks.Count > 0 Then
                     .ActiveWindow.Caption = .ActiveWorkbook.Name
                 End If

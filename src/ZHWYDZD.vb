@@ -11,9 +11,9 @@ Public Class ZHWYDZD
     Private Sub ZHWYDZD_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim yearNow As String
 
-        Me.Icon = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.DNRT3OTEBQj(Me)
+        Me.Icon = GetFormIcon(Me)
         LX.SelectedIndex = 0
-        yearNow = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.rF9T3aIE0CH("")
+        yearNow = ReadSetting("")
         If yearNow = "" Then
             ' ZH is checked in the designer, so the handler is called directly. Assigning True to
             ' a button that is already checked raises no CheckedChanged.
@@ -48,7 +48,7 @@ Public Class ZHWYDZD
             Dim targetFile As String = ""
             Dim openFilter As String = ""
 
-            findletter = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.rF9T3aIE0CH("")
+            findletter = ReadSetting("")
             If findletter = "GH" Then
                 targetFile = ""
                 openFilter = ""
@@ -156,13 +156,13 @@ Public Class ZHWYDZD
         ' CheckedChanged also fires on the button being cleared; only the newly checked one acts.
         If sender.Checked Then
             Frame2.Visible = False
-            bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.Nv6T35t4lDj("", "GH")
+            WriteSetting("", "GH")
         End If
     End Sub
     Private Sub JHJB_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles JHJB.CheckedChanged
         If sender.Checked Then
             Frame2.Visible = True
-            bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.Nv6T35t4lDj("", "JHJB")
+            WriteSetting("", "JHJB")
         End If
     End Sub
     Private Sub UpDown1_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles UpDown1.Scroll
@@ -175,13 +175,13 @@ Public Class ZHWYDZD
     Private Sub ZH_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZH.CheckedChanged
         If sender.Checked Then
             Frame2.Visible = False
-            bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.Nv6T35t4lDj("", "ZH")
+            WriteSetting("", "ZH")
         End If
     End Sub
     Private Sub DT_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DT.CheckedChanged
         If sender.Checked Then
             Frame2.Visible = False
-            bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.Nv6T35t4lDj("", "DT")
+            WriteSetting("", "DT")
         End If
     End Sub
     ''' <summary>

@@ -104,7 +104,7 @@ Namespace Global.Lh33jBc07V37IOW6SL
             Return DirectCast(a, ErrObject).Number
         End Function
         Friend Sub kW32bKNfmfEUUgIS1OS6()
-            bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.z94T3RlRqdY()
+            HandleError()
         End Sub
         Friend Function IndhkNNfA6xrrcH9vPam(a As Int32) As Object
             ' Builds the exception that matches the given error number.
@@ -362,7 +362,7 @@ Namespace Global.Lh33jBc07V37IOW6SL
             Return DirectCast(a, String).Chars(b)
         End Function
         Friend Function dsCioUNKZaAj3O1cNj3q(a As Object) As Boolean
-            Return bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.W8LTeKNi4Mq(a)
+            Return IsEmptyValue(a)
         End Function
         Friend Function O1DnL6NK75pxFKTLInVw(a As Object, b As Object) As Boolean
             Return DirectCast(a, String).Contains(b)

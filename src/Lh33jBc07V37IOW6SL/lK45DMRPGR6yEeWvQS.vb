@@ -293,7 +293,7 @@ Namespace Global.Lh33jBc07V37IOW6SL
                     ' The value's type name must occur somewhere within the 288388 string (a
                     ' substring test), and W8LTeKNi4Mq must return False. Otherwise the field text
                     ' turns red and stays.
-                    If InStr(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288388), tmpText) > 0 And Not bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.W8LTeKNi4Mq(rng.Value) Then
+                    If InStr(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288388), tmpText) > 0 And Not IsEmptyValue(rng.Value) Then
                         ' NumberFormatLocal is expressed in the language of the user's Excel
                         ' settings, so these case strings only match format names in that
                         ' language.

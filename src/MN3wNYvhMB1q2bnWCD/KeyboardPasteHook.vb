@@ -61,7 +61,7 @@ Module KeyboardPasteHook
                 Return lResult
             End If
 
-            sHotKey = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.rF9T3aIE0CH(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(252728))
+            sHotKey = ReadSetting(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(252728))
             nHotKeyCode = 0
 
             ' A positive lParam means bit 31 is clear, so the key is going down rather than being
@@ -75,7 +75,7 @@ Module KeyboardPasteHook
             End If
 
             If sHotKey <> vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(2220) Then
-                sHotKey = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.rF9T3aIE0CH(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(240910))
+                sHotKey = ReadSetting(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(240910))
                 If sHotKey = "" Then
                     sHotKey = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(23396)
                 End If
@@ -108,7 +108,7 @@ Module KeyboardPasteHook
                                 ' sheet's last row and column. Starting at row 3, column 2 on a
                                 ' 1,048,576-row sheet gives 1,048,574 rows.
                                 rngTarget = rngTarget.Resize(wks_sheet.Rows.Count - rngTarget.Row + 1, wks_sheet.Columns.Count - rngTarget.Column + 1)
-                                ncYfOxmwhQ3KWT4erY.rV6SI6SCvMwFpwh0Qj.wG2b60ek1m(rngTarget)
+                                BackupRange(rngTarget)
 
                                 formats = Clipboard.GetDataObject().GetFormats()
                                 ' The paste method is chosen by which formats the clipboard
@@ -122,7 +122,7 @@ Module KeyboardPasteHook
                                         NewLateBinding.LateCall(A1.ActiveSheet, Nothing, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(87044), New Object() {}, Nothing, Nothing, Nothing, True)
                                     End If
                                 End If
-                                ncYfOxmwhQ3KWT4erY.rV6SI6SCvMwFpwh0Qj.G7n0v3ThGP(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(240964))
+                                SaveUndo(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(240964))
                             End If
                         End If
 
@@ -137,7 +137,7 @@ Module KeyboardPasteHook
             ' For other errors, the flag is cleared so later presses are not blocked, and the key
             ' is consumed.
             If Not (Err.Number = 0 Or Err.Number = 5) Then
-                bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.z94T3RlRqdY()
+                HandleError()
                 isPasting = False
                 lResult = 1
                 Return lResult

@@ -70,7 +70,7 @@ Partial Module CFtyTT9bc3JXSYPSDy
         Oe7KGEbPKB = New List(Of String)()
         EkBKch9vX4 = New List(Of String)()
         ' True unless the stored setting equals the looked-up string.
-        ySlKqLhTOi = CBool(IIf(CStr(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.rF9T3aIE0CH(CStr(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(38988)))) = CStr(xahPv0Ot3gEWt5d5al8(2220)), False, True))
+        ySlKqLhTOi = CBool(IIf(CStr(ReadSetting(CStr(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(38988)))) = CStr(xahPv0Ot3gEWt5d5al8(2220)), False, True))
         pendingFlag = False
         g1NK2tZE4Q = Nothing
         hookHandle = 0
@@ -203,7 +203,7 @@ Partial Module CFtyTT9bc3JXSYPSDy
     End Function
 
     Friend Sub hYluW8OMK7vYC3yZA5j()
-        bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.z94T3RlRqdY()
+        HandleError()
     End Sub
 
     Friend Function ctRraDOiunFfDQLqaC1(
@@ -233,7 +233,7 @@ Partial Module CFtyTT9bc3JXSYPSDy
     End Function
 
     Friend Function lgrFdFOUyuA1RIcGGgp(a As Object) As Object
-        Return bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.rF9T3aIE0CH(CStr(a))
+        Return ReadSetting(CStr(a))
     End Function
 
     Friend Function mxxotkO1ch8lDUStsae(a As Object) As Integer

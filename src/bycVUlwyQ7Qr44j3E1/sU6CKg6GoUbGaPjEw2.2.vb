@@ -57,7 +57,7 @@ Partial Module sU6CKg6GoUbGaPjEw2
                 End If
                 If n70hwfkWFFQcJMJBI0bi("列标题") = "True" Then
                     xistsheet.Range("A4").Value = "事实表列标题位置"
-                    If rF9T3aIE0CH("事实表列标题位置") <> "" Then intzongshu = CInt(n70hwfkWFFQcJMJBI0bi("事实表列标题位置")) Else intzongshu = 1
+                    If ReadSetting("事实表列标题位置") <> "" Then intzongshu = CInt(n70hwfkWFFQcJMJBI0bi("事实表列标题位置")) Else intzongshu = 1
                 End If
                 ' Layout of the summary sheet: row 1 holds cell addresses, row 2 row titles, row 3
                 ' column titles, and row 4 this workbook's values. Columns from C on follow the
@@ -130,7 +130,7 @@ Partial Module sU6CKg6GoUbGaPjEw2
                                 keyvalue = zE7T30poxaT(objConnection, sql)
                                 ' An empty source cell is shown as "空值". A result still unset or
                                 ' typed as plain Object is shown as "空不可比" instead.
-                                If W8LTeKNi4Mq(keyvalue) Then keyvalue = "空值"
+                                If IsEmptyValue(keyvalue) Then keyvalue = "空值"
                                 If keyvalue Is Nothing OrElse TypeName(keyvalue) = "Object" Then
                                     keyvalue = "空不可比"
                                 End If

@@ -169,12 +169,12 @@ Partial Module sU6CKg6GoUbGaPjEw2
     End Function
 
     Public Sub R4GTeFSBA9P()
-        ghfTxAnUGny = rF9T3aIE0CH(CStr(h2ToYmkW8ADiHuTWHhT1(255820)))
+        ghfTxAnUGny = ReadSetting(CStr(h2ToYmkW8ADiHuTWHhT1(255820)))
         If ghfTxAnUGny = "" Then
             Exit Sub
         End If
         ' The setting is written back as empty, so the value is returned only on the first read.
-        Nv6T35t4lDj(CStr(h2ToYmkW8ADiHuTWHhT1(255820)), "")
+        WriteSetting(CStr(h2ToYmkW8ADiHuTWHhT1(255820)), "")
     End Sub
 End Module
 End Namespace

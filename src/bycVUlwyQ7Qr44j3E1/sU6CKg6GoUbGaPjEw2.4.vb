@@ -9,7 +9,7 @@ Partial Module sU6CKg6GoUbGaPjEw2
     ''' </summary>
     Public Sub 保存()
         If ghfTxAnUGny <> "" Then
-                cgQ5PikWLfhw1obhthnX(KAanC04O0CFW6rAF63C.J66TLCHYW3J(255820), ghfTxAnUGny)
+                WriteSetting(KAanC04O0CFW6rAF63C.J66TLCHYW3J(255820), ghfTxAnUGny)
         End If
     End Sub
     ''' <summary>
@@ -192,7 +192,7 @@ Partial Module sU6CKg6GoUbGaPjEw2
                 名称列表.Add(IFSTe0gn5vi.Workbooks(i).Name)
             Next
         Catch ex As Exception
-            z94T3RlRqdY()
+            HandleError()
         End Try
         Return 名称列表
     End Function
@@ -211,7 +211,7 @@ Partial Module sU6CKg6GoUbGaPjEw2
                 Next
             End If
         Catch ex As Exception
-            z94T3RlRqdY()
+            HandleError()
         End Try
         Return 存在
     End Function

@@ -51,7 +51,7 @@ Partial Module sU6CKg6GoUbGaPjEw2
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Function n70hwfkWFFQcJMJBI0bi(text As Object) As Object
-        Return rF9T3aIE0CH(DirectCast(text, String))
+        Return ReadSetting(DirectCast(text, String))
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
@@ -298,7 +298,7 @@ Partial Module sU6CKg6GoUbGaPjEw2
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Sub pZV8h3kU0c6AlhKdh0dQ()
-        z94T3RlRqdY()
+        HandleError()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
@@ -406,7 +406,7 @@ Partial Module sU6CKg6GoUbGaPjEw2
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Function hGMhRakUdBnphVRECcyU(value As Object) As Boolean
-        Return W8LTeKNi4Mq(value)
+        Return IsEmptyValue(value)
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>

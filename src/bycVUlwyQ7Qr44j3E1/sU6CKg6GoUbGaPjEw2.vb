@@ -77,7 +77,7 @@ Partial Friend Module sU6CKg6GoUbGaPjEw2
                 Gk4T3y1ang1 = True
             End If
         Catch ex As Exception
-            z94T3RlRqdY()
+            HandleError()
         End Try
     End Function
 
