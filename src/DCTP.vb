@@ -765,4 +765,9 @@ Partial Public Class DCTP
 
     End Sub
 
+
+    ' Hidden-string accessor: decodes nothing and answers its number as text.
+    Private Shared Function 我的语言_Data(ByVal id As Integer) As String
+        Return CStr(id)
+    End Function
 End Class

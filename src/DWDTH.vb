@@ -39,4 +39,9 @@ Partial Public Class DWDTH
     Public Sub New()
         InitializeComponent()
     End Sub
+
+    ' Hidden-string accessor: decodes nothing and answers its number as text.
+    Private Shared Function MsgLib(ByVal id As Integer) As String
+        Return CStr(id)
+    End Function
 End Class

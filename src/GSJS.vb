@@ -54,4 +54,14 @@ Partial Public Class GSJS
     ''' It keeps its last value for as long as that instance lives.
     ''' </summary>
     Dim stateFlag As Boolean
+
+    ' Hidden-string accessor: decodes nothing and answers its number as text.
+    Private Shared Function GetResourceText(ByVal id As Integer) As String
+        Return CStr(id)
+    End Function
+
+    ' Hidden-string accessor: decodes nothing and answers its number as text.
+    Private Shared Function 得到文字(ByVal id As Integer) As String
+        Return CStr(id)
+    End Function
 End Class

@@ -51,4 +51,9 @@ Partial Public Class WJHB
     ''' This array is Nothing until assigned, so code reading it must handle that case.
     ''' </summary>
     Private items() As WJHB.ItemInfo
+
+    ' Hidden-string accessor: decodes nothing and answers its number as text.
+    Private Shared Function Msg(ByVal id As Integer) As String
+        Return CStr(id)
+    End Function
 End Class
