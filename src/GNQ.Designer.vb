@@ -101,6 +101,36 @@ Partial Class GNQ
         Me.Autofilter.Name = "Autofilter"
         Me.BGGgroup.Label = "BGGgroup"
         Me.BGGgroup.Name = "BGGgroup"
+        ' buttons of issue 4
+        '
+        ' buttons of issue 5
+        '
+        ' buttons of issue 6
+        '
+        ' buttons of issue 7
+        '
+        ' buttons of issue 8
+        '
+        ' buttons of issue 9
+        '
+        ' buttons of issue 10
+        '
+        ' buttons of issue 11
+        '
+        ' buttons of issue 12
+        '
+        ' buttons of issue 13
+        '
+        ' buttons of issue 14
+        '
+        ' buttons of issue 15
+        '
+        ' buttons of issue 16
+        '
+        ' buttons of issue 17
+        '
+        ' buttons of issue 18
+        '
         '
         'GNQ
         '
@@ -133,4 +163,34 @@ Partial Class GNQ
     Friend WithEvents PJ As Microsoft.Office.Tools.Ribbon.RibbonGroup
     Friend WithEvents Autofilter As Microsoft.Office.Tools.Ribbon.RibbonGroup
     Friend WithEvents BGGgroup As Microsoft.Office.Tools.Ribbon.RibbonGroup
+    ' buttons of issue 4
+
+    ' buttons of issue 5
+
+    ' buttons of issue 6
+
+    ' buttons of issue 7
+
+    ' buttons of issue 8
+
+    ' buttons of issue 9
+
+    ' buttons of issue 10
+
+    ' buttons of issue 11
+
+    ' buttons of issue 12
+
+    ' buttons of issue 13
+
+    ' buttons of issue 14
+
+    ' buttons of issue 15
+
+    ' buttons of issue 16
+
+    ' buttons of issue 17
+
+    ' buttons of issue 18
+
 End Class

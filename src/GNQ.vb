@@ -6,4 +6,34 @@ Public Class GNQ
         TaskPane.Visible = TaskPaneToggle.Checked
     End Sub
 
+    ' buttons of issue 4
+
+    ' buttons of issue 5
+
+    ' buttons of issue 6
+
+    ' buttons of issue 7
+
+    ' buttons of issue 8
+
+    ' buttons of issue 9
+
+    ' buttons of issue 10
+
+    ' buttons of issue 11
+
+    ' buttons of issue 12
+
+    ' buttons of issue 13
+
+    ' buttons of issue 14
+
+    ' buttons of issue 15
+
+    ' buttons of issue 16
+
+    ' buttons of issue 17
+
+    ' buttons of issue 18
+
 End Class

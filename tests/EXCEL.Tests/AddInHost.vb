@@ -62,6 +62,29 @@ Friend Module AddInHost
                End Sub
     End Function
 
+    ''' <summary>An answer to an open or save file dialog: types the name(s) (a path, or "a" "b" in its folder) and presses Open/Save.</summary>
+    Friend Function ChooseFile(text As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim d = DialogOf(f)
+                   Dim bf = BindingFlags.NonPublic Or BindingFlags.Instance
+                   DirectCast(GetType(FileDialog).GetField("fileNameComboBox", bf).GetValue(d), ComboBox).Text = text
+                   DirectCast(GetType(FileDialog).GetField("openSaveButton", bf).GetValue(d), Button).PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>An answer to a folder dialog: picks the folder and presses OK.</summary>
+    Friend Function ChooseFolder(path As String) As Action(Of Form)
+        Return Sub(f)
+                   DirectCast(DialogOf(f), FolderBrowserDialog).SelectedPath = path
+                   f.DialogResult = DialogResult.OK
+               End Sub
+    End Function
+
+    ''' <summary>The common dialog (file or folder picker) that a modal window shows, if it is one.</summary>
+    Private Function DialogOf(f As Form) As CommonDialog
+        Return DirectCast(f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), CommonDialog)
+    End Function
+
     Friend Iterator Function AllControls(c As Control) As IEnumerable(Of Control)
         For Each child As Control In c.Controls
             Yield child
