@@ -120,6 +120,10 @@ Partial Class GNQ
         ' buttons of issue 12
         '
         ' buttons of issue 13
+        Me.TYRQButton = Me.Factory.CreateRibbonButton
+        Me.SJformat.Items.Add(Me.TYRQButton)
+        Me.TYRQButton.Label = "统一日期格式"
+        Me.TYRQButton.Name = "TYRQButton"
         '
         ' buttons of issue 14
         '
@@ -182,6 +186,7 @@ Partial Class GNQ
     ' buttons of issue 12
 
     ' buttons of issue 13
+    Friend WithEvents TYRQButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 14
 

@@ -25,6 +25,10 @@ Public Class GNQ
     ' buttons of issue 12
 
     ' buttons of issue 13
+    Private Sub TYRQButton_Click(sender As Object, e As RibbonControlEventArgs) Handles TYRQButton.Click
+        Dim f As New TYRQ
+        f.Show()
+    End Sub
 
     ' buttons of issue 14
 

@@ -193,7 +193,7 @@ TS:
             Next
 
             ExcelApp.ScreenUpdating = True
-            Common.WBev("未发现日期")
+            ShowTip("未发现日期")
         Catch ex As Exception
             RestoreExcelState()
         End Try
@@ -214,38 +214,38 @@ TS:
             If WBbzlw Then
                 Select Case XH
                     Case 7
-                        strx = "'" & Year(D) & Format(Month(D), "00") & Format(Day(D), "00")
+                        strx = "'" & Year(D) & Format(Month(D), "00") & Format(DateAndTime.Day(D), "00")
                     Case 8
                         strx = "'" & Year(D) & Format(Month(D), "00")
                     Case 1
-                        strx = "'" & Year(D) & "/" & Format(Month(D), "00") & "/" & Format(Day(D), "00")
+                        strx = "'" & Year(D) & "/" & Format(Month(D), "00") & "/" & Format(DateAndTime.Day(D), "00")
                     Case 3
-                        strx = "'" & Year(D) & "年" & Format(Month(D), "00") & "月" & Format(Day(D), "00") & "日"
+                        strx = "'" & Year(D) & "年" & Format(Month(D), "00") & "月" & Format(DateAndTime.Day(D), "00") & "日"
                     Case 4
-                        strx = "'" & Year(D) & "-" & Format(Month(D), "00") & "-" & Format(Day(D), "00")
+                        strx = "'" & Year(D) & "-" & Format(Month(D), "00") & "-" & Format(DateAndTime.Day(D), "00")
                     Case 5
                         strx = "'" & Year(D) & "年" & Format(Month(D), "00") & "月"
                     Case 6
                         strx = "'" & Year(D) & "-" & Format(Month(D), "00")
                     Case 2
-                        strx = "'" & Year(D) & "." & Format(Month(D), "00") & "." & Format(Day(D), "00")
+                        strx = "'" & Year(D) & "." & Format(Month(D), "00") & "." & Format(DateAndTime.Day(D), "00")
                 End Select
             Else
                 Select Case XH
                     Case 1
-                        strx = "'" & Year(D) & "/" & Month(D) & "/" & Day(D)
+                        strx = "'" & Year(D) & "/" & Month(D) & "/" & DateAndTime.Day(D)
                     Case 2
-                        strx = "'" & Year(D) & "." & Month(D) & "." & Day(D)
+                        strx = "'" & Year(D) & "." & Month(D) & "." & DateAndTime.Day(D)
                     Case 3
-                        strx = "'" & Year(D) & "年" & Month(D) & "月" & Day(D) & "日"
+                        strx = "'" & Year(D) & "年" & Month(D) & "月" & DateAndTime.Day(D) & "日"
                     Case 4
-                        strx = "'" & Year(D) & "-" & Month(D) & "-" & Day(D)
+                        strx = "'" & Year(D) & "-" & Month(D) & "-" & DateAndTime.Day(D)
                     Case 5
                         strx = "'" & Year(D) & "年" & Month(D) & "月"
                     Case 6
                         strx = "'" & Year(D) & "-" & Month(D)
                     Case 7
-                        strx = "'" & Year(D) & Format(Month(D), "00") & Format(Day(D), "00")
+                        strx = "'" & Year(D) & Format(Month(D), "00") & Format(DateAndTime.Day(D), "00")
                     Case 8
                         strx = "'" & Year(D) & Format(Month(D), "00")
                 End Select
