@@ -14,7 +14,7 @@ Partial Public Class DWDTH
         Call CommandButton1()
     End Sub
 
-    Private Sub Command3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Command3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command3.Click
         Call RegisterXLAM(Me)
 
     End Sub
@@ -42,7 +42,7 @@ Partial Public Class DWDTH
         End If
     End Sub
 
-    Private Sub TextBox1_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox1_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.GotFocus
         ' HZYH is called only when TextBox1 holds text and sheetR3 is already selected.
         If Trim(Me.TextBox1.Text) <> "" Then
             If Me.sheetR3.Checked Then
@@ -52,7 +52,7 @@ Partial Public Class DWDTH
 
     End Sub
 
-    Private Sub TextBox2_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox2_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.GotFocus
         If Trim(Me.TextBox1.Text) = "" Then
 
             Call HZYH(sheetR1, True)
@@ -61,7 +61,7 @@ Partial Public Class DWDTH
         End If
     End Sub
 
-    Private Sub yyzButton_Select(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub yyzButton_Select(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles yyzButton.Enter
         Call HZYH(Me.yyzButton, True)
 
     End Sub
@@ -84,9 +84,51 @@ Partial Public Class DWDTH
         ProgressBar1.Visible = ts
     End Sub
 
-    Private Sub DWDTH_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub DWDTH_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing only raises CancelRun; the running operation has to check it to stop.
         CancelRun = True
+    End Sub
+
+    Private CancelRun As Boolean
+
+    ''' <summary>Checks the option button (or check box) given.</summary>
+    Private Sub HZYH(ByVal x As Object, ByVal value As Boolean)
+        x.Checked = value
+    End Sub
+
+    ''' <summary>
+    ''' Replaces Text1 by Text2 (whole cells only with PP) in the chosen sheets (sheetR1 the active one, sheetR3
+    ''' those named in TextBox1, separated by commas, otherwise all) and, in each, the used range or (RangeR2) the
+    ''' address in TextBox2.
+    ''' </summary>
+    Private Sub CommandButton1()
+        If Text1.Text = "" Then Exit Sub
+        CancelRun = False
+        Hx(True)
+        For Each ws As Excel.Worksheet In ExcelApp.ActiveWorkbook.Worksheets
+            If CancelRun Then Exit For
+            If sheetR1.Checked AndAlso ws IsNot ExcelApp.ActiveSheet Then Continue For
+            If sheetR3.Checked AndAlso Array.IndexOf(Split(TextBox1.Text, ","), ws.Name) < 0 Then Continue For
+            Dim rng As Excel.Range = If(RangeR2.Checked, ws.Range(TextBox2.Text), ws.UsedRange)
+            BackupRange(rng)
+            rng.Replace(Text1.Text, Text2.Text, If(PP.Checked, Excel.XlLookAt.xlWhole, Excel.XlLookAt.xlPart))
+        Next
+        SaveUndo(Me.Text)
+        Hx(False)
+    End Sub
+
+    ''' <summary>Registers an add-in file with Excel: its path goes into the first free OPENn value of Excel's options, which Excel opens at start.</summary>
+    Private Sub RegisterXLAM(ByVal f As Form)
+        Using d As New OpenFileDialog With {.Filter = "Excel 加载项|*.xlam;*.xla"}
+            If d.ShowDialog(f) <> DialogResult.OK Then Exit Sub
+            Using k = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Office\" & ExcelApp.Version & "\Excel\Options")
+                Dim n = 0
+                Do While k.GetValue("OPEN" & If(n = 0, "", CStr(n))) IsNot Nothing
+                    n += 1
+                Loop
+                k.SetValue("OPEN" & If(n = 0, "", CStr(n)), "/R """ & d.FileName & """")
+            End Using
+        End Using
     End Sub
 
 End Class

@@ -124,6 +124,10 @@ Partial Class GNQ
         Me.SJformat.Items.Add(Me.TYRQButton)
         Me.TYRQButton.Label = "统一日期格式"
         Me.TYRQButton.Name = "TYRQButton"
+        Me.DWDTHButton = Me.Factory.CreateRibbonButton
+        Me.DYGCSgroup.Items.Add(Me.DWDTHButton)
+        Me.DWDTHButton.Label = "DWDTH"
+        Me.DWDTHButton.Name = "DWDTHButton"
         '
         ' buttons of issue 14
         '
@@ -187,6 +191,7 @@ Partial Class GNQ
 
     ' buttons of issue 13
     Friend WithEvents TYRQButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents DWDTHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 14
 

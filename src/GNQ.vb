@@ -30,6 +30,11 @@ Public Class GNQ
         f.Show()
     End Sub
 
+    Private Sub DWDTHButton_Click(sender As Object, e As RibbonControlEventArgs) Handles DWDTHButton.Click
+        Dim f As New DWDTH
+        f.Show()
+    End Sub
+
     ' buttons of issue 14
 
     ' buttons of issue 15
