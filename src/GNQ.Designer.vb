@@ -128,6 +128,10 @@ Partial Class GNQ
         Me.DYGCSgroup.Items.Add(Me.DWDTHButton)
         Me.DWDTHButton.Label = "DWDTH"
         Me.DWDTHButton.Name = "DWDTHButton"
+        Me.RegExTestButton = Me.Factory.CreateRibbonButton
+        Me.CSgroup.Items.Add(Me.RegExTestButton)
+        Me.RegExTestButton.Label = "正規表現テスト"
+        Me.RegExTestButton.Name = "RegExTestButton"
         '
         ' buttons of issue 14
         '
@@ -192,6 +196,7 @@ Partial Class GNQ
     ' buttons of issue 13
     Friend WithEvents TYRQButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents DWDTHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents RegExTestButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 14
 

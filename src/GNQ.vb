@@ -35,6 +35,12 @@ Public Class GNQ
         f.Show()
     End Sub
 
+    Private Sub RegExTestButton_Click(sender As Object, e As RibbonControlEventArgs) Handles RegExTestButton.Click
+        Dim f As New RegExTest
+        f.Tag = 规则.RedBold(263906)
+        f.Show()
+    End Sub
+
     ' buttons of issue 14
 
     ' buttons of issue 15

@@ -17,12 +17,12 @@ Partial Public Class RegExTest
 
     Public Sub New()
         InitializeComponent()
-        Me.ActiveControl = Me.Controls("codeRichTextBox")
+        Me.ActiveControl = Me.Controls("regExTextBox")
     End Sub
 
     Private Sub RegExTest_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Icon = GetFormIcon(Me)
-        currentTree = codeRichTextBox.SelectionStart
+        currentTree = regExTextBox.SelectionStart
         currentText = textRichTextBox.SelectionStart
         currentPosition = Me.textRichTextBox.Location
         Me.sbpContext.Text = String.Format("", System.AppDomain.CurrentDomain.BaseDirectory, Environment.Version.ToString())
@@ -35,7 +35,7 @@ Partial Public Class RegExTest
     End Sub
 
     Private Sub Form_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        If e.KeyCode = System.Windows.Forms.Keys.F5 AndAlso Me.testButton.Text = "" AndAlso (Not e.Control) AndAlso Not (e.Alt OrElse e.Shift) Then
+        If e.KeyCode = System.Windows.Forms.Keys.F5 AndAlso Me.testButton.Text = "开始查找" AndAlso (Not e.Control) AndAlso Not (e.Alt OrElse e.Shift) Then
             Run_正则引擎()
             Exit Sub
         End If
@@ -53,6 +53,10 @@ Partial Public Class RegExTest
         ' shutdown.
         mythread1.IsBackground = True
         mythread1.Start()
+    End Sub
+
+    Private Sub Run2()
+        RunMatches()
     End Sub
 
     Private Sub 中止运行()

@@ -21,9 +21,9 @@ Partial Public Class RegExTest
     Try
       Me.sbpStatus.Text = "Matching..."
 
-      Me.testButton.Text = "Abort"
+      Me.testButton.Text = "运行中"
       Me.sbpMatches.Text = String.Empty
-      Me.sbpTime.Text = String.Empty
+      Me.sbpExecutionTime.Text = String.Empty
       Me.sbpStatus.Text = "Getting regex options..."
       Dim opt As RegexOptions = New RegexOptions()
       If Me.ignoreCaseCheckBox.Checked Then
@@ -38,7 +38,7 @@ Partial Public Class RegExTest
       If Me.singlelineCheckBox.Checked Then
         opt = opt Or RegexOptions.Singleline
       End If
-      If Me.ignoreWhitespaceCheckBox.Checked Then
+      If Me.indentedInputCheckBox.Checked Then
         opt = opt Or RegexOptions.IgnorePatternWhitespace
       End If
 
@@ -48,7 +48,7 @@ Partial Public Class RegExTest
       Dim ms As MatchCollection = rx.Matches(Me.textRichTextBox.Text)
       ' Count runs the whole match scan, so a slow pattern spends its time here.
       numOutOf = ms.Count
-      If Me.replaceCheckBox.Checked Then
+      If Me.replaceModeCheckBox.Checked Then
         Me.sbpStatus.Text = "Finding replacements..."
         Me.resultsRichTextBox.Text = rx.Replace(Me.textRichTextBox.Text, Me.repExTextBox.Text)
       End If
@@ -134,7 +134,7 @@ Partial Public Class RegExTest
       MessageBox.Show(ex.ToString, "Is this a bug?", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
     Finally
-      Me.testButton.Text = "&Test"
+      Me.testButton.Text = "开始查找"
       ' Restores the user's selection only if it was captured before the highlighting loop moved
       ' it; the sentinels mark "not captured".
       If startLine <> Integer.MinValue And startChar <> Integer.MinValue Then
@@ -155,13 +155,13 @@ Partial Public Class RegExTest
       ' The largest unit above 1 is shown, e.g. 90 s gives "1.50 minute(s)". Under 1 ms the time
       ' stays blank.
       If offset.TotalHours > 1 Then
-        Me.sbpTime.Text = String.Format("Matched in {0} hour(s)", offset.TotalHours.ToString("n2"))
+        Me.sbpExecutionTime.Text = String.Format("Matched in {0} hour(s)", offset.TotalHours.ToString("n2"))
       ElseIf offset.TotalMinutes > 1 Then
-        Me.sbpTime.Text = String.Format("Matched in {0} minute(s)", offset.TotalMinutes.ToString("n2"))
+        Me.sbpExecutionTime.Text = String.Format("Matched in {0} minute(s)", offset.TotalMinutes.ToString("n2"))
       ElseIf offset.TotalSeconds > 1 Then
-        Me.sbpTime.Text = String.Format("Matched in {0} second(s)", offset.TotalSeconds.ToString("n2"))
+        Me.sbpExecutionTime.Text = String.Format("Matched in {0} second(s)", offset.TotalSeconds.ToString("n2"))
       ElseIf offset.TotalMilliseconds > 1 Then
-        Me.sbpTime.Text = String.Format("Matched in {0} milliseconds", offset.TotalMilliseconds.ToString("n2"))
+        Me.sbpExecutionTime.Text = String.Format("Matched in {0} milliseconds", offset.TotalMilliseconds.ToString("n2"))
       End If
 
       Me.resultListView.EndUpdate()
@@ -172,7 +172,7 @@ Partial Public Class RegExTest
   End Sub
 
 
-  Private Sub highlightButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+  Private Sub highlightButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles resultListView.SelectedIndexChanged
 
     Dim selStart As Integer
     Dim selLength As Integer
@@ -187,9 +187,9 @@ Partial Public Class RegExTest
   End Sub
 
 
-  Private Sub ignoreWhitespaceCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+  Private Sub ignoreWhitespaceCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles indentedInputCheckBox.CheckedChanged
 
-    If Me.ignoreWhitespaceCheckBox.Checked Then
+    If Me.indentedInputCheckBox.Checked Then
       ' Ignoring pattern whitespace allows laid-out, multi-line patterns, so the boxes accept
       ' newlines and tabs.
       Me.regExTextBox.Multiline = True
@@ -210,10 +210,10 @@ Partial Public Class RegExTest
 
   'Columns: Match, Position, Length, Group/Caputures
 
-  Private Sub replaceCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+  Private Sub replaceModeCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles replaceModeCheckBox.CheckedChanged
 
     Try
-      Dim isShowReplacement As Boolean = Me.replaceCheckBox.Checked
+      Dim isShowReplacement As Boolean = Me.replaceModeCheckBox.Checked
 
       Me.repExLabel.Visible = isShowReplacement
       Me.repExTextBox.Visible = isShowReplacement
@@ -238,12 +238,12 @@ Partial Public Class RegExTest
   End Sub
 
 
-  Private Sub usagesButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub usagesButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles usagesButton.Click
     UsagesContextMenuStrip.Show(Me.usagesButton, New System.Drawing.Point(0, Me.usagesButton.Height))
   End Sub
 
 
-  Private Sub copyMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub copyMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles copyGeneric1MenuItem.Click, copyGeneric2MenuItem.Click
     Dim sCopy As String
     sCopy = Me.regExTextBox.Text
     Select Case CType(sender, ToolStripMenuItem).Tag.ToString()

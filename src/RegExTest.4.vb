@@ -74,11 +74,11 @@ Partial Public Class RegExTest
 
     End Sub
 
-    Private Sub closeButton_Click(sender As Object, e As System.EventArgs)
+    Private Sub closeButton_Click(sender As Object, e As System.EventArgs) Handles Button2.Click
         Me.Close()
     End Sub
 
-    Private Sub RegExTest_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub RegExTest_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         If threadGreatThread IsNot Nothing Then
             If threadGreatThread.IsAlive Then
                 ' Stop a search still running so it does not outlive the closed window.
@@ -90,23 +90,31 @@ Partial Public Class RegExTest
         End If
     End Sub
 
-    Private Sub aboutButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub aboutButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         System.Diagnostics.Process.Start("http://www.codeproject.com/KB/string/regex_tester.aspx")
-    End Sub
-
-    Private Sub cancelButton_Click(sender As Object, e As System.EventArgs)
-        Me.Close()
     End Sub
 
     ''' <summary>
     ''' The mode is read from the button captions; when neither matches, the click does nothing.
     ''' </summary>
-    Private Sub replaceButton_Click(sender As Object, e As System.EventArgs)
+    Private Sub replaceButton_Click(sender As Object, e As System.EventArgs) Handles replaceButton.Click
         If replaceButton.Text = "" Then
             Call replaceWith()
         ElseIf testButton.Text = "开始查找" Then
             Call replaceAll()
         End If
+    End Sub
+
+    ''' <summary>Replaces the match selected in the result list by the replacement pattern, in the text.</summary>
+    Private Sub replaceWith()
+        If resultListView.SelectedItems.Count = 0 Then Exit Sub
+        highlightButton_Click(Nothing, Nothing)
+        textRichTextBox.SelectedText = New System.Text.RegularExpressions.Regex(regExTextBox.Text).Match(textRichTextBox.SelectedText).Result(repExTextBox.Text)
+    End Sub
+
+    ''' <summary>Replaces every match of the pattern in the text by the replacement pattern.</summary>
+    Private Sub replaceAll()
+        textRichTextBox.Text = New System.Text.RegularExpressions.Regex(regExTextBox.Text).Replace(textRichTextBox.Text, repExTextBox.Text)
     End Sub
 
 End Class

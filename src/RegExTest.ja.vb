@@ -29,6 +29,9 @@ Partial Class RegExTest
     Me.regExLibraryButton = New System.Windows.Forms.Button()
     Me.Button2 = New System.Windows.Forms.Button()
     Me.testButton = New System.Windows.Forms.Button()
+    Me.replaceButton = New System.Windows.Forms.Button()
+    Me.usagesButton = New System.Windows.Forms.Button()
+    Me.UsagesContextMenuStrip = New System.Windows.Forms.ContextMenuStrip(Me.components)
     Me.replaceModeCheckBox = New System.Windows.Forms.CheckBox()
     Me.indentedInputCheckBox = New System.Windows.Forms.CheckBox()
     Me.singleLineCheckBox = New System.Windows.Forms.CheckBox()
@@ -267,8 +270,26 @@ Partial Class RegExTest
     Me.testButton.Name = "testButton"
     Me.testButton.Size = New System.Drawing.Size(92, 34)
     Me.testButton.TabIndex = 42
-    Me.testButton.Text = "テストの実行"
+    Me.testButton.Text = "开始查找"
     Me.toolTip1.SetToolTip(Me.testButton, "正規表現を実行します")
+    '
+    'replaceButton
+    '
+    Me.replaceButton.Location = New System.Drawing.Point(315, 10)
+    Me.replaceButton.Name = "replaceButton"
+    Me.replaceButton.Size = New System.Drawing.Size(75, 20)
+    Me.replaceButton.TabIndex = 46
+    '
+    'usagesButton
+    '
+    Me.usagesButton.Location = New System.Drawing.Point(400, 10)
+    Me.usagesButton.Name = "usagesButton"
+    Me.usagesButton.Size = New System.Drawing.Size(75, 20)
+    Me.usagesButton.TabIndex = 47
+    '
+    'UsagesContextMenuStrip
+    '
+    Me.UsagesContextMenuStrip.Name = "UsagesContextMenuStrip"
     '
     'replaceModeCheckBox
     '
@@ -367,6 +388,8 @@ Partial Class RegExTest
     Me.GroupBox1.Controls.Add(Me.ignoreCaseCheckBox)
     Me.GroupBox1.Controls.Add(Me.cultureInvariantCheckBox)
     Me.GroupBox1.Controls.Add(Me.regExLabel)
+    Me.GroupBox1.Controls.Add(Me.replaceButton)
+    Me.GroupBox1.Controls.Add(Me.usagesButton)
     Me.GroupBox1.Location = New System.Drawing.Point(4, 0)
     Me.GroupBox1.Name = "GroupBox1"
     Me.GroupBox1.Size = New System.Drawing.Size(658, 107)
