@@ -73,7 +73,7 @@ Partial Public Class APZSX
 
             IsSaveData = False
         Catch ex As Exception
-            MyWorkbook()
+            HandleError()
         End Try
     End Sub
 
@@ -129,7 +129,7 @@ Partial Public Class APZSX
             AddWB("筛选颜色", tPZ.Text)
             Show()
         Catch ex As Exception
-            MyWorkbook()
+            HandleError()
         End Try
 
     End Sub
@@ -149,7 +149,7 @@ Partial Public Class APZSX
             Style = a.Name
             CX(Style)
         Catch ex As Exception
-            MyWorkbook()
+            HandleError()
         End Try
 
     End Sub
@@ -277,7 +277,7 @@ Partial Public Class APZSX
                         End If
                     Next
                     If Not deleteRng Is Nothing Then
-                        deleteRng = IntersectRange(rng, deleteRng)
+                        deleteRng = ExcelApp.Intersect(rng, deleteRng)
                     End If
                     If Not deleteRng Is Nothing Then '删除点
                         If Style = "删除" Then
@@ -291,7 +291,7 @@ Partial Public Class APZSX
                 If Style = "筛选" Then
                     ' Old fills in the condition column are cleared first so earlier highlights do
                     ' not pass the colour filter.
-                    .Range(.Cells(lineStart, ZD), .Cells(lastrow, ZD)).Interior.ColorIndex = Office.XlConstants.xlNone
+                    .Range(.Cells(lineStart, ZD), .Cells(lastrow, ZD)).Interior.ColorIndex = Excel.XlConstants.xlNone
                     ' Palette slot 13 is set to the same RGB(222, 250, 254) that the AutoFilter
                     ' below matches by cell colour, so cells filled with ColorIndex 13 pass the
                     ' filter. Change both together. This also recolours anything else in the
@@ -368,9 +368,23 @@ Partial Public Class APZSX
                 MsgBox("已完成" + Style + "，点击图标可用...", vbInformation, "提示")
             End With
         Catch ex As Exception
-            MyWorkbook()
+            HandleError()
         End Try
 
     End Sub
+
+    ''' <summary>The letters of the active sheet's columns up to its last used one, joined by commas.</summary>
+    Private Function GET_SHEET_TITLE_LIST(ByVal usedOnly As Boolean) As String
+        Dim ur As Excel.Range = ExcelApp.ActiveSheet.UsedRange
+        Return String.Join(",", Enumerable.Range(1, ur.Column + ur.Columns.Count - 1).Select(Function(c) GetColumnName(c)))
+    End Function
+
+    Private Function GetColumnName(ByVal col As Integer) As String
+        Return Split(ExcelApp.ActiveSheet.Cells(1, col).Address(True, False), "$")(0)
+    End Function
+
+    Private Function GetColumnNumber(ByVal name As String) As Integer
+        Return ExcelApp.ActiveSheet.Range(name & "1").Column
+    End Function
 
 End Class

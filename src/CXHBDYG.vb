@@ -51,7 +51,7 @@ Partial Class CXHBDYG
             ExcelApp.ScreenUpdating = True
             ws = Nothing
         Catch ex As Exception
-            Call FKGB()
+            Call HandleError()
         End Try
     End Sub
 
@@ -92,7 +92,7 @@ Partial Class CXHBDYG
             ExcelApp.ScreenUpdating = True
             ws = Nothing
         Catch ex As Exception
-            Call FKGB()
+            Call HandleError()
         End Try
     End Sub
 
@@ -136,7 +136,7 @@ Partial Class CXHBDYG
             End If
             Show()
         Catch ex As Exception
-            Call FKGB()
+            Call HandleError()
             ' Shows the dialog again so it does not stay hidden after an error.
             MyBase.Show()
         End Try
@@ -191,4 +191,56 @@ Partial Class CXHBDYG
             ExpandIntCol = BCS
         End If
     End Function
+
+    ''' <summary>
+    ''' Links the active sheet (the summary) with the other sheets of its workbook. Each code in the summary's
+    ''' code columns (SCBMDYS from Button6, otherwise its first used column) gets a hyperlink to the sheet of
+    ''' that name (TC1) or to the cell holding the same code in another sheet (TC2); each sheet linked to gets a
+    ''' link back to the code, on a picture (FW1) or in B7 (FW2). chkRow colours the links with a bold double
+    ''' underline, and chkRowCR keeps them on one line.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Try
+            Dim hz As Excel.Worksheet = ExcelApp.ActiveSheet
+            Dim cols As Excel.Range = If(SCBMDYS IsNot Nothing AndAlso SCBMDYS.Worksheet Is hz, SCBMDYS, hz.UsedRange.Columns(1))
+            Dim backs As New Dictionary(Of Excel.Worksheet, Excel.Range)
+            RBYZF = False
+            ZYJJ(True)
+            For Each c As Excel.Range In ExcelApp.Intersect(cols, hz.UsedRange)
+                If RBYZF Then Exit For
+                Dim code = CStr(c.Text)
+                If code = "" Then Continue For
+                Dim target As Excel.Range = Nothing
+                For Each ws As Excel.Worksheet In hz.Parent.Worksheets
+                    If ws Is hz Then Continue For
+                    If TC1.Checked AndAlso ws.Name = code Then target = ws.Range("A1")
+                    If TC2.Checked Then target = ws.UsedRange.Find(code, LookAt:=Excel.XlLookAt.xlWhole)
+                    If target IsNot Nothing Then Exit For
+                Next
+                If target Is Nothing Then Continue For
+                hz.Hyperlinks.Add(c, "", "'" & target.Worksheet.Name & "'!" & target.Address(False, False))
+                If chkRow.Checked Then
+                    c.Font.ColorIndex = 3
+                    c.Font.Bold = True
+                    c.Font.Underline = Excel.XlUnderlineStyle.xlUnderlineStyleDouble
+                    If chkRowCR.Checked Then c.WrapText = False
+                End If
+                If Not backs.ContainsKey(target.Worksheet) Then backs.Add(target.Worksheet, c)
+            Next
+            For Each kv In backs
+                Dim back = "'" & hz.Name & "'!" & kv.Value.Address(False, False)
+                If FW1.Checked Then
+                    Dim pic = kv.Key.Shapes.AddShape(Office.MsoAutoShapeType.msoShapeRoundedRectangle, 0, 0, 60, 20)
+                    pic.TextFrame.Characters.Text = hz.Name
+                    kv.Key.Hyperlinks.Add(pic, "", back)
+                Else
+                    kv.Key.Hyperlinks.Add(kv.Key.Range("B7"), "", back)
+                End If
+            Next
+        Catch ex As Exception
+            Call HandleError()
+        Finally
+            ZYJJ(False)
+        End Try
+    End Sub
 End Class

@@ -132,6 +132,14 @@ Partial Class GNQ
         Me.CSgroup.Items.Add(Me.RegExTestButton)
         Me.RegExTestButton.Label = "正規表現テスト"
         Me.RegExTestButton.Name = "RegExTestButton"
+        Me.APZSXButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.APZSXButton)
+        Me.APZSXButton.Label = "按条件分组处理"
+        Me.APZSXButton.Name = "APZSXButton"
+        Me.CXHBDYGButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.CXHBDYGButton)
+        Me.CXHBDYGButton.Label = "制作动态超链接"
+        Me.CXHBDYGButton.Name = "CXHBDYGButton"
         '
         ' buttons of issue 14
         '
@@ -197,6 +205,8 @@ Partial Class GNQ
     Friend WithEvents TYRQButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents DWDTHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents RegExTestButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents APZSXButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents CXHBDYGButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 14
 

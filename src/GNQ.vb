@@ -41,6 +41,16 @@ Public Class GNQ
         f.Show()
     End Sub
 
+    Private Sub APZSXButton_Click(sender As Object, e As RibbonControlEventArgs) Handles APZSXButton.Click
+        Dim f As New APZSX
+        f.Show()
+    End Sub
+
+    Private Sub CXHBDYGButton_Click(sender As Object, e As RibbonControlEventArgs) Handles CXHBDYGButton.Click
+        Dim f As New CXHBDYG
+        f.Show()
+    End Sub
+
     ' buttons of issue 14
 
     ' buttons of issue 15

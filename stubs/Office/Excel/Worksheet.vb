@@ -518,10 +518,15 @@ Namespace Microsoft.Office.Interop.Excel
         Public Property ScrollArea As String = ""
         Public Property DisplayRightToLeft As Boolean
 
-        Public ReadOnly Property AutoFilterMode As Boolean
+        Public Property AutoFilterMode As Boolean
             Get
                 Return AutoFilterRange IsNot Nothing
             End Get
+            Set(v As Boolean)
+                If v OrElse AutoFilterRange Is Nothing Then Return
+                ShowAllData()
+                AutoFilterRange = Nothing
+            End Set
         End Property
 
         Public Property AutoFilterModeValue As Boolean
