@@ -140,6 +140,10 @@ Partial Class GNQ
         Me.GZBgroup.Items.Add(Me.CXHBDYGButton)
         Me.CXHBDYGButton.Label = "制作动态超链接"
         Me.CXHBDYGButton.Name = "CXHBDYGButton"
+        Me.ZDCSButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.ZDCSButton)
+        Me.ZDCSButton.Label = "ZDCS"
+        Me.ZDCSButton.Name = "ZDCSButton"
         '
         ' buttons of issue 14
         '
@@ -207,6 +211,7 @@ Partial Class GNQ
     Friend WithEvents RegExTestButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents APZSXButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents CXHBDYGButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents ZDCSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 14
 

@@ -51,6 +51,11 @@ Public Class GNQ
         f.Show()
     End Sub
 
+    Private Sub ZDCSButton_Click(sender As Object, e As RibbonControlEventArgs) Handles ZDCSButton.Click
+        Dim f As New ZDCS
+        f.Show()
+    End Sub
+
     ' buttons of issue 14
 
     ' buttons of issue 15

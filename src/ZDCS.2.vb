@@ -6,7 +6,7 @@ Partial Public Class ZDCS
     Dim Q(,) As Decimal
     Dim Qc(,) As String
     Dim objKypdVBA As Object
-    Dim J, Gs As Integer
+    Dim J, GsCount As Integer
     Dim N, LJS As Decimal
     Dim MinTJS As Integer
     Dim MaxTJS As Integer
@@ -52,8 +52,8 @@ Partial Public Class ZDCS
                 If R <= Cc And Cc <= D1 Then
                     If J = 0 Then
                         H = H + 1
-                        ' Hits past Gs are still counted but not stored.
-                        If H < Gs Then
+                        ' Hits past GsCount are still counted but not stored.
+                        If H < GsCount Then
                             Qc(H, 0) = CStr(T)
                             Qc(H, 1) = "" & S & IIf(Q(K, 1) < 0, "", "") & Q(K, 0)
                             Qc(H, 2) = S & IIf(Q(K, 1) < 0, "", "") & Q(K, 0)
@@ -65,7 +65,7 @@ Partial Public Class ZDCS
                         If Not CallByName(objKypdVBA, "", CallType.Get, Bm) Then
                             CallByName(objKypdVBA, "", CallType.Method, Bm, "")
                             H = H + 1
-                            If H < Gs Then
+                            If H < GsCount Then
                                 Qc(H, 0) = CStr(T)
                                 Qc(H, 1) = "" & S & IIf(Q(K, 1) < 0, "", "") & Q(K, 0)
                                 Qc(H, 2) = Bm

@@ -6,17 +6,17 @@ Partial Public Class ZDCS
     Dim canceled As Boolean
     Dim hasShownMsg As Boolean
 
-    Private Sub ZDCS_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ZDCS_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         Me.Icon = GetFormIcon(Me)
         hasShownMsg = False
     End Sub
-    Private Sub CloseForm(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CloseForm(ByVal sender As Object, ByVal e As EventArgs) Handles Command2.Click
         Me.Close()
     End Sub
-    Private Sub CancelSearch(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CancelSearch(ByVal sender As Object, ByVal e As EventArgs) Handles FQ.Click
         canceled = True
     End Sub
-    Private Sub ShowHelp(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
+    Private Sub ShowHelp(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         MsgBox("你可以右键选择任何Sheet表名，然后选择““查看代码””，再把下面这行代码复制进去即可：" & Chr(10) & "Behavior = xlUserDataChange", MsgBoxStyle.OkOnly)
     End Sub
 
@@ -58,16 +58,16 @@ Partial Public Class ZDCS
             RadioButton6.Checked = True
         End If
     End Sub
-    Private Sub RadioButton6_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RadioButton6_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles RadioButton6.CheckedChanged
         If Not Me.RadioButton1.Checked Then
             Me.RadioButton6.Checked = True
         End If
     End Sub
 
-    Private Sub 查询数值()
+    Private Sub 查询数值() Handles Command1.Click
         Try
 
-            If Val(TextBox1.Text) = 0 Then
+            If Val(tHJ.Text) = 0 Then
                 JSjggwfs(tHJ)
                 Exit Sub
             End If
@@ -85,7 +85,7 @@ Partial Public Class ZDCS
             Dim AllCell As Boolean = CF.Checked
             Dim Count As Integer = 0
 
-            N = CDec(Me.TextBox1.Text)
+            N = CDec(Me.tHJ.Text)
             NN = Convert.ToInt32(Me.nFA.Value)
 
 
@@ -151,8 +151,8 @@ Partial Public Class ZDCS
 
                 Me.ProgressBar1.Visible = True
                 Me.nFA.Enabled = False
-                Me.TextBox1.Enabled = False
-                Me.TextBox1.ReadOnly = True
+                Me.tHJ.Enabled = False
+                Me.tHJ.ReadOnly = True
                 Me.CF.Enabled = False
                 Me.RadioButton6.Enabled = False
                 Me.Check2.Enabled = True
@@ -360,6 +360,17 @@ Partial Public Class ZDCS
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
+    End Sub
+
+    ''' <summary>Puts the user back in a box that wants a value.</summary>
+    Private Sub JSjggwfs(ByVal box As TextBox)
+        box.Focus()
+        box.SelectAll()
+    End Sub
+
+    ''' <summary>Leaves the result sheet for the searched one, whose cells are then selected.</summary>
+    Private Sub 关闭残留的所有工作表(ByVal ws As Excel.Worksheet)
+        ws.Activate()
     End Sub
 
 End Class

@@ -1,7 +1,7 @@
 Partial Class ZDCS
     Inherits System.Windows.Forms.Form
 
-    Private Sub ShowInfo_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub ShowInfo_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
         MsgBox("", MsgBoxStyle.Information, "")
     End Sub
 
@@ -17,7 +17,7 @@ Partial Class ZDCS
     ''' <summary>
     ''' Hides the range boxes and returns the options to their defaults.
     ''' </summary>
-    Private Sub ResetOptions(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ResetOptions(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton2.Click
         RadioButton4.Visible = False
         NumericUpDown1.Visible = False
         NumericUpDown2.Visible = False
@@ -47,7 +47,7 @@ Partial Class ZDCS
     ''' <summary>
     ''' Applies the same lower-bound rule as NumericUpDown1_ValueChanged.
     ''' </summary>
-    Private Sub KeepUpperBound(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub KeepUpperBound(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown2.ValueChanged
         If NumericUpDown2.Value < NumericUpDown1.Value Then
             NumericUpDown2.Value = NumericUpDown1.Value
         End If

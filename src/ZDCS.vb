@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Public Class ZDCS
     Inherits System.Windows.Forms.Form
 
@@ -41,13 +42,19 @@ Partial Public Class ZDCS
     ''' Declared without WithEvents, so no Handles clause can bind to it; its events need
     ''' AddHandler.
     ''' </summary>
-    Friend XSZ As System.Windows.Forms.CheckBox
+    Friend WithEvents XSZ As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     ''' <summary>
     ''' Maximum 420 with Step 1, so 420 PerformStep calls fill the bar.
     ''' </summary>
     Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
     Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents DR As System.Windows.Forms.CheckBox
+    Friend WithEvents CF As System.Windows.Forms.CheckBox
+    Friend WithEvents GS As System.Windows.Forms.CheckBox
+    Friend WithEvents DC As System.Windows.Forms.CheckBox
+    Friend WithEvents bt2select As System.Windows.Forms.Button
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
 
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
@@ -81,6 +88,12 @@ Partial Public Class ZDCS
         Me.RadioButton6 = New System.Windows.Forms.RadioButton()
         Me.RadioButton5 = New System.Windows.Forms.RadioButton()
         Me.nFA = New System.Windows.Forms.NumericUpDown()
+        Me.DR = New System.Windows.Forms.CheckBox()
+        Me.CF = New System.Windows.Forms.CheckBox()
+        Me.GS = New System.Windows.Forms.CheckBox()
+        Me.DC = New System.Windows.Forms.CheckBox()
+        Me.bt2select = New System.Windows.Forms.Button()
+        Me.PictureBox3 = New System.Windows.Forms.PictureBox()
         Me.GroupBox1.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
         CType(Me.NumericUpDown2, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -458,6 +471,48 @@ Partial Public Class ZDCS
         Me.nFA.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.nFA.Value = New Decimal(New Integer() {3, 0, 0, 0})
         '
+        'DR
+        '
+        Me.DR.Location = New System.Drawing.Point(300, 156)
+        Me.DR.Name = "DR"
+        Me.DR.Size = New System.Drawing.Size(70, 16)
+        Me.DR.Text = "DR"
+        Me.DR.Checked = True
+        '
+        'CF
+        '
+        Me.CF.Location = New System.Drawing.Point(300, 182)
+        Me.CF.Name = "CF"
+        Me.CF.Size = New System.Drawing.Size(70, 16)
+        Me.CF.Text = "CF"
+        '
+        'GS
+        '
+        Me.GS.Location = New System.Drawing.Point(300, 210)
+        Me.GS.Name = "GS"
+        Me.GS.Size = New System.Drawing.Size(70, 16)
+        Me.GS.Text = "GS"
+        '
+        'DC
+        '
+        Me.DC.Location = New System.Drawing.Point(375, 210)
+        Me.DC.Name = "DC"
+        Me.DC.Size = New System.Drawing.Size(70, 16)
+        Me.DC.Text = "DC"
+        '
+        'bt2select
+        '
+        Me.bt2select.Location = New System.Drawing.Point(375, 152)
+        Me.bt2select.Name = "bt2select"
+        Me.bt2select.Size = New System.Drawing.Size(70, 22)
+        Me.bt2select.Text = "bt2select"
+        '
+        'PictureBox3
+        '
+        Me.PictureBox3.Location = New System.Drawing.Point(375, 182)
+        Me.PictureBox3.Name = "PictureBox3"
+        Me.PictureBox3.Size = New System.Drawing.Size(16, 16)
+        '
         'ZDCS
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
@@ -465,6 +520,12 @@ Partial Public Class ZDCS
         Me.CancelButton = Me.Command2
         Me.ClientSize = New System.Drawing.Size(456, 372)
         Me.Controls.Add(Me.nFA)
+        Me.Controls.Add(Me.DR)
+        Me.Controls.Add(Me.CF)
+        Me.Controls.Add(Me.GS)
+        Me.Controls.Add(Me.DC)
+        Me.Controls.Add(Me.bt2select)
+        Me.Controls.Add(Me.PictureBox3)
         Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.GroupBox2)
