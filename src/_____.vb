@@ -11,3 +11,9 @@ Public Class 撤销操作类
     Public Sub New()
     End Sub
 End Class
+
+''' <summary>What the add-in offers to VBA through COMAddIns(…).Object.</summary>
+<ComVisible(True)> <InterfaceType(ComInterfaceType.InterfaceIsDual)>
+Public Interface IAddInUtilities
+    Sub Undo()
+End Interface

@@ -6,7 +6,6 @@ Imports Word = Microsoft.Office.Interop.Word
 Namespace Global.Lh33jBc07V37IOW6SL
     Partial Module lK45DMRPGR6yEeWvQS
         Friend Sub vgm3bqNpvYX2vTsuOrx5()
-            yiFPja4RoWvEq00jQO1.rOFQK94fCswPxvwPRID.kLjw4iIsCLsZtxc4lksN0j()
         End Sub
         ''' <summary>
         ''' Always returns True.
@@ -67,18 +66,6 @@ Namespace Global.Lh33jBc07V37IOW6SL
         Friend Function iVen1RNpz5YA08F2HtCr(a As Object, b As Microsoft.VisualBasic.MsgBoxStyle, e As Object) As Microsoft.VisualBasic.MsgBoxResult
             Return MsgBox(a, b, e)
         End Function
-        Friend Sub JtxyfnNfyCPEEuwXrJfB()
-            h9vImJ1YKoD()
-        End Sub
-        Friend Sub D4cB2lNfrRHKMocGVwCx()
-            r1EImUviEZo()
-        End Sub
-        Friend Sub A4HpvtNfetZbgEHWmo4Q()
-            贷款利息计算()
-        End Sub
-        Friend Sub fIiKU5NfN9wwXBYsBWcL()
-            自动生成分析文档()
-        End Sub
         ''' <summary>
         ''' The collection's indexes are zero-based, unlike the string helpers here.
         ''' </summary>
@@ -197,7 +184,6 @@ Namespace Global.Lh33jBc07V37IOW6SL
             Return Microsoft.VisualBasic.CompilerServices.Operators.ConditionalCompareObjectGreater(a, b, e)
         End Function
         Friend Function Hd5ZvdNfwP3ZRT1wGNSx(token As Int32) As System.RuntimeTypeHandle
-            Return oHTajt4SCwqKUGsiLti.te1l494v4hCEc4svg1X.BXT0DMQo2Giga(token)
         End Function
         Friend Function gRwrlvNf97kIcaghC5IO(a As System.RuntimeTypeHandle) As System.Type
             Return System.Type.GetTypeFromHandle(a)
@@ -390,7 +376,7 @@ Namespace Global.Lh33jBc07V37IOW6SL
             Return Month(a)
         End Function
         Friend Function Y214hJNK8TQytqMWKWo6(a As Date) As Int32
-            Return Day(a)
+            Return DateAndTime.Day(a)
         End Function
     End Module
 End Namespace

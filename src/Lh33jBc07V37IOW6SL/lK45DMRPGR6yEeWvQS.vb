@@ -411,6 +411,15 @@ Namespace Global.Lh33jBc07V37IOW6SL
             wdFind = Nothing
         End Sub
 
+        ''' <summary>The address of a reference on the workbook's active sheet; "" when the text is none.</summary>
+        Private Function c7fImZW05Wx(ByVal wbk As Excel.Workbook, ByVal address As String) As String
+            Try
+                Return CType(wbk.ActiveSheet, Excel.Worksheet).Range(address).Address
+            Catch
+                Return ""
+            End Try
+        End Function
+
         ''' <summary>
         ''' Types StrTemp over the selection with a 14730 string after every other character. Each
         ''' original character then gets the default border and 200% width scaling, while the
@@ -503,8 +512,8 @@ Namespace Global.Lh33jBc07V37IOW6SL
                 monthText = Left(CStr(monthText), 1)
             End If
 
-            dayText = CStr(Day(dateValue))
-            dayNum = Day(dateValue)
+            dayText = CStr(DateAndTime.Day(dateValue))
+            dayNum = DateAndTime.Day(dateValue)
             ' Days 10, 20, 30 and 31 use fixed strings. Days 11 to 19 are the prefix plus the
             ' units digit. Days 21 to 29 are the tens digit, the prefix, then the units digit.
             ' Example: day 25 gives table character 3, the prefix, then table character 6.

@@ -60,7 +60,6 @@ Partial Module CFtyTT9bc3JXSYPSDy
     ''' fields.
     ''' </summary>
     Sub New()
-        yiFPja4RoWvEq00jQO1.rOFQK94fCswPxvwPRID.kLjw4iIsCLsZtxc4lksN0j()
         Og9ZMSOhIVcPhgSO49D()
         ignoreMoveSize = False
         startupSetting = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.qIyTeuO5USO
@@ -112,8 +111,48 @@ Partial Module CFtyTT9bc3JXSYPSDy
 
         End Try
     End Sub
+    Public Delegate Function DTMStokDfVDbkBDViu(ByVal nCode As Integer, ByVal wParam As Integer, ByRef info As fU3PD4jmwwic9eZV1w) As Integer
+
+    ''' <summary>Hooks the window messages of a thread (0: this one), so that the tab bars follow Excel's window.</summary>
+    Function acSKeCk25Z(ByVal a As Integer) As Boolean
+        If hookHandle = 0 Then
+            g1NK2tZE4Q = AddressOf CallWndProcHook
+            hookHandle = SetWindowsHookEx(4, g1NK2tZE4Q, 0, If(a = 0, GetCurrentThreadId(), a))
+            BEcKrXl6Yj = hookHandle <> 0
+        End If
+        Return hookHandle <> 0
+    End Function
+
+    ''' <summary>Lays each Excel window's tab bar along the top of its workbook area (the child window that
+    ''' CallWndProcHook watches), a pixels lower.</summary>
+    Sub W0kKBNf7mG(ByVal a As Integer)
+        Dim r As jEwtA4PuVvUqnDCYGL
+        ignoreMoveSize = True
+        For Each f In B4nK1QrnJX.Values
+            GetWindowRect(FindWindowExA(f.ParentHandle, 0, CStr(xahPv0Ot3gEWt5d5al8(15222)), Nothing), r)
+            Dim p As New Point(r.YOdTx4MLKhL, r.b3TTxPgAgv7)
+            ScreenToClient(f.ParentHandle, p)
+            MoveWindow(CInt(f.Handle), p.X, p.Y + a, r.KBdTxJiwjTJ - r.YOdTx4MLKhL, f.Height, 1)
+        Next
+        ignoreMoveSize = False
+    End Sub
+
+    ''' <summary>Takes the tab bars down: the hook, each window's tab bar and its listener.</summary>
+    Sub C04KoOQRNR()
+        esPKFJenu4()
+        For Each f In B4nK1QrnJX.Values
+            f.Close()
+        Next
+        For Each l In dELK9yfUJQ.Values
+            l.ReleaseHandle()
+        Next
+        B4nK1QrnJX.Clear()
+        dELK9yfUJQ.Clear()
+        yoVK80sLx0 = Nothing
+    End Sub
+
     Private Function CallWndProcHook(nCode As Integer, wParam As Integer,
-                                     info As fU3PD4jmwwic9eZV1w) As Integer
+                                     ByRef info As fU3PD4jmwwic9eZV1w) As Integer
         Dim result As Integer
         Dim targetWindow As Integer
 
@@ -146,7 +185,6 @@ Partial Module CFtyTT9bc3JXSYPSDy
     End Function
 
     Friend Sub Og9ZMSOhIVcPhgSO49D()
-        jv7yMi4b69JZ0QB11tA.VkXQk54CjFwfk682kBQ.hx10DM2zMdbJD()
     End Sub
 
     Friend Function xahPv0Ot3gEWt5d5al8(a As Integer) As Object

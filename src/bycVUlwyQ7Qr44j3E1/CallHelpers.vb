@@ -21,6 +21,48 @@ Imports Microsoft.VisualBasic.MyServices
 
 Namespace Global.bycVUlwyQ7Qr44j3E1
 Partial Module CallHelpers
+    ''' <summary>The add-in's toolbar (Excel's command bars, before the ribbon), named after the add-in.</summary>
+    Private ReadOnly ToolbarName As String = GetType(PublicModule).Namespace
+
+    Sub InstallToolbar()
+        RemoveToolbar()
+        ExcelApp.CommandBars.Add(ToolbarName, Temporary:=True).Visible = True
+    End Sub
+
+    Sub RemoveToolbar()
+        For Each bar As CommandBar In ExcelApp.CommandBars
+            If bar.Name = ToolbarName Then bar.Delete() : Exit For
+        Next
+    End Sub
+
+    ''' <summary>What runs when the add-in closes: its toolbar goes.</summary>
+    Sub AutoClose()
+        RemoveToolbar()
+    End Sub
+
+    Function CheckFile(ByVal path As String) As Boolean
+        Return File.Exists(path)
+    End Function
+
+    Function 是中文(ByVal s As String) As Boolean
+        Return System.Text.RegularExpressions.Regex.IsMatch(s, "[\u4e00-\u9fa5]")
+    End Function
+
+    ''' <summary>A value of the registry (key path beginning with its hive), "" when it is not there.</summary>
+    Function ReadReg(ByVal key As String, ByVal name As String) As Object
+        Return If(My.Computer.Registry.GetValue(key, name, ""), "")
+    End Function
+
+    ''' <summary>The formula of the active cell.</summary>
+    Function OldFormula() As Object
+        Return ExcelApp.ActiveCell.Formula
+    End Function
+
+    ''' <summary>Whether Windows is Vista or later.</summary>
+    Function OSVersion() As Boolean
+        Return GetMajorVersion(GetVersion(GetOSVersionInfo())) >= 6
+    End Function
+
     Friend Sub CallInstallToolbar()
         InstallToolbar()
     End Sub
@@ -75,9 +117,6 @@ Partial Module CallHelpers
     Friend Sub SetSmtpHost(ByVal a As Object, ByVal b As Object)
         DirectCast(a, SmtpClient).Host = DirectCast(b, String)
     End Sub
-    Friend Function CallCombinedStyle(ByVal a As Object) As Object
-        Return 綜合樣式(DirectCast(a, String))
-    End Function
     Friend Sub SetSmtpCredentials(ByVal a As Object, ByVal b As Object)
         DirectCast(a, SmtpClient).Credentials = DirectCast(b, ICredentialsByHost)
     End Sub
@@ -261,9 +300,6 @@ Partial Module CallHelpers
     Friend Function RoundValue(ByVal a As Double) As Double
         Return Math.Round(a)
     End Function
-    Friend Function CallReceiveEmailByPop(ByVal a As Object) As Object
-        Return ReceiveEmailByPop(DirectCast(a, String))
-    End Function
     Friend Function IntOfInteger(ByVal a As Integer) As Integer
         ' Int rounds toward negative infinity, so 2.7 gives 2 and -2.5 gives -3. On an Integer
         ' argument the value comes back unchanged.
@@ -283,9 +319,6 @@ Partial Module CallHelpers
     ''' </summary>
     Friend Function FormatValue(ByVal a As Object, ByVal b As Object) As Object
         Return Format(a, DirectCast(b, String))
-    End Function
-    Friend Function CallGet58PixelByColorNumber(ByVal a As Integer) As Object
-        Return Get58PixelByColorNumber(a)
     End Function
     ''' <summary>
     ''' CDbl reads the string with the current culture's decimal separator.
@@ -363,20 +396,10 @@ Partial Module CallHelpers
     Friend Function IntOfDouble(ByVal a As Double) As Double
         Return Int(a)
     End Function
-    Friend Function CallDefaultText() As Object
-        Return DefaultText()
-    End Function
-
-    Friend Sub CallExit()
-        退出()
-    End Sub
 
     Friend Sub CallAutoClose()
         AutoClose()
     End Sub
-    Friend Function CallDesignMode() As Boolean
-        Return designMode()
-    End Function
     ''' <summary>
     ''' This returns False for directories and for malformed paths instead of throwing.
     ''' </summary>
@@ -396,7 +419,6 @@ Partial Module CallHelpers
         Dim Text2 As String
     End Structure
     Friend Function GetTypeHandle(ByVal token As Integer) As RuntimeTypeHandle
-        Return TypeTokens.TokenResolver.GetHandle(token)
     End Function
     Friend Function ChangeValueType(ByVal a As Object, ByVal b As Type) As Object
         Return Conversions.ChangeType(a, b)
@@ -450,9 +472,6 @@ Partial Module CallHelpers
     Friend Function ListToArray(ByVal a As Object) As Object
         Return DirectCast(a, List(Of String)).ToArray()
     End Function
-    Friend Function CallDuplicateColumn(ByVal a As Object) As Integer
-        Return 重复列号(DirectCast(a, Excel.Worksheet))
-    End Function
     Friend Function OpenUrlStream(ByVal a As Object, ByVal b As Object) As Object
         Return DirectCast(a, WebClient).OpenRead(DirectCast(b, String))
     End Function
@@ -474,3 +493,26 @@ Partial Module CallHelpers
     End Function
 End Module
 End Namespace
+
+''' <summary>The USB drives (U盘) of this computer, and the serial number of the disk behind one of them.</summary>
+Public Class USClass
+    Public Function GetAllUsbDrive() As Object
+        Return IO.DriveInfo.GetDrives().Where(Function(d) d.DriveType = IO.DriveType.Removable).Select(Function(d) d.Name.TrimEnd("\"c)).ToArray()
+    End Function
+
+    Public Function getSNDLetter(ByVal letter As String) As Object
+        Return YDClass.getSNDLetter(letter)
+    End Function
+End Class
+
+''' <summary>The serial number of the disk (硬盘) that holds a drive letter such as "C:", read through WMI.</summary>
+Public Class YDClass
+    Public Shared Function getSNDLetter(ByVal letter As String) As Object
+        For Each part As ManagementObject In New ManagementObjectSearcher("ASSOCIATORS OF {Win32_LogicalDisk.DeviceID='" & Left(letter, 1) & ":'} WHERE AssocClass=Win32_LogicalDiskToPartition").Get()
+            For Each disk As ManagementObject In New ManagementObjectSearcher("ASSOCIATORS OF {Win32_DiskPartition.DeviceID='" & CStr(part("DeviceID")) & "'} WHERE AssocClass=Win32_DiskDriveToDiskPartition").Get()
+                Return Trim(CStr(disk("SerialNumber")))
+            Next
+        Next
+        Return ""
+    End Function
+End Class

@@ -3,6 +3,16 @@ Imports System.Data.OleDb
 
 Namespace Global.bycVUlwyQ7Qr44j3E1
 Partial Module sU6CKg6GoUbGaPjEw2
+    ''' <summary>The title of the query's messages and summary sheet; like the other captions, it is kept blank.</summary>
+    Private mc As String = ""
+
+    ''' <summary>The first value that a query gives (Nothing when it gives no row).</summary>
+    Private Function zE7T30poxaT(ByVal conn As OleDbConnection, ByVal sql As String) As Object
+        Using cmd As New OleDbCommand(sql, conn)
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
     Public Sub 单个工作表批量查询_forselection()
         Try
             Dim i As Integer = 0
@@ -82,7 +92,7 @@ Partial Module sU6CKg6GoUbGaPjEw2
                 xistsheet.Cells(fieid + 3, 查询区域.Cells.Count + 2 + 1).Value = "查询结果"
             End If
             For Each rg As Object In 源工作簿.CustomDocumentProperties
-                If Left(CStr(rg.Name), 3) = ".工作表" AndAlso rg.Value = 源工作簿.FullName Then
+                If Left(CStr(rg.Name), 4) = ".工作表" AndAlso rg.Value = 源工作簿.FullName Then
                     If Dir(CStr(rg.Value)) <> "" Then
                         Filename = IO.Path.GetFileName(CStr(rg.Value))
                         If qIyTeuO5USO < 12 Then objConnection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Mode=Read|Write;Data Source=" & rg.Value & ";Extended Properties=""Excel 8.0;HDR=Yes;"""

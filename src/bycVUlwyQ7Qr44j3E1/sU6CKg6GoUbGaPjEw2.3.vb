@@ -8,6 +8,14 @@ Partial Module sU6CKg6GoUbGaPjEw2
     Public qIyTeuO5USO As Integer
     Public ghfTxAnUGny As String
 
+    Friend Function h2ToYmkW8ADiHuTWHhT1(ByVal a As Integer) As Object
+        Return vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(a)
+    End Function
+
+    Friend Function zIZuAyk147eUn4hkSa3M(ByVal a As Object) As Object
+        Return CStr(a)
+    End Function
+
     Private Sub cIwT3zH7yTj()
         If rRbTezmxtyI Then
             Exit Sub
@@ -17,7 +25,7 @@ Partial Module sU6CKg6GoUbGaPjEw2
     End Sub
 
     Private Sub IFiTeI1fbD1(ByVal text As String, ByVal number As Integer)
-        PBIIaYkW42ERihbyBU57(g6brACkW6gvm4vBGESpq(nja2RotSlGyLMsdRH3.EBVbDfYTT8uaQWOND6.dx2TELYZj), CStr(h2ToYmkW8ADiHuTWHhT1(78702)) & qIyTeuO5USO & CStr(h2ToYmkW8ADiHuTWHhT1(283886)), text, number)
+        PBIIaYkW42ERihbyBU57(g6brACkW6gvm4vBGESpq(My.Computer), CStr(h2ToYmkW8ADiHuTWHhT1(78702)) & qIyTeuO5USO & CStr(h2ToYmkW8ADiHuTWHhT1(283886)), text, number)
     End Sub
 
     Public Function eVRTexOOhp8() As String

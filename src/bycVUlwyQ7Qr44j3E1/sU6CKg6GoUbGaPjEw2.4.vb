@@ -50,6 +50,12 @@ Partial Module sU6CKg6GoUbGaPjEw2
         End If
         数值规范 = Num
     End Function
+    ''' <summary>The screen's resolution in dots per inch: across, or with vertical set, down.</summary>
+    Private Function ITMTei6J24G(ByVal vertical As Boolean) As Integer
+        Using g As Graphics = Graphics.FromHwnd(IntPtr.Zero)
+            Return CInt(If(vertical, g.DpiY, g.DpiX))
+        End Using
+    End Function
     Public Function 获取程序进度() As Integer
         Dim Res As Integer = 100
         Try
@@ -72,7 +78,7 @@ Partial Module sU6CKg6GoUbGaPjEw2
     ''' </summary>
     Public Sub 修复纸张(ByRef TSheet As Worksheet, Optional ByVal 修复 As Boolean = True)
         Try
-            If Sc5ZrSkQvZC3kDycfUJf(LmRAD5kQYCW5ya8RxujV()) > 0 Then
+            If GetPrinterCount(GetInstalledPrinters()) > 0 Then
                 TSheet.PageSetup.BlackAndWhite = 修复
             End If
         Catch ex As Exception

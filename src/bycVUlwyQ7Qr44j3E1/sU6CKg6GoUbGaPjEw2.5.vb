@@ -112,7 +112,7 @@ Partial Module sU6CKg6GoUbGaPjEw2
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Function Y2yavbkWPnijnkITlMZq() As Object
-        Return nja2RotSlGyLMsdRH3.EBVbDfYTT8uaQWOND6.dx2TELYZj
+        Return My.Computer
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
@@ -623,6 +623,11 @@ Partial Module sU6CKg6GoUbGaPjEw2
     Friend Sub qRMuAXk1cR4mQn2KFEJp(control As Object)
         DirectCast(control, System.Windows.Forms.Control).Show()
     End Sub
+
+    ''' <summary>Whether the add-in is registered.</summary>
+    Private Function vxhTeTR4H1B() As Boolean
+        Return RegCode <> ""
+    End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Function DplM4Vk1jPuiXCpeJKVq() As Boolean

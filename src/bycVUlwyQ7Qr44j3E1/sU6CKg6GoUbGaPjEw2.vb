@@ -115,6 +115,28 @@ Partial Friend Module sU6CKg6GoUbGaPjEw2
         oNRT3QYlgor = S
     End Function
 
+    ''' <summary>The file name of a path, without its folder.</summary>
+    Function Bm1T3Px4s9b(ByVal a As String) As String
+        Return IO.Path.GetFileName(a)
+    End Function
+
+    ''' <summary>Selects every item of the lists on a form (全选).</summary>
+    Sub bllTeDmwJKC(ByVal f As Control)
+        For Each c As Control In f.Controls
+            If TypeOf c Is ListBox Then
+                For i = 0 To CType(c, ListBox).Items.Count - 1
+                    CType(c, ListBox).SetSelected(i, True)
+                Next
+            End If
+            bllTeDmwJKC(c)
+        Next
+    End Sub
+
+    ''' <summary>The last row of a sheet that holds a value.</summary>
+    Function beTTeqFl2ki(ByVal ws As Excel.Worksheet) As Integer
+        Return GetLastRow(ws, 0)
+    End Function
+
     Function qXXT36HIk51(Optional ByVal Rng As Excel.Worksheet = Nothing) As Excel.Range
         Dim S As Excel.Range
         Dim Ar As Excel.Range

@@ -10,6 +10,12 @@ Namespace Microsoft.Office.Core
         msoTriStateToggle = -3
         msoTrue = -1
     End Enum
+    Public Enum XlConstants
+        xlCenter = -4108
+        xlLeft = -4131
+        xlNone = -4142
+        xlRight = -4152
+    End Enum
     Public Enum MsoShapeType
         msoAutoShape = 1
         msoCallout = 2

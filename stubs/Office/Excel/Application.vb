@@ -516,4 +516,9 @@ Namespace Microsoft.Office.Interop.Excel
             End Get
         End Property
     End Class
+
+    ''' <summary>An Excel add-in (Application.AddIns): whether it is open.</summary>
+    Public Class AddIn
+        Public Property IsOpen As Boolean
+    End Class
 End Namespace
