@@ -20,10 +20,10 @@ Partial Public Class BZ
             End If
         End Try
     End Sub
-    Private Sub 设置最新版本窗体_Load(sender As Object, e As EventArgs)
+    Private Sub 设置最新版本窗体_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Call New LXBZ().Show()
     End Sub
-    Private Sub 检测最新版本(sender As Object, e As EventArgs)
+    Private Sub 检测最新版本(sender As Object, e As EventArgs) Handles Button1.Click
         Dim 下载后另存为 As String
         Dim 马上启动 As Boolean
         下载后另存为 = CStr(ReadSetting("最新软件直接覆盖"))
@@ -54,18 +54,18 @@ Partial Public Class BZ
     ''' <summary>
     ''' Any change here clears the stored file name.
     ''' </summary>
-    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
         WriteSetting("新版本.__-.-.exe", "")
     End Sub
-    Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
         Dim 窗体 As New MHCZGN
         Me.Close()
         窗体.Show()
     End Sub
-    Private Sub LinkLabel2_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub LinkLabel2_DoubleClick(sender As Object, e As EventArgs) Handles LinkLabel2.DoubleClick
     End Sub
 
-    Private Sub WebBrowser1_VisibleChanged(sender As Object, e As EventArgs)
+    Private Sub WebBrowser1_VisibleChanged(sender As Object, e As EventArgs) Handles WebBrowser1.VisibleChanged
         WebBrowser1.Refresh()
     End Sub
 End Class

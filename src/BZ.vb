@@ -46,9 +46,20 @@ Partial Public Class BZ
         Dim treenode As Object
         For Each treenode In TreeView1.Nodes
             计数 = ExcelApp.ActiveCell.Row
-            CallByName(ExcelApp.Cells(计数 + 1, 1), "", CallType.Method)
+            CallByName(ExcelApp.Cells(计数 + 1, 1), "Select", CallType.Method)
             ExcelApp.ActiveCell.Value = treenode.Text
             HQsub(treenode)
+        Next
+    End Sub
+
+    Private Sub HQsub(ByVal treenode As Object)
+        Dim 计数 As Integer
+        Dim 子节点 As Object
+        For Each 子节点 In treenode.Nodes
+            计数 = ExcelApp.ActiveCell.Row
+            CallByName(ExcelApp.Cells(计数 + 1, 1), "Select", CallType.Method)
+            ExcelApp.ActiveCell.Value = 子节点.Text
+            HQsub(子节点)
         Next
     End Sub
 

@@ -138,7 +138,7 @@ Partial Public Class LXBZ
             Dim sum As Integer = 0
             For i = 1 To UBound(mc)
                 If Canle Then Exit Sub
-                nswb(mc(i), nc(i), mypath, readTags)
+                DownloadWebPage(mc(i), nc(i), mypath, readTags)
                 Application.DoEvents()
                 If readTags Then
                     If Dir(mypath & "分章\" & nc(i) & ".txt", FileAttribute.Normal) <> "" Then
@@ -157,7 +157,7 @@ Partial Public Class LXBZ
                 For i = 1 To UBound(mc)
                     If Canle Then Exit Sub
                     If Dir(mypath & "分章\" & nc(i) & ".txt", FileAttribute.Normal) = "" Then
-                        nswb(mc(i), nc(i), mypath, readTags)
+                        DownloadWebPage(mc(i), nc(i), mypath, readTags)
                         Application.DoEvents()
                         If readTags Then
                             If Dir(mypath & "分章\" & nc(i) & ".txt", FileAttribute.Normal) <> "" Then

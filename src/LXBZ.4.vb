@@ -230,8 +230,8 @@ Partial Public Class LXBZ
                 Line1 = Line1 & LineInput(1)
             Loop
             FileClose(1)
-            Line1 = J3DUkiaj8y(Line1, BT)
-            Line1 = ScQUwQpbJh(Line1, BT)
+            Line1 = FormatImageTags(Line1, BT)
+            Line1 = 优化本地以为在线模式(Line1, BT)
             ' Output mode truncates the file, so the whole page is read and transformed before it
             ' is reopened.
             FileOpen(2, FN, OpenMode.Output)

@@ -98,7 +98,7 @@ Partial Public Class LXBZ
                 SelectPath = FolderBrowserDialog1.SelectedPath
             End If
             If SelectPath = "" Then Exit Sub
-            Me.TextBox1.Text = SelectPath
+            Me.Text1.Text = SelectPath
         Catch ex As Exception
             If Err.Number <> 0 Then
                 HandleError()
@@ -110,11 +110,11 @@ Partial Public Class LXBZ
     Private Sub Button1_Click1(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim SelectPath As String
         Me.TopMost = DD选择目录(Me)
-        SelectPath = GetCommonDialogInfo("打开目录")
+        SelectPath = GetFolder("打开目录")
         If SelectPath = "" Then
             SelectPath = My.Computer.FileSystem.SpecialDirectories.Desktop
         End If
-        Me.TextBox1.Text = SelectPath
+        Me.Text1.Text = SelectPath
         跳过加速提示 = False
     End Sub
 
@@ -135,7 +135,7 @@ Partial Public Class LXBZ
             DZ = Trim(DZ)
             If DZ = "" Then Exit Sub
 
-            LJ = Trim(Me.TextBox1.Text)
+            LJ = Trim(Me.Text1.Text)
             If Strings.Right(LJ, 1) = "\" Then
                 LJ = Strings.Left(LJ, Len(LJ) - 1)
             End If
@@ -181,7 +181,7 @@ Partial Public Class LXBZ
             JD.Visible = True
             ProgressBar1.Visible = True
 
-            下载网页(DZ, BT, LJ, ChkUseBT.Checked)
+            DownloadWebPage(DZ, BT, LJ, ChkUseBT.Checked)
             WJ = LJ & "网页\" & IIf(ChkUseBT.Checked, BT & ".htm", IO.Path.GetFileName(Replace(DZ, "/", "\")))
             优化网页为本地阅读模式(WJ)
             下载图片(LJ & "图片\")

@@ -13,7 +13,7 @@ Partial Public Class LXBZ
     Dim closeFlag As Boolean = False
     Dim wc As New WebClient
     Dim responseStream As Stream
-    Dim sr As StreamReader
+    Dim mysr As StreamReader
     Dim x64 As Boolean = True
 
 #End Region
@@ -237,4 +237,6 @@ Partial Public Class LXBZ
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents ChkUseBT As System.Windows.Forms.CheckBox
     Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents 需要读取tags As System.Windows.Forms.CheckBox
+    Friend WithEvents 是否覆盖已存在文档 As System.Windows.Forms.CheckBox
 End Class

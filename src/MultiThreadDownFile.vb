@@ -34,4 +34,9 @@ Partial Public Class MultiThreadDownFile
         End Try
 
     End Sub
+
+    Private Sub myWebclient_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+        If e.Error IsNot Nothing Then ErrUri = Url
+        Finished = True
+    End Sub
 End Class

@@ -42,6 +42,31 @@ Friend Module AddInHost
         End Get
     End Property
 
+    ''' <summary>The registration code (PublicModule.RegCode): "" while unregistered.</summary>
+    Friend Property Registration As String
+        Get
+            Return RegCode
+        End Get
+        Set(value As String)
+            RegCode = value
+        End Set
+    End Property
+
+    Friend ReadOnly Property LicenceAnswer As Integer
+        Get
+            Return CheckRight(17)
+        End Get
+    End Property
+
+    Friend Property Setting(key As String) As String
+        Get
+            Return ReadSetting(key)
+        End Get
+        Set(value As String)
+            WriteSetting(key, value)
+        End Set
+    End Property
+
     Friend ReadOnly Property Sheet As Excel.Worksheet
         Get
             Return App.ActiveSheet
