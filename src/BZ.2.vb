@@ -65,6 +65,11 @@ Partial Public Class BZ
     Private Sub LinkLabel2_DoubleClick(sender As Object, e As EventArgs) Handles LinkLabel2.DoubleClick
     End Sub
 
+    ''' <summary>Links the gate to the form whose job it stands in for.</summary>
+    Public Sub 联动主窗体(ByVal 主窗体 As Form)
+        Owner = 主窗体
+    End Sub
+
     Private Sub WebBrowser1_VisibleChanged(sender As Object, e As EventArgs) Handles WebBrowser1.VisibleChanged
         WebBrowser1.Refresh()
     End Sub

@@ -106,6 +106,10 @@ Partial Class GNQ
         ' buttons of issue 5
         '
         ' buttons of issue 6
+        Me.PLButton = Me.Factory.CreateRibbonButton
+        Me.DYGCSgroup.Items.Add(Me.PLButton)
+        Me.PLButton.Label = ""
+        Me.PLButton.Name = "PLButton"
         '
         ' buttons of issue 7
         '

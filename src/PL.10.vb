@@ -5,9 +5,9 @@ Partial Public Class PL
     Inherits System.Windows.Forms.Form
 
     ' 批注形状改变
-    Private Sub ChangeCommentShape_Click(sender As Object, e As EventArgs)
+    Private Sub ChangeCommentShape_Click(sender As Object, e As EventArgs) Handles Command110.Click
         Dim c As Range
-        If ExcelHelper.NoActiveSheet Then
+        If NoActiveSheet Then
             MsgBox("请选择要改变批注形状的单元格区域。",
            MsgBoxStyle.Information, Title:=Globals.ThisAddIn.GetType().Name)
             Exit Sub
@@ -203,27 +203,8 @@ Partial Public Class PL
         End If
     End Sub
 
-    Private Sub ShowSCWBYYGS_Click(sender As Object, e As EventArgs)
-        If CheckRight(17) >= 0 Then
-            ' The scope buttons and the keep-open box are copied so the next dialog works on the
-            ' same scope.
-            Dim F As New SCWBYYGS With {.Tag = sender.Tag}
-            F.FW1.Checked = FW1.Checked
-            F.FW2.Checked = FW2.Checked
-            F.FW3.Checked = FW3.Checked
-            F.chk_PLnotClosing.Checked = chk_PLnotClosing.Checked
-            Me.Hide()
-            F.Instance(Me)
-            F.Show()
-        Else
-            Dim frm As BZ = New BZ()
-            frm.Tag = sender.Tag
-            frm.Show()
-        End If
-    End Sub
-
-    Private Sub ShowPLTZPZ_Click(sender As Object, e As EventArgs)
-        If ExcelHelper.NoActiveSheet Then
+    Private Sub ShowPLTZPZ_Click(sender As Object, e As EventArgs) Handles Command84.Click
+        If NoActiveSheet Then
             MsgBox("请先选择要设置批注的工作表。", MsgBoxStyle.Information, Globals.ThisAddIn.GetType().Name)
             Exit Sub
         End If
@@ -247,28 +228,5 @@ Partial Public Class PL
         End Try
     End Sub
 
-
-    Private Sub Command113_Click(sender As Object, e As EventArgs) Handles Command113.Click
-        If CheckRight(17) < 0 Then
-            Dim frm As BZ = New BZ()
-            frm.Tag = sender.Tag
-            frm.Show()
-            Exit Sub
-        End If
-        Try
-            Dim F As New PLTZDXX
-            F.Tag = sender.Tag
-            F.FW1.Checked = FW1.Checked
-            F.FW2.Checked = FW2.Checked
-            F.FW3.Checked = FW3.Checked
-            F.chk_PLnotClosing.Checked = chk_PLnotClosing.Checked
-            Me.Hide()
-            F.Instance(Me)
-            F.Show()
-        Catch ex As Exception
-            RestoreExcelState()
-        End Try
-
-    End Sub
 
 End Class

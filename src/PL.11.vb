@@ -31,7 +31,7 @@ Partial Public Class PL
             End If
         End If
     End Sub
-    Private Sub 恢复链接_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 恢复链接_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 读取超链接内容.Click
         ' When CountH(17) is negative, the BZ dialog is shown with the button's Tag and nothing
         ' else runs.
         If CheckRight(17) < 0 Then
@@ -46,13 +46,13 @@ Partial Public Class PL
             Dim al As String = ""
             Dim sd1 As String = ""
             Dim N As Integer = 0
-            With App
+            With ExcelApp
                 If FW1.Checked Then
                     ' A selected shape or chart is not a Range, so the command ends silently.
                     If TypeName(.Selection) <> "Range" Then Exit Sub
                     ha = .Selection
                     If ha.Hyperlinks.Count = 0 Then Exit Sub
-                    做任务.Loadbar(ha, 0)
+                    BackupRange(ha, 0)
                     For N = 1 To ha.Hyperlinks.Count
                         ' Only range-anchored hyperlinks (Type 0) have a cell to write beside.
                         ' Shape hyperlinks are skipped.
@@ -86,7 +86,7 @@ Partial Public Class PL
                 If FW2.Checked Then
                     sht = .ActiveSheet
                     If sht.Hyperlinks.Count = 0 Then Exit Sub
-                    做任务.Loadbar(sht.UsedRange, 0)
+                    BackupRange(sht.UsedRange, 0)
                     ' The count is read once. Writing values adds no hyperlinks, so the loop bound
                     ' stays valid.
                     U1 = sht.Hyperlinks.Count
@@ -111,7 +111,7 @@ Partial Public Class PL
                 End If
                 '--------------------------------------
                 If FW3.Checked Then
-                    做任务.显示全部工作表(.ActiveWorkbook, 1)
+                    BackupWorkbook(.ActiveWorkbook, 1)
                     For Each sht In .ActiveWorkbook.Sheets
                         U1 = sht.Hyperlinks.Count
                         For N = 1 To U1
@@ -135,12 +135,12 @@ Partial Public Class PL
                     Next
                 End If
             End With
-            记录功能使用("恢复超链接地址")
+            SaveUndo("恢复超链接地址")
             ' The message appears only if at least one address was written.
             If s0 Then MsgBox("恢复完成", vbInformation, "提示")
-            If Getscript.Checked Then 日志(Me) Else 日志_1(Me)
+            If chk_PLnotClosing.Checked Then EndThis(Me) Else CloseForm(Me)
         Catch ex As Exception
-            错误检查()
+            HandleError()
             RestoreExcelState()
         End Try
     End Sub

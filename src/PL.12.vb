@@ -3,24 +3,24 @@ Partial Public Class PL
 
     Private isLoading As Boolean
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim rng As Microsoft.Office.Interop.Excel.Range
         Dim strcomment As String
         ' A negative result from 检查权限(17) opens BZ instead of doing the replacement.
         If CheckRight(17) >= 0 Then
             Try
-                If xlApp.Workbooks.Count = 0 Then Exit Sub
+                If ExcelApp.Workbooks.Count = 0 Then Exit Sub
                 Dim CC As Microsoft.Office.Interop.Excel.Range
                 ' The active sheet is captured before any dialog opens. The selection and sheet
                 ' scopes test protection on this sheet.
-                Dim mysheet As Microsoft.Office.Interop.Excel.Worksheet = xlApp.ActiveSheet
+                Dim mysheet As Microsoft.Office.Interop.Excel.Worksheet = ExcelApp.ActiveSheet
                 ' With no 授权信息, ZCTIP is shown and no comment is touched.
-                If 授权信息 = "" Then
+                If RegCode = "" Then
                     Dim tip As New ZCTIP
                     tip.ShowDialog()
                     Exit Sub
                 End If
-                If 授权信息 = "" Then Exit Sub
+                If RegCode = "" Then Exit Sub
                 ' Both fields are cleared so that, if they are still empty after the THPZ dialog
                 ' closes, the run counts as cancelled and this window reappears.
                 THpzSource = "" : THpzObject = ""
@@ -32,7 +32,7 @@ Partial Public Class PL
                 aa.Tag = sender.Tag
                 aa.ShowDialog()
                 If THpzSource = "" And THpzObject = "" Then Me.Show() : Exit Sub
-                With xlApp
+                With ExcelApp
                     If FW1.Checked = True Then
                         ' If the selection is a shape, chart or anything else that is not a Range,
                         ' the run ends without a message.
@@ -66,9 +66,9 @@ Partial Public Class PL
                             End If
                             Exit Sub
                         End If
-                        进度条.ProgressBar_开(CC, 0)
+                        BackupRange(CC, 0)
                         For Each rng In CC
-                            strcomment = 获取批注文本_区分行列顺序(rng)
+                            strcomment = GetCommentText(rng)
                             ' Comments whose text comes back empty are not rewritten.
                             If strcomment = "" Then GoTo 111
                             ' All matches are replaced (start 1, count -1) and matching is
@@ -100,16 +100,16 @@ Partial Public Class PL
                             End If
                             Exit Sub
                         End If
-                        进度条.ProgressBar_开(CC, 0)
+                        BackupRange(CC, 0)
                         For Each rng In CC
-                            strcomment = 获取批注文本_区分行列顺序(rng)
+                            strcomment = GetCommentText(rng)
                             If strcomment = "" Then GoTo 222
                             rng.Comment.Text(Replace(strcomment, THpzSource, THpzObject, 1, -1, CompareMethod.Binary))
 222:
                         Next
                     End If
                     If FW3.Checked = True Then
-                        进度条.ProgressBar_开(.ActiveWorkbook, 1)
+                        BackupWorkbook(.ActiveWorkbook, 1)
                         ' The first protected sheet ends the whole run. Sheets handled before it
                         ' keep their replacements.
                         For Each mysheet In .ActiveWorkbook.Sheets
@@ -119,7 +119,7 @@ Partial Public Class PL
                             CC = HasComment(mysheet.UsedRange)
                             If CC IsNot Nothing Then
                                 For Each rng In CC
-                                    strcomment = 获取批注文本_区分行列顺序(rng)
+                                    strcomment = GetCommentText(rng)
                                     If strcomment = "" Then GoTo 333
                                     rng.Comment.Text(Replace(strcomment, THpzSource, THpzObject, 1, -1, CompareMethod.Binary))
 333:
@@ -128,7 +128,7 @@ Partial Public Class PL
                         Next
                     End If
                 End With
-                单元格_取消选中("")
+                SaveUndo("")
                 MsgBox("替换完成", MsgBoxStyle.Information, "提示")
                 If chk_PLnotClosing.Checked = True Then
                     Me.Show()
@@ -136,7 +136,7 @@ Partial Public Class PL
                     Close()
                 End If
             Catch ex As Exception
-                自动关闭_错误计算_取消选中()
+                RestoreExcelState()
                 HandleError()
             End Try
         Else
@@ -146,7 +146,7 @@ Partial Public Class PL
         End If
     End Sub
 
-    Private Sub Label5_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub Label5_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         WriteSetting("", "帮助_批量超链接")
         ' This window closes before the help form opens.
         Close()
@@ -154,7 +154,7 @@ Partial Public Class PL
         helpForm.Show()
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         If CheckRight(17) >= 0 Then
             Dim bb As New HFPZWZ
             bb.Tag = sender.Tag
@@ -174,74 +174,11 @@ Partial Public Class PL
         End If
     End Sub
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs)
-        Try
-            Dim bb As New GLXS
-            ' The combo index follows the chosen scope.
-            If FW1.Checked = True Then bb.CB_数值_合并文件名.SelectedIndex = 0
-            If FW2.Checked = True Then bb.CB_数值_合并文件名.SelectedIndex = 1
-            If FW2.Checked = True Then bb.CB_数值_合并文件名.SelectedIndex = 2
-            bb.Tag = sender.Tag
-            bb.chk_PLnotClosing.Checked = chk_PLnotClosing.Checked
-            Me.Hide()
-            bb.Instance(Me)
-            bb.Show()
-        Catch ex As Exception
-            自动关闭_错误计算_取消选中()
-            HandleError()
-        End Try
-    End Sub
-
-    Private Sub Button帮助_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If CheckRight(17) >= 0 Then
-            Try
-                Dim aa As New SCDYGN
-                aa.Tag = sender.Tag
-                aa.FW1.Checked = FW1.Checked
-                aa.FW2.Checked = FW2.Checked
-                aa.FW3.Checked = FW3.Checked
-                aa.chk_PLnotClosing.Checked = chk_PLnotClosing.Checked
-                Me.Hide()
-                aa.Instance(Me)
-                aa.Show()
-            Catch ex As Exception
-                自动关闭_错误计算_取消选中()
-                HandleError()
-            End Try
-        Else
-            Dim bzForm As New BZ With {.Tag = sender.Tag}
-            bzForm.Show()
-        End If
-    End Sub
-
-    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs)
-        If CheckRight(17) >= 0 Then
-            Try
-                Dim aa As New ZFCDX
-                aa.Tag = sender.Tag
-                aa.FW1.Checked = FW1.Checked
-                aa.FW2.Checked = FW2.Checked
-                aa.FW3.Checked = FW3.Checked
-                aa.chk_PLnotClosing.Checked = chk_PLnotClosing.Checked
-                Me.Hide()
-                aa.Instance(Me)
-                aa.Show()
-            Catch ex As Exception
-                自动关闭_错误计算_取消选中()
-                HandleError()
-            End Try
-        Else
-            Dim bzForm As New BZ
-            bzForm.Tag = sender.Tag
-            bzForm.Show()
-        End If
-    End Sub
-
     Private Sub 替换单元格(ByRef rng As Microsoft.Office.Interop.Excel.Range)
         Try
             rng.Replace(Microsoft.VisualBasic.Left("", 1), "", Microsoft.Office.Interop.Excel.XlLookAt.xlPart)
         Catch ex As Exception
-            自动关闭_错误计算_取消选中()
+            RestoreExcelState()
         End Try
     End Sub
 
@@ -252,18 +189,18 @@ Partial Public Class PL
         End If
     End Sub
 
-    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
         ' Changes made while isLoading is set are not saved.
         If isLoading = False Then
             WriteSetting("", CStr(TabControl1.SelectedIndex))
         End If
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs)
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Close()
     End Sub
 
-    Private Sub PL_Load(sender As Object, e As EventArgs)
+    Private Sub PL_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         微软雅黑(Me)
     End Sub
 End Class

@@ -5,7 +5,7 @@ Imports Microsoft.Office.Interop.Excel
 Partial Public Class PL
     Inherits System.Windows.Forms.Form
 
-    Private Sub PL_FH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PL_FH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command42.Click
         ' A negative result stops the handler before any change. The BZ form opens instead, tagged
         ' with the clicked control's text.
         If CheckRight(17) < 0 Then
@@ -47,7 +47,7 @@ Partial Public Class PL
                     End If
                 Next
             End If
-            If rbSht.Checked Then
+            If FW3.Checked Then
                 BackupWorkbook(app.ActiveWorkbook, 1)
                 For Each sh As Excel.Worksheet In app.ActiveWorkbook.Sheets
                     For Each i As Excel.Range In sh.UsedRange
@@ -59,12 +59,12 @@ Partial Public Class PL
                 Next
             End If
             app = Nothing
-            LogNow("P_BJ:" & "半角化")
+            SaveUndo("P_BJ:" & "半角化")
             MsgBox("已完成功能代码： P_BJ:" & "半角化" & "。", vbInformation, "提示信息")
             If chk_PLnotClosing.Checked Then
                 EndThis(Me)
             Else
-                Disposal(Me)
+                CloseForm(Me)
             End If
         Catch ex As Exception
             ' Any exception ends the loop early; cells already converted stay converted and no
@@ -73,7 +73,7 @@ Partial Public Class PL
         End Try
     End Sub
 
-    Private Sub PL_QJ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PL_QJ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command43.Click
         If CheckRight(17) < 0 Then
             Dim frm As New BZ
             frm.Tag = sender.Text
@@ -106,7 +106,7 @@ Partial Public Class PL
                     End If
                 Next
             End If
-            If rbSht.Checked Then
+            If FW3.Checked Then
                 BackupWorkbook(app.ActiveWorkbook, 1)
                 For Each sh As Excel.Worksheet In app.ActiveWorkbook.Sheets
                     For Each i As Excel.Range In sh.UsedRange
@@ -117,12 +117,12 @@ Partial Public Class PL
                 Next
             End If
             app = Nothing
-            LogNow("P_BJ:" & "半角化")
+            SaveUndo("P_BJ:" & "半角化")
             MsgBox("已完成功能代码： P_BJ:" & "半角化" & "。", vbInformation, "提示信息")
             If chk_PLnotClosing.Checked Then
                 EndThis(Me)
             Else
-                Disposal(Me)
+                CloseForm(Me)
             End If
         Catch ex As Exception
             RestoreExcelState()

@@ -9,7 +9,7 @@ Partial Public Class PL
     ''' Puts the text from the next column as a comment on each cell of the first selected column
     ''' that lies inside the used range.
     ''' </summary>
-    Private Sub btn_PLnote1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_PLnote1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command109.Click
         Dim PL2 As Excel.Range
         Dim PLnote2 As String
         '--------------------
@@ -102,7 +102,7 @@ Partial Public Class PL
     ''' Writes the text of existing comments into a neighbouring cell, for the selection, the active
     ''' sheet or every sheet of the workbook.
     ''' </summary>
-    Private Sub btn_ExitLoop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_ExitLoop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command102.Click
         Dim PL3 As Excel.Range
         Dim PLnote3 As String
         Dim PLback As Boolean
@@ -158,7 +158,7 @@ Partial Public Class PL
             End If
 
             '-----
-            If PL2.Checked Then
+            If FW1.Checked Then
                 '★选区
                 If TypeName(xlapp3.Selection) <> "Range" Then
                     If chk_PLnotClosing.Checked Then
@@ -203,7 +203,7 @@ Partial Public Class PL
                 Next
             End If
             '-----------------------
-            If PL0.Checked Then
+            If FW2.Checked Then
                 '★工作表
                 PLr5 = PLsht4.UsedRange
 
@@ -232,7 +232,7 @@ Partial Public Class PL
                 Next
             End If
             '-----------------------
-            If PL1.Checked Then
+            If FW3.Checked Then
                 '★工作簿所有表格
                 Call BackupWorkbook(xlapp3.ActiveWorkbook, 1)
 

@@ -3,7 +3,7 @@ Imports Microsoft.Office.Interop
 Partial Class PL
     Inherits System.Windows.Forms.Form
 
-    Private Sub Command52_Click(ByVal a As System.Object, ByVal b As System.EventArgs)
+    Private Sub Command52_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles Command111.Click
         ' A negative VersionCompare(17) opens BZ with the button's Tag and does nothing else.
         If CheckRight(17) < 0 Then GoTo 1
         GoTo 2
@@ -15,15 +15,15 @@ Partial Class PL
             Dim myFileName As String
             Dim myExt As String
 
-            If sheetsxuan = "" Then
+            If RegCode = "" Then
                 Dim ZctipForm As New ZCTIP
                 ZctipForm.ShowDialog()
                 Exit Sub
             End If
 
-            If sheetsxuan = "" Then Exit Sub
+            If RegCode = "" Then Exit Sub
 
-            Dim Appc As Excel.Application = Syfzx
+            Dim Appc As Excel.Application = ExcelApp
             Dim ws As Excel.Worksheet = Appc.ActiveSheet
 
             If TypeName(Appc.Selection) <> "Range" Then Exit Sub
@@ -150,32 +150,6 @@ Partial Class PL
             If ShowWarning = True Then MsgBox("批注中图片大小若需保持一致，请执行工具箱的单元格操作-调整为正方形或者长方形。", MsgBoxStyle.Information, proname)
             ' The checkbox keeps the panel open after the run.
             If chk_PLnotClosing.Checked Then Me.Activate() Else Me.Close()
-        Catch ex As Exception
-            HandleError()
-        End Try
-    End Sub
-
-    Private Sub Command49_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles Command49.Click
-        If CheckRight(17) < 0 Then GoTo 1
-        GoTo 2
-1:      Dim BzForm As New BZ : BzForm.Tag = a.Tag : BzForm.Show() : Exit Sub
-2:
-        Try
-            Dim FWf As New YSQH : FWf.RadioButton1.Checked = PL1.Checked : FWf.RadioButton2.Checked = PL2.Checked : FWf.FW3.Checked = Me.FW3.Checked : FWf.Tag = a.Tag
-            FWf.chk_PLnotClosing.Checked = chk_PLnotClosing.Checked : Me.Hide() : FWf.Instance(Me) : FWf.Show()
-        Catch ex As Exception
-            HandleError()
-        End Try
-    End Sub
-
-
-    Private Sub Command43_Click(ByVal a As System.Object, ByVal b As System.EventArgs)
-        If CheckRight(17) < 0 Then GoTo 1
-        GoTo 2
-1:      Dim BzForm As New BZ With {.Tag = a.Tag} : BzForm.Show() : Exit Sub
-2:
-        Try
-            Dim fwForm As New YSJSfrm : fwForm.RadioButton1.Checked = PL1.Checked : fwForm.RadioButton2.Checked = PL2.Checked : fwForm.Tag = a.Tag : fwForm.chk_PLnotClosing.Checked = chk_PLnotClosing.Checked : Me.Hide() : fwForm.Instance(Me) : fwForm.Show()
         Catch ex As Exception
             HandleError()
         End Try

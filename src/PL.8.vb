@@ -3,7 +3,7 @@ Imports Excel = Microsoft.Office.Interop.Excel
 Partial Public Class PL
     Inherits System.Windows.Forms.Form
 
-    Private Sub 填充按钮_Click(sender As Object, e As EventArgs)
+    Private Sub 填充按钮_Click(sender As Object, e As EventArgs) Handles Command100.Click
         ' A negative check result opens BZ, tagged with the clicked button's name, and stops
         ' before any cell changes.
         If CheckRight(17) < 0 Then
@@ -25,7 +25,7 @@ Partial Public Class PL
             If itemstr = "复制上一行" Then
                 If Me.FW1.Checked Then
                     Dim 区域 As Excel.Range = GetSelection(Nothing)
-                    GetAddress(区域, 0)
+                    BackupRange(区域, 0)
                     ' Cells are visited top to bottom, so a filled cell becomes the source for the
                     ' blank below it. Three blanks under "A" all end up "A".
                     For Each MR As Excel.Range In 区域
@@ -43,7 +43,7 @@ Partial Public Class PL
                     Next
                 End If
                 If Me.FW2.Checked Then
-                    GetAddress(SH.UsedRange, 0)
+                    BackupRange(SH.UsedRange, 0)
                     For Each MR As Excel.Range In SH.UsedRange
                         If MR.Row > 1 Then
                             If MR.Formula = "" And MR.Offset(-1, 0).Formula <> "" Then
@@ -55,7 +55,7 @@ Partial Public Class PL
                     Next
                 End If
                 If Me.FW3.Checked Then
-                    GetAddress(WB.ActiveWorkbook, 1)
+                    BackupWorkbook(WB.ActiveWorkbook, 1)
                     ' This reuses SH, so after the loop it holds the last sheet rather than the
                     ' active one.
                     For Each SH In WB.ActiveWorkbook.Sheets
@@ -74,15 +74,15 @@ Partial Public Class PL
             If itemstr = "向上填充" Then
                 If Me.FW1.Checked Then
                     Dim 区域 As Excel.Range = GetSelection(Nothing)
-                    GetAddress(区域, 0)
+                    BackupRange(区域, 0)
                     向上填充(区域)
                 End If
                 If Me.FW2.Checked Then
-                    GetAddress(SH.UsedRange, 0)
+                    BackupRange(SH.UsedRange, 0)
                     向上填充(SH.UsedRange)
                 End If
                 If Me.FW3.Checked Then
-                    GetAddress(WB.ActiveWorkbook, 1)
+                    BackupWorkbook(WB.ActiveWorkbook, 1)
                     For Each SH In WB.ActiveWorkbook.Sheets
                         向上填充(SH.UsedRange)
                     Next
@@ -90,15 +90,14 @@ Partial Public Class PL
             End If
             WB = Nothing
             ShowTip("操作完成")
-            If Me.Cob_自动关闭入口.Checked Then
-                Me.EXIT_Click()
+            If Me.chk_PLnotClosing.Checked Then
+                EndThis(Me)
             Else
                 Me.Close()
             End If
             MsgBox("..." & itemstr & "填充完成", MsgBoxStyle.Information, "注意")
         Catch ex As Exception
             HandleError()
-            error_send_mail()
         End Try
     End Sub
 End Class

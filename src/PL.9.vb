@@ -3,30 +3,7 @@ Imports Microsoft.Office.Interop
 Partial Public Class PL
     Inherits System.Windows.Forms.Form
 
-    Private Sub 数据透视表_Click(sender As Object, e As EventArgs)
-        ' A negative 功能检查(17) opens BZ and skips the action. All three handlers share this check.
-        If CheckRight(17) < 0 Then
-            Dim 单元格个数1 As New BZ
-            单元格个数1.联动主窗体(sender.FindForm)
-            单元格个数1.Show()
-            Exit Sub
-        End If
-        Try
-            Dim 数据透视表1 As New PLSCKHL
-            数据透视表1.联动主窗体(sender.FindForm)
-            数据透视表1.FW1.Checked = FW1.Checked
-            数据透视表1.FW2.Checked = FW2.Checked
-            数据透视表1.FW3.Checked = FW3.Checked
-            数据透视表1.置上层.Checked = chk_PLnotClosing.Checked
-            Me.Hide()
-            数据透视表1.Instance(Me)
-            数据透视表1.Show()
-        Catch ex As Exception
-            全局模块.设置窗体运行时防止退出时卡顿()
-        End Try
-    End Sub
-
-    Private Sub 单元格个数_Click(sender As Object, e As EventArgs)
+    Private Sub 单元格个数_Click(sender As Object, e As EventArgs) Handles Command48.Click
         Dim RR0 As Excel.Range
         Dim TotalCells As Integer
         Dim CharCells As Integer
@@ -84,12 +61,12 @@ Partial Public Class PL
                    "空文本个数为:" & CStr(FalseCells) & vbCrLf &
                    "汉字个数为:" & CStr(TotalCells - NumberCells - FalseCells - CharCells), vbInformation, "提示")
             If chk_PLnotClosing.Checked Then
-                SetN3(Me)
+                EndThis(Me)
             Else
-                RestoreN3(Me)
+                CloseForm(Me)
             End If
         Catch ex As Exception
-            全局模块.设置窗体运行时防止退出时卡顿()
+            RestoreExcelState()
         End Try
     End Sub
 
@@ -119,7 +96,7 @@ Partial Public Class PL
         Next
     End Sub
 
-    Private Sub 仅选择单元格_Click(sender As Object, e As EventArgs)
+    Private Sub 仅选择单元格_Click(sender As Object, e As EventArgs) Handles Command101.Click
         If CheckRight(17) < 0 Then
             Dim 单元格个数1 As New BZ
             单元格个数1.联动主窗体(sender.FindForm)
@@ -137,7 +114,7 @@ Partial Public Class PL
             仅选择单元格1.Instance(Me)
             仅选择单元格1.Show()
         Catch ex As Exception
-            全局模块.设置窗体运行时防止退出时卡顿()
+            RestoreExcelState()
         End Try
     End Sub
 

@@ -1,0 +1,28 @@
+' The launcher of ZFCDX: it enters the build with ZFCDX.
+Partial Public Class PL
+    Inherits System.Windows.Forms.Form
+
+    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles Button6.Click
+        If CheckRight(17) >= 0 Then
+            Try
+                Dim aa As New ZFCDX
+                aa.Tag = sender.Tag
+                aa.FW1.Checked = FW1.Checked
+                aa.FW2.Checked = FW2.Checked
+                aa.FW3.Checked = FW3.Checked
+                aa.chk_PLnotClosing.Checked = chk_PLnotClosing.Checked
+                Me.Hide()
+                aa.Instance(Me)
+                aa.Show()
+            Catch ex As Exception
+                RestoreExcelState()
+                HandleError()
+            End Try
+        Else
+            Dim bzForm As New BZ
+            bzForm.Tag = sender.Tag
+            bzForm.Show()
+        End If
+    End Sub
+
+End Class

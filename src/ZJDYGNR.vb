@@ -1,0 +1,22 @@
+''' <summary>A sub-dialog of PL (its other tab) in its plainest form: it takes the scope and the keep-open choice (全工作表) that PL passes.</summary>
+Public Class ZJDYGNR
+    Private frmPL As PL
+
+    Public Function Instance(ByRef Frm As PL) As Object
+        frmPL = Frm
+        Return Nothing
+    End Function
+
+    Public Sub 联动主窗体(ByVal 主窗体 As Form)
+        Owner = 主窗体
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button1.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>Back to the panel, or the panel closes too, as its keep-open box says.</summary>
+    Private Sub ZJDYGNR_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        If frmPL.chk_PLnotClosing.Checked Then frmPL.Show() Else frmPL.Close()
+    End Sub
+End Class

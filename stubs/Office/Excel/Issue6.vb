@@ -1,0 +1,13 @@
+' Stand-in members for the PL panel (issue 6): the type of a hyperlink.
+Namespace Microsoft.Office.Interop.Excel
+
+    Partial Public Class Hyperlink
+        ''' <summary>MsoHyperlinkType: 0 for a link anchored on a range, 1 on a shape. Shapes here hold no links.</summary>
+        Public ReadOnly Property Type As Integer
+            Get
+                Return 0
+            End Get
+        End Property
+    End Class
+
+End Namespace
