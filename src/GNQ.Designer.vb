@@ -172,6 +172,7 @@ Partial Class GNQ
     ' buttons of issue 5
 
     ' buttons of issue 6
+    Friend WithEvents PLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 7
 

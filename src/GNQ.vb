@@ -11,6 +11,10 @@ Public Class GNQ
     ' buttons of issue 5
 
     ' buttons of issue 6
+    Private Sub PLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLButton.Click
+        Dim frm As New PL
+        frm.Show()
+    End Sub
 
     ' buttons of issue 7
 
