@@ -67,6 +67,81 @@ Public Class PLTests
         Assert.Equal("简体中文转换", Sheet.Range("A1").Value)
     End Sub
 
+    <Fact>
+    Public Sub CommentsFromTheNextColumn()
+        Dim p = OpenPL()
+        Sheet.Range("B1").Value = "note"
+        Sheet.Range("B2").Value = "口98B#skip"
+        Sheet.Range("A2").Value = 1
+        Sheet.Range("A1:A2").Select()
+        Using answers As New Answering()
+            Click(p, p.Command109)
+            Assert.Equal("提示|操作完成！", answers.Seen.Last())
+        End Using
+        Assert.Equal("note", Sheet.Range("A1").Comment.Text())
+        Assert.Equal(108 * 2.7, Sheet.Range("A1").Comment.Shape.Width, 3)
+        Assert.Null(Sheet.Range("A2").Comment)
+    End Sub
+
+    <Fact>
+    Public Sub CommentTextIntoTheCellAboveOrRight()
+        Dim p = OpenPL()
+        Sheet.Range("A1").AddComment("top")
+        Sheet.Range("B3").AddComment("low")
+        p.FW2.Checked = True
+        Using New Answering(Reply(DialogResult.No))
+            Click(p, p.Command102)
+        End Using
+        Assert.Equal("top", Sheet.Range("B1").Value)
+        Assert.Equal("low", Sheet.Range("B2").Value)
+    End Sub
+
+    <Fact>
+    Public Sub PictureCommentsFromPickedFiles()
+        Dim p = OpenPL()
+        Dim pic = IO.Path.Combine(IO.Path.GetTempPath(), "pl-comment.png")
+        Using b As New System.Drawing.Bitmap(40, 20)
+            b.Save(pic)
+        End Using
+        Sheet.Range("A1:A2").Select()
+        Using New Answering(Reply(DialogResult.No), ChooseFile(pic))
+            Click(p, p.Command111)
+        End Using
+        Dim c = Sheet.Range("A2").Comment
+        Assert.False(c.Visible)
+        Assert.Equal(c.Shape.Width / 2, c.Shape.Height, 3)
+    End Sub
+
+    <Fact>
+    Public Sub ChangeCommentShapeByNumber()
+        Dim p = OpenPL()
+        Sheet.Range("A1").AddComment("a")
+        Sheet.Range("A1").Select()
+        Using New Answering(Type("9"))
+            Click(p, p.Command110)
+        End Using
+        Assert.Equal(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, Sheet.Range("A1").Comment.Shape.AutoShapeType)
+    End Sub
+
+    <Fact>
+    Public Sub ReplaceTextInCommentsAskedByThpz()
+        Dim p = OpenPL()
+        Sheet.Range("A1").AddComment("Note note")
+        Sheet.Range("C5").AddComment("none")
+        p.FW2.Checked = True
+        Dim find = Sub(f As Form)
+                       Dim t = DirectCast(f, THPZ)
+                       t.TextBox1.Text = "note" : t.TextBox2.Text = "memo"
+                       t.Button1.PerformClick()
+                   End Sub
+        Using answers As New Answering(find)
+            Click(p, p.Button3)
+            Assert.Equal({"替换批注内容|", "提示|替换完成"}, answers.Seen)
+        End Using
+        Assert.Equal("Note memo", Sheet.Range("A1").Comment.Text())
+        Assert.Equal("none", Sheet.Range("C5").Comment.Text())
+    End Sub
+
     Private Function OpenPLAgain() As PL
         Ribbon.PLButton.PerformClick()
         Return Application.OpenForms.OfType(Of PL)().Single()
