@@ -142,6 +142,82 @@ Public Class PLTests
         Assert.Equal("none", Sheet.Range("C5").Comment.Text())
     End Sub
 
+    <Fact>
+    Public Sub HyperlinkAddressesIntoTheRightHandCell()
+        Dim p = OpenPL()
+        Sheet.Hyperlinks.Add(Sheet.Range("A1"), "book.xlsx", "Sheet1!A1")
+        Sheet.Hyperlinks.Add(Sheet.Range("A2"), "http://a.example")
+        p.FW2.Checked = True
+        Using answers As New Answering()
+            Click(p, p.读取超链接内容)
+            Assert.Equal({"提示|恢复完成"}, answers.Seen)
+        End Using
+        Assert.Equal("book.xlsx#Sheet1!A1", Sheet.Range("B1").Value)
+        Assert.Equal("http://a.example", Sheet.Range("B2").Value)
+    End Sub
+
+    <Fact>
+    Public Sub FillBlanksUpwardsFromTheCellBelow()
+        Dim p = OpenPL()
+        Sheet.Range("A3").Value = "x"
+        Sheet.Range("A1:A3").Select()
+        Using answers As New Answering(Reply(DialogResult.No))
+            Click(p, p.Command100)
+            Assert.Equal("注意|...向上填充填充完成", answers.Seen.Last())
+        End Using
+        Assert.Equal({"x", "x", "x"}, Enumerable.Range(1, 3).Select(Function(r) CStr(Sheet.Cells(r, 1).Value)))
+    End Sub
+
+    <Fact>
+    Public Sub CountCharactersOfTheSelection()
+        Dim p = OpenPL()
+        Sheet.Range("A1").Value = "a1中!"
+        Sheet.Range("A2").Value = "汉字"
+        Sheet.Range("A1:A2").Select()
+        Using answers As New Answering()
+            Click(p, p.Command48)
+            Assert.Equal("提示|所选择的区域内字节易失:6" & vbCrLf & "所有数字个数为:3" & vbCrLf & "英文字母个数为:1" & vbCrLf &
+                         "空文本个数为:1" & vbCrLf & "汉字个数为:1", answers.Seen.Single())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SubDialogsGetTheScopeAndGiveThePanelBack()
+        Dim p = OpenPL()
+        p.FW3.Checked = True
+        p.chk_PLnotClosing.Checked = True
+        Click(p, p.Command84)
+        Dim d = Application.OpenForms.OfType(Of PLTZPZ)().Single()
+        Assert.True(d.FW3.Checked AndAlso d.chk_PLnotClosing.Checked)
+        Assert.False(p.Visible)
+        d.Button1.PerformClick()
+        Assert.True(p.Visible)
+        Click(p, p.Command101)
+        Dim z = Application.OpenForms.OfType(Of ZJDYGNR)().Single()
+        Assert.True(z.FW3.Checked AndAlso z.全工作表.Checked)
+        p.chk_PLnotClosing.Checked = False
+        z.Button1.PerformClick()
+        Assert.False(Application.OpenForms.OfType(Of PL)().Any())
+    End Sub
+
+    <Fact>
+    Public Sub TheOpenTabIsSaved()
+        Dim p = OpenPL()
+        p.TabControl1.SelectedTab = p.简繁
+        Assert.Equal("4", Setting(""))
+    End Sub
+
+    <Fact>
+    Public Sub UnregisteredTheGateOpensAndNothingChanges()
+        Dim p = OpenPL()
+        Registration = ""
+        Sheet.Range("A1").AddComment("a")
+        Sheet.Range("A1").Select()
+        Click(p, p.Command45)
+        Assert.NotNull(Sheet.Range("A1").Comment)
+        Assert.True(Application.OpenForms.OfType(Of BZ)().Any())
+    End Sub
+
     Private Function OpenPLAgain() As PL
         Ribbon.PLButton.PerformClick()
         Return Application.OpenForms.OfType(Of PL)().Single()
