@@ -6,9 +6,9 @@ Partial Public Class PL
         Try
             Dim bb As New GLXS
             ' The combo index follows the chosen scope.
-            If FW1.Checked = True Then bb.CB_数值_合并文件名.SelectedIndex = 0
-            If FW2.Checked = True Then bb.CB_数值_合并文件名.SelectedIndex = 1
-            If FW3.Checked = True Then bb.CB_数值_合并文件名.SelectedIndex = 2
+            If FW1.Checked = True Then bb.FW.SelectedIndex = 0
+            If FW2.Checked = True Then bb.FW.SelectedIndex = 1
+            If FW3.Checked = True Then bb.FW.SelectedIndex = 2
             bb.Tag = sender.Tag
             bb.chk_PLnotClosing.Checked = chk_PLnotClosing.Checked
             Me.Hide()

@@ -1,4 +1,0 @@
-Partial Class PL
-    Inherits System.Windows.Forms.Form
-
-End Class
