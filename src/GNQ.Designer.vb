@@ -112,6 +112,10 @@ Partial Class GNQ
         ' buttons of issue 8
         '
         ' buttons of issue 9
+        Me.JMJMButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.JMJMButton)
+        Me.JMJMButton.Label = "JMJM"
+        Me.JMJMButton.Name = "JMJMButton"
         '
         ' buttons of issue 10
         '
@@ -174,6 +178,7 @@ Partial Class GNQ
     ' buttons of issue 8
 
     ' buttons of issue 9
+    Friend WithEvents JMJMButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 10
 

@@ -17,6 +17,9 @@ Public Class GNQ
     ' buttons of issue 8
 
     ' buttons of issue 9
+    Private Sub JMJMButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles JMJMButton.Click
+        Call New JMJM().Show()
+    End Sub
 
     ' buttons of issue 10
 

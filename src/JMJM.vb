@@ -44,4 +44,27 @@ Public Class JMJM
         frm.Show()
     End Sub
 
+    ''' <summary>Protects the active sheet with Text1's password (while Check1 is ticked) and the actions ticked as allowed.</summary>
+    Private Sub CUSMancan()
+        Try
+            ExcelApp.ActiveSheet.Protect(Password:=If(Check1.Checked, Text1.Text, ""), DrawingObjects:=Not BJDX.Checked, Contents:=True, Scenarios:=Not BJFA.Checked,
+                AllowFormattingCells:=DYG.Checked, AllowFormattingColumns:=LGS.Checked, AllowFormattingRows:=HGS.Checked, AllowInsertingColumns:=CRL.Checked,
+                AllowInsertingRows:=CRH.Checked, AllowInsertingHyperlinks:=CRCLJ.Checked, AllowDeletingColumns:=SCL.Checked, AllowDeletingRows:=SCH.Checked,
+                AllowSorting:=PX.Checked, AllowFiltering:=ZDSX.Checked, AllowUsingPivotTables:=SJTSB.Checked)
+            Me.Close()
+        Catch ex As Exception
+            HandleError()
+        End Try
+    End Sub
+
+    ''' <summary>Takes the protection off the active sheet with Text1's password.</summary>
+    Private Sub JMqx()
+        Try
+            ExcelApp.ActiveSheet.Unprotect(If(Check1.Checked, Text1.Text, ""))
+            Me.Close()
+        Catch ex As Exception
+            HandleError()
+        End Try
+    End Sub
+
 End Class

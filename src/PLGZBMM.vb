@@ -42,11 +42,30 @@ Partial Public Class PLGZBMM
     ''' The flag is cleared after the call on purpose: anything that checks FormOpen during that
     ''' call still sees the dialog as open.
     ''' </summary>
-    Private Sub Cancels_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cancels_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancels.Click
         hg1Jd5eyvd40pXUPRuSU(Me, GetFormIcon(Me))
         FormOpen = False
     End Sub
-    Private Sub PLGZBMM_FormClosing(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PLGZBMM_FormClosing(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosing
         jFQg1teyPDpajgCv4OOO(Me)
+    End Sub
+
+    ''' <summary>Cancels: the dialog closes with its icon.</summary>
+    Private Sub hg1Jd5eyvd40pXUPRuSU(ByVal f As Form, ByVal ico As Icon)
+        f.Icon = ico
+        CloseForm(f)
+    End Sub
+
+    ''' <summary>On closing the dialog no longer counts as open.</summary>
+    Private Sub jFQg1teyPDpajgCv4OOO(ByVal f As Form)
+        FormOpen = False
+    End Sub
+
+    Private Sub GZB_SH_NameText_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GZB_SH_NameText.TextChanged
+        If GZB_SH_NameText.Text <> "" Then GZBoption3.Checked = True
+    End Sub
+
+    Private Sub GZBszxmm_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GZBszxmm.CheckedChanged
+        GZBnewMM.Enabled = GZBszxmm.Checked
     End Sub
 End Class
