@@ -116,6 +116,10 @@ Partial Class GNQ
         Me.GZBgroup.Items.Add(Me.JMJMButton)
         Me.JMJMButton.Label = "JMJM"
         Me.JMJMButton.Name = "JMJMButton"
+        Me.WJHB1Button = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.WJHB1Button)
+        Me.WJHB1Button.Label = "WJHB1"
+        Me.WJHB1Button.Name = "WJHB1Button"
         '
         ' buttons of issue 10
         '
@@ -179,6 +183,7 @@ Partial Class GNQ
 
     ' buttons of issue 9
     Friend WithEvents JMJMButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents WJHB1Button As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 10
 

@@ -20,6 +20,12 @@ Public Class GNQ
     Private Sub JMJMButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles JMJMButton.Click
         Call New JMJM().Show()
     End Sub
+    Private Sub WJHB1Button_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles WJHB1Button.Click
+        SelectFiles(False, False, False, "", "")
+        If TypeOf FileNames Is Boolean Then Exit Sub
+        WJHB1.Xxx.T16 = FileNames
+        Call New WJHB1().ShowDialog()
+    End Sub
 
     ' buttons of issue 10
 

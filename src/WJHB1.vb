@@ -94,4 +94,17 @@ Public Class WJHB1
         Catch ex As Exception
         End Try
     End Sub
+
+    ''' <summary>The file list that the caller hands over (paths from index 1 on) and gets back in the new order; Nothing after Cancel.</summary>
+    Friend Class Xxx
+        Friend Shared T16() As String
+
+        Friend Shared Function PathText(ByVal f As String) As String
+            Return IO.Path.GetDirectoryName(f)
+        End Function
+
+        Friend Shared Function T14(ByVal f As String) As String
+            Return IO.Path.GetFileName(f)
+        End Function
+    End Class
 End Class
