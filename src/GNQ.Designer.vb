@@ -120,6 +120,10 @@ Partial Class GNQ
         Me.WJgroup.Items.Add(Me.WJHB1Button)
         Me.WJHB1Button.Label = "WJHB1"
         Me.WJHB1Button.Name = "WJHB1Button"
+        Me.WJMLButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.WJMLButton)
+        Me.WJMLButton.Label = "WJML"
+        Me.WJMLButton.Name = "WJMLButton"
         '
         ' buttons of issue 10
         '
@@ -184,6 +188,7 @@ Partial Class GNQ
     ' buttons of issue 9
     Friend WithEvents JMJMButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents WJHB1Button As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents WJMLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 10
 

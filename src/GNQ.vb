@@ -26,6 +26,9 @@ Public Class GNQ
         WJHB1.Xxx.T16 = FileNames
         Call New WJHB1().ShowDialog()
     End Sub
+    Private Sub WJMLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles WJMLButton.Click
+        Call New WJML().Show()
+    End Sub
 
     ' buttons of issue 10
 

@@ -74,8 +74,8 @@ Partial Public Class WJML
             tmpStr = fi.FullName
             ' The date text is year年month月day日 followed directly by HH:mm, with month and day
             ' zero-padded.
-            str_file = Year(fi.CreationTime).ToString & "年" & Format(Month(fi.CreationTime), "00") & "月" & Format(Day(fi.CreationTime), "00") & "日" & Format(fi.CreationTime, "HH:mm")
-            str_time = Year(fi.LastWriteTime).ToString & "年" & Format(Month(fi.LastWriteTime), "00") & "月" & Format(Day(fi.LastWriteTime), "00") & "日" & Format(fi.LastWriteTime, "HH:mm")
+            str_file = Year(fi.CreationTime).ToString & "年" & Format(Month(fi.CreationTime), "00") & "月" & Format(DateAndTime.Day(fi.CreationTime), "00") & "日" & Format(fi.CreationTime, "HH:mm")
+            str_time = Year(fi.LastWriteTime).ToString & "年" & Format(Month(fi.LastWriteTime), "00") & "月" & Format(DateAndTime.Day(fi.LastWriteTime), "00") & "日" & Format(fi.LastWriteTime, "HH:mm")
             If Microsoft.VisualBasic.Right(tmpStr, 1) <> "\" Then tmpStr = tmpStr & "\"
             str_root = tmpStr
             If Microsoft.VisualBasic.Left(tmpStr, Len(str_path)) = str_path Then
@@ -102,8 +102,8 @@ Partial Public Class WJML
                     str_root = Microsoft.VisualBasic.Right(tmpStr, Len(tmpStr) - Len(str_path))
                 End If
                 f = My.Computer.FileSystem.GetFileInfo(tmpStr)
-                str_file = Year(f.CreationTime).ToString & "年" & Format(Month(f.CreationTime), "00") & "月" & Format(Day(f.CreationTime), "00") & "日" & Format(f.CreationTime, "HH:mm")
-                str_time = Year(f.LastWriteTime).ToString & "年" & Format(Month(f.LastWriteTime), "00") & "月" & Format(Day(f.LastWriteTime), "00") & "日" & Format(f.LastWriteTime, "HH:mm")
+                str_file = Year(f.CreationTime).ToString & "年" & Format(Month(f.CreationTime), "00") & "月" & Format(DateAndTime.Day(f.CreationTime), "00") & "日" & Format(f.CreationTime, "HH:mm")
+                str_time = Year(f.LastWriteTime).ToString & "年" & Format(Month(f.LastWriteTime), "00") & "月" & Format(DateAndTime.Day(f.LastWriteTime), "00") & "日" & Format(f.LastWriteTime, "HH:mm")
                 PrintLine(1, "    <a href=""" & str_root & """ TITLE=""" & str_root & """>" & str_size & " " & str_file & " " & str_time & "</a><br>")
             End If
         Next tmpStr
@@ -200,6 +200,46 @@ Partial Public Class WJML
         Next tmpStr
         ' This only drops the local reference. The shared Excel application is left running.
         xlsapps = Nothing
+    End Sub
+
+    ''' <summary>Picks the folder to list.</summary>
+    Private Sub Command3_Click(sender As Object, e As EventArgs)
+        Dim ml As String = GetFolder("", Text1.Text)
+        If ml <> "" Then Text1.Text = ml
+    End Sub
+
+    ''' <summary>Lists the folder and all its subfolders into the active sheet, one row each, from row 1.</summary>
+    Private Sub Command5_Click(sender As Object, e As EventArgs)
+        X = 0
+        ReDim fs(0)
+        CreatMLxls(Text1.Text)
+        MLs(Text1.Text)
+        For i As Integer = 1 To UBound(fs)
+            CreatMLxls(fs(i))
+        Next
+    End Sub
+
+    ''' <summary>Writes the HTML list of the folder into the folder.</summary>
+    Private Sub Command1_Click(sender As Object, e As EventArgs)
+        写目录(Text1.Text)
+    End Sub
+
+    ''' <summary>Writes the HTML list into the folder and into each of its subfolders.</summary>
+    Private Sub Command4_Click(sender As Object, e As EventArgs)
+        ReDim fs(0)
+        写目录(Text1.Text)
+        MLs(Text1.Text)
+        For i As Integer = 1 To UBound(fs)
+            写目录(fs(i))
+        Next
+    End Sub
+
+    Private Sub 写目录(ByVal ml As String)
+        FileOpen(1, IO.Path.Combine(ml, "目录.htm"), OpenMode.Output)
+        PrintLine(1, "<html><body>")
+        CreatML(ml)
+        PrintLine(1, "</body></html>")
+        FileClose(1)
     End Sub
 
     Private Sub Command2_Click(sender As Object, e As EventArgs) Handles Command2.Click
