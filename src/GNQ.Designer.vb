@@ -124,6 +124,10 @@ Partial Class GNQ
         Me.WJgroup.Items.Add(Me.WJMLButton)
         Me.WJMLButton.Label = "WJML"
         Me.WJMLButton.Name = "WJMLButton"
+        Me.PLZHWJBBButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.PLZHWJBBButton)
+        Me.PLZHWJBBButton.Label = "按要求批量新建文件夹（非递归）"
+        Me.PLZHWJBBButton.Name = "PLZHWJBBButton"
         '
         ' buttons of issue 10
         '
@@ -189,6 +193,7 @@ Partial Class GNQ
     Friend WithEvents JMJMButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents WJHB1Button As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents WJMLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents PLZHWJBBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 10
 

@@ -29,6 +29,9 @@ Public Class GNQ
     Private Sub WJMLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles WJMLButton.Click
         Call New WJML().Show()
     End Sub
+    Private Sub PLZHWJBBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLZHWJBBButton.Click
+        Call New PLZHWJBB().Show()
+    End Sub
 
     ' buttons of issue 10
 

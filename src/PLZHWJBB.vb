@@ -4,11 +4,39 @@ Public Class PLZHWJBB
     ''' visited folder.
     ''' </summary>
     Dim strArray() As String = Nothing
+    Dim blnStop As Boolean
 
     Public Sub New()
         InitializeComponent()
         AddHandler Me.Load, AddressOf PLZHWJBB_Load
         AddHandler Command2.Click, AddressOf Command2_Click
+    End Sub
+
+    Private Sub PLZHWJBB_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Icon = GetFormIcon(Me)
+    End Sub
+
+    ''' <summary>
+    ''' Moves the workbook files that TransFiles finds in a chosen folder into one folder: a new folder
+    ''' inside it (RadioButton1 with NewML, named when asked) or the chosen folder itself.
+    ''' </summary>
+    Private Sub Command2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            Dim ml As String = GetFolder(Label1.Text)
+            If ml = "" Then Exit Sub
+            Dim mb As String = ml
+            If RadioButton1.Checked AndAlso NewML.Checked Then
+                mb = IO.Path.Combine(ml, InputBox(NewML.Text))
+                IO.Directory.CreateDirectory(mb)
+            End If
+            strArray = Nothing
+            If TransFiles(ml) Is Nothing Then Exit Sub
+            For Each f As String In strArray
+                If IO.Path.GetDirectoryName(f) <> mb Then IO.File.Move(f, IO.Path.Combine(mb, IO.Path.GetFileName(f)))
+            Next
+        Catch ex As Exception
+            HandleError()
+        End Try
     End Sub
 
     Private Sub Command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command1.Click
@@ -36,7 +64,7 @@ Public Class PLZHWJBB
             If fil.Extension.ToUpper Like "*XL*" Or fil.Extension.ToUpper Like "*ET*" Or fil.Extension.ToUpper Like "*XL*" Then
                 IsHave = True
             End If
-            If modCaption.blnStop = True Then
+            If blnStop = True Then
                 ' With blnStop set, files with no extension are also collected.
                 If fil.Extension.ToUpper Like "" Then
                     IsHave = True
