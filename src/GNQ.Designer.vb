@@ -128,6 +128,10 @@ Partial Class GNQ
         Me.WJgroup.Items.Add(Me.PLZHWJBBButton)
         Me.PLZHWJBBButton.Label = "按要求批量新建文件夹（非递归）"
         Me.PLZHWJBBButton.Name = "PLZHWJBBButton"
+        Me.PLXGWJMButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.PLXGWJMButton)
+        Me.PLXGWJMButton.Label = "PLXGWJM"
+        Me.PLXGWJMButton.Name = "PLXGWJMButton"
         '
         ' buttons of issue 10
         '
@@ -194,6 +198,7 @@ Partial Class GNQ
     Friend WithEvents WJHB1Button As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents WJMLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents PLZHWJBBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents PLXGWJMButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 10
 

@@ -32,6 +32,9 @@ Public Class GNQ
     Private Sub PLZHWJBBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLZHWJBBButton.Click
         Call New PLZHWJBB().Show()
     End Sub
+    Private Sub PLXGWJMButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLXGWJMButton.Click
+        Call New PLXGWJM().Show()
+    End Sub
 
     ' buttons of issue 10
 

@@ -8,7 +8,7 @@ Partial Public Class PLXGWJM
     Sub New()
         MyBase.New()
         emAIqUJfwKl = True
-        WtoIrSpOdQo()
+        InitializeComponent()
     End Sub
 
     <DebuggerNonUserCode()>

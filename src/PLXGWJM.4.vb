@@ -26,11 +26,11 @@ Partial Public Class PLXGWJM
                 End If
             Next
         End If
-        If cNoBH.Checked Then
-            gjc = tNoBH.Text
+        If Cbbh.Checked Then
+            gjc = tBBH.Text
             If gjc = "" Then
                 MsgBox("", MsgBoxStyle.Information, "")
-                tNoBH.Focus()
+                tBBH.Focus()
                 Exit Sub
             End If
             For i = hm.Count - 1 To 0 Step -1
@@ -41,7 +41,7 @@ Partial Public Class PLXGWJM
         End If
         If cKZMs.Checked Then
             gjc = tKZMs.Text
-            gjc = gjc.Replace("", "")
+            gjc = gjc.Replace("，", ",")
             gjc = gjc.ToUpper
             ' The list is matched by whole entries only. Contains needs an entry exactly equal to
             ' the extension.
@@ -54,7 +54,7 @@ Partial Public Class PLXGWJM
             For i = hm.Count - 1 To 0 Step -1
                 ' Both this value and the list are uppercased, so "xls" typed in the box matches
                 ' "XLS".
-                kzm = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.L4oT3JY4GSN(hm(i), False).ToUpper
+                kzm = Me.KZM(hm(i)).ToUpper
                 If Not kzms.Contains(kzm) Then
                     hm.RemoveAt(i)
                 End If
@@ -62,7 +62,7 @@ Partial Public Class PLXGWJM
         End If
         If cNoKZMs.Checked Then
             gjc = tNoKZMs.Text
-            gjc = gjc.Replace("", "")
+            gjc = gjc.Replace("，", ",")
             gjc = gjc.ToUpper
             Dim noKzms() As String = gjc.Split(New Char() {","c})
             If gjc = "" Then
@@ -71,7 +71,7 @@ Partial Public Class PLXGWJM
                 Exit Sub
             End If
             For i = hm.Count - 1 To 0 Step -1
-                kzm = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.L4oT3JY4GSN(hm(i), False).ToUpper
+                kzm = Me.KZM(hm(i)).ToUpper
                 If noKzms.Contains(kzm) Then
                     hm.RemoveAt(i)
                 End If
@@ -83,7 +83,7 @@ Partial Public Class PLXGWJM
         Dim i As Integer
         名称合法 = True
         For i = 1 To Len(mc)
-            If InStr("", Mid(mc, i, 1), CompareMethod.Binary) > 0 Then
+            If InStr("\/:*?""<>|", Mid(mc, i, 1), CompareMethod.Binary) > 0 Then
                 名称合法 = False
                 Exit Function
             End If
@@ -94,7 +94,7 @@ Partial Public Class PLXGWJM
     ''' Typing ticks ChangeKZM only when neither of the pair is ticked, so an earlier choice of
     ''' CheckBox1 is kept. Clearing the text unticks both.
     ''' </summary>
-    Private Sub tKZM_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tKZM_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tKZM.TextChanged
         If tKZM.Text = "" Then
             ChangeKZM.Checked = False
             CheckBox1.Checked = False
@@ -110,7 +110,7 @@ Partial Public Class PLXGWJM
     ''' <summary>
     ''' The tick follows whether the box has text. An empty box always unticks the option.
     ''' </summary>
-    Private Sub tBH_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tBH_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tBH.TextChanged
         If sender.Text <> "" Then
             Cbh.Checked = True
         Else
@@ -118,11 +118,11 @@ Partial Public Class PLXGWJM
         End If
     End Sub
 
-    Private Sub tNoBH_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tNoBH_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tBBH.TextChanged
         If sender.Text <> "" Then
-            cNoBH.Checked = True
+            Cbbh.Checked = True
         Else
-            cNoBH.Checked = False
+            Cbbh.Checked = False
         End If
     End Sub
 
@@ -151,8 +151,8 @@ Partial Public Class PLXGWJM
     ''' <summary>
     ''' Same rule as tKZM, for the Check2 and CheckBox2 pair.
     ''' </summary>
-    Private Sub Text2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        If Text2.Text = "" Then
+    Private Sub Text2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles EXT.TextChanged
+        If EXT.Text = "" Then
             Check2.Checked = False
             CheckBox2.Checked = False
         Else
@@ -168,25 +168,25 @@ Partial Public Class PLXGWJM
     ''' ChangeKZM and CheckBox1 exclude each other. Unticking the partner raises its handler, which
     ''' does nothing when unchecked, so the two never loop.
     ''' </summary>
-    Private Sub ChangeKZM_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ChangeKZM_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChangeKZM.CheckedChanged
         If ChangeKZM.Checked Then
             CheckBox1.Checked = False
         End If
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
         If CheckBox1.Checked Then
             ChangeKZM.Checked = False
         End If
     End Sub
 
-    Private Sub Check2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Check2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Check2.CheckedChanged
         If Check2.Checked Then
             CheckBox2.Checked = False
         End If
     End Sub
 
-    Private Sub CheckBox2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
         If CheckBox2.Checked Then
             Check2.Checked = False
         End If
