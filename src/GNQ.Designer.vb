@@ -146,6 +146,14 @@ Partial Class GNQ
         ' buttons of issue 15
         '
         ' buttons of issue 16
+        Me.MBButton = Me.Factory.CreateRibbonButton
+        Me.CSgroup.Items.Add(Me.MBButton)
+        Me.MBButton.Label = "MB"
+        Me.MBButton.Name = "MBButton"
+        Me.MLButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.MLButton)
+        Me.MLButton.Label = "压缩.xls"
+        Me.MLButton.Name = "MLButton"
         '
         ' buttons of issue 17
         '
@@ -213,6 +221,8 @@ Partial Class GNQ
     ' buttons of issue 15
 
     ' buttons of issue 16
+    Friend WithEvents MBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents MLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 17
 

@@ -49,6 +49,12 @@ Public Class GNQ
     ' buttons of issue 15
 
     ' buttons of issue 16
+    Private Sub MBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles MBButton.Click
+        Call New MB().Show()
+    End Sub
+    Private Sub MLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles MLButton.Click
+        Call New ML().Show()
+    End Sub
 
     ' buttons of issue 17
 

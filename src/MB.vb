@@ -7,6 +7,17 @@ Partial Public Class MB
         AddHandler Command2.Click, AddressOf Command2_Click
     End Sub
 
+    ''' <summary>
+    ''' Opens the chosen example as a new workbook. No code in the add-in builds any of the ten examples (nothing
+    ''' stands behind 批量生成Word文档 … 固定资产累计折旧核对), so the new workbook holds only a sheet named after the choice.
+    ''' </summary>
+    Private Sub Command2_Click(sender As Object, e As EventArgs)
+        Dim choice = Frame1.Controls.OfType(Of RadioButton)().First(Function(r) r.Checked)
+        ExcelApp.Workbooks.Add()
+        ExcelApp.ActiveSheet.Name = choice.Name
+        Me.Close()
+    End Sub
+
     Private Sub Command1_Click(sender As Object, e As EventArgs) Handles Command1.Click
         Me.Close()
     End Sub

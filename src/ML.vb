@@ -48,6 +48,41 @@ End Sub
         Option3.Checked = True
     End Sub
 
+    Private Sub Button1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        Command3_Click(eventSender, eventArgs)
+    End Sub
+
+    Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        Me.Close()
+    End Sub
+
+    Private Sub Check1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        Frame2.Enabled = Not Check1.Checked
+    End Sub
+
+    ''' <summary>
+    ''' Puts a sheet "目录" before the active workbook's sheets (replacing an earlier one) that lists every other
+    ''' sheet's name, each a link to its A1.
+    ''' </summary>
+    Private Sub 编制目录()
+        Dim wb As Excel.Workbook = ExcelApp.ActiveWorkbook
+        Dim ws As Excel.Worksheet
+        ExcelApp.DisplayAlerts = False
+        For Each ws In wb.Worksheets
+            If ws.Name = "目录" Then ws.Delete() : Exit For
+        Next
+        ExcelApp.DisplayAlerts = True
+        Dim ml As Excel.Worksheet = wb.Worksheets.Add(Before:=wb.Worksheets(1))
+        ml.Name = "目录"
+        Dim i As Integer = 0
+        For Each ws In wb.Worksheets
+            If ws IsNot ml Then
+                i += 1
+                ml.Hyperlinks.Add(ml.Cells(i, 1), "", "'" & ws.Name & "'!A1", , ws.Name)
+            End If
+        Next
+    End Sub
+
     Private Sub Button2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button2.Click
         Me.Tag = ""
         ShowHelp(Me)
