@@ -154,6 +154,10 @@ Partial Class GNQ
         Me.GZBgroup.Items.Add(Me.MLButton)
         Me.MLButton.Label = "压缩.xls"
         Me.MLButton.Name = "MLButton"
+        Me.GSZCZButton = Me.Factory.CreateRibbonButton
+        Me.DXgroup.Items.Add(Me.GSZCZButton)
+        Me.GSZCZButton.Label = "创建工程/新建台账/表头筛选"
+        Me.GSZCZButton.Name = "GSZCZButton"
         '
         ' buttons of issue 17
         '
@@ -223,6 +227,7 @@ Partial Class GNQ
     ' buttons of issue 16
     Friend WithEvents MBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents MLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents GSZCZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 17
 

@@ -55,6 +55,9 @@ Public Class GNQ
     Private Sub MLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles MLButton.Click
         Call New ML().Show()
     End Sub
+    Private Sub GSZCZButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles GSZCZButton.Click
+        Call New GSZCZ().Show()
+    End Sub
 
     ' buttons of issue 17
 

@@ -18,7 +18,7 @@ Public Class GSZCZ
         tp = TypeName(v)
 
         Try
-            If tp = "" Then
+            If tp = "Error" Then
                 ' Listed codes are replaced; any other value passes through unchanged via Case
                 ' Else.
                 Select Case v
@@ -47,6 +47,6 @@ Public Class GSZCZ
     End Function
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        CommonModule.FormButtonClick(Me)
+        CloseForm(Me)
     End Sub
 End Class
