@@ -158,6 +158,10 @@ Partial Class GNQ
         Me.DXgroup.Items.Add(Me.GSZCZButton)
         Me.GSZCZButton.Label = "创建工程/新建台账/表头筛选"
         Me.GSZCZButton.Name = "GSZCZButton"
+        Me.WDJFButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.WDJFButton)
+        Me.WDJFButton.Label = "仅删除未使用此项目"
+        Me.WDJFButton.Name = "WDJFButton"
         '
         ' buttons of issue 17
         '
@@ -228,6 +232,7 @@ Partial Class GNQ
     Friend WithEvents MBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents MLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents GSZCZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents WDJFButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 17
 

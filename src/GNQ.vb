@@ -58,6 +58,9 @@ Public Class GNQ
     Private Sub GSZCZButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles GSZCZButton.Click
         Call New GSZCZ().Show()
     End Sub
+    Private Sub WDJFButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles WDJFButton.Click
+        Call New WDJF().Show()
+    End Sub
 
     ' buttons of issue 17
 

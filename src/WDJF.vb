@@ -303,9 +303,9 @@ Public Class WDJF
                 Exit Sub
             End If
             FILENAME = FD.SelectedItems.Item(1)
-            WriteSetting("WDJFPath", 我的函数.GetFolder(FD.SelectedItems.Item(1)))
+            WriteSetting("WDJFPath", IO.Path.GetDirectoryName(FD.SelectedItems.Item(1)))
             FD = Nothing
-            If MsgBox("确定要处理文件" & ChrW(8220) & 我的函数.GetFileName(FILENAME) & ChrW(8221) & "吗？", vbYesNo + vbQuestion, "提示") <> vbYes Then
+            If MsgBox("确定要处理文件" & ChrW(8220) & IO.Path.GetFileName(FILENAME) & ChrW(8221) & "吗？", vbYesNo + vbQuestion, "提示") <> vbYes Then
                 Exit Sub
             End If
             ' The workbook is opened as a zip archive, with entry names read in the system ANSI
@@ -315,7 +315,7 @@ Public Class WDJF
             Zip.Save()
             Zip.Dispose()
             Me.Close()
-            MsgBox("文件" & ChrW(8220) & 我的函数.GetFileName(FILENAME) & ChrW(8221) & "处理完成。", vbInformation, "提示")
+            MsgBox("文件" & ChrW(8220) & IO.Path.GetFileName(FILENAME) & ChrW(8221) & "处理完成。", vbInformation, "提示")
         End If
 
     End Sub
