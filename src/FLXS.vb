@@ -1,18 +1,18 @@
 Partial Class FLXS
     Inherits System.Windows.Forms.Form
 
-    Private Sub FLXS_Load(sender As Object, e As EventArgs)
+    Private Sub FLXS_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         InitFormStyle(Me)
     End Sub
 
-    Private Sub GroupBox1_Enter(sender As Object, e As EventArgs)
+    Private Sub GroupBox1_Enter(sender As Object, e As EventArgs) Handles GroupBox1.Enter
     End Sub
 
-    Private Sub FLXS_Deactivate(sender As Object, e As EventArgs)
-        ResetForm(Me)
+    Private Sub FLXS_Deactivate(sender As Object, e As EventArgs) Handles MyBase.Deactivate
+        SetTopMost(Me, False)
     End Sub
 
-    Private Sub JS_Click(sender As Object, e As EventArgs)
+    Private Sub JS_Click(sender As Object, e As EventArgs) Handles JS.Click
         Dim rate, periods As Object
         Dim factor As Double
         Try

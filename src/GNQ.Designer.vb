@@ -118,6 +118,10 @@ Partial Class GNQ
         ' buttons of issue 11
         '
         ' buttons of issue 12
+        Me.FLXSButton = Me.Factory.CreateRibbonButton
+        Me.CSgroup.Items.Add(Me.FLXSButton)
+        Me.FLXSButton.Label = "复利系数"
+        Me.FLXSButton.Name = "FLXSButton"
         '
         ' buttons of issue 13
         '
@@ -180,6 +184,7 @@ Partial Class GNQ
     ' buttons of issue 11
 
     ' buttons of issue 12
+    Friend WithEvents FLXSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 13
 

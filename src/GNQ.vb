@@ -23,6 +23,9 @@ Public Class GNQ
     ' buttons of issue 11
 
     ' buttons of issue 12
+    Private Sub FLXSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FLXSButton.Click
+        Call New FLXS().Show()
+    End Sub
 
     ' buttons of issue 13
 

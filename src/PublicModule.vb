@@ -55,6 +55,11 @@ Public Module PublicModule
         CType(f, Form).Close()
     End Sub
 
+    ''' <summary>Keeps a dialog above Excel, or lets it drop back (so a message or another window shows over it).</summary>
+    Public Sub SetTopMost(ByVal f As Form, ByVal onTop As Boolean)
+        f.TopMost = onTop
+    End Sub
+
     Public Sub ShowTip(ByVal text As String)
         MsgBox(text, MsgBoxStyle.Information, "提示")
     End Sub
