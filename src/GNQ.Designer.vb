@@ -122,6 +122,14 @@ Partial Class GNQ
         Me.CSgroup.Items.Add(Me.FLXSButton)
         Me.FLXSButton.Label = "复利系数"
         Me.FLXSButton.Name = "FLXSButton"
+        Me.SJZHButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.SJZHButton)
+        Me.SJZHButton.Label = "数据转换selecti"
+        Me.SJZHButton.Name = "SJZHButton"
+        Me.SSWRButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.SSWRButton)
+        Me.SSWRButton.Label = "数组转置"
+        Me.SSWRButton.Name = "SSWRButton"
         '
         ' buttons of issue 13
         '
@@ -185,6 +193,8 @@ Partial Class GNQ
 
     ' buttons of issue 12
     Friend WithEvents FLXSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents SJZHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents SSWRButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 13
 

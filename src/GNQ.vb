@@ -26,6 +26,12 @@ Public Class GNQ
     Private Sub FLXSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FLXSButton.Click
         Call New FLXS().Show()
     End Sub
+    Private Sub SJZHButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles SJZHButton.Click
+        Call New SJZH().Show()
+    End Sub
+    Private Sub SSWRButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles SSWRButton.Click
+        Call New SSWR().Show()
+    End Sub
 
     ' buttons of issue 13
 

@@ -104,6 +104,11 @@ Public Module PublicModule
         Return used.Column + used.Columns.Count - 1
     End Function
 
+    ''' <summary>Whether a cell value is one of Excel's error values (#N/A, #DIV/0! …).</summary>
+    Public Function 是错误值(ByVal v As Object) As Boolean
+        Return ExcelApp.WorksheetFunction.IsError(v)
+    End Function
+
     Public Function IsEmptyValue(ByVal v As Object) As Boolean
         Return v Is Nothing OrElse TypeOf v Is DBNull OrElse (TypeOf v Is String AndAlso CStr(v) = "")
     End Function

@@ -137,7 +137,7 @@ Public Class SJZH
                     ' For Each walks a range row by row, so a cell's right neighbour is visited
                     ' after it; ZH relies on this to skip cells it already wrote.
                     For Each ET In RSave
-                        Call ZH(ET, Is9999, StrXSW, "")
+                        Call ZH(ET, IsRightSave, StrXSW, "")
                     Next
                 End If
             End If
@@ -156,7 +156,7 @@ Public Class SJZH
                 If RSave IsNot Nothing Then
                     BackupRange(RSave, 0)
                     For Each ET In RSave
-                        Call ZH(ET, Is9999, StrXSW, "")
+                        Call ZH(ET, IsRightSave, StrXSW, "")
                     Next
                 End If
             End If
@@ -180,7 +180,7 @@ Public Class SJZH
 
                     If RSave IsNot Nothing Then
                         For Each ET In RSave
-                            Call ZH(ET, Is9999, StrXSW, CSName)
+                            Call ZH(ET, IsRightSave, StrXSW, CSName)
                         Next
                     End If
                 Next
@@ -264,6 +264,12 @@ x300007:
             HandleError()
         End Try
     End Sub
+
+    ''' <summary>Right-aligns the cells a run writes; the range itself is handed back (Nothing stays Nothing).</summary>
+    Private Function 右对齐(ByVal rng As Excel.Range) As Excel.Range
+        If rng IsNot Nothing Then rng.HorizontalAlignment = Excel.XlHAlign.xlHAlignRight
+        Return rng
+    End Function
 
     Private Sub XG_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles XG.CheckedChanged
         If YesORNot Then Exit Sub

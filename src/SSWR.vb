@@ -58,7 +58,7 @@ Public Class SSWR
                 值 = 单元格.Value
                 公式 = CStr(单元格.Formula)
                 ' Text, blank and error cells are left unchanged.
-                If IsNumeric(值) AndAlso Not 公用.公用函数.是错误值(值) Then
+                If IsNumeric(值) AndAlso Not 是错误值(值) Then
                     目标 = 单元格
                     If 右侧输出 Then
                         目标 = 单元格.Offset(0, 1)
@@ -71,11 +71,11 @@ Public Class SSWR
                         已用地址.Add(目标地址)
                     End If
 
-                    If 取舍方式 = "FS3" OrElse Strings.Left(公式, 1) <> "" Then
+                    If 取舍方式 = "FS3" OrElse Strings.Left(公式, 1) <> "=" Then
                         目标.Formula = 取舍(CDec(值))
                     End If
 
-                    If 取舍方式 <> "FS3" AndAlso Strings.Left(公式, 1) = "" Then
+                    If 取舍方式 <> "FS3" AndAlso Strings.Left(公式, 1) = "=" Then
                         公式 = Strings.Right(公式, Len(公式) - 1)
                         Select Case 位数方式
                             Case "FW1"
@@ -176,7 +176,15 @@ Public Class SSWR
     End Function
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        公用.公用函数.选择数据(Me)
+        选择数据(Me)
+    End Sub
+
+    ''' <summary>Lets the user pick the cells to work on (the dialog steps aside meanwhile) and selects them.</summary>
+    Private Sub 选择数据(ByVal f As Form)
+        f.Hide()
+        Dim picked = ExcelApp.InputBox("选择数据", Type:=8)
+        If TypeOf picked Is Excel.Range Then CType(picked, Excel.Range).Select()
+        f.Show()
     End Sub
 
     ''' <summary>
