@@ -130,6 +130,10 @@ Partial Class GNQ
         Me.SJgroup.Items.Add(Me.SSWRButton)
         Me.SSWRButton.Label = "数组转置"
         Me.SSWRButton.Name = "SSWRButton"
+        Me.QNYCXJButton = Me.Factory.CreateRibbonButton
+        Me.CSgroup.Items.Add(Me.QNYCXJButton)
+        Me.QNYCXJButton.Label = ""
+        Me.QNYCXJButton.Name = "QNYCXJButton"
         '
         ' buttons of issue 13
         '
@@ -195,6 +199,7 @@ Partial Class GNQ
     Friend WithEvents FLXSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents SJZHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents SSWRButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents QNYCXJButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 13
 

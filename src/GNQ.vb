@@ -32,6 +32,9 @@ Public Class GNQ
     Private Sub SSWRButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles SSWRButton.Click
         Call New SSWR().Show()
     End Sub
+    Private Sub QNYCXJButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles QNYCXJButton.Click
+        Call New QNYCXJ().Show()
+    End Sub
 
     ' buttons of issue 13
 

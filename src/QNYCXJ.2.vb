@@ -4,7 +4,7 @@ Imports Microsoft.Office.Interop.Excel
 Partial Public Class QNYCXJ
     Inherits System.Windows.Forms.Form
 
-    Private Sub LinkLabelTemplate_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabelTemplate_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         Try
             ' Workbooks.Add makes the new workbook active, so ActiveSheet on the next line is its
             ' first sheet. This call must stay before that line.
@@ -151,5 +151,15 @@ Partial Public Class QNYCXJ
         Catch ex As Exception
             RestoreExcelState()
         End Try
+    End Sub
+
+    ''' <summary>Hides the window's scroll bars while its panes are set, and shows them again.</summary>
+    Private Sub Windows_滚动行列(ByVal w As Excel.Window, ByVal 显示 As Boolean)
+        w.DisplayHorizontalScrollBar = 显示
+        w.DisplayVerticalScrollBar = 显示
+    End Sub
+
+    Private Sub Windows_冻结窗格(ByVal w As Excel.Window, ByVal 冻结 As Integer)
+        w.FreezePanes = 冻结 <> 0
     End Sub
 End Class
