@@ -129,7 +129,7 @@ Partial Public Class QNYCXJ
 
                 ' Centring and wrapping cover every cell, including the merged areas created just
                 ' above.
-                .Cells.HorizontalAlignment = XlConstants.xlCenter
+                .Cells.HorizontalAlignment = Excel.XlConstants.xlCenter
                 .Cells.WrapText = True
                 ' This overrides the sheet-wide height of 30 set above. If the two were swapped,
                 ' the 30 would overwrite the 50.
