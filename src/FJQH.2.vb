@@ -18,7 +18,7 @@ Partial Public Class FJQH
         Me.Close()
     End Sub
     ''选择拆分项还是合并项
-    Private Sub FYDW_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub FYDW_CheckedChanged(sender As Object, e As EventArgs) Handles R12.CheckedChanged, R13.CheckedChanged
         ' GroupBox2 is usable only while neither R12 nor R13 is checked. Unchecking both enables
         ' it again, so this must run whenever either choice changes.
         If R12.Checked = True Or R13.Checked = True Then GroupBox2.Enabled = False Else GroupBox2.Enabled = True

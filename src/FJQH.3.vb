@@ -27,36 +27,36 @@ Partial Public Class FJQH
         sm = ""
         ' Switch gives Nothing when no case matches, so i becomes 0.
         If Len(S) = 1 Then
-            i = Switch(S = "零", 1, S = "拾", 2, S = "佰", 3, S = "仟", 4, S = "萬", 5, S = "拾萬", 6, S = "佰萬", 7, S = "仟萬", 8, S = "亿", 9, S = "十", 10)
+            i = Interaction.Switch(S = "零", 1, S = "拾", 2, S = "佰", 3, S = "仟", 4, S = "萬", 5, S = "拾萬", 6, S = "佰萬", 7, S = "仟萬", 8, S = "亿", 9, S = "十", 10)
         End If
         ' A leading 十 adds 10 to the mapped value.
         If Len(S) = 2 AndAlso Mid(S, 1, 1) = "十" Then
             sm = Mid(S, 2, 1)
-            i = Switch(sm = "零", 1, sm = "拾", 2, sm = "佰", 3, sm = "仟", 4, sm = "萬", 5, sm = "拾萬", 6, sm = "佰萬", 7, sm = "仟萬", 8, sm = "亿", 9)
+            i = Interaction.Switch(sm = "零", 1, sm = "拾", 2, sm = "佰", 3, sm = "仟", 4, sm = "萬", 5, sm = "拾萬", 6, sm = "佰萬", 7, sm = "仟萬", 8, sm = "亿", 9)
             i = i + 10
         End If
         ' A trailing 十 multiplies the mapped value by ten.
         If Len(S) = 2 AndAlso Mid(S, 2, 1) = "十" Then
             sm = Mid(S, 1, 1)
-            i = Switch(sm = "零", 1, sm = "拾", 2, sm = "佰", 3, sm = "仟", 4, sm = "萬", 5, sm = "拾萬", 6, sm = "佰萬", 7, sm = "仟萬", 8, sm = "亿", 9)
+            i = Interaction.Switch(sm = "零", 1, sm = "拾", 2, sm = "佰", 3, sm = "仟", 4, sm = "萬", 5, sm = "拾萬", 6, sm = "佰萬", 7, sm = "仟萬", 8, sm = "亿", 9)
             i = i * 10
         End If
         If Len(S) = 2 AndAlso InStr("拾", Mid(S, 1, 1)) > 0 AndAlso InStr("拾", Mid(S, 2, 1)) > 0 Then
             sm = Mid(S, 1, 1)
-            i = Switch(sm = "零", 1, sm = "拾", 2, sm = "佰", 3, sm = "仟", 4, sm = "萬", 5, sm = "拾萬", 6, sm = "佰萬", 7, sm = "仟萬", 8, sm = "亿", 9)
+            i = Interaction.Switch(sm = "零", 1, sm = "拾", 2, sm = "佰", 3, sm = "仟", 4, sm = "萬", 5, sm = "拾萬", 6, sm = "佰萬", 7, sm = "仟萬", 8, sm = "亿", 9)
             i = i * 10
             sm = Mid(S, 2, 1)
-            ii = Switch(sm = "零", 1, sm = "拾", 2, sm = "佰", 3, sm = "仟", 4, sm = "萬", 5, sm = "拾萬", 6, sm = "佰萬", 7, sm = "仟萬", 8, sm = "亿", 9)
+            ii = Interaction.Switch(sm = "零", 1, sm = "拾", 2, sm = "佰", 3, sm = "仟", 4, sm = "萬", 5, sm = "拾萬", 6, sm = "佰萬", 7, sm = "仟萬", 8, sm = "亿", 9)
             i = i + ii
         End If
         ' This is the first symbol times ten plus the third. If the first maps to 3 and the third
         ' to 4, the result is 34.
         If Len(S) = 3 AndAlso InStr(S, "十") = 2 Then
             sm = Mid(S, 1, 1)
-            i = Switch(sm = "零", 1, sm = "拾", 2, sm = "佰", 3, sm = "仟", 4, sm = "萬", 5, sm = "拾萬", 6, sm = "佰萬", 7, sm = "仟萬", 8, sm = "亿", 9)
+            i = Interaction.Switch(sm = "零", 1, sm = "拾", 2, sm = "佰", 3, sm = "仟", 4, sm = "萬", 5, sm = "拾萬", 6, sm = "佰萬", 7, sm = "仟萬", 8, sm = "亿", 9)
             i = i * 10
             sm = Mid(S, 3, 1)
-            ii = Switch(sm = "零", 1, sm = "拾", 2, sm = "佰", 3, sm = "仟", 4, sm = "萬", 5, sm = "拾萬", 6, sm = "佰萬", 7, sm = "仟萬", 8, sm = "亿", 9)
+            ii = Interaction.Switch(sm = "零", 1, sm = "拾", 2, sm = "佰", 3, sm = "仟", 4, sm = "萬", 5, sm = "拾萬", 6, sm = "佰萬", 7, sm = "仟萬", 8, sm = "亿", 9)
             i = i + ii
         End If
         Return i
@@ -79,7 +79,7 @@ Partial Public Class FJQH
         ' Upper-casing lets lowercase input match the table's keys.
         S = UCase(S)
         If InStr("", S) > 0 Then
-            S = Switch(S = "", "", S = "", "", S = "", "", S = "", "", S = "", "", S = "", "", S = "", "", S = "", "", S = "", "", S = "", "", S = "", "", S = "", "")
+            S = Interaction.Switch(S = "", "", S = "", "", S = "", "", S = "", "", S = "", "", S = "", "", S = "", "", S = "", "", S = "", "", S = "", "", S = "", "", S = "", "")
         End If
         dic("") = 1
         dic("") = 5

@@ -3,7 +3,7 @@ Imports Microsoft.Office.Interop
 Partial Public Class FJQH
     Inherits System.Windows.Forms.Form
 
-    Private Sub InsertTotals_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub InsertTotals_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         Dim rng As Excel.Range
         Dim foundCell, colCount, i, rowCount, endRow As Integer
         Dim subRows() As Integer
@@ -15,7 +15,7 @@ Partial Public Class FJQH
             Dim answer As Int32
             Dim userApp As Excel.Application = ExcelApp
             Dim mysheet As Excel.Worksheet = userApp.ActiveSheet
-            If TypeName(userApp.Selection) <> "" Then Exit Sub
+            If TypeName(userApp.Selection) <> "Range" Then Exit Sub
             rng = userApp.Intersect(userApp.Selection, mysheet.UsedRange)
             If rng Is Nothing Then Exit Sub
             totalRow = 0
@@ -84,7 +84,7 @@ Partial Public Class FJQH
                 Exit Sub
             End If
             fillColor = CheckBox1.Checked
-            AnyArr.MsgShowSE(rng, 0)
+            BackupRange(rng, 0)
             For i = 1 To UBound(subRows)
                 ' The first marker's position fixes the layout for all blocks. With a marker
                 ' in row 1, each marker sums the rows below it. Otherwise each marker sums the
@@ -102,7 +102,7 @@ Partial Public Class FJQH
                     End If
                     ' The address is relative so that copying the cell across the row shifts
                     ' the reference into each column.
-                    rng.Cells(subRows(i), 2).Formula = "" & userApp.Range(rng.Cells(subRows(i) + 1, 2), rng.Cells(endRow, 2)).Address(False, False, Excel.XlReferenceStyle.xlA1) & ""
+                    rng.Cells(subRows(i), 2).Formula = "=SUM(" & userApp.Range(rng.Cells(subRows(i) + 1, 2), rng.Cells(endRow, 2)).Address(False, False, Excel.XlReferenceStyle.xlA1) & ")"
                     If colCount > 2 Then
                         rng.Cells(subRows(i), 2).Copy(userApp.Range(rng.Cells(subRows(i), 2), rng.Cells(subRows(i), colCount)))
                     End If
@@ -117,7 +117,7 @@ Partial Public Class FJQH
                         ' 9, the sums cover rows 1 to 3 and rows 5 to 8.
                         endRow = subRows(i - 1) + 1
                     End If
-                    rng.Cells(subRows(i), 2).Formula = "" & userApp.Range(rng.Cells(endRow, 2), rng.Cells(subRows(i) - 1, 2)).Address(False, False, Excel.XlReferenceStyle.xlA1) & ""
+                    rng.Cells(subRows(i), 2).Formula = "=SUM(" & userApp.Range(rng.Cells(endRow, 2), rng.Cells(subRows(i) - 1, 2)).Address(False, False, Excel.XlReferenceStyle.xlA1) & ")"
                     If colCount > 2 Then
                         rng.Cells(subRows(i), 2).Copy(userApp.Range(rng.Cells(subRows(i), 2), rng.Cells(subRows(i), colCount)))
                     End If
@@ -127,14 +127,14 @@ Partial Public Class FJQH
                 End If
                 If totalRow > 0 Then
                     ' The subtotal cells are collected only when a total row exists.
-                    totalList = totalList & rng.Cells(subRows(i), 2).Address(False, False) & ""
+                    totalList = totalList & rng.Cells(subRows(i), 2).Address(False, False) & ","
                 End If
             Next
 
             If totalList <> "" Then
                 ' Drops the separator appended after the last address.
                 totalList = Strings.Left(totalList, Len(totalList) - 1)
-                rng.Cells(totalRow, 2).Formula = "" & totalList & ""
+                rng.Cells(totalRow, 2).Formula = "=SUM(" & totalList & ")"
                 If colCount > 2 Then
                     rng.Cells(totalRow, 2).Copy(userApp.Range(rng.Cells(totalRow, 2), rng.Cells(totalRow, colCount)))
                 End If
@@ -151,23 +151,34 @@ Partial Public Class FJQH
         End Try
     End Sub
 
-    Private Sub ShowTabData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShowTabData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Call ListBoxData("", TabControl1.SelectedTab.Text)
     End Sub
 
-    Private Sub FrmShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ThisAddIn.BFrmShow(Me)
+    Private Sub FrmShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FY_Help.Click
+        ShowHelp(Me)
     End Sub
 
     Private Sub ExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FY_EXIT.Click
         CloseForm(Me)
     End Sub
 
-    Private Sub Ts1_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs)
+    Private Sub Ts1_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles Ts1.Scroll
         Me.T1.Text = sender.Value
     End Sub
 
     Private Sub Ts2_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles Ts2.Scroll
         T2.Text = sender.Value
+    End Sub
+
+    ''' <summary>Shows a piece of text about the dialog under the given title.</summary>
+    Private Sub ListBoxData(ByVal 内容 As String, ByVal 标题 As String)
+        MsgBox(内容, MsgBoxStyle.Information, 标题)
+    End Sub
+
+    ''' <summary>Selects the row that the base-row number names, so the user sees where it falls.</summary>
+    Private Sub FY_JZH_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles FY_JZH.ValueChanged
+        If ExcelApp.Workbooks.Count = 0 Then Exit Sub
+        CType(ExcelApp.ActiveSheet, Excel.Worksheet).Rows(CInt(FY_JZH.Value)).Select()
     End Sub
 End Class

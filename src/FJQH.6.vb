@@ -13,7 +13,31 @@ Partial Class FJQH
         Vsh1tWrRkKYBIUipRqW9(zDxsiKreSPJhvPeGhUVu(Me), Not 工作表存在个数)
     End Sub
 
-    Private Sub FJQH_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private GnYY46F9RV As Boolean
+
+    ' Obfuscated shims of SetControlsEnabled, in the style of PLDYword.2.vb: an Enabled setter and the
+    ' controls it reached (which ones is lost; the buttons beside the tab control are taken).
+    Friend Shared Sub Vsh1tWrRkKYBIUipRqW9(a As Object, b As Boolean)
+        DirectCast(a, Control).Enabled = b
+    End Sub
+
+    Friend Shared Sub BjHdNZrNf11usI31JWUf(a As Object, b As Boolean)
+        DirectCast(a, Control).Enabled = b
+    End Sub
+
+    Friend Shared Function mFroYGreHSNVd7G3ipGl(a As Object) As Object
+        Return DirectCast(a, FJQH).Button5
+    End Function
+
+    Friend Shared Function mvh7ARrNpoSVxrxNwuPe(a As Object) As Object
+        Return DirectCast(a, FJQH).Button6
+    End Function
+
+    Friend Shared Function zDxsiKreSPJhvPeGhUVu(a As Object) As Object
+        Return DirectCast(a, FJQH).FY_EXIT
+    End Function
+
+    Private Sub FJQH_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' The flag is set on every close, whatever the close reason. Nothing in this class sets it
         ' back to False.
         GnYY46F9RV = True

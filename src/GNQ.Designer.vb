@@ -134,6 +134,10 @@ Partial Class GNQ
         Me.CSgroup.Items.Add(Me.QNYCXJButton)
         Me.QNYCXJButton.Label = ""
         Me.QNYCXJButton.Name = "QNYCXJButton"
+        Me.FJQHButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.FJQHButton)
+        Me.FJQHButton.Label = "分级求和"
+        Me.FJQHButton.Name = "FJQHButton"
         '
         ' buttons of issue 13
         '
@@ -200,6 +204,7 @@ Partial Class GNQ
     Friend WithEvents SJZHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents SSWRButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents QNYCXJButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents FJQHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 13
 

@@ -35,6 +35,9 @@ Public Class GNQ
     Private Sub QNYCXJButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles QNYCXJButton.Click
         Call New QNYCXJ().Show()
     End Sub
+    Private Sub FJQHButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FJQHButton.Click
+        Call New FJQH().Show()
+    End Sub
 
     ' buttons of issue 13
 
