@@ -138,6 +138,10 @@ Partial Class GNQ
         Me.SJgroup.Items.Add(Me.FJQHButton)
         Me.FJQHButton.Label = "分级求和"
         Me.FJQHButton.Name = "FJQHButton"
+        Me.GSJSButton = Me.Factory.CreateRibbonButton
+        Me.CSgroup.Items.Add(Me.GSJSButton)
+        Me.GSJSButton.Label = "个税计算"
+        Me.GSJSButton.Name = "GSJSButton"
         '
         ' buttons of issue 13
         '
@@ -205,6 +209,7 @@ Partial Class GNQ
     Friend WithEvents SSWRButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents QNYCXJButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents FJQHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents GSJSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 13
 

@@ -38,6 +38,9 @@ Public Class GNQ
     Private Sub FJQHButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FJQHButton.Click
         Call New FJQH().Show()
     End Sub
+    Private Sub GSJSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles GSJSButton.Click
+        Call New GSJS().Show()
+    End Sub
 
     ' buttons of issue 13
 

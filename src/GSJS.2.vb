@@ -1,33 +1,33 @@
 Partial Public Class GSJS
     Inherits System.Windows.Forms.Form
 
-    Private Sub CloseForm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CloseForm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseForm.Click
         Me.Close()
     End Sub
 
 
-    Private Sub Text3_KeyDown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Text3_KeyDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Text3.KeyDown
         Try
             ' Without an open workbook there is no active cell to read, so the handler returns
             ' before touching ActiveCell.
             If Globals.ThisAddIn.Application.Workbooks.Count = 0 Then Exit Sub
-            If rngIsErrValue(Globals.ThisAddIn.Application.ActiveCell.Value) Then
+            If Not 是错误值(Globals.ThisAddIn.Application.ActiveCell.Value) Then
                 Text3.Text = F_B(Globals.ThisAddIn.Application.ActiveCell.Value)
                 ' The click handler is called directly so the result refreshes as soon as the cell
                 ' value is copied in.
-                Text3_click(sender, e)
+                Button1_Click(sender, e)
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
     End Sub
 
-    Private Sub Text1_KeyDown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Text1_KeyDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Text1.KeyDown
         Try
             If Globals.ThisAddIn.Application.Workbooks.Count = 0 Then Exit Sub
-            If rngIsErrValue(Globals.ThisAddIn.Application.ActiveCell.Value) Then
+            If Not 是错误值(Globals.ThisAddIn.Application.ActiveCell.Value) Then
                 Text1.Text = F_B(Globals.ThisAddIn.Application.ActiveCell.Value)
-                Text1_click(sender, e)
+                Button1_Click(sender, e)
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -76,7 +76,7 @@ Partial Public Class GSJS
         ' The dialog recalculates only after something has been entered, so switching modes on an
         ' empty dialog computes nothing.
         If LastInput <> "" Then
-            Text3_click(Me, New System.EventArgs)
+            Button1_Click(Me, New System.EventArgs)
         End If
     End Sub
 
@@ -119,8 +119,15 @@ Partial Public Class GSJS
         End If
 
         If LastInput <> "" Then
-            Text3_click(Me, New System.EventArgs)
+            CalculateTax(Me, New System.EventArgs)
         End If
     End Sub
 
+    ''' <summary>The last value entered; while it is empty, a layout switch does not recalculate.</summary>
+    Private LastInput As String = ""
+
+    ''' <summary>The text an input box takes for a cell value.</summary>
+    Private Function F_B(ByVal v As Object) As String
+        Return CStr(v)
+    End Function
 End Class

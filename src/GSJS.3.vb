@@ -1,7 +1,7 @@
 Partial Public Class GSJS
     Inherits System.Windows.Forms.Form
 
-    Private Sub CalculateTax(sender As System.Object, e As System.EventArgs)
+    Private Sub CalculateTax(sender As System.Object, e As System.EventArgs) Handles NewButton1.Click
         Try
             Dim R As Decimal, PP As Decimal, WR As Decimal, BK As Decimal, Y As Decimal
             Dim XX1 As Decimal, YY1 As Decimal, ML As Decimal

@@ -10,10 +10,10 @@ Imports System.Data.SqlClient
 Partial Public Class GSJS
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' With an empty UserName, ZCTIP is shown and no calculation runs.
-        If UserName = "" Then
-            ToTM()
+        If RegCode = "" Then
+            SetTopMost(Me, False)
             Dim A零2零34 As New ZCTIP
             A零2零34.ShowDialog()
             Exit Sub
@@ -127,7 +127,7 @@ Partial Public Class GSJS
             End If
         Catch ex As Exception
             TopMost = False
-            Call PPtl()
+            Call HandleError()
             TopMost = True
         End Try
     End Sub

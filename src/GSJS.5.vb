@@ -28,20 +28,20 @@ Partial Public Class GSJS
             End If
 
             With Globals.ThisAddIn.Application
-                If TypeName(.Selection) <> "=RC[-1]" Then Exit Sub
+                If TypeName(.Selection) <> "Range" Then Exit Sub
                 HH = GetSelection(Nothing)
                 Me.Hide()
                 i = MsgBox("是否进行单项计算！", vbQuestion + vbYesNo, "提示")
                 Me.Show()
                 ' 7 is vbNo, so declining leaves the sheet untouched, before any backup is taken.
                 If i = 7 Then Exit Sub
-                ReStart()
+                SetTopMost(Me, False)
                 ' The backup covers the whole used range before any cell is written. Finish runs
                 ' only after the loop; on an exception the Excel state is restored instead.
                 BackupRange(CType(.ActiveSheet, Worksheet).UsedRange, 0)
 
                 For Each rrr In HH
-                    If InStr("", TypeName(rrr.Value), CompareMethod.Binary) > 0 Then
+                    If InStr("String Double", TypeName(rrr.Value), CompareMethod.Binary) > 0 Then
                         If YF = 1 Then
                             ' A result of zero or less writes nothing, so the cell to the right
                             ' keeps its old value. Example: 10000 with a threshold of 3500 gives

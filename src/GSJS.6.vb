@@ -2,15 +2,15 @@ Imports Microsoft.Office.Interop
 Partial Public Class GSJS
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         Try
-            If qbb_lx = "" Then
-                Call ResetForm(Me)
+            If RegCode = "" Then
+                Call SetTopMost(Me, False)
                 Dim f As New ZCTIP
                 f.ShowDialog()
                 Exit Sub
             End If
-            If qbb_lx = "" Then Exit Sub
+            If RegCode = "" Then Exit Sub
             Dim lx, si As Int32
             Dim p, x, y, s, r, sek, mxsek As Decimal
             Dim rng As Excel.Range
@@ -23,12 +23,12 @@ Partial Public Class GSJS
             If Option1.Checked Then lx = 1
             If Option2.Checked Then lx = 2
             If Option3.Checked = True Then lx = 3
-            With Xl
+            With ExcelApp
                 If TypeName(.Selection) <> GetResourceText(2048) Then Exit Sub
                 rng = GetSelection(Nothing)
-                Call BeginDialog(Me)
+                Call SetTopMost(Me, False)
                 si = MsgBox(GetText(421204), vbQuestion + vbYesNo, GetText(760))
-                Call EndDialog(Me)
+                Call SetTopMost(Me, True)
                 If si = vbNo Then Exit Sub
                 Me.Close()
                 Call BackupRange(CType(.ActiveSheet, Excel.Worksheet).UsedRange, 0)
@@ -98,37 +98,37 @@ Partial Public Class GSJS
                     End If
                 Next
             End With
-            Call LogOperation(GetResourceText(421432)) : MsgBox(GetText(421452), 0 + 64, GetText(760))
+            Call SaveUndo(GetResourceText(421432)) : MsgBox(GetText(421452), 0 + 64, GetText(760))
         Catch ex As Exception
-            SetTopMost(Me, False) : ShowErrorMessage() : SetTopMost(Me, True)
+            SetTopMost(Me, False) : HandleError() : SetTopMost(Me, True)
         End Try
     End Sub
 
-    Private Sub JS_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
-        Call RefreshOptions(Me)
+    Private Sub JS_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles JS.Enter
+        Call TZ()
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Me.Close()
     End Sub
 
-    Private Sub Option3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Call RefreshOptions(Me)
+    Private Sub Option3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Option3.Click
+        Call TZ()
     End Sub
 
-    Private Sub GroupBox1_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GroupBox1_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupBox1.Enter
 
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Call ResetForm(Me)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Call SetTopMost(Me, False)
     End Sub
 
-    Private Sub Option1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Call RefreshOptions(Me)
+    Private Sub Option1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Option1.Click
+        Call TZ()
     End Sub
 
-    Private Sub Button4_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub Button4_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Button4.LinkClicked
         MsgBox(GetText(421468), 0 + 64, GetResourceText(760))
     End Sub
 End Class

@@ -1,7 +1,7 @@
 Partial Public Class GSJS
     Inherits System.Windows.Forms.Form
 
-    Private Sub CalBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CalBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalBtn.Click
         Dim NJSvalue As Integer
         Dim Lesstax, Srate, Sdaduce, Valuetax As Decimal
         Dim Salary, SBDK, Maxvalue As Decimal
@@ -10,7 +10,7 @@ Partial Public Class GSJS
 
         ' SelectedIndex is zero-based, so the multiplier runs from 1; with nothing selected it
         ' is 0 and no deduction is subtracted.
-        NJSvalue = NJS.SelectedIndex + 1
+        NJSvalue = comYF.SelectedIndex + 1
 
         If RegCode = "" Then
             ' The form closes before the registration prompt opens, and Exit Sub stops any

@@ -8,7 +8,7 @@ Partial Public Class GSJS
 
     Inherits System.Windows.Forms.Form
 
-    Private Sub TXBJS_GX_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TXBJS_GX_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TXBJS_GX.Click
 
         Try
             If RegCode = "" Then
@@ -59,11 +59,11 @@ Partial Public Class GSJS
 
                     tcq = MsgBox(得到文字("422068") & pc & 得到文字("422130"), MsgBoxStyle.Question + MsgBoxStyle.YesNo, 得到文字("760"))
 
-                    Toptmost(Me)
+                    SetTopMost(Me, True)
                     ' 7 is the No answer, which leaves the sheet unchanged.
                     If tcq = 7 Then Exit Sub
                     Me.Close()
-                    Kuojizhanshidaima(CType(p.ActiveSheet, Excel.Worksheet).UsedRange, 0)
+                    BackupRange(CType(p.ActiveSheet, Excel.Worksheet).UsedRange, 0)
 
                     For Each CEL As Excel.Range In sl
                         ' Only cells whose text occurs in the looked-up string are processed; the
@@ -164,13 +164,13 @@ Partial Public Class GSJS
         Catch ex As Exception
             TopMost = False
             MsgBox(ex.ToString)
-            SUBON(Me, True)
+            SetTopMost(Me, True)
         End Try
 
 
     End Sub
 
-    Private Sub TXBJS_SJ1_GX_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TXBJS_SJ1_GX_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TXBJS_SJ1_GX.Click
         If RegCode = "" Then
             Me.Close()
             Dim v As New ZCTIP
@@ -186,7 +186,7 @@ Partial Public Class GSJS
                     Dim bRR As Decimal
                     Dim bbe, k, p, aa As Decimal
 
-                    bRR = Val(TextBox1.Text)
+                    bRR = Val(QNtext1.Text)
 
                     ' The bracket is chosen on one twelfth of the bonus, but the rate applies to
                     ' the whole bonus. E.g. 60000 gives 5000, so 10%: 60000 × 10% − 210 = 5790.
@@ -228,7 +228,7 @@ Partial Public Class GSJS
                 Catch ex As Exception
                     TopMost = False
                     MsgBox(ex.ToString)
-                    SUBON(Me, True)
+                    SetTopMost(Me, True)
 
                 End Try
 

@@ -5,15 +5,15 @@ Partial Public Class GSJS
 
     Private B5LTT1hMHCC As Boolean
 
-    Private Sub BTN32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BTN32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN32.Click
         Dim Selects As Excel.Range, RRR As Excel.Range, Rates As Decimal, YDKS As Decimal, Calculate As Decimal, UseInput As Decimal, MonthAverage As Decimal
 
         Try
-            If RegisterCode = "" Then
+            If RegCode = "" Then
                 Me.Close()
                 Call New ZCTIP().Show()
                 Exit Sub
-            ElseIf RegisterCode = "" Then
+            ElseIf RegCode = "" Then
                 Exit Sub
             End If
 
@@ -31,8 +31,8 @@ Partial Public Class GSJS
             If Answer = vbNo Then
                 Exit Sub
             End If
-            Call GSxk(Me)
-            CheckUsedRange(CType(Ws.ActiveSheet, Excel.Worksheet).UsedRange, 0)
+            Call SetTopMost(Me, False)
+            BackupRange(CType(Ws.ActiveSheet, Excel.Worksheet).UsedRange, 0)
             For Each RRR In Selects
                 If InStr(对话框无模式代码块.GQ地址, CStr(RRR.Value)) > 0 Then
                     ' A value that passes the InStr check but is not numeric makes CDec throw. The
@@ -78,72 +78,72 @@ Partial Public Class GSJS
                 End If
             Next RRR
             Ws = Nothing
-            Call 删除0_错误值_空行与列("$A$1")
+            Call SaveUndo("$A$1")
             MsgBox(计算结算, vbInformation, 友情提示)
 
         Catch ex As Exception
-            Call UnProtectSheet(Me, False)
+            Call SetTopMost(Me, False)
             MsgBox(ex.Message)
-            Call UnProtectSheet(Me, True)
+            Call SetTopMost(Me, True)
         End Try
     End Sub
 
-    Private Sub GSJS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GSJS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 
-    Private Sub LinkLabel5_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel5_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
         MsgBox("由于个税收入在不同的年份、地区都有不同的政策，所以请在税务申报时仔细核对计算结果。", vbInformation, 友情提示)
     End Sub
 
-    Private Sub TextBox1_MouseClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox1_MouseClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.MouseClick
         Try
             If ExcelApp.Workbooks.Count = 0 Then Exit Sub
             ' If the active cell is not numeric, the box keeps its text and nothing is
             ' recalculated.
             If IsNumeric(ExcelApp.ActiveCell.Value) Then
                 CType(sender, TextBox).Text = CStr(ExcelApp.ActiveCell.Value)
-                Call StarClick(sender, e)
+                Call CalculateTax(sender, e)
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
     End Sub
 
-    Private Sub GSJS_MouseClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GSJS_MouseClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.MouseClick
         Call ShowToPic(Me)
     End Sub
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         Me.Close()
     End Sub
 
-    Private Sub TextBox1_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox1_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.LostFocus
         Try
             If ExcelApp.Workbooks.Count = 0 Then Exit Sub
             If IsNumeric(ExcelApp.ActiveCell.Value) Then
                 CType(sender, TextBox).Text = CStr(ExcelApp.ActiveCell.Value)
-                Call SendClick(sender, e)
+                Call CalculateTax(sender, e)
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
     End Sub
 
-    Private Sub GSJS_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GSJS_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.TextChanged
         ' While B5LTT1hMHCC is True, text changes do not recalculate.
         If Not B5LTT1hMHCC Then
-            Call SendClick(Me, e)
+            Call CalculateTax(Me, e)
         End If
     End Sub
 
-    Private Sub GSJS_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub GSJS_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Enter) Then
-            Call SendClick(Me, e)
+            Call CalculateTax(Me, e)
         End If
     End Sub
 
-    Private Sub RadioButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.Click
         ' While B5LTT1hMHCC is True, switching modes leaves the layout unchanged.
         If B5LTT1hMHCC Then Exit Sub
         If Me.NOption1.Checked Then
@@ -172,38 +172,58 @@ Partial Public Class GSJS
             Call ChangeLabelStyle(Me.NewButton1, False)
             Me.NewText4.Width = 200
         End If
-        Call SendClick(Me, e)
+        Call CalculateTax(Me, e)
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Call GSxk(Me)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        Call SetTopMost(Me, False)
     End Sub
 
     Private Sub Button4_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         Call ShowToPic(Me)
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         If CheckRight(17) >= 0 Then
-            Call GSxk(Me)
+            Call SetTopMost(Me, False)
             Call New QNYCXJ().Show()
         Else
-            Dim HelpForm As New BZ With {.Tag = CallByName(sender, "", CallType.Get)}
+            Dim HelpForm As New BZ With {.Tag = CallByName(sender, "Tag", CallType.Get)}
             HelpForm.Show()
-            Call GSxk(Me)
+            Call SetTopMost(Me, False)
         End If
     End Sub
 
-    Private Sub TextBox2_MouseClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox2_MouseClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.MouseClick
         Try
             If ExcelApp.Workbooks.Count = 0 Then Exit Sub
             If IsNumeric(ExcelApp.ActiveCell.Value) Then
-                SalaryBox.Text = CStr(ExcelApp.ActiveCell.Value)
-                Call TaxClick(sender, e)
+                NText1.Text = CStr(ExcelApp.ActiveCell.Value)
+                Call CalBtn_Click(sender, e)
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
     End Sub
 
+    ''' <summary>Shows or hides a control of the layout that an option switches.</summary>
+    Private Sub ChangeLabelStyle(ByVal c As Control, ByVal shown As Boolean)
+        c.Visible = shown
+    End Sub
+
+    ''' <summary>Puts a picture of the dialog on the clipboard.</summary>
+    Private Sub ShowToPic(ByVal f As Form)
+        Using bmp As New Bitmap(f.Width, f.Height)
+            f.DrawToBitmap(bmp, New Rectangle(0, 0, f.Width, f.Height))
+            Clipboard.SetImage(bmp)
+        End Using
+    End Sub
+
+    ' Named texts of this piece; their words are not in the sources, so they stay blank as stripped texts do.
+    Private ReadOnly 友情提示 As String = ""
+    Private ReadOnly 计算结算 As String = ""
+
+    Private NotInheritable Class 对话框无模式代码块
+        Friend Shared ReadOnly GQ地址 As String = ""
+    End Class
 End Class
