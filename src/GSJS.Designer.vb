@@ -38,8 +38,8 @@ Partial Class GSJS
         Me.GroupBox8.Controls.AddRange(New Control() {Me.NLabel5, Me.NText4, Me.NLabel6, Me.NText5, Me.NLabel7, Me.NText7, Me.Label33, Me.NText6, Me.Label38, Me.NText2, Me.Label54, Me.NText8})
         Me.GroupBox10 = New GroupBox With {.Name = "GroupBox10", .Text = "计算选中单元格", .Location = New Point(6, 268), .Size = New Size(528, 56)}
         Me.TF列选择 = New RadioButton With {.Name = "TF列选择", .Text = "计算个税", .Location = New Point(12, 22), .AutoSize = True, .Checked = True}
-        Me.TF列选择2 = New RadioButton With {.Name = "TF列选择2", .Text = "税后反算", .Location = New Point(110, 22), .AutoSize = True}
-        Me.Label48 = New Label With {.Name = "Label48", .Text = "每月扣除", .Location = New Point(220, 25), .AutoSize = True}
+        Me.TF列选择2 = New RadioButton With {.Name = "TF列选择2", .Text = "税后反算", .Location = New Point(120, 22), .AutoSize = True}
+        Me.Label48 = New Label With {.Name = "Label48", .Text = "每月扣除", .Location = New Point(232, 25), .AutoSize = True}
         Me.TextBox2 = New TextBox With {.Name = "TextBox2", .Location = New Point(290, 22), .Width = 90}
         Me.TXBJS_GX = New Button With {.Name = "TXBJS_GX", .Text = "计算", .Location = New Point(440, 20), .Size = New Size(75, 25)}
         Me.GroupBox10.Controls.AddRange(New Control() {Me.TF列选择, Me.TF列选择2, Me.Label48, Me.TextBox2, Me.TXBJS_GX})
@@ -95,11 +95,11 @@ Partial Class GSJS
         Me.NewText4 = New TextBox With {.Name = "NewText4", .Location = New Point(230, 79), .Width = 110, .ReadOnly = True}
         Me.GroupBox3.Controls.AddRange(New Control() {Me.NewLabel6, Me.NewTextBox10, Me.NewLabel4, Me.NewText3, Me.NewTextBox11, Me.NewLabel5, Me.NewTextBox12, Me.NewText4})
         Me.Frame4 = New GroupBox With {.Name = "Frame4", .Text = "计算选中单元格", .Location = New Point(6, 268), .Size = New Size(528, 56)}
-        Me.RadioButton1 = New RadioButton With {.Name = "RadioButton1", .Text = "工资薪金", .Location = New Point(12, 22), .AutoSize = True, .Checked = True}
-        Me.RadioButton2 = New RadioButton With {.Name = "RadioButton2", .Text = "年终奖", .Location = New Point(95, 22), .AutoSize = True}
-        Me.RadioButton3 = New RadioButton With {.Name = "RadioButton3", .Text = "税后反算", .Location = New Point(170, 22), .AutoSize = True}
-        Me.Label28 = New Label With {.Name = "Label28", .Text = "起征点", .Location = New Point(270, 25), .AutoSize = True}
-        Me.TextBox1 = New TextBox With {.Name = "TextBox1", .Location = New Point(330, 22), .Width = 90}
+        Me.RadioButton1 = New RadioButton With {.Name = "RadioButton1", .Text = "工资薪金", .Location = New Point(12, 22), .Width = 85, .Checked = True}
+        Me.RadioButton2 = New RadioButton With {.Name = "RadioButton2", .Text = "年终奖", .Location = New Point(108, 22), .Width = 85}
+        Me.RadioButton3 = New RadioButton With {.Name = "RadioButton3", .Text = "税后反算", .Location = New Point(196, 22), .Width = 80}
+        Me.Label28 = New Label With {.Name = "Label28", .Text = "起征点", .Location = New Point(282, 25), .AutoSize = True}
+        Me.TextBox1 = New TextBox With {.Name = "TextBox1", .Location = New Point(335, 22), .Width = 90}
         Me.NewButton3 = New Button With {.Name = "NewButton3", .Text = "计算", .Location = New Point(440, 20), .Size = New Size(75, 25)}
         Me.Frame4.Controls.AddRange(New Control() {Me.RadioButton1, Me.RadioButton2, Me.RadioButton3, Me.Label28, Me.TextBox1, Me.NewButton3})
         Me.Button6 = New Button With {.Name = "Button6", .Text = "关闭", .Location = New Point(459, 330), .Size = New Size(75, 25)}
