@@ -41,7 +41,7 @@ Partial Public Class GSJS
                 BackupRange(CType(.ActiveSheet, Worksheet).UsedRange, 0)
 
                 For Each rrr In HH
-                    If InStr("String Double", TypeName(rrr.Value), CompareMethod.Binary) > 0 Then
+                    If InStr("Double", TypeName(rrr.Value), CompareMethod.Binary) > 0 Then
                         If YF = 1 Then
                             ' A result of zero or less writes nothing, so the cell to the right
                             ' keeps its old value. Example: 10000 with a threshold of 3500 gives

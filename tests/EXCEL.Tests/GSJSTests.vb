@@ -71,10 +71,11 @@ Public Class GSJSTests
         Dim ws = Cells(10000, 3000, "x")
         f.TabControl1.SelectedTab = f.TabPage2
         f.TextBox1.Text = "3500"
-        Using New Answering(Reply(DialogResult.Yes))
+        Using a As New Answering(Reply(DialogResult.Yes))
             f.NewButton3.PerformClick()
+            Assert.Equal("提示|计算完成！", a.Seen.Last())
         End Using
-        Assert.Equal({745.0, Nothing}, {ws.Range("B1").Value, ws.Range("B2").Value})
+        Assert.Equal({745.0, Nothing, Nothing}, {ws.Range("B1").Value, ws.Range("B2").Value, ws.Range("B3").Value})
     End Sub
 
     <Fact>
