@@ -112,6 +112,26 @@ Partial Class GNQ
         ' buttons of issue 8
         '
         ' buttons of issue 9
+        Me.JMJMButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.JMJMButton)
+        Me.JMJMButton.Label = "JMJM"
+        Me.JMJMButton.Name = "JMJMButton"
+        Me.WJHB1Button = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.WJHB1Button)
+        Me.WJHB1Button.Label = "WJHB1"
+        Me.WJHB1Button.Name = "WJHB1Button"
+        Me.WJMLButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.WJMLButton)
+        Me.WJMLButton.Label = "WJML"
+        Me.WJMLButton.Name = "WJMLButton"
+        Me.PLZHWJBBButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.PLZHWJBBButton)
+        Me.PLZHWJBBButton.Label = "按要求批量新建文件夹（非递归）"
+        Me.PLZHWJBBButton.Name = "PLZHWJBBButton"
+        Me.PLXGWJMButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.PLXGWJMButton)
+        Me.PLXGWJMButton.Label = "PLXGWJM"
+        Me.PLXGWJMButton.Name = "PLXGWJMButton"
         '
         ' buttons of issue 10
         '
@@ -198,6 +218,11 @@ Partial Class GNQ
     ' buttons of issue 8
 
     ' buttons of issue 9
+    Friend WithEvents JMJMButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents WJHB1Button As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents WJMLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents PLZHWJBBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents PLXGWJMButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 10
 

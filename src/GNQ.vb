@@ -17,6 +17,24 @@ Public Class GNQ
     ' buttons of issue 8
 
     ' buttons of issue 9
+    Private Sub JMJMButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles JMJMButton.Click
+        Call New JMJM().Show()
+    End Sub
+    Private Sub WJHB1Button_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles WJHB1Button.Click
+        SelectFiles(False, False, False, "", "")
+        If TypeOf FileNames Is Boolean Then Exit Sub
+        WJHB1.Xxx.T16 = FileNames
+        Call New WJHB1().ShowDialog()
+    End Sub
+    Private Sub WJMLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles WJMLButton.Click
+        Call New WJML().Show()
+    End Sub
+    Private Sub PLZHWJBBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLZHWJBBButton.Click
+        Call New PLZHWJBB().Show()
+    End Sub
+    Private Sub PLXGWJMButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLXGWJMButton.Click
+        Call New PLXGWJM().Show()
+    End Sub
 
     ' buttons of issue 10
 
