@@ -138,6 +138,30 @@ Partial Class GNQ
         ' buttons of issue 11
         '
         ' buttons of issue 12
+        Me.FLXSButton = Me.Factory.CreateRibbonButton
+        Me.CSgroup.Items.Add(Me.FLXSButton)
+        Me.FLXSButton.Label = "复利系数"
+        Me.FLXSButton.Name = "FLXSButton"
+        Me.SJZHButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.SJZHButton)
+        Me.SJZHButton.Label = "数据转换selecti"
+        Me.SJZHButton.Name = "SJZHButton"
+        Me.SSWRButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.SSWRButton)
+        Me.SSWRButton.Label = "数组转置"
+        Me.SSWRButton.Name = "SSWRButton"
+        Me.QNYCXJButton = Me.Factory.CreateRibbonButton
+        Me.CSgroup.Items.Add(Me.QNYCXJButton)
+        Me.QNYCXJButton.Label = ""
+        Me.QNYCXJButton.Name = "QNYCXJButton"
+        Me.FJQHButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.FJQHButton)
+        Me.FJQHButton.Label = "分级求和"
+        Me.FJQHButton.Name = "FJQHButton"
+        Me.GSJSButton = Me.Factory.CreateRibbonButton
+        Me.CSgroup.Items.Add(Me.GSJSButton)
+        Me.GSJSButton.Label = "个税计算"
+        Me.GSJSButton.Name = "GSJSButton"
         '
         ' buttons of issue 13
         '
@@ -221,6 +245,12 @@ Partial Class GNQ
     ' buttons of issue 11
 
     ' buttons of issue 12
+    Friend WithEvents FLXSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents SJZHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents SSWRButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents QNYCXJButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents FJQHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents GSJSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 13
 

@@ -41,6 +41,24 @@ Public Class GNQ
     ' buttons of issue 11
 
     ' buttons of issue 12
+    Private Sub FLXSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FLXSButton.Click
+        Call New FLXS().Show()
+    End Sub
+    Private Sub SJZHButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles SJZHButton.Click
+        Call New SJZH().Show()
+    End Sub
+    Private Sub SSWRButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles SSWRButton.Click
+        Call New SSWR().Show()
+    End Sub
+    Private Sub QNYCXJButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles QNYCXJButton.Click
+        Call New QNYCXJ().Show()
+    End Sub
+    Private Sub FJQHButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FJQHButton.Click
+        Call New FJQH().Show()
+    End Sub
+    Private Sub GSJSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles GSJSButton.Click
+        Call New GSJS().Show()
+    End Sub
 
     ' buttons of issue 13
 
