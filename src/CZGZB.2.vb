@@ -4,19 +4,16 @@ Imports System.Data.OleDb
 Partial Public Class CZGZB
     Inherits System.Windows.Forms.Form
 
-    Private hwpvwUcLOK As Object
-    Private qY4vkkHK7O As Boolean
-
-    Private Sub 删除工作表()
+    Private Sub 删除工作表() Handles Button3.Click
         ' Without a registration code, only the registration dialog is shown and nothing is
         ' deleted.
-        If RegisterCode = "" Then
+        If RegCode = "" Then
             Me.Hide()
             Dim ZCTIP_GetKeyWord As New ZCTIP
             ZCTIP_GetKeyWord.ShowDialog()
             Exit Sub
         End If
-        If RegisterCode = "" Then Exit Sub
+        If RegCode = "" Then Exit Sub
         Try
             If ExcelApp.Workbooks.Count = 0 Then
                 Exit Sub
@@ -28,15 +25,15 @@ Partial Public Class CZGZB
                 Exit Sub
             End If
 
-            Call GetPath(RadioFold.Checked, Button6.Text, True, "", "请选择文件夹路径")
+            Call SelectFiles(RadioFold.Checked, Czml.Checked, True, "", "请选择文件夹路径")
 
-            ' NowPath holds the Boolean False when the selection was cancelled.
-            If TypeName(NowPath) = "Boolean" AndAlso NowPath = False Then
+            ' FileNames holds the Boolean False when the selection was cancelled.
+            If TypeName(FileNames) = "Boolean" AndAlso FileNames = False Then
                 Me.Show()
                 Exit Sub
             End If
 
-            If NowPath Is Nothing OrElse UBound(NowPath) = 0 Then
+            If FileNames Is Nothing OrElse UBound(FileNames) = 0 Then
                 Call MsgBox("请先选择文件", vbInformation, "提示")
                 Me.Show()
                 Exit Sub
@@ -45,7 +42,7 @@ Partial Public Class CZGZB
             If MsgBox("确定要删除工作表“" & KeyWord & "”?", vbYesNo + vbQuestion) = vbYes Then
 
                 Dim App As Excel.Application = ExcelApp
-                Dim WorkbookList As List(Of String) = ExcelFileList()
+                Dim WorkbookList As List(Of String) = GetOpenWorkbookNames()
                 Dim File As String = ""
                 Dim Fname As String = ""
                 Dim WB As Excel.Workbook = Nothing
@@ -56,21 +53,21 @@ Partial Public Class CZGZB
                 App.ScreenUpdating = False
                 App.AskToUpdateLinks = False
 
-                Call ProgressBar_VBA(True)
+                Call EnableCtrl(True)
                 ProgressBar1.Value = 0
-                ProgressBar1.Maximum = UBound(NowPath)
+                ProgressBar1.Maximum = UBound(FileNames)
 
                 ' Files are read from index 1 up to UBound, so index 0 is never processed and the
                 ' progress maximum equals the file count.
-                For i As Integer = 1 To UBound(NowPath)
+                For i As Integer = 1 To UBound(FileNames)
 
-                    File = NowPath(i)
+                    File = FileNames(i)
                     ProgressBar1.Value += 1
                     Application.DoEvents()
 
-                    ' When qY4vkkHK7O is set, the run stops before the next file and Excel's
+                    ' When isClickCancel is set, the run stops before the next file and Excel's
                     ' display, alert and link settings are switched back on.
-                    If qY4vkkHK7O Then
+                    If isClickCancel Then
                         ExcelApp.ScreenUpdating = True
                         ExcelApp.DisplayAlerts = True
                         ExcelApp.AskToUpdateLinks = True
@@ -87,7 +84,7 @@ Partial Public Class CZGZB
                         Catch AsError As Exception
                             ' A failure whose message contains "密码" skips the file silently. Any
                             ' other failure goes to EndMyProgramm.
-                            If Not AsError.Message.Contains("密码") Then Call EndMyProgramm()
+                            If Not AsError.Message.Contains("密码") Then Call HandleError()
                             Continue For
                         End Try
                     End If
@@ -142,8 +139,8 @@ Partial Public Class CZGZB
                 App.DisplayAlerts = True
                 App.EnableEvents = True
 
-                Call ProgressBar_VBA(False)
-                NowPath = Nothing
+                Call EnableCtrl(False)
+                FileNames = Nothing
                 Me.Close()
 
                 If DeleteNumber = 0 Then
@@ -156,7 +153,7 @@ Partial Public Class CZGZB
 
             End If
         Catch AnError As Exception
-            ExcelApp.EnableEvents = True : Call DISPALY_VBA()
+            ExcelApp.EnableEvents = True : Call RestoreExcelState()
         End Try
     End Sub
 
@@ -164,8 +161,17 @@ Partial Public Class CZGZB
         Try : Return CType(Wb.Sheets(SheetName), Excel.Worksheet) : Catch AsError As Exception : Return Nothing : End Try
     End Function
 
-    Private Sub SaveCheckSetting(sender As Object, e As EventArgs)
-        If hwpvwUcLOK = False Then WriteSetting("CZGZB_chkWJM", CStr(chkWJM.Checked))
+    Private Function WhetherHaveKeyWordSheet(ByRef Wb As Excel.Workbook, SheetName As String) As Boolean
+        Return GetSheet(Wb, SheetName) IsNot Nothing
+    End Function
+
+    Private Shared Function GetExtensionName(Path As String, WithDot As Boolean) As String
+        Dim Ext As String = IO.Path.GetExtension(Path)
+        Return If(WithDot, Ext, Ext.TrimStart("."c))
+    End Function
+
+    Private Sub SaveCheckSetting(sender As Object, e As EventArgs) Handles chkWJM.CheckedChanged
+        If WO = False Then WriteSetting("CZGZB_chkWJM", CStr(chkWJM.Checked))
     End Sub
 
     Private Shared Function GetSheetNames(Path As String) As String()
@@ -220,21 +226,21 @@ Partial Public Class CZGZB
             End If
 
         Catch AnError As Exception
-            Call EndMyProgramm()
+            Call HandleError()
         End Try
     End Sub
 
-    Private Sub OpenKeyWordForm(sender As Object, e As EventArgs)
+    Private Sub OpenKeyWordForm(sender As Object, e As EventArgs) Handles Button1.Click
         Try
             Dim KeyWordForm As New CZGZB_GetKeyWord
             KeyWordForm.Instance(Me)
             KeyWordForm.ShowDialog()
         Catch AnError As Exception
-            Call DISPALY_VBA()
+            Call RestoreExcelState()
         End Try
     End Sub
 
-    Private Sub InsertListToCells(sender As Object, e As EventArgs)
+    Private Sub InsertListToCells(sender As Object, e As EventArgs) Handles Button7.Click
         Try
             If ListBox1.Items.Count = 0 Then
                 Call MsgBox("列表中没有内容，无法插入！", vbInformation, "提示")
@@ -258,11 +264,11 @@ Partial Public Class CZGZB
             End If
             Me.Show()
         Catch AnError As Exception
-            Call DISPALY_VBA()
+            Call RestoreExcelState()
         End Try
     End Sub
 
-    Private Sub RadioFold_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioFold_CheckedChanged(sender As Object, e As EventArgs) Handles RadioFold.CheckedChanged
         If RadioFold.Checked Then
             Czml.Visible = False
         Else

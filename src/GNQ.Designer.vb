@@ -186,6 +186,10 @@ Partial Class GNQ
         Me.GZBgroup.Items.Add(Me.WDJFButton)
         Me.WDJFButton.Label = "仅删除未使用此项目"
         Me.WDJFButton.Name = "WDJFButton"
+        Me.CZGZBButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.CZGZBButton)
+        Me.CZGZBButton.Label = "COMMAND SCRIPT-"
+        Me.CZGZBButton.Name = "CZGZBButton"
         '
         ' buttons of issue 17
         '
@@ -263,6 +267,7 @@ Partial Class GNQ
     Friend WithEvents MLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents GSZCZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents WDJFButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents CZGZBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 17
 

@@ -79,6 +79,9 @@ Public Class GNQ
     Private Sub WDJFButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles WDJFButton.Click
         Call New WDJF().Show()
     End Sub
+    Private Sub CZGZBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles CZGZBButton.Click
+        Call New CZGZB().Show()
+    End Sub
 
     ' buttons of issue 17
 
