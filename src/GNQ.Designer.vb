@@ -190,6 +190,10 @@ Partial Class GNQ
         Me.GZBgroup.Items.Add(Me.CZGZBButton)
         Me.CZGZBButton.Label = "COMMAND SCRIPT-"
         Me.CZGZBButton.Name = "CZGZBButton"
+        Me.GSZSButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.GSZSButton)
+        Me.GSZSButton.Label = "工作表工具"
+        Me.GSZSButton.Name = "GSZSButton"
         '
         ' buttons of issue 17
         '
@@ -268,6 +272,7 @@ Partial Class GNQ
     Friend WithEvents GSZCZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents WDJFButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents CZGZBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents GSZSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 17
 

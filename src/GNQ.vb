@@ -82,6 +82,9 @@ Public Class GNQ
     Private Sub CZGZBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles CZGZBButton.Click
         Call New CZGZB().Show()
     End Sub
+    Private Sub GSZSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles GSZSButton.Click
+        Call New GSZS().Show()
+    End Sub
 
     ' buttons of issue 17
 

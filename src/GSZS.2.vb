@@ -1,15 +1,15 @@
 Partial Public Class GSZS
     Inherits System.Windows.Forms.Form
 
-    Private Sub 关闭_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub 关闭_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TC.Click
         Me.Close()
     End Sub
 
-    Private Sub LinkLabel1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LinkLabel1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
         跳转(1)
     End Sub
 
-    Private Sub LinkLabel2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LinkLabel2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click
         跳转(2)
     End Sub
 
@@ -21,11 +21,37 @@ Partial Public Class GSZS
         ' Passes the form, not the text box, as sender.
         LinkLabel1_Click(Me, e)
     End Sub
-    Private Sub LinkLabel2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LinkLabel2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.Click
         LinkLabel2_Click(Me, e)
     End Sub
-    Private Sub LinkLabel5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LinkLabel5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox4.Click
         LinkLabel5_Click(Me, e)
+    End Sub
+
+    Private Sub LinkLabel5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button4.Click
+        跳转(4)
+    End Sub
+
+    ''' <summary>Shows the clicked recipe in the right pane: its name as the current function, its fields emptied.</summary>
+    Private Sub 菜单处理(ByVal 名称 As String)
+        lj = 名称
+        DQGN.Text = 名称
+        TextBox1.Text = "" : TextBox2.Text = "" : TextBox3.Text = "" : TextBox4.Text = ""
+        fw = Nothing : fw2 = Nothing : fw3 = Nothing : yd = Nothing
+    End Sub
+
+    ''' <summary>Hides the form while the user picks the range of field n (its label is the prompt), then shows its address there.</summary>
+    Private Sub 跳转(ByVal n As Integer)
+        Me.Hide()
+        Dim rng As Object = ExcelApp.InputBox(GroupBox2.Controls("Label" & n).Text, Me.Text, Type:=8)
+        Me.Show()
+        If TypeName(rng) <> "Range" Then Exit Sub
+        Select Case n
+            Case 1 : fw = rng : TextBox1.Text = fw.Address
+            Case 2 : fw2 = rng : TextBox2.Text = fw2.Address
+            Case 3 : fw3 = rng : TextBox3.Text = fw3.Address
+            Case 4 : yd = rng : TextBox4.Text = yd.Address
+        End Select
     End Sub
 
     Private Sub 公式链接_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
