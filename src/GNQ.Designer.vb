@@ -116,12 +116,56 @@ Partial Class GNQ
         ' buttons of issue 8
         '
         ' buttons of issue 9
+        Me.JMJMButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.JMJMButton)
+        Me.JMJMButton.Label = "JMJM"
+        Me.JMJMButton.Name = "JMJMButton"
+        Me.WJHB1Button = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.WJHB1Button)
+        Me.WJHB1Button.Label = "WJHB1"
+        Me.WJHB1Button.Name = "WJHB1Button"
+        Me.WJMLButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.WJMLButton)
+        Me.WJMLButton.Label = "WJML"
+        Me.WJMLButton.Name = "WJMLButton"
+        Me.PLZHWJBBButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.PLZHWJBBButton)
+        Me.PLZHWJBBButton.Label = "按要求批量新建文件夹（非递归）"
+        Me.PLZHWJBBButton.Name = "PLZHWJBBButton"
+        Me.PLXGWJMButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.PLXGWJMButton)
+        Me.PLXGWJMButton.Label = "PLXGWJM"
+        Me.PLXGWJMButton.Name = "PLXGWJMButton"
         '
         ' buttons of issue 10
         '
         ' buttons of issue 11
         '
         ' buttons of issue 12
+        Me.FLXSButton = Me.Factory.CreateRibbonButton
+        Me.CSgroup.Items.Add(Me.FLXSButton)
+        Me.FLXSButton.Label = "复利系数"
+        Me.FLXSButton.Name = "FLXSButton"
+        Me.SJZHButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.SJZHButton)
+        Me.SJZHButton.Label = "数据转换selecti"
+        Me.SJZHButton.Name = "SJZHButton"
+        Me.SSWRButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.SSWRButton)
+        Me.SSWRButton.Label = "数组转置"
+        Me.SSWRButton.Name = "SSWRButton"
+        Me.QNYCXJButton = Me.Factory.CreateRibbonButton
+        Me.CSgroup.Items.Add(Me.QNYCXJButton)
+        Me.QNYCXJButton.Label = ""
+        Me.QNYCXJButton.Name = "QNYCXJButton"
+        Me.FJQHButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.FJQHButton)
+        Me.FJQHButton.Label = "分级求和"
+        Me.FJQHButton.Name = "FJQHButton"
+        Me.GSJSButton = Me.Factory.CreateRibbonButton
+        Me.CSgroup.Items.Add(Me.GSJSButton)
+        Me.GSJSButton.Label = "个税计算"
+        Me.GSJSButton.Name = "GSJSButton"
         '
         ' buttons of issue 13
         '
@@ -130,6 +174,30 @@ Partial Class GNQ
         ' buttons of issue 15
         '
         ' buttons of issue 16
+        Me.MBButton = Me.Factory.CreateRibbonButton
+        Me.CSgroup.Items.Add(Me.MBButton)
+        Me.MBButton.Label = "MB"
+        Me.MBButton.Name = "MBButton"
+        Me.MLButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.MLButton)
+        Me.MLButton.Label = "压缩.xls"
+        Me.MLButton.Name = "MLButton"
+        Me.GSZCZButton = Me.Factory.CreateRibbonButton
+        Me.DXgroup.Items.Add(Me.GSZCZButton)
+        Me.GSZCZButton.Label = "创建工程/新建台账/表头筛选"
+        Me.GSZCZButton.Name = "GSZCZButton"
+        Me.WDJFButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.WDJFButton)
+        Me.WDJFButton.Label = "仅删除未使用此项目"
+        Me.WDJFButton.Name = "WDJFButton"
+        Me.CZGZBButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.CZGZBButton)
+        Me.CZGZBButton.Label = "COMMAND SCRIPT-"
+        Me.CZGZBButton.Name = "CZGZBButton"
+        Me.GSZSButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.GSZSButton)
+        Me.GSZSButton.Label = "工作表工具"
+        Me.GSZSButton.Name = "GSZSButton"
         '
         ' buttons of issue 17
         '
@@ -179,12 +247,23 @@ Partial Class GNQ
     ' buttons of issue 8
 
     ' buttons of issue 9
+    Friend WithEvents JMJMButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents WJHB1Button As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents WJMLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents PLZHWJBBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents PLXGWJMButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 10
 
     ' buttons of issue 11
 
     ' buttons of issue 12
+    Friend WithEvents FLXSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents SJZHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents SSWRButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents QNYCXJButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents FJQHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents GSJSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 13
 
@@ -193,6 +272,12 @@ Partial Class GNQ
     ' buttons of issue 15
 
     ' buttons of issue 16
+    Friend WithEvents MBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents MLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents GSZCZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents WDJFButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents CZGZBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents GSZSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 17
 

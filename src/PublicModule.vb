@@ -55,6 +55,11 @@ Public Module PublicModule
         CType(f, Form).Close()
     End Sub
 
+    ''' <summary>Keeps a dialog above Excel, or lets it drop back (so a message or another window shows over it).</summary>
+    Public Sub SetTopMost(ByVal f As Form, ByVal onTop As Boolean)
+        f.TopMost = onTop
+    End Sub
+
     Public Sub ShowTip(ByVal text As String)
         MsgBox(text, MsgBoxStyle.Information, "提示")
     End Sub
@@ -97,6 +102,11 @@ Public Module PublicModule
         If rowIndex > 0 Then Return ws.Cells(rowIndex, ws.Columns.Count).End(Excel.XlDirection.xlToLeft).Column
         Dim used As Excel.Range = ws.UsedRange
         Return used.Column + used.Columns.Count - 1
+    End Function
+
+    ''' <summary>Whether a cell value is one of Excel's error values (#N/A, #DIV/0! …).</summary>
+    Public Function 是错误值(ByVal v As Object) As Boolean
+        Return ExcelApp.WorksheetFunction.IsError(v)
     End Function
 
     Public Function IsEmptyValue(ByVal v As Object) As Boolean
