@@ -114,6 +114,10 @@ Partial Class GNQ
         ' buttons of issue 9
         '
         ' buttons of issue 10
+        Me.WJHBButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.WJHBButton)
+        Me.WJHBButton.Label = "多文件移入总表"
+        Me.WJHBButton.Name = "WJHBButton"
         '
         ' buttons of issue 11
         '
@@ -176,6 +180,7 @@ Partial Class GNQ
     ' buttons of issue 9
 
     ' buttons of issue 10
+    Friend WithEvents WJHBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 11
 

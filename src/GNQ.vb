@@ -19,6 +19,10 @@ Public Class GNQ
     ' buttons of issue 9
 
     ' buttons of issue 10
+    Private Sub WJHBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles WJHBButton.Click
+        Dim frm As New WJHB
+        frm.Show()
+    End Sub
 
     ' buttons of issue 11
 

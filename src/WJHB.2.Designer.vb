@@ -26,4 +26,6 @@ Partial Class WJHB
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Public WithEvents Option4 As System.Windows.Forms.RadioButton
     Public WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents AreaCombo As System.Windows.Forms.ComboBox
 End Class

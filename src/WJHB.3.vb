@@ -16,4 +16,10 @@ Partial Public Class WJHB
         Dim ysks As Integer '源数据的起始行数
     End Structure
 
+    ''' <summary>One sheet that the last merge took in: its workbook and sheet names.</summary>
+    Friend Structure ItemInfo
+        Dim FileName As String
+        Dim SheetName As String
+    End Structure
+
 End Class

@@ -48,6 +48,8 @@ Partial Class WJHB
         Me.Combo1 = New System.Windows.Forms.ComboBox()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.FW2ts = New System.Windows.Forms.Label()
+        Me.Panel2 = New System.Windows.Forms.Panel()
+        Me.AreaCombo = New System.Windows.Forms.ComboBox()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.LinkLabel2 = New System.Windows.Forms.LinkLabel()
@@ -531,6 +533,7 @@ Partial Class WJHB
         Me.GroupBox1.Controls.Add(Me.Combo1)
         Me.GroupBox1.Controls.Add(Me.Label4)
         Me.GroupBox1.Controls.Add(Me.FW2ts)
+        Me.GroupBox1.Controls.Add(Me.Panel2)
         Me.GroupBox1.ForeColor = System.Drawing.SystemColors.ControlText
         Me.GroupBox1.Location = New System.Drawing.Point(3, 62)
         Me.GroupBox1.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
@@ -541,6 +544,21 @@ Partial Class WJHB
         Me.GroupBox1.TabIndex = 25
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "要操作的文件（夹）"
+        '
+        'Panel2
+        '
+        Me.Panel2.Controls.Add(Me.AreaCombo)
+        Me.Panel2.Location = New System.Drawing.Point(341, 45)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(200, 30)
+        Me.Panel2.Visible = False
+        '
+        'AreaCombo
+        '
+        Me.AreaCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.AreaCombo.Location = New System.Drawing.Point(3, 4)
+        Me.AreaCombo.Name = "AreaCombo"
+        Me.AreaCombo.Size = New System.Drawing.Size(190, 23)
         '
         'FW2combo
         '
