@@ -118,6 +118,10 @@ Partial Class GNQ
         Me.WJgroup.Items.Add(Me.WJHBButton)
         Me.WJHBButton.Label = "多文件移入总表"
         Me.WJHBButton.Name = "WJHBButton"
+        Me.PLQCBHSTButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.PLQCBHSTButton)
+        Me.PLQCBHSTButton.Label = "多簿相同表汇总"
+        Me.PLQCBHSTButton.Name = "PLQCBHSTButton"
         '
         ' buttons of issue 11
         '
@@ -181,6 +185,7 @@ Partial Class GNQ
 
     ' buttons of issue 10
     Friend WithEvents WJHBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents PLQCBHSTButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 11
 

@@ -24,6 +24,11 @@ Public Class GNQ
         frm.Show()
     End Sub
 
+    Private Sub PLQCBHSTButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLQCBHSTButton.Click
+        Dim frm As New PLQCBHST
+        frm.Show()
+    End Sub
+
     ' buttons of issue 11
 
     ' buttons of issue 12
