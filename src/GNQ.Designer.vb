@@ -122,6 +122,10 @@ Partial Class GNQ
         Me.WJgroup.Items.Add(Me.PLQCBHSTButton)
         Me.PLQCBHSTButton.Label = "多簿相同表汇总"
         Me.PLQCBHSTButton.Name = "PLQCBHSTButton"
+        Me.SJSJButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.SJSJButton)
+        Me.SJSJButton.Label = "数据收集"
+        Me.SJSJButton.Name = "SJSJButton"
         '
         ' buttons of issue 11
         '
@@ -186,6 +190,7 @@ Partial Class GNQ
     ' buttons of issue 10
     Friend WithEvents WJHBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents PLQCBHSTButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents SJSJButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 11
 

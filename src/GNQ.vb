@@ -29,6 +29,11 @@ Public Class GNQ
         frm.Show()
     End Sub
 
+    Private Sub SJSJButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles SJSJButton.Click
+        Dim frm As New SJSJ
+        frm.Show()
+    End Sub
+
     ' buttons of issue 11
 
     ' buttons of issue 12

@@ -4,7 +4,7 @@ Imports Microsoft.Office.Interop
 Partial Public Class SJSJ
     Inherits Form
 
-    Private Sub QD_Click(sender As Object, e As EventArgs)
+    Private Sub QD_Click(sender As Object, e As EventArgs) Handles QD.Click
         Dim sht As Excel.Worksheet
         Dim colNo As Integer
         Dim hasAddress As Boolean
@@ -27,7 +27,7 @@ Partial Public Class SJSJ
             Dim openBooks As List(Of String)
             Dim bookName, extraText As String
 
-            If CurrentBookCheck.Checked Then
+            If Option1.Checked Then
                 currentOnly = True
             Else
                 currentOnly = False
@@ -58,7 +58,7 @@ Partial Public Class SJSJ
             ' ErrSZ and are left out.
             For x = lastCol To StartCol Step -1
                 rng = ws.Cells(TitleRow, x)
-                If TypeName(rng.Value) = "" Then
+                If TypeName(rng.Value) = "String" Then
                     cellText = CStr(rng.Value)
                     If cellText <> "" Then
                         If Strings.Left(cellText, 1) = "" Or Strings.Right(cellText, 1) = "" Then
@@ -66,14 +66,14 @@ Partial Public Class SJSJ
                                 ' Drop one character from each end of the header. Example: a
                                 ' 7-character header keeps its middle 5.
                                 cellText = Mid(cellText, 2, Len(cellText) - 2)
-                                If InStr(cellText, "") > 0 Then
+                                If InStr(cellText, "!") > 0 Then
                                     ' Everything after the separator is the address and everything
                                     ' before it is the sheet name. Example: with the separator at
                                     ' position 4 of a 10-character text, the sheet part is
                                     ' characters 1 to 3 and the address is the last 6 characters.
-                                    addrPart = Strings.Right(cellText, Len(cellText) - InStr(cellText, ""))
+                                    addrPart = Strings.Right(cellText, Len(cellText) - InStr(cellText, "!"))
                                     If DzTEST(addrPart) Then
-                                        sheetNames(x) = Strings.Left(cellText, InStr(cellText, "") - 1)
+                                        sheetNames(x) = Strings.Left(cellText, InStr(cellText, "!") - 1)
                                         addresses(x) = addrPart
                                     Else
                                         ErrSZ(rng, addrPart & "")
@@ -110,7 +110,7 @@ Partial Public Class SJSJ
             ' StartCol. It is sized only when it is first created, and its text is rewritten on
             ' every run.
             firstCell = app.Cells(1)
-            If PublicModule.GetCommentText(firstCell) = "" Then
+            If GetCommentText(firstCell) = "" Then
                 firstCell.AddComment()
                 firstCell.Comment.Shape.ScaleHeight(0.5, Microsoft.Office.Core.MsoTriState.msoFalse, Microsoft.Office.Core.MsoScaleFrom.msoScaleFromTopLeft)
                 firstCell.Comment.Shape.ScaleWidth(3, Microsoft.Office.Core.MsoTriState.msoFalse, Microsoft.Office.Core.MsoScaleFrom.msoScaleFromTopLeft)
@@ -153,9 +153,9 @@ Partial Public Class SJSJ
             Me.Hide()
             rowNo = TitleRow
             If Not currentOnly Then
-                SelectFiles(cWJJ.Checked, SubFolderCheck.Checked, True, "", "")
+                SelectFiles(cWJJ.Checked, Czml.Checked, True, "", "")
                 ' A False result from SelectFiles means the file dialog was cancelled.
-                If TypeName(FileNames) = "" AndAlso FileNames = False Then
+                If TypeName(FileNames) = "Boolean" AndAlso FileNames = False Then
                     Me.Close()
                     Exit Sub
                 End If
@@ -178,7 +178,7 @@ Partial Public Class SJSJ
             ' the Catch block.
             app.ScreenUpdating = False
             app.AskToUpdateLinks = False
-            SetRunState(True)
+            TglzEnable(True)
 
             If mode = "" Then
                 For fileIndex = 1 To UBound(FileNames, 1)
@@ -211,7 +211,7 @@ Partial Public Class SJSJ
                         progress.JD1.Text = sht.Name
                         ' DoEvents lets the stop control set StopFlag while this loop runs.
                         Application.DoEvents()
-                        If StopFlag Then
+                        If boolClose Then
                             ExcelApp.ScreenUpdating = True
                             ExcelApp.DisplayAlerts = True
                             ExcelApp.AskToUpdateLinks = True
@@ -312,7 +312,7 @@ Partial Public Class SJSJ
                         progress.TopMost = False
                         progress.JD2.Text = wbk.Name
                         Application.DoEvents()
-                        If StopFlag Then
+                        If boolClose Then
                             ExcelApp.ScreenUpdating = True
                             ExcelApp.DisplayAlerts = True
                             ExcelApp.AskToUpdateLinks = True
@@ -365,7 +365,7 @@ Partial Public Class SJSJ
             ExcelApp.AskToUpdateLinks = True
             ExcelApp.DisplayAlerts = True
             ExcelApp.ScreenUpdating = True
-            SetRunState(False)
+            TglzEnable(False)
             FileNames = Nothing
             progress.Close()
             extraText = CStr(IIf(StartCol > 3, "", ""))

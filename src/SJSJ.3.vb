@@ -26,7 +26,7 @@ Partial Public Class SJSJ
     Public WithEvents Label6 As System.Windows.Forms.Label
     Public WithEvents Button2 As System.Windows.Forms.Button
 
-    Private Sub Command4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Command4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command4.Click
         ' Both branches only beep and warn. The OK/Cancel answer is never read, so nothing changes
         ' either way.
         If Check1.Checked = True Then
@@ -38,7 +38,7 @@ Partial Public Class SJSJ
         End If
     End Sub
 
-    Private Sub oSZrow_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub oSZrow_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles oSZrow.ValueChanged
         ' Index1 is the last usable row. The labels show the row after it, so a value of 20 gives
         ' 21.
         Index1 = Convert.ToInt32(oSZrow.Value)
@@ -68,7 +68,7 @@ Partial Public Class SJSJ
         End If
     End Sub
 
-    Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
         MsgBox("", MsgBoxStyle.OkOnly)
     End Sub
 

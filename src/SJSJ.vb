@@ -6,7 +6,7 @@ Partial Public Class SJSJ
     Public WithEvents Frame1 As System.Windows.Forms.GroupBox
     Dim boolClose As Boolean
 
-    Private Sub SJSJ_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub SJSJ_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         boolClose = True
     End Sub
 
@@ -19,7 +19,7 @@ Partial Public Class SJSJ
         Me.Frame1.Enabled = Not boolStart
     End Sub
 
-    Private Sub Csh_Click(sender As Object, e As EventArgs)
+    Private Sub Csh_Click(sender As Object, e As EventArgs) Handles Csh.Click
         Call 初始化()
     End Sub
 
@@ -34,7 +34,7 @@ Partial Public Class SJSJ
 
     Sub ErrSZ(ByRef R As Microsoft.Office.Interop.Excel.Range, ByRef S As String)
         R.Interior.ColorIndex = 4
-        If void(R) = "" Then
+        If GetCommentText(R) = "" Then
             R.AddComment()
             ' Only a newly added comment is resized: half height, double width, anchored at the
             ' top-left.
@@ -45,5 +45,34 @@ Partial Public Class SJSJ
         ' Runs on every call, replacing any text the comment already holds.
         R.Comment.Text("常 转 字符串(时间戳)" & S)
     End Sub
+
+    ''' <summary>The header row whose cells name what to collect (oSZrow).</summary>
+    Private ReadOnly Property TitleRow As Integer
+        Get
+            Return CInt(oSZrow.Value)
+        End Get
+    End Property
+
+    ''' <summary>The first collected column (oSZcol's letter); the columns before it hold book, sheet and path.</summary>
+    Private ReadOnly Property StartCol As Integer
+        Get
+            Return oSZcol.SelectedIndex + 1
+        End Get
+    End Property
+
+    ''' <summary>Puts the header row and the first collected column back to where a new form starts.</summary>
+    Private Sub 初始化()
+        oSZrow.Value = 1
+        oSZcol.SelectedIndex = 2
+    End Sub
+
+    ''' <summary>True when the text is a cell address that a sheet can read.</summary>
+    Private Function DzTEST(ByVal address As String) As Boolean
+        Try
+            Return CType(ExcelApp.ActiveSheet, Excel.Worksheet).Range(address) IsNot Nothing
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
 
 End Class
