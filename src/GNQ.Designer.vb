@@ -126,6 +126,10 @@ Partial Class GNQ
         Me.SJgroup.Items.Add(Me.SJSJButton)
         Me.SJSJButton.Label = "数据收集"
         Me.SJSJButton.Name = "SJSJButton"
+        Me.BGBJButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.BGBJButton)
+        Me.BGBJButton.Label = "表格比对(指定主键)---EXCEL必备工具箱V15.95"
+        Me.BGBJButton.Name = "BGBJButton"
         '
         ' buttons of issue 11
         '
@@ -191,6 +195,7 @@ Partial Class GNQ
     Friend WithEvents WJHBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents PLQCBHSTButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents SJSJButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents BGBJButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 11
 

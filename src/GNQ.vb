@@ -34,6 +34,11 @@ Public Class GNQ
         frm.Show()
     End Sub
 
+    Private Sub BGBJButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles BGBJButton.Click
+        Dim frm As New BGBJ
+        frm.Show()
+    End Sub
+
     ' buttons of issue 11
 
     ' buttons of issue 12
