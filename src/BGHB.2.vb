@@ -16,8 +16,9 @@ Partial Public Class BGHB
     Public WithEvents cQCGS As System.Windows.Forms.CheckBox
 
     Private canClose As Boolean
+    Private First, Second As Object
 
-    Private Sub BGHB_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub BGHB_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         canClose = True
     End Sub
 
@@ -32,13 +33,13 @@ Partial Public Class BGHB
         ProgressBar1.Visible = busy
     End Sub
 
-    Private Sub BGHB_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub BGHB_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' This runs after the window has closed, so any later use of First or Second finds
         ' Nothing.
         First = Nothing : Second = Nothing
     End Sub
 
-    Private Sub BGHB_Load(sender As Object, e As EventArgs)
+    Private Sub BGHB_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.IPInfo()
     End Sub
 
@@ -55,14 +56,14 @@ Partial Public Class BGHB
         End If
     End Sub
 
-    Private Sub Frame3_Click(sender As Object, e As EventArgs)
+    Private Sub Frame3_Click(sender As Object, e As EventArgs) Handles Frame3.Click
         MsgBox("1ˇ˘ĂżÖÖËłĐň°´ÓŇĎÂ˝Ç·˝Ę˝ŇÔĐĐÁĐ˝řĐĐ·Ö×é·˝Ę˝¶ÔĹúşĹ˛éŐŇ˛˘±ęş×ˇŁ" _
                + vbCrLf + "2ˇ˘ŇÔĂżŇ»ŔŕµÄ×îşóÎ»ÖĂ×÷ÎŞµąÂĽÖ´ĐĐ˛âĘÔµĂ·Ö·Ö×é·˝Ę˝˛˘ÖŘĐÂ˛âÁżÎ»ÖĂ˛éŐŇˇŁ" _
                + vbCrLf + "3ˇ˘µČĐÎ°´×îşóŇ»¸öŔŕĐÍŔŕąéĎŕµČŇ»Ńů˝áąűŇ»Ńů˛Ůă˛éŐŇˁ" _
                + vbCrLf + "4ˇ˘ÇżÖÎ·˝Ę˝˛»ÄÜ˝â¶¨Ň»˝¨˙É졂", MsgBoxStyle.Information, "ÇżÖÎÂßĽ­")
     End Sub
 
-    Private Sub Label2_Click(sender As Object, e As EventArgs)
+    Private Sub Label2_Click(sender As Object, e As EventArgs) Handles Label2.Click
         ' With neither option checked, the labels and Check4 keep their current state.
         If Option1.Checked Then
             Label3.Text = ""
@@ -78,7 +79,7 @@ Partial Public Class BGHB
         End If
     End Sub
 
-    Private Sub CloseButton_Click(sender As Object, e As EventArgs)
+    Private Sub CloseButton_Click(sender As Object, e As EventArgs) Handles CloseButton.Click
         Me.Close()
     End Sub
 
@@ -110,11 +111,11 @@ Partial Public Class BGHB
         End If
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         MsgBox("", MsgBoxStyle.Information, "˙ ˛˛ç˛ç˛ç˙ٶߡŁĽÇµĂłÉą¦ĘÚČ¨şÍµŘÖ·")
     End Sub
 
-    Private Sub CheckBox1_Click(sender As Object, e As EventArgs)
+    Private Sub CheckBox1_Click(sender As Object, e As EventArgs) Handles CheckBox1.Click
         ' This pairs with cQCGS_Click so at most one of the two stays checked, though both may be
         ' off. Setting Checked in code raises no Click, so the clears do not bounce back.
         cQCGS.Checked = False
@@ -122,6 +123,12 @@ Partial Public Class BGHB
 
     Private Sub cQCGS_Click(sender As Object, e As EventArgs) Handles cQCGS.Click
         CheckBox1.Checked = False
+    End Sub
+
+    ''' <summary>The form's starting state: controls free, progress hidden, rows counted from row 1.</summary>
+    Private Sub IPInfo()
+        ControlsEnable()
+        Combo1.SelectedIndex = 0
     End Sub
 
 End Class

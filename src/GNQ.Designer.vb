@@ -130,6 +130,14 @@ Partial Class GNQ
         Me.SJgroup.Items.Add(Me.BGBJButton)
         Me.BGBJButton.Label = "表格比对(指定主键)---EXCEL必备工具箱V15.95"
         Me.BGBJButton.Name = "BGBJButton"
+        Me.BGHBButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.BGHBButton)
+        Me.BGHBButton.Label = "表格合并"
+        Me.BGHBButton.Name = "BGHBButton"
+        Me.FLHZ_SJLYButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.FLHZ_SJLYButton)
+        Me.FLHZ_SJLYButton.Label = "通用数据提取"
+        Me.FLHZ_SJLYButton.Name = "FLHZ_SJLYButton"
         '
         ' buttons of issue 11
         '
@@ -196,6 +204,8 @@ Partial Class GNQ
     Friend WithEvents PLQCBHSTButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents SJSJButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents BGBJButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents BGHBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents FLHZ_SJLYButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 11
 

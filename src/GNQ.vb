@@ -39,6 +39,16 @@ Public Class GNQ
         frm.Show()
     End Sub
 
+    Private Sub BGHBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles BGHBButton.Click
+        Dim frm As New BGHB
+        frm.Show()
+    End Sub
+
+    Private Sub FLHZ_SJLYButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FLHZ_SJLYButton.Click
+        Dim frm As New FLHZ_SJLY
+        frm.Show()
+    End Sub
+
     ' buttons of issue 11
 
     ' buttons of issue 12
