@@ -138,6 +138,10 @@ Partial Class GNQ
         Me.SJgroup.Items.Add(Me.FLHZ_SJLYButton)
         Me.FLHZ_SJLYButton.Label = "通用数据提取"
         Me.FLHZ_SJLYButton.Name = "FLHZ_SJLYButton"
+        Me.DBHZButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.DBHZButton)
+        Me.DBHZButton.Label = "数据标签整理应用"
+        Me.DBHZButton.Name = "DBHZButton"
         '
         ' buttons of issue 11
         '
@@ -206,6 +210,7 @@ Partial Class GNQ
     Friend WithEvents BGBJButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents BGHBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents FLHZ_SJLYButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents DBHZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 11
 

@@ -49,6 +49,11 @@ Public Class GNQ
         frm.Show()
     End Sub
 
+    Private Sub DBHZButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles DBHZButton.Click
+        Dim frm As New DBHZ
+        frm.Show()
+    End Sub
+
     ' buttons of issue 11
 
     ' buttons of issue 12
