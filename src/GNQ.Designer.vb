@@ -138,6 +138,34 @@ Partial Class GNQ
         Me.PLXGWJMButton.Name = "PLXGWJMButton"
         '
         ' buttons of issue 10
+        Me.WJHBButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.WJHBButton)
+        Me.WJHBButton.Label = "多文件移入总表"
+        Me.WJHBButton.Name = "WJHBButton"
+        Me.PLQCBHSTButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.PLQCBHSTButton)
+        Me.PLQCBHSTButton.Label = "多簿相同表汇总"
+        Me.PLQCBHSTButton.Name = "PLQCBHSTButton"
+        Me.SJSJButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.SJSJButton)
+        Me.SJSJButton.Label = "数据收集"
+        Me.SJSJButton.Name = "SJSJButton"
+        Me.BGBJButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.BGBJButton)
+        Me.BGBJButton.Label = "表格比对(指定主键)---EXCEL必备工具箱V15.95"
+        Me.BGBJButton.Name = "BGBJButton"
+        Me.BGHBButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.BGHBButton)
+        Me.BGHBButton.Label = "表格合并"
+        Me.BGHBButton.Name = "BGHBButton"
+        Me.FLHZ_SJLYButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.FLHZ_SJLYButton)
+        Me.FLHZ_SJLYButton.Label = "通用数据提取"
+        Me.FLHZ_SJLYButton.Name = "FLHZ_SJLYButton"
+        Me.DBHZButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.DBHZButton)
+        Me.DBHZButton.Label = "数据标签整理应用"
+        Me.DBHZButton.Name = "DBHZButton"
         '
         ' buttons of issue 11
         '
@@ -254,6 +282,13 @@ Partial Class GNQ
     Friend WithEvents PLXGWJMButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 10
+    Friend WithEvents WJHBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents PLQCBHSTButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents SJSJButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents BGBJButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents BGHBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents FLHZ_SJLYButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents DBHZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 11
 

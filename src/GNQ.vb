@@ -41,6 +41,40 @@ Public Class GNQ
     End Sub
 
     ' buttons of issue 10
+    Private Sub WJHBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles WJHBButton.Click
+        Dim frm As New WJHB
+        frm.Show()
+    End Sub
+
+    Private Sub PLQCBHSTButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLQCBHSTButton.Click
+        Dim frm As New PLQCBHST
+        frm.Show()
+    End Sub
+
+    Private Sub SJSJButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles SJSJButton.Click
+        Dim frm As New SJSJ
+        frm.Show()
+    End Sub
+
+    Private Sub BGBJButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles BGBJButton.Click
+        Dim frm As New BGBJ
+        frm.Show()
+    End Sub
+
+    Private Sub BGHBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles BGHBButton.Click
+        Dim frm As New BGHB
+        frm.Show()
+    End Sub
+
+    Private Sub FLHZ_SJLYButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FLHZ_SJLYButton.Click
+        Dim frm As New FLHZ_SJLY
+        frm.Show()
+    End Sub
+
+    Private Sub DBHZButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles DBHZButton.Click
+        Dim frm As New DBHZ
+        frm.Show()
+    End Sub
 
     ' buttons of issue 11
 
