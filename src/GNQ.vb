@@ -11,18 +11,92 @@ Public Class GNQ
     ' buttons of issue 5
 
     ' buttons of issue 6
+    Private Sub PLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLButton.Click
+        Dim frm As New PL
+        frm.Show()
+    End Sub
 
     ' buttons of issue 7
 
     ' buttons of issue 8
 
     ' buttons of issue 9
+    Private Sub JMJMButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles JMJMButton.Click
+        Call New JMJM().Show()
+    End Sub
+    Private Sub WJHB1Button_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles WJHB1Button.Click
+        SelectFiles(False, False, False, "", "")
+        If TypeOf FileNames Is Boolean Then Exit Sub
+        WJHB1.Xxx.T16 = FileNames
+        Call New WJHB1().ShowDialog()
+    End Sub
+    Private Sub WJMLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles WJMLButton.Click
+        Call New WJML().Show()
+    End Sub
+    Private Sub PLZHWJBBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLZHWJBBButton.Click
+        Call New PLZHWJBB().Show()
+    End Sub
+    Private Sub PLXGWJMButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLXGWJMButton.Click
+        Call New PLXGWJM().Show()
+    End Sub
 
     ' buttons of issue 10
+    Private Sub WJHBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles WJHBButton.Click
+        Dim frm As New WJHB
+        frm.Show()
+    End Sub
+
+    Private Sub PLQCBHSTButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLQCBHSTButton.Click
+        Dim frm As New PLQCBHST
+        frm.Show()
+    End Sub
+
+    Private Sub SJSJButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles SJSJButton.Click
+        Dim frm As New SJSJ
+        frm.Show()
+    End Sub
+
+    Private Sub BGBJButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles BGBJButton.Click
+        Dim frm As New BGBJ
+        frm.Show()
+    End Sub
+
+    Private Sub BGHBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles BGHBButton.Click
+        Dim frm As New BGHB
+        frm.Show()
+    End Sub
+
+    Private Sub FLHZ_SJLYButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FLHZ_SJLYButton.Click
+        Dim frm As New FLHZ_SJLY
+        frm.Show()
+    End Sub
+
+    Private Sub DBHZButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles DBHZButton.Click
+        Dim frm As New DBHZ
+        frm.Show()
+    End Sub
 
     ' buttons of issue 11
 
     ' buttons of issue 12
+    Private Sub FLXSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FLXSButton.Click
+        Call New FLXS().Show()
+    End Sub
+    Private Sub SJZHButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles SJZHButton.Click
+        Call New SJZH().Show()
+    End Sub
+    Private Sub SSWRButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles SSWRButton.Click
+        Call New SSWR().Show()
+    End Sub
+    Private Sub QNYCXJButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles QNYCXJButton.Click
+        Call New QNYCXJ().Show()
+    End Sub
+    Private Sub FJQHButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FJQHButton.Click
+        Call New FJQH().Show()
+    End Sub
+    Private Sub GSJSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles GSJSButton.Click
+        Call New GSJS().Show()
+    End Sub
 
     ' buttons of issue 13
     Private Sub TYRQButton_Click(sender As Object, e As RibbonControlEventArgs) Handles TYRQButton.Click
@@ -61,6 +135,24 @@ Public Class GNQ
     ' buttons of issue 15
 
     ' buttons of issue 16
+    Private Sub MBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles MBButton.Click
+        Call New MB().Show()
+    End Sub
+    Private Sub MLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles MLButton.Click
+        Call New ML().Show()
+    End Sub
+    Private Sub GSZCZButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles GSZCZButton.Click
+        Call New GSZCZ().Show()
+    End Sub
+    Private Sub WDJFButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles WDJFButton.Click
+        Call New WDJF().Show()
+    End Sub
+    Private Sub CZGZBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles CZGZBButton.Click
+        Call New CZGZB().Show()
+    End Sub
+    Private Sub GSZSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles GSZSButton.Click
+        Call New GSZS().Show()
+    End Sub
 
     ' buttons of issue 17
 
