@@ -128,6 +128,10 @@ Partial Class GNQ
         ' buttons of issue 16
         '
         ' buttons of issue 17
+        Me.XZDYGButton = Me.Factory.CreateRibbonButton
+        Me.DYGCSgroup.Items.Add(Me.XZDYGButton)
+        Me.XZDYGButton.Label = "多区域复制"
+        Me.XZDYGButton.Name = "XZDYGButton"
         '
         ' buttons of issue 18
         '
@@ -190,6 +194,7 @@ Partial Class GNQ
     ' buttons of issue 16
 
     ' buttons of issue 17
+    Friend WithEvents XZDYGButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 18
 

@@ -33,6 +33,10 @@ Public Class GNQ
     ' buttons of issue 16
 
     ' buttons of issue 17
+    Private Sub XZDYGButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles XZDYGButton.Click
+        CurrentXzdyg = New XZDYG
+        CurrentXzdyg.Show()
+    End Sub
 
     ' buttons of issue 18
 

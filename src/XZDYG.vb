@@ -6,6 +6,7 @@ Partial Public Class XZDYG
     Dim onrongD As Microsoft.Office.Interop.Excel.Range
     Dim beiyong As Microsoft.Office.Interop.Excel.Range
     Dim Jjn As String = ""
+    Friend 再选aa As Boolean
 
     Public Sub New()
         InitializeComponent()
@@ -13,21 +14,35 @@ Partial Public Class XZDYG
     End Sub
 
     Private Sub 结束(ByVal a As Object, ByVal b As FormClosingEventArgs) Handles Me.FormClosing
-        ThisWorkbook.再选aa = False
+        再选aa = False
     End Sub
 
     Private Sub 加载(ByVal a As Object, ByVal b As EventArgs) Handles Me.Load
         Me.Icon = GetFormIcon(Me)
         onrongD = ExcelApp.Selection
+        Jjn = onrongD.Address
         tAddress.Text = Jjn
         ToolTip1.SetToolTip(tAddress, tAddress.Text & "")
 
     End Sub
 
     Private Sub copy(ByVal a As Object, ByVal b As EventArgs) Handles Button2.Click
-        ThisWorkbook.再选aa = False
+        再选aa = False
         Me.Close()
     End Sub
+    Private Sub Button1_Click(ByVal a As Object, ByVal b As EventArgs)
+        再选aa = True
+        Me.Hide()
+        Dim target As Object = ExcelApp.InputBox(Label2.Text, Me.Text, Type:=8)
+        If TypeName(target) <> "Range" Then
+            Me.Show()
+            Exit Sub
+        End If
+        beiyong = target
+        多区域复制()
+        Me.Close()
+    End Sub
+
     Public Sub 多区域复制()
         Dim xh As Boolean
         xh = False
@@ -68,7 +83,7 @@ Partial Public Class XZDYG
         If TypeName(beiyong) = "Range" Then
             ' Only the top-left cell of the target counts; the offsets give the rest.
             beiyong = beiyong.Range("A1")
-            设置区域(beiyong, 0)
+            BackupRange(beiyong, 0)
 
             For i = 1 To qys
                 hh = fz(i).Row - qsh
