@@ -132,6 +132,10 @@ Partial Class GNQ
         Me.DYGCSgroup.Items.Add(Me.XZDYGButton)
         Me.XZDYGButton.Label = "多区域复制"
         Me.XZDYGButton.Name = "XZDYGButton"
+        Me.PLGZBMCButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.PLGZBMCButton)
+        Me.PLGZBMCButton.Label = "条件设置备注内容"
+        Me.PLGZBMCButton.Name = "PLGZBMCButton"
         '
         ' buttons of issue 18
         '
@@ -195,6 +199,7 @@ Partial Class GNQ
 
     ' buttons of issue 17
     Friend WithEvents XZDYGButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents PLGZBMCButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 18
 

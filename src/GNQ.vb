@@ -37,6 +37,10 @@ Public Class GNQ
         CurrentXzdyg = New XZDYG
         CurrentXzdyg.Show()
     End Sub
+    Private Sub PLGZBMCButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLGZBMCButton.Click
+        Dim frm As New PLGZBMC
+        frm.Show()
+    End Sub
 
     ' buttons of issue 18
 

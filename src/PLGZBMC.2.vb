@@ -11,7 +11,8 @@ Partial Public Class PLGZBMC
     Public WithEvents Azx As System.Windows.Forms.TextBox
     Public WithEvents Label6 As System.Windows.Forms.Label
     Public WithEvents Button1 As System.Windows.Forms.Button
-    Private Sub Check1_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Dim 视频窗体显示中 As Boolean
+    Private Sub Check1_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Check1.CheckStateChanged
         ' The Indeterminate state matches neither test, so the panel keeps its current visibility.
         If Check1.CheckState = System.Windows.Forms.CheckState.Unchecked Then
             Picture1.Visible = False
@@ -27,7 +28,7 @@ Partial Public Class PLGZBMC
         Dim excel应 As Microsoft.Office.Interop.Excel.Application
         excel应 = ExcelApp
         For Each 表 As Microsoft.Office.Interop.Excel.Worksheet In excel应.ActiveWindow.SelectedSheets
-            If 表.Name = excel应.Sheets(I).表名 Then
+            If 表.Name = excel应.Sheets(I).Name Then
                 ' The loop stops at the first match. If nothing is selected or no name matches,
                 ' the function keeps its default of False.
                 YXZ = True
@@ -36,6 +37,34 @@ Partial Public Class PLGZBMC
         Next
         excel应 = Nothing
     End Function
+    ''' <summary>
+    ''' Renames the sheets (all, or with Option2 the selected ones) by the open tab: add text in front or behind,
+    ''' number them from Bdz, strip a leading or trailing text, cut characters off the front or back, replace.
+    ''' </summary>
+    Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
+        Dim k As Integer = 0
+        For I = 1 To ExcelApp.Sheets.Count
+            If Option2.Checked AndAlso Not YXZ(I) Then Continue For
+            Dim sh = ExcelApp.Sheets(I)
+            Dim n As String = sh.Name
+            Select Case SSTab1.SelectedIndex
+                Case 0
+                    n = If(Aqd.Checked, Azf.Text & n, n & Azf.Text)
+                Case 1
+                    n = If(Bxx1.Checked, CStr(Val(Bdz.Text) + k) & n, n & CStr(Val(Bdz.Text) + k))
+                Case 2
+                    If Cqiandiao.Checked AndAlso n.StartsWith(Czf.Text) Then n = n.Substring(Czf.Text.Length)
+                    If Chz.Checked AndAlso n.EndsWith(Czf.Text) Then n = n.Substring(0, n.Length - Czf.Text.Length)
+                Case 3
+                    Dim m = Math.Min(CInt(Val(Dzf.Text)), n.Length)
+                    n = If(Dqd.Checked, n.Substring(m), n.Substring(0, n.Length - m))
+                Case 4
+                    n = Replace(n, Ecz.Text, Eth.Text)
+            End Select
+            sh.Name = n
+            k += 1
+        Next
+    End Sub
     Private Sub Button1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button1.Click
         Me.Hide()
     End Sub
