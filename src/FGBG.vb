@@ -25,7 +25,7 @@ Partial Public Class FGBG
     Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
 
     Dim ClickClose As Boolean
-    Private Sub FORMHIDE(ByVal a As Object, ByVal b As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FORMHIDE(ByVal a As Object, ByVal b As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ClickClose = True
     End Sub
 
@@ -45,7 +45,7 @@ Partial Public Class FGBG
     ''' <summary>
     ''' Frame6 is enabled only while both Check1 and CheckBox1 are ticked.
     ''' </summary>
-    Private Sub Check1_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Check1_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check1.CheckStateChanged
 
         If Check1.CheckState = CheckState.Checked Then
             CheckBox2.Visible = True '显示起来
@@ -70,15 +70,30 @@ Partial Public Class FGBG
         End If
     End Sub
 
-    Private Sub Command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command1.Click
         MsgBox("帮助文档正在编写中.....", MsgBoxStyle.Information, "帮助")
     End Sub
 
     ''' <summary>
     ''' Close raises FormClosing, the event whose signature FORMHIDE matches.
     ''' </summary>
-    Private Sub QUXIAO(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub QUXIAO(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZDBZ.Click
         Me.Close()
+    End Sub
+
+    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
+        Frame6.Enabled = Check1.Checked AndAlso CheckBox1.Checked
+    End Sub
+
+    ''' <summary>
+    ''' The data start just below the last header row.
+    ''' </summary>
+    Private Sub DDbth2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DDbth2.ValueChanged
+        nSJQSH.Value = DDbth2.Value + 1
+    End Sub
+
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+        ShowHelp(Me)
     End Sub
 
 End Class

@@ -136,6 +136,10 @@ Partial Class GNQ
         Me.GZBgroup.Items.Add(Me.PLGZBMCButton)
         Me.PLGZBMCButton.Label = "条件设置备注内容"
         Me.PLGZBMCButton.Name = "PLGZBMCButton"
+        Me.FGBGButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.FGBGButton)
+        Me.FGBGButton.Label = "拆分表格"
+        Me.FGBGButton.Name = "FGBGButton"
         '
         ' buttons of issue 18
         '
@@ -200,6 +204,7 @@ Partial Class GNQ
     ' buttons of issue 17
     Friend WithEvents XZDYGButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents PLGZBMCButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents FGBGButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 18
 

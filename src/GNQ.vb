@@ -41,6 +41,10 @@ Public Class GNQ
         Dim frm As New PLGZBMC
         frm.Show()
     End Sub
+    Private Sub FGBGButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FGBGButton.Click
+        Dim frm As New FGBG
+        frm.Show()
+    End Sub
 
     ' buttons of issue 18
 
