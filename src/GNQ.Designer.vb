@@ -140,6 +140,10 @@ Partial Class GNQ
         Me.GZBgroup.Items.Add(Me.FGBGButton)
         Me.FGBGButton.Label = "拆分表格"
         Me.FGBGButton.Name = "FGBGButton"
+        Me.HBDYGButton = Me.Factory.CreateRibbonButton
+        Me.DYGCSgroup.Items.Add(Me.HBDYGButton)
+        Me.HBDYGButton.Label = "合并单元格"
+        Me.HBDYGButton.Name = "HBDYGButton"
         '
         ' buttons of issue 18
         '
@@ -205,6 +209,7 @@ Partial Class GNQ
     Friend WithEvents XZDYGButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents PLGZBMCButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents FGBGButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents HBDYGButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 18
 

@@ -45,6 +45,10 @@ Public Class GNQ
         Dim frm As New FGBG
         frm.Show()
     End Sub
+    Private Sub HBDYGButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles HBDYGButton.Click
+        Dim frm As New HBDYG
+        frm.Show()
+    End Sub
 
     ' buttons of issue 18
 

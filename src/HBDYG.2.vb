@@ -33,7 +33,7 @@ Partial Public Class HBDYG
                     Exit Sub
                 End If
             Next
-            ClearFormat(r_Area, 0)
+            BackupRange(r_Area, 0)
             If Check1.Checked = True Then
                 超级合并(r_Area)
             End If
@@ -107,7 +107,7 @@ Partial Public Class HBDYG
             End If
             m_Excel.DisplayAlerts = True
             m_Excel = Nothing
-            WriteLogFile("常规合并")
+            SaveUndo("常规合并")
             MsgBox("区域已合并！", MsgBoxStyle.Information, "EXCEL必备工具箱")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "EXCEL必备工具箱")
@@ -115,7 +115,9 @@ Partial Public Class HBDYG
         End Try
     End Sub
 
-    Private Sub HBDYG_Activated(sender As Object, e As EventArgs)
+    Dim 暂停刷新 As Boolean
+
+    Private Sub HBDYG_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         If 暂停刷新 = False Then
             WriteSetting("HBDYG_SelectedTab", CStr(TabControl1.SelectedIndex))
         End If
@@ -132,6 +134,60 @@ Partial Public Class HBDYG
         If TabControl1.SelectedIndex = 2 Then
             带条件合并()
         End If
+    End Sub
+
+    ''' <summary>The merge of the open tab.</summary>
+    Private Sub ExecuteMerge()
+        Command2_Click(Me, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Merges a range keeping every cell's text, joined by line breaks (HHF) or by ComboBox1's text.</summary>
+    Private Sub 超级合并(ByVal rng As Excel.Range)
+        Dim parts As New List(Of String)
+        For Each cell As Excel.Range In rng.Cells
+            If CStr(cell.Text) <> "" Then parts.Add(CStr(cell.Text))
+        Next
+        rng.Cells(1).Value = String.Join(If(HHF.Checked, vbLf, ComboBox1.Text), parts)
+        rng.Merge()
+    End Sub
+
+    ''' <summary>Merges the selection in blocks of nBCH rows by nBCL columns, keeping their texts.</summary>
+    Private Sub 按步长合并()
+        Dim r_Area As Excel.Range = ExcelApp.Intersect(ExcelApp.Selection, ExcelApp.ActiveSheet.UsedRange)
+        If r_Area Is Nothing Then Exit Sub
+        r_Area = r_Area.Areas(1)
+        ExcelApp.DisplayAlerts = False
+        BackupRange(r_Area, 0)
+        Dim h = CInt(nBCH.Value), l = CInt(nBCL.Value), rows = r_Area.Rows.Count, cols = r_Area.Columns.Count
+        For r = 1 To rows Step h
+            For c = 1 To cols Step l
+                超级合并(ExcelApp.Range(r_Area.Cells(r, c), r_Area.Cells(Math.Min(r + h - 1, rows), Math.Min(c + l - 1, cols))))
+            Next
+        Next
+        ExcelApp.DisplayAlerts = True
+        SaveUndo("按步长合并")
+        MsgBox("区域已合并！", MsgBoxStyle.Information, "EXCEL必备工具箱")
+    End Sub
+
+    ''' <summary>The selection's first column is the condition: each run of equal text in it merges those rows, column by column.</summary>
+    Private Sub 带条件合并()
+        Dim r_Area As Excel.Range = ExcelApp.Intersect(ExcelApp.Selection, ExcelApp.ActiveSheet.UsedRange)
+        If r_Area Is Nothing Then Exit Sub
+        r_Area = r_Area.Areas(1)
+        ExcelApp.DisplayAlerts = False
+        BackupRange(r_Area, 0)
+        Dim r = 1
+        For c = 2 To r_Area.Rows.Count + 1
+            If CStr(r_Area.Cells(c, 1).Text) <> CStr(r_Area.Cells(r, 1).Text) Then
+                For k = 1 To r_Area.Columns.Count
+                    ExcelApp.Range(r_Area.Cells(r, k), r_Area.Cells(c - 1, k)).Merge()
+                Next
+                r = c
+            End If
+        Next
+        ExcelApp.DisplayAlerts = True
+        SaveUndo("带条件合并")
+        MsgBox("区域已合并！", MsgBoxStyle.Information, "EXCEL必备工具箱")
     End Sub
 
 End Class

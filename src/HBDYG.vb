@@ -37,14 +37,14 @@ Partial Public Class HBDYG
     ''' </summary>
     Private Isload As Object
 
-    Private Sub HBDYG_Load(ByVal a As System.Object, ByVal b As System.EventArgs)
+    Private Sub HBDYG_Load(ByVal a As System.Object, ByVal b As System.EventArgs) Handles MyBase.Load
         Me.Icon = GetFormIcon(Me)
         ' SelectedIndex is zero-based, so the value 5 opens the dialog on the sixth tab.
         TabControl1.SelectedIndex = CInt(Val(Trim("5")))
         Isload = False
     End Sub
 
-    Private Sub CloseButton_Click(ByVal a As System.Object, ByVal b As System.EventArgs)
+    Private Sub CloseButton_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles CloseButton.Click
         Me.Close()
     End Sub
 
@@ -118,7 +118,7 @@ Partial Public Class HBDYG
         End If
     End Sub
 
-    Private Sub Check1_CheckedChanged(ByVal a As System.Object, ByVal b As System.EventArgs)
+    Private Sub Check1_CheckedChanged(ByVal a As System.Object, ByVal b As System.EventArgs) Handles Check1.CheckedChanged
         ' ComboBox1 follows Check1 in both branches.
         If Check1.Checked = True Then
             Check2.Enabled = True
@@ -133,7 +133,7 @@ Partial Public Class HBDYG
         End If
     End Sub
 
-    Private Sub RunButton_Click(ByVal a As System.Object, ByVal b As System.EventArgs)
+    Private Sub RunButton_Click(ByVal a As System.Object, ByVal b As System.EventArgs) Handles Button3.Click
         ExecuteMerge()
     End Sub
 End Class
