@@ -8,15 +8,31 @@ Partial Public Class XZFJ
     ''' </summary>
     Dim nolayerfrom As Boolean
 
-    Private Sub XZFJ_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub XZFJ_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim frm As System.Windows.Forms.Form = Me
         Me.Icon = GetFormIcon(frm)
+        nolayerfrom = True
+        For Each c In Options()
+            If ReadSetting("XZFJ_" & c.Name) <> "" Then c.Checked = CBool(ReadSetting("XZFJ_" & c.Name))
+        Next
         nolayerfrom = False
     End Sub
 
     Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command2.Click
         Me.Close()
     End Sub
+
+    ''' <summary>Keeps the chosen options (restored on the next Load) and closes.</summary>
+    Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        For Each c In Options()
+            WriteSetting("XZFJ_" & c.Name, CStr(c.Checked))
+        Next
+        Me.Close()
+    End Sub
+
+    Private Function Options() As Object()
+        Return {FS1, FS2, FS3, FS4, chkMH, chkFX, FG, ZJ}
+    End Function
 
     ''' <summary>
     ''' Toggling 全部模糊 also selects FS3, and 全部反选 is usable only while 全部模糊 is ticked.
