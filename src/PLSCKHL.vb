@@ -9,6 +9,21 @@ Public Class PLSCKHL
         PL = Frm
         Return Nothing
     End Function
+    ''' <summary>The value types that count as data when zero rows or columns are deleted too (Check2).</summary>
+    Const STY_SJ As String = "Double Single Decimal Integer Long Short Byte Currency"
+
+    ''' <summary>Back to the panel that opened this dialog.</summary>
+    Private Sub ShowPL(ByVal f As Form)
+        f.Close()
+        PL.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Called with the row (True) or column (False) about to be deleted, after the whole area was backed up;
+    ''' its role cannot be read from its callers or its name, so it changes nothing.
+    ''' </summary>
+    Private Sub A_AESN(ByVal r As Range, ByVal isRow As Boolean)
+    End Sub
     Private Sub PLSCKHL2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Icon = GetFormIcon(Me)
     End Sub
@@ -45,7 +60,7 @@ Public Class PLSCKHL
         Try
             HasSJ = False
             If QD = 7 Then
-                If Application.WorksheetFunction.CountA(R) = 0 Then
+                If ExcelApp.WorksheetFunction.CountA(R) = 0 Then
                     HasSJ = False
                 Else
                     HasSJ = True
@@ -55,7 +70,7 @@ Public Class PLSCKHL
                 Dim SJRange As Range
                 ' Scanning only the used part keeps a whole-row or whole-column range from walking
                 ' every cell of the sheet. No overlap with the used range means no data.
-                SJRange = Application.Intersect(R, R.Parent.UsedRange)
+                SJRange = ExcelApp.Intersect(R, R.Parent.UsedRange)
                 If SJRange Is Nothing Then
                     HasSJ = False
                     Exit Function
@@ -125,7 +140,7 @@ Public Class PLSCKHL
                 Qd = 7
             End If
 
-            App = Application
+            App = ExcelApp
             ' Screen updating is off from here on. Every exit path, including the Catch, turns it
             ' back on.
             App.ScreenUpdating = False
@@ -137,7 +152,7 @@ Public Class PLSCKHL
                     Exit Sub
                 End If
                 rr = App.Intersect(App.Selection, App.ActiveSheet.UsedRange)
-                If TypeName(rr) <> "Nothing" Then
+                If TypeName(rr) = "Nothing" Then
                     App.ScreenUpdating = True
                     Exit Sub
                 End If
@@ -145,7 +160,7 @@ Public Class PLSCKHL
                     App.ScreenUpdating = True
                     Exit Sub
                 End If
-                Call df_HBDY(rr, 4)
+                Call BackupRange(rr, 4)
                 y = rr.Cells(1).Row
                 yy = rr.Cells(rr.Cells.Count).Row
                 x = rr.Cells(1).Column
@@ -189,7 +204,7 @@ Public Class PLSCKHL
                     App.ScreenUpdating = True
                     Exit Sub
                 End If
-                Call df_HBDY(App.ActiveSheet.UsedRange, 4)
+                Call BackupRange(App.ActiveSheet.UsedRange, 4)
                 ' Starting at 1 rather than at the used range's first row means blank rows or
                 ' columns above or left of it also test as empty and are deleted.
                 y = 1
@@ -220,7 +235,7 @@ Public Class PLSCKHL
             End If
 
             If FW3.Checked = True Then
-                Call ProcessWorkbook(Application.ActiveWorkbook, 5)
+                Call BackupWorkbook(ExcelApp.ActiveWorkbook, 5)
                 ws_cunt = App.Sheets.Count
                 For w = 1 To ws_cunt
                     objws = App.Sheets(w)
@@ -277,7 +292,7 @@ Public Class PLSCKHL
             End If
         Catch ex As Exception
             MsgBox(ex.Message, vbInformation, "提示")
-            Application.ScreenUpdating = True
+            ExcelApp.ScreenUpdating = True
         End Try
     End Sub
 End Class
