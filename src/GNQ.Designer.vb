@@ -144,6 +144,10 @@ Partial Class GNQ
         Me.DYGCSgroup.Items.Add(Me.HBDYGButton)
         Me.HBDYGButton.Label = "合并单元格"
         Me.HBDYGButton.Name = "HBDYGButton"
+        Me.XZFJButton = Me.Factory.CreateRibbonButton
+        Me.CSgroup.Items.Add(Me.XZFJButton)
+        Me.XZFJButton.Label = "V6.5跨表更新-示例工作室"
+        Me.XZFJButton.Name = "XZFJButton"
         '
         ' buttons of issue 18
         '
@@ -210,6 +214,7 @@ Partial Class GNQ
     Friend WithEvents PLGZBMCButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents FGBGButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents HBDYGButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents XZFJButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 18
 

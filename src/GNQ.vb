@@ -49,6 +49,10 @@ Public Class GNQ
         Dim frm As New HBDYG
         frm.Show()
     End Sub
+    Private Sub XZFJButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles XZFJButton.Click
+        Dim frm As New XZFJ
+        frm.Show()
+    End Sub
 
     ' buttons of issue 18
 
