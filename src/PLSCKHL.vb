@@ -24,6 +24,10 @@ Public Class PLSCKHL
     ''' </summary>
     Private Sub A_AESN(ByVal r As Range, ByVal isRow As Boolean)
     End Sub
+    ''' <summary>Links this dialog to the panel that opens it.</summary>
+    Public Sub 联动主窗体(ByVal 主窗体 As Form)
+        Owner = 主窗体
+    End Sub
     Private Sub PLSCKHL2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Icon = GetFormIcon(Me)
     End Sub
