@@ -106,6 +106,10 @@ Partial Class GNQ
         ' buttons of issue 5
         '
         ' buttons of issue 6
+        Me.PLButton = Me.Factory.CreateRibbonButton
+        Me.DYGCSgroup.Items.Add(Me.PLButton)
+        Me.PLButton.Label = ""
+        Me.PLButton.Name = "PLButton"
         '
         ' buttons of issue 7
         '
@@ -134,6 +138,34 @@ Partial Class GNQ
         Me.PLXGWJMButton.Name = "PLXGWJMButton"
         '
         ' buttons of issue 10
+        Me.WJHBButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.WJHBButton)
+        Me.WJHBButton.Label = "多文件移入总表"
+        Me.WJHBButton.Name = "WJHBButton"
+        Me.PLQCBHSTButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.PLQCBHSTButton)
+        Me.PLQCBHSTButton.Label = "多簿相同表汇总"
+        Me.PLQCBHSTButton.Name = "PLQCBHSTButton"
+        Me.SJSJButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.SJSJButton)
+        Me.SJSJButton.Label = "数据收集"
+        Me.SJSJButton.Name = "SJSJButton"
+        Me.BGBJButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.BGBJButton)
+        Me.BGBJButton.Label = "表格比对(指定主键)---EXCEL必备工具箱V15.95"
+        Me.BGBJButton.Name = "BGBJButton"
+        Me.BGHBButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.BGHBButton)
+        Me.BGHBButton.Label = "表格合并"
+        Me.BGHBButton.Name = "BGHBButton"
+        Me.FLHZ_SJLYButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.FLHZ_SJLYButton)
+        Me.FLHZ_SJLYButton.Label = "通用数据提取"
+        Me.FLHZ_SJLYButton.Name = "FLHZ_SJLYButton"
+        Me.DBHZButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.DBHZButton)
+        Me.DBHZButton.Label = "数据标签整理应用"
+        Me.DBHZButton.Name = "DBHZButton"
         '
         ' buttons of issue 11
         '
@@ -170,6 +202,30 @@ Partial Class GNQ
         ' buttons of issue 15
         '
         ' buttons of issue 16
+        Me.MBButton = Me.Factory.CreateRibbonButton
+        Me.CSgroup.Items.Add(Me.MBButton)
+        Me.MBButton.Label = "MB"
+        Me.MBButton.Name = "MBButton"
+        Me.MLButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.MLButton)
+        Me.MLButton.Label = "压缩.xls"
+        Me.MLButton.Name = "MLButton"
+        Me.GSZCZButton = Me.Factory.CreateRibbonButton
+        Me.DXgroup.Items.Add(Me.GSZCZButton)
+        Me.GSZCZButton.Label = "创建工程/新建台账/表头筛选"
+        Me.GSZCZButton.Name = "GSZCZButton"
+        Me.WDJFButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.WDJFButton)
+        Me.WDJFButton.Label = "仅删除未使用此项目"
+        Me.WDJFButton.Name = "WDJFButton"
+        Me.CZGZBButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.CZGZBButton)
+        Me.CZGZBButton.Label = "COMMAND SCRIPT-"
+        Me.CZGZBButton.Name = "CZGZBButton"
+        Me.GSZSButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.GSZSButton)
+        Me.GSZSButton.Label = "工作表工具"
+        Me.GSZSButton.Name = "GSZSButton"
         '
         ' buttons of issue 17
         Me.XZDYGButton = Me.Factory.CreateRibbonButton
@@ -232,6 +288,7 @@ Partial Class GNQ
     ' buttons of issue 5
 
     ' buttons of issue 6
+    Friend WithEvents PLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 7
 
@@ -245,6 +302,13 @@ Partial Class GNQ
     Friend WithEvents PLXGWJMButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 10
+    Friend WithEvents WJHBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents PLQCBHSTButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents SJSJButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents BGBJButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents BGHBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents FLHZ_SJLYButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents DBHZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 11
 
@@ -263,6 +327,12 @@ Partial Class GNQ
     ' buttons of issue 15
 
     ' buttons of issue 16
+    Friend WithEvents MBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents MLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents GSZCZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents WDJFButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents CZGZBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents GSZSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 17
     Friend WithEvents XZDYGButton As Microsoft.Office.Tools.Ribbon.RibbonButton

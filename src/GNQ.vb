@@ -11,6 +11,10 @@ Public Class GNQ
     ' buttons of issue 5
 
     ' buttons of issue 6
+    Private Sub PLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLButton.Click
+        Dim frm As New PL
+        frm.Show()
+    End Sub
 
     ' buttons of issue 7
 
@@ -37,6 +41,40 @@ Public Class GNQ
     End Sub
 
     ' buttons of issue 10
+    Private Sub WJHBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles WJHBButton.Click
+        Dim frm As New WJHB
+        frm.Show()
+    End Sub
+
+    Private Sub PLQCBHSTButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLQCBHSTButton.Click
+        Dim frm As New PLQCBHST
+        frm.Show()
+    End Sub
+
+    Private Sub SJSJButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles SJSJButton.Click
+        Dim frm As New SJSJ
+        frm.Show()
+    End Sub
+
+    Private Sub BGBJButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles BGBJButton.Click
+        Dim frm As New BGBJ
+        frm.Show()
+    End Sub
+
+    Private Sub BGHBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles BGHBButton.Click
+        Dim frm As New BGHB
+        frm.Show()
+    End Sub
+
+    Private Sub FLHZ_SJLYButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FLHZ_SJLYButton.Click
+        Dim frm As New FLHZ_SJLY
+        frm.Show()
+    End Sub
+
+    Private Sub DBHZButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles DBHZButton.Click
+        Dim frm As New DBHZ
+        frm.Show()
+    End Sub
 
     ' buttons of issue 11
 
@@ -67,6 +105,24 @@ Public Class GNQ
     ' buttons of issue 15
 
     ' buttons of issue 16
+    Private Sub MBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles MBButton.Click
+        Call New MB().Show()
+    End Sub
+    Private Sub MLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles MLButton.Click
+        Call New ML().Show()
+    End Sub
+    Private Sub GSZCZButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles GSZCZButton.Click
+        Call New GSZCZ().Show()
+    End Sub
+    Private Sub WDJFButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles WDJFButton.Click
+        Call New WDJF().Show()
+    End Sub
+    Private Sub CZGZBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles CZGZBButton.Click
+        Call New CZGZB().Show()
+    End Sub
+    Private Sub GSZSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles GSZSButton.Click
+        Call New GSZS().Show()
+    End Sub
 
     ' buttons of issue 17
     Private Sub XZDYGButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles XZDYGButton.Click
