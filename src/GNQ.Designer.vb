@@ -248,6 +248,10 @@ Partial Class GNQ
         Me.CSgroup.Items.Add(Me.XZFJButton)
         Me.XZFJButton.Label = "V6.5跨表更新-示例工作室"
         Me.XZFJButton.Name = "XZFJButton"
+        Me.PLSCKHLButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.PLSCKHLButton)
+        Me.PLSCKHLButton.Label = "判断某行或列数据为零或空格则删除"
+        Me.PLSCKHLButton.Name = "PLSCKHLButton"
         '
         ' buttons of issue 18
         '
@@ -340,6 +344,7 @@ Partial Class GNQ
     Friend WithEvents FGBGButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents HBDYGButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents XZFJButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents PLSCKHLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 18
 

@@ -145,6 +145,11 @@ Public Class GNQ
         Dim frm As New XZFJ
         frm.Show()
     End Sub
+    Private Sub PLSCKHLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLSCKHLButton.Click
+        Dim frm As New PLSCKHL
+        frm.Instance(New PL)
+        frm.Show()
+    End Sub
 
     ' buttons of issue 18
 
