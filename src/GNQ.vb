@@ -155,6 +155,31 @@ Public Class GNQ
     End Sub
 
     ' buttons of issue 17
+    Private Sub XZDYGButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles XZDYGButton.Click
+        CurrentXzdyg = New XZDYG
+        CurrentXzdyg.Show()
+    End Sub
+    Private Sub PLGZBMCButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLGZBMCButton.Click
+        Dim frm As New PLGZBMC
+        frm.Show()
+    End Sub
+    Private Sub FGBGButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FGBGButton.Click
+        Dim frm As New FGBG
+        frm.Show()
+    End Sub
+    Private Sub HBDYGButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles HBDYGButton.Click
+        Dim frm As New HBDYG
+        frm.Show()
+    End Sub
+    Private Sub XZFJButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles XZFJButton.Click
+        Dim frm As New XZFJ
+        frm.Show()
+    End Sub
+    Private Sub PLSCKHLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLSCKHLButton.Click
+        Dim frm As New PLSCKHL
+        frm.Instance(New PL)
+        frm.Show()
+    End Sub
 
     ' buttons of issue 18
 
