@@ -96,7 +96,7 @@ Public Class PLTZDXX
                 End If
             End With
             ws = Nothing
-            UndoHelper.RecordOperation("")
+            SaveUndo("")
             If chk_PLnotClosing.Checked = True Then
                 Me.Show()
             Else
@@ -119,7 +119,7 @@ Public Class PLTZDXX
         Dim qiansui As String
         Dim Z As Integer
 
-        If InStr("", TypeName(R.Value)) > 0 Then
+        If InStr("String", TypeName(R.Value)) > 0 Then
             isText = True
         End If
         If isText Then
@@ -203,6 +203,12 @@ Public Class PLTZDXX
             R.Value = str1
         End If
     End Sub
+
+    ''' <summary>Chr of a double-byte code of the Chinese code page (936) the code is written for; the run-time knows only the system's.</summary>
+    Private Shared Function Chr(ByVal code As Integer) As String
+        If code >= 0 AndAlso code < 128 Then Return Strings.Chr(code)
+        Return System.Text.Encoding.GetEncoding(936).GetString(New Byte() {CByte((code >> 8) And &HFF), CByte(code And &HFF)})
+    End Function
 
     Private Sub Command2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command2.Click
         Me.Close()
