@@ -55,7 +55,7 @@ Partial Public Class SCDYGN
         SB = ""
         For Each rg In rng
             ' Error values and empty cells are skipped.
-            If Not IsCellError(rg.Value) And TypeName(rg.Value) <> "Nothing" Then
+            If Not 是错误值(rg.Value) And TypeName(rg.Value) <> "Nothing" Then
                 s = CStr(rg.Value)
                 If s <> "" Then
                     Dim pos As Integer = WZ
@@ -112,7 +112,7 @@ Partial Public Class SCDYGN
                     删除内容(isFront, cc, pdd, ExcelApp.Sheets(i))
                 Next
             End If
-            RecordUsage("删除")
+            SaveUndo("删除")
             If chk_PLnotClosing.Checked Then
                 MyBase.Show()
             Else
