@@ -39,12 +39,39 @@ Public Class SCWBYYGS
             R.Interior.ColorIndex = 3
         End If
         If LX = 6 Or LX = 7 Then
-            If Not CheckValue(R.Value) And TypeName(R.Value) <> "Range" Then
+            If Not 是错误值(R.Value) And TypeName(R.Value) <> "Range" Then
                 ' Writing the value back over itself replaces the formula with its result.
                 R.Value = R.Value
             Else
                 R.Value = Nothing
             End If
+        End If
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim LX As Integer = If(FS1.Checked, 6, If(FS2.Checked, 2, 7))
+        Dim areas As New List(Of Excel.Range)
+        If FW1.Checked Then areas.Add(取有效区域(GetSelection(Nothing)))
+        If FW2.Checked Then areas.Add(ExcelApp.ActiveSheet.UsedRange)
+        For Each wb As Excel.Workbook In ExcelApp.Workbooks
+            If FW4.Checked Or (FW3.Checked And wb Is ExcelApp.ActiveWorkbook) Then
+                For Each ws As Excel.Worksheet In wb.Worksheets
+                    areas.Add(ws.UsedRange)
+                Next
+            End If
+        Next
+        For Each rng In areas
+            If rng Is Nothing Then Continue For
+            BackupRange(rng, 0)
+            For Each R As Excel.Range In rng
+                转换外部引用(R, LX, QD1.Checked)
+            Next
+        Next
+        SaveUndo("标记外部引用")
+        If chk_PLnotClosing.Checked Then
+            Me.Show()
+        Else
+            Me.Close()
         End If
     End Sub
 
