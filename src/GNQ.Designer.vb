@@ -196,6 +196,30 @@ Partial Class GNQ
         Me.GSJSButton.Name = "GSJSButton"
         '
         ' buttons of issue 13
+        Me.TYRQButton = Me.Factory.CreateRibbonButton
+        Me.SJformat.Items.Add(Me.TYRQButton)
+        Me.TYRQButton.Label = "统一日期格式"
+        Me.TYRQButton.Name = "TYRQButton"
+        Me.DWDTHButton = Me.Factory.CreateRibbonButton
+        Me.DYGCSgroup.Items.Add(Me.DWDTHButton)
+        Me.DWDTHButton.Label = "DWDTH"
+        Me.DWDTHButton.Name = "DWDTHButton"
+        Me.RegExTestButton = Me.Factory.CreateRibbonButton
+        Me.CSgroup.Items.Add(Me.RegExTestButton)
+        Me.RegExTestButton.Label = "正規表現テスト"
+        Me.RegExTestButton.Name = "RegExTestButton"
+        Me.APZSXButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.APZSXButton)
+        Me.APZSXButton.Label = "按条件分组处理"
+        Me.APZSXButton.Name = "APZSXButton"
+        Me.CXHBDYGButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.CXHBDYGButton)
+        Me.CXHBDYGButton.Label = "制作动态超链接"
+        Me.CXHBDYGButton.Name = "CXHBDYGButton"
+        Me.ZDCSButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.ZDCSButton)
+        Me.ZDCSButton.Label = "ZDCS"
+        Me.ZDCSButton.Name = "ZDCSButton"
         '
         ' buttons of issue 14
         '
@@ -228,6 +252,30 @@ Partial Class GNQ
         Me.GSZSButton.Name = "GSZSButton"
         '
         ' buttons of issue 17
+        Me.XZDYGButton = Me.Factory.CreateRibbonButton
+        Me.DYGCSgroup.Items.Add(Me.XZDYGButton)
+        Me.XZDYGButton.Label = "多区域复制"
+        Me.XZDYGButton.Name = "XZDYGButton"
+        Me.PLGZBMCButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.PLGZBMCButton)
+        Me.PLGZBMCButton.Label = "条件设置备注内容"
+        Me.PLGZBMCButton.Name = "PLGZBMCButton"
+        Me.FGBGButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.FGBGButton)
+        Me.FGBGButton.Label = "拆分表格"
+        Me.FGBGButton.Name = "FGBGButton"
+        Me.HBDYGButton = Me.Factory.CreateRibbonButton
+        Me.DYGCSgroup.Items.Add(Me.HBDYGButton)
+        Me.HBDYGButton.Label = "合并单元格"
+        Me.HBDYGButton.Name = "HBDYGButton"
+        Me.XZFJButton = Me.Factory.CreateRibbonButton
+        Me.CSgroup.Items.Add(Me.XZFJButton)
+        Me.XZFJButton.Label = "V6.5跨表更新-示例工作室"
+        Me.XZFJButton.Name = "XZFJButton"
+        Me.PLSCKHLButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.PLSCKHLButton)
+        Me.PLSCKHLButton.Label = "判断某行或列数据为零或空格则删除"
+        Me.PLSCKHLButton.Name = "PLSCKHLButton"
         '
         ' buttons of issue 18
         '
@@ -301,6 +349,12 @@ Partial Class GNQ
     Friend WithEvents GSJSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 13
+    Friend WithEvents TYRQButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents DWDTHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents RegExTestButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents APZSXButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents CXHBDYGButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents ZDCSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 14
 
@@ -315,6 +369,12 @@ Partial Class GNQ
     Friend WithEvents GSZSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 17
+    Friend WithEvents XZDYGButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents PLGZBMCButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents FGBGButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents HBDYGButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents XZFJButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents PLSCKHLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 18
 
