@@ -112,6 +112,10 @@ Partial Class GNQ
         Me.PLButton.Name = "PLButton"
         '
         ' buttons of issue 7
+        Me.QZFQZFButton = Me.Factory.CreateRibbonButton
+        Me.DYGCSgroup.Items.Add(Me.QZFQZFButton)
+        Me.QZFQZFButton.Label = "QZFQZF"
+        Me.QZFQZFButton.Name = "QZFQZFButton"
         '
         ' buttons of issue 8
         '
@@ -319,6 +323,7 @@ Partial Class GNQ
     Friend WithEvents PLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 7
+    Friend WithEvents QZFQZFButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 8
 

@@ -17,6 +17,10 @@ Public Class GNQ
     End Sub
 
     ' buttons of issue 7
+    Private Sub QZFQZFButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles QZFQZFButton.Click
+        Dim frm As New QZFQZF
+        frm.Show()
+    End Sub
 
     ' buttons of issue 8
 

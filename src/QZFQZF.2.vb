@@ -3,6 +3,39 @@ Partial Public Class QZFQZF
     Inherits System.Windows.Forms.Form
 
     Dim 未重复 As Boolean
+
+    ''' <summary>The classes of characters 字符处理 keeps or removes (its LX).</summary>
+    Private NotInheritable Class 具体操作
+        Public Const 数字全角 As String = "数字全角", 汉字全角 As String = "汉字全角", 数字和汉字全角 As String = "数字和汉字全角", 替换 As String = "替换", 斜体 As String = "斜体"
+    End Class
+
+    Private NotInheritable Class 页码
+        Public Const 前缀后缀 As String = "前缀后缀"
+    End Class
+
+    ' Like patterns of the classes: half-width digits, Chinese characters, digits; a minus sign or decimal point
+    ' counts with the number it stands before.
+    Private Const 半角数字 As String = "[0-9]", 半角汉字 As String = "[一-龥]", 模式4 As String = "#", 模式5 As String = "#"
+    Private Const 符号1 As String = "-", 符号2 As String = "."
+
+    ''' <summary>Where the dialog opens: the middle of the screen's working area.</summary>
+    Private Function 窗口位置(ByVal f As Form) As Point
+        Dim area = Screen.PrimaryScreen.WorkingArea
+        Return New Point(area.Left + (area.Width - f.Width) \ 2, area.Top + (area.Height - f.Height) \ 2)
+    End Function
+
+    ''' <summary>Runs 字符处理 on each text of the selection: the class picked by RadioButton1-5, kept (RadioButton6) or removed, runs joined by ComboBox1's text.</summary>
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        Dim i = Array.FindIndex({RadioButton1, RadioButton2, RadioButton3, RadioButton4, RadioButton5}, Function(b) b.Checked)
+        Dim LX = If(i < 0, "", {具体操作.数字全角, 具体操作.汉字全角, 具体操作.数字和汉字全角, 具体操作.替换, 具体操作.斜体}(i))
+        Dim rng As Excel.Range = 取有效区域(GetSelection(Nothing))
+        If rng Is Nothing Then Exit Sub
+        BackupRange(rng, 0)
+        For Each R As Excel.Range In rng
+            If Not R.HasFormula Then R.Value = 字符处理(R, LX, RadioButton6.Checked, ComboBox1.Text)
+        Next
+        SaveUndo("QZFQZF")
+    End Sub
     Private Sub QZFQZF_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Me.Location = 窗口位置(Me)
@@ -12,7 +45,7 @@ Partial Public Class QZFQZF
         未重复 = False
 
     End Sub
-    Private Sub Button6_Click(sender As Object, e As EventArgs)
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         Close()
     End Sub
     ''' <summary>
@@ -119,7 +152,7 @@ Partial Public Class QZFQZF
         CheckBox2.Checked = False
         GroupBox1.Enabled = False
     End Sub
-    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
 
         If Not 未重复 Then
             ' Saves the tab so Load reopens it next time.
@@ -128,7 +161,7 @@ Partial Public Class QZFQZF
 
     End Sub
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs)
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
 
         Close()
 
@@ -153,18 +186,18 @@ Partial Public Class QZFQZF
         R4.Checked = True
 
     End Sub
-    Private Sub R4N1_ValueChanged(sender As Object, e As EventArgs)
-        R3N1.Checked = True
+    Private Sub R4N1_ValueChanged(sender As Object, e As EventArgs) Handles R4N1.ValueChanged
+        R4.Checked = True
     End Sub
     Private Sub TextBox6_TextChanged(sender As Object, e As EventArgs) Handles R6S1.TextChanged
 
         R6.Checked = True
 
     End Sub
-    Private Sub RadioButton10_选中(sender As Object, e As EventArgs)
+    Private Sub RadioButton10_选中(sender As Object, e As EventArgs) Handles RadioButton10.Click
         RadioButton10.Checked = True
     End Sub
-    Private Sub RadioButton11_选中(sender As Object, e As EventArgs)
+    Private Sub RadioButton11_选中(sender As Object, e As EventArgs) Handles RadioButton11.Click
         RadioButton11.Checked = True
     End Sub
 End Class

@@ -1,4 +1,0 @@
-Partial Class QZFQZF
-    Inherits System.Windows.Forms.Form
-
-End Class
