@@ -116,6 +116,10 @@ Partial Class GNQ
         Me.DYGCSgroup.Items.Add(Me.QZFQZFButton)
         Me.QZFQZFButton.Label = "QZFQZF"
         Me.QZFQZFButton.Name = "QZFQZFButton"
+        Me.DDBT_1Button = Me.Factory.CreateRibbonButton
+        Me.SJformat.Items.Add(Me.DDBT_1Button)
+        Me.DDBT_1Button.Label = "平方处理"
+        Me.DDBT_1Button.Name = "DDBT_1Button"
         '
         ' buttons of issue 8
         '
@@ -324,6 +328,7 @@ Partial Class GNQ
 
     ' buttons of issue 7
     Friend WithEvents QZFQZFButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents DDBT_1Button As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 8
 

@@ -17,6 +17,10 @@ Public Class GNQ
     End Sub
 
     ' buttons of issue 7
+    Private Sub DDBT_1Button_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles DDBT_1Button.Click
+        Dim frm As New DDBT_1
+        frm.Show()
+    End Sub
     Private Sub QZFQZFButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles QZFQZFButton.Click
         Dim frm As New QZFQZF
         frm.Show()
