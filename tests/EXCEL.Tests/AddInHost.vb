@@ -7,8 +7,21 @@ Friend Module AddInHost
     Friend App As Excel.Application
     Friend AddIn As ThisAddIn
 
-    ''' <summary>A new Excel stand-in with the add-in loaded (as the VSTO runtime does) and one new workbook.</summary>
-    Friend Function Start() As Excel.Application
+    ''' <summary>
+    ''' A new Excel stand-in with the add-in loaded (as the VSTO runtime does) and one new workbook. Each test starts
+    ''' as a new user would, with no saved settings, unless keepSettings (a restart).
+    ''' </summary>
+    Friend Function Start(Optional keepSettings As Boolean = False) As Excel.Application
+        If Not keepSettings Then
+            ' Values are deleted one by one: Mono writes a changed key back to disk later, which would bring back a deleted key.
+            Using k = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\" & GetType(PublicModule).Namespace, True)
+                If k IsNot Nothing Then
+                    For Each n In k.GetValueNames()
+                        k.DeleteValue(n)
+                    Next
+                End If
+            End Using
+        End If
         App = New Excel.Application
         AddIn = New ThisAddIn(New Microsoft.Office.Tools.Excel.ApplicationFactory, Nothing)
         AddIn.Load(App)

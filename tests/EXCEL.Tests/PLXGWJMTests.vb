@@ -4,7 +4,7 @@ Public Class PLXGWJMTests
     Private ReadOnly Dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())).FullName
 
     Private Function Opened(ParamArray files As String()) As PLXGWJM
-        Start()
+        Start(keepSettings:=True)
         For Each f In files
             Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(Dir, f)))
             File.WriteAllText(Path.Combine(Dir, f), "")
