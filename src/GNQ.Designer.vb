@@ -102,6 +102,7 @@ Partial Class GNQ
         Me.BGGgroup.Label = "BGGgroup"
         Me.BGGgroup.Name = "BGGgroup"
         ' buttons of issue 4
+        Me.PXbutton = Me.Factory.CreateRibbonButton : Me.GZBgroup.Items.Add(Me.PXbutton) : Me.PXbutton.Label = "表格排序定位" : Me.PXbutton.Name = "PXbutton"
         '
         ' buttons of issue 5
         '
@@ -164,6 +165,7 @@ Partial Class GNQ
     Friend WithEvents Autofilter As Microsoft.Office.Tools.Ribbon.RibbonGroup
     Friend WithEvents BGGgroup As Microsoft.Office.Tools.Ribbon.RibbonGroup
     ' buttons of issue 4
+    Friend WithEvents PXbutton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 5
 

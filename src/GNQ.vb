@@ -7,6 +7,10 @@ Public Class GNQ
     End Sub
 
     ' buttons of issue 4
+    Private Sub PXbutton_Click(sender As Object, e As RibbonControlEventArgs) Handles PXbutton.Click
+        Dim f As New PX
+        f.Show()
+    End Sub
 
     ' buttons of issue 5
 

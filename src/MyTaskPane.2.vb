@@ -22,7 +22,7 @@ Partial Public Class MyTaskPane
         FillTvw()
     End Sub
 
-    Private Sub 展开所有结点ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 展开所有结点ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TreeView1.DoubleClick
         FillTvw()
     End Sub
 

@@ -5,7 +5,7 @@ Partial Public Class MyTaskPane
 
     Private 子节点拖到父节点中 As Boolean
 
-    Private Sub 导出表格ToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub 导出表格ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 导出表格ToolStripMenuItem.Click
         Dim Node As TreeNode
         Dim BK As Excel.Workbook
         Dim st As Excel.Worksheet
@@ -52,7 +52,7 @@ Partial Public Class MyTaskPane
         FillTvw()
     End Sub
 
-    Private Sub 隐藏表格ToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub 隐藏表格ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 隐藏表格ToolStripMenuItem.Click
         Dim Node As TreeNode
         Dim BK As Excel.Workbook
         Dim st As Excel.Worksheet
@@ -77,7 +77,7 @@ Partial Public Class MyTaskPane
         FillTvw()
     End Sub
 
-    Private Sub 表格排序定位ToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub 表格排序定位ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 表格排序定位ToolStripMenuItem.Click
         Dim Node As TreeNode
         Dim BK As Excel.Workbook
         Dim st As Excel.Worksheet
@@ -101,7 +101,7 @@ Partial Public Class MyTaskPane
         FM.Show()
     End Sub
 
-    Private Sub SX_Click(sender As Object, e As EventArgs)
+    Private Sub SX_Click(sender As Object, e As EventArgs) Handles 调整表格列次序ToolStripMenuItem.Click
         Dim Node As TreeNode
         Dim BK As Excel.Workbook
         Dim st As Excel.Worksheet
@@ -142,14 +142,44 @@ Partial Public Class MyTaskPane
     ''' <summary>
     ''' The flag stays set while Ctrl is held. Any key release clears it.
     ''' </summary>
-    Private Sub TreeView1_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub TreeView1_KeyDown(sender As Object, e As KeyEventArgs) Handles TreeView1.KeyDown
         If e.Control Then
             子节点拖到父节点中 = True
         End If
     End Sub
 
-    Private Sub TreeView1_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TreeView1_KeyUp(sender As Object, e As KeyEventArgs) Handles TreeView1.KeyUp
         子节点拖到父节点中 = False
+    End Sub
+
+    Private Sub 关闭ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 关闭ToolStripMenuItem.Click
+        Dim Node As TreeNode = TreeView1.SelectedNode
+        If Node Is Nothing Then Exit Sub
+        If Node.Parent IsNot Nothing Then Node = Node.Parent
+        Dim BK As Excel.Workbook = GetWorkBookByName(Node.Name)
+        If BK Is Nothing Then Exit Sub
+        BK.Close()
+        FillTvw()
+    End Sub
+
+    Private Sub 关闭所有工作簿ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 关闭所有工作簿ToolStripMenuItem.Click
+        For Each BK As Excel.Workbook In Globals.ThisAddIn.Application.Workbooks
+            BK.Close()
+        Next
+        FillTvw()
+    End Sub
+
+    Private Sub 改名ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 改名ToolStripMenuItem.Click
+        Dim Node As TreeNode = GetSelectedNode()
+        If Node Is Nothing Then Exit Sub
+        Dim BK As Excel.Workbook = GetWorkBookByName(Node.Parent.Name)
+        If BK Is Nothing Then Exit Sub
+        Dim st As Excel.Worksheet = GetWorkSheetByName(BK, Node.Name)
+        If st Is Nothing Then Exit Sub
+        Dim s As String = InputBox("新的表名:", Head, st.Name)
+        If s = "" Then Exit Sub
+        st.Name = s
+        FillTvw()
     End Sub
 
 End Class

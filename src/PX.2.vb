@@ -14,7 +14,7 @@ Partial Public Class PX
     Public WithEvents Option2 As System.Windows.Forms.RadioButton
     Public WithEvents Command5 As System.Windows.Forms.Button
 
-    Private Sub Option2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Option2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Option2.CheckedChanged
         ' This only acts for the button becoming checked, and Text1 stays enabled only while
         ' Option1 is checked.
         If sender.Checked Then
@@ -73,12 +73,7 @@ Partial Public Class PX
         Next
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Me.Close()
-
-    End Sub
-
-    Private Sub Command4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Me.Close()
 
     End Sub
@@ -95,7 +90,7 @@ Partial Public Class PX
     End Sub
 
 
-    Private Sub Command6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Command6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 
         MsgBox("自定义区域输入格式：" & vbLf & _
         " A1:A2      范围区域（从A1到A2）" & vbLf & _
@@ -110,5 +105,18 @@ Partial Public Class PX
     Private Sub PX_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.DoubleClick
         Me.Text = "Microsoft Excel"
         set_(Me)
+    End Sub
+
+    ''' <summary>Length of the text before its first digit.</summary>
+    Private Shared Function 非数字前缀长度(ByVal s As String) As Integer
+        Dim i As Integer = 0
+        Do While i < Len(s) AndAlso Not Char.IsDigit(s(i))
+            i += 1
+        Loop
+        Return i
+    End Function
+
+    Private Sub set_(ByVal f As Form)
+        f.TopMost = True
     End Sub
 End Class

@@ -21,7 +21,7 @@ Partial Class PX
 
     End Sub
 
-    Private Sub Command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command1.Click
         Call 取消颜色()
     End Sub
 
@@ -29,7 +29,7 @@ Partial Class PX
         SheetPX(True)
     End Sub
 
-    Private Sub Command5_Click(ByVal a0 As System.Object, ByVal a1 As System.EventArgs)
+    Private Sub Command5_Click(ByVal a0 As System.Object, ByVal a1 As System.EventArgs) Handles Command5.Click
         SheetPX(False)
     End Sub
     '对工作表排序
@@ -40,7 +40,7 @@ Partial Class PX
             Dim 定位原sheet名 As String
 
             定位原sheet名 = ""
-            Dim xlApp As Excel.Application = 小易WPS
+            Dim xlApp As Excel.Application = ExcelApp
             If (xlApp.Workbooks.Count = 0) Then Exit Sub
             If (xlApp.Sheets.Count <= 1) Then
                 Exit Sub
@@ -88,16 +88,16 @@ Partial Class PX
             End If
 
             If Me.Option3.Checked Then
-                If ComboBox1.Text = "" Then
+                If XL.Text = "" Then
                     MsgBox("请先选择排序方式！", vbInformation, "提示")
-                    小易WPS.ScreenUpdating = True
+                    ExcelApp.ScreenUpdating = True
                     Exit Sub
                 End If
                 keys = Split(XL.Text, "|")
             End If
 
-            If option4.Checked Then
-                If Me.ComboBox1.Text = "" Or 选择区域 Is Nothing Then
+            If Option2.Checked Then
+                If Me.XL.Text = "" Or 选择区域 Is Nothing Then
                     MsgBox("请先选择排序的数据区域！", vbInformation, "提示")
                     xlApp.ScreenUpdating = True
                     Exit Sub
@@ -170,18 +170,43 @@ Partial Class PX
             xlApp = Nothing
             Call 取消颜色()
         Catch ex As Exception
-            小易WPS.ScreenUpdating = True
+            ExcelApp.ScreenUpdating = True
             MsgBox(ex.Message)
             Call 更新()
 
         End Try
     End Sub
-    Private Sub Command2_Click(ByVal a0 As System.Object, ByVal a1 As System.EventArgs)
+    Private Sub Command2_Click(ByVal a0 As System.Object, ByVal a1 As System.EventArgs) Handles Command2.Click
         Call 取消颜色()
     End Sub
 
     Private Sub List1_DoubleClick(ByVal a0 As System.Object, ByVal a1 As System.EventArgs) Handles List1.DoubleClick
         Call 取消颜色()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
+        Dim r As Object = ExcelApp.InputBox("", Type:=8)
+        If TypeOf r Is Excel.Range Then
+            选择区域 = r
+            XL.Text = 选择区域.Address
+        End If
+    End Sub
+
+    ''' <summary>Moves the sheet named name to position pos (1-based) of wb.</summary>
+    Private Sub PXaction(ByVal wb As Workbook, ByVal name As String, ByVal pos As Integer)
+        wb.Sheets(name).Move(Before:=wb.Sheets(pos))
+    End Sub
+
+    Private Sub 更新()
+        List1.Items.Clear()
+        For Each sh As Worksheet In ExcelApp.ActiveWorkbook.Worksheets
+            List1.Items.Add(sh.Name)
+        Next
+    End Sub
+
+    Private Sub 取消颜色()
+        List1.ClearSelected()
+        更新()
     End Sub
 
 End Class

@@ -660,6 +660,7 @@ Namespace Microsoft.Office.Interop.Excel
                 Delete()
                 Return True
             End If
+            If other Is me1 Then Return True
             Dim list = WorkbookOwner.SheetList
             list.Remove(me1)
             Dim idx = list.IndexOf(DirectCast(other, Worksheet))
