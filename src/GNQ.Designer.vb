@@ -103,6 +103,7 @@ Partial Class GNQ
         Me.BGGgroup.Name = "BGGgroup"
         ' buttons of issue 4
         Me.PXbutton = Me.Factory.CreateRibbonButton : Me.GZBgroup.Items.Add(Me.PXbutton) : Me.PXbutton.Label = "表格排序定位" : Me.PXbutton.Name = "PXbutton"
+        Me.ZHSZbutton = Me.Factory.CreateRibbonButton : Me.CSgroup.Items.Add(Me.ZHSZbutton) : Me.ZHSZbutton.Label = "EXCEL必备工具箱-设置" : Me.ZHSZbutton.Name = "ZHSZbutton"
         '
         ' buttons of issue 5
         '
@@ -166,6 +167,7 @@ Partial Class GNQ
     Friend WithEvents BGGgroup As Microsoft.Office.Tools.Ribbon.RibbonGroup
     ' buttons of issue 4
     Friend WithEvents PXbutton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents ZHSZbutton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 5
 

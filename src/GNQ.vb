@@ -7,6 +7,15 @@ Public Class GNQ
     End Sub
 
     ' buttons of issue 4
+    ''' <summary>The VSTO runtime runs custom task panes (ZHSZ enables its task-pane button by it).</summary>
+    Friend IsNewVSTO As Boolean = True
+
+    Private Sub ZHSZbutton_Click(sender As Object, e As RibbonControlEventArgs) Handles ZHSZbutton.Click
+        Dim f As New ZHSZ
+        f.Instance(Me)
+        f.Show()
+    End Sub
+
     Private Sub PXbutton_Click(sender As Object, e As RibbonControlEventArgs) Handles PXbutton.Click
         Dim f As New PX
         f.Show()
