@@ -104,6 +104,8 @@ Partial Class GNQ
         ' buttons of issue 4
         Me.PXbutton = Me.Factory.CreateRibbonButton : Me.GZBgroup.Items.Add(Me.PXbutton) : Me.PXbutton.Label = "表格排序定位" : Me.PXbutton.Name = "PXbutton"
         Me.ZHSZbutton = Me.Factory.CreateRibbonButton : Me.CSgroup.Items.Add(Me.ZHSZbutton) : Me.ZHSZbutton.Label = "EXCEL必备工具箱-设置" : Me.ZHSZbutton.Name = "ZHSZbutton"
+        Me.HBDbutton = Me.Factory.CreateRibbonButton : Me.WJgroup.Items.Add(Me.HBDbutton) : Me.HBDbutton.Label = "EXCEL必备系列工具箱" : Me.HBDbutton.Name = "HBDbutton"
+        Me.Crjghbutton = Me.Factory.CreateRibbonButton : Me.ZSgroup.Items.Add(Me.Crjghbutton) : Me.Crjghbutton.Label = "插入间隔空行" : Me.Crjghbutton.Name = "Crjghbutton"
         '
         ' buttons of issue 5
         '
@@ -168,6 +170,8 @@ Partial Class GNQ
     ' buttons of issue 4
     Friend WithEvents PXbutton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents ZHSZbutton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents HBDbutton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Crjghbutton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 5
 

@@ -16,6 +16,16 @@ Public Class GNQ
         f.Show()
     End Sub
 
+    Private Sub HBDbutton_Click(sender As Object, e As RibbonControlEventArgs) Handles HBDbutton.Click
+        Dim f As New HBD
+        f.Show()
+    End Sub
+
+    Private Sub Crjghbutton_Click(sender As Object, e As RibbonControlEventArgs) Handles Crjghbutton.Click
+        Dim f As New Crjgh
+        f.Show()
+    End Sub
+
     Private Sub PXbutton_Click(sender As Object, e As RibbonControlEventArgs) Handles PXbutton.Click
         Dim f As New PX
         f.Show()

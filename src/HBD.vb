@@ -64,4 +64,54 @@ Public Class HBD
 
         CloseForm(Me)
     End Sub
+
+    Dim 保存目录 As String = ""
+
+    '另存为 >>: the folder the sheets are saved in
+    Private Sub Command6_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        保存目录 = GetFolder(Frame3.Text, 保存目录)
+    End Sub
+
+    ''' <summary>Saves each sheet as a workbook of its own, named after it, in 保存目录; Check6 keeps the copies open.</summary>
+    Private Sub SaveSheets(ByVal sheets As IEnumerable)
+        If 保存目录 = "" Then Command6_Click(Nothing, Nothing)
+        If 保存目录 = "" Then Exit Sub
+        For Each st As XlObj.Worksheet In sheets
+            st.Copy()
+            ExcelApp.ActiveWorkbook.SaveAs(System.IO.Path.Combine(保存目录, st.Name & ".xlsx"))
+            If Not Check6.Checked Then ExcelApp.ActiveWorkbook.Close(False)
+        Next
+    End Sub
+
+    '全部另存As文件
+    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        SaveSheets(ExcelApp.ActiveWorkbook.Worksheets)
+    End Sub
+
+    '转换当前: the active sheet only
+    Private Sub Command1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        SaveSheets({ExcelApp.ActiveSheet})
+    End Sub
+
+    Private Sub Command5_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Me.Close()
+    End Sub
+
+    Private Sub Command2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        ExcelApp.ActiveWorkbook.Close()
+    End Sub
+
+    '打开一个
+    Private Sub Command3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        SelectFiles(False, False, True, 保存目录, Command3.Text)
+        If TypeOf FileNames Is Boolean Then Exit Sub
+        ExcelApp.Workbooks.Open(FileNames(1))
+    End Sub
+
+    '另存后打开第一个: the first file of the save folder
+    Private Sub Command7_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        ReDim Patharr(0)
+        TransFiles(保存目录)
+        If UBound(Patharr) > 0 Then ExcelApp.Workbooks.Open(Patharr(1))
+    End Sub
 End Class
