@@ -229,4 +229,14 @@ Partial Public Class EF
         Return YDClass.getSNDLetter(DirectCast(a, String))
     End Function
 
+    ''' <summary>The settings store as EF's proxies name it: it needs no start, and its values are kept as given.</summary>
+    Private NotInheritable Class SharedModule
+        Shared Sub Initialize()
+        End Sub
+
+        Shared Function ConvertValue(ByVal a As String) As Object
+            Return a
+        End Function
+    End Class
+
 End Class

@@ -38,6 +38,25 @@ Partial Public Class EF
     ''' </summary>
     Dim Mula As Boolean
 
+    Public Sub New()
+        InitializeComponent()
+        UpdateDisplay()
+    End Sub
+
+    ''' <summary>Shows this computer's id, the drives to bind to, and the serial of the chosen disk.</summary>
+    Private Sub UpdateDisplay()
+        TextBox13.Text = sU6CKg6GoUbGaPjEw2.eVRTexOOhp8()
+        If Udriver.Items.Count = 0 Then Udriver.Items.AddRange(New USClass().GetAllUsbDrive())
+        If Ydriver.Items.Count = 0 Then Ydriver.Items.AddRange(IO.DriveInfo.GetDrives().Select(Function(d) d.Name.TrimEnd("\"c)).ToArray())
+        If Ydriver.Text <> "" Then Yxlh.Text = CStr(GetYDLetter(Ydriver.Text))
+    End Sub
+
+    ''' <summary>Registration bound to the chosen USB drive: reads its serial, then refuses (no key is made).</summary>
+    Private Sub ExecuteMainAction()
+        If Udriver.Text <> "" Then Uxlh.Text = CStr(GetUSLetter(New USClass, Udriver.Text))
+        MsgBox("注册失败。", MsgBoxStyle.Exclamation, Me.Text)
+    End Sub
+
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         CloseForm(Me)
     End Sub

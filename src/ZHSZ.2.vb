@@ -170,6 +170,12 @@ Partial Public Class ZHSZ
         If sender.Checked AndAlso Created Then WriteSetting("ResizeFont", If(sender Is SF1, "Tahoma", If(sender Is SF2, "微软雅黑", "宋体")))
     End Sub
 
+    '注册: the registration form
+    Private Sub ZCHE_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ZCHE.Click
+        Dim f As New EF
+        f.Show()
+    End Sub
+
     Private Sub TabControl1_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles TabControl1.MouseMove
         For i = 0 To TabControl1.TabCount - 1
             If TabControl1.GetTabRect(i).Contains(e.Location) Then TabControl1.SelectedIndex = i
