@@ -106,6 +106,7 @@ Partial Class GNQ
         Me.ZHSZbutton = Me.Factory.CreateRibbonButton : Me.CSgroup.Items.Add(Me.ZHSZbutton) : Me.ZHSZbutton.Label = "EXCEL必备工具箱-设置" : Me.ZHSZbutton.Name = "ZHSZbutton"
         Me.HBDbutton = Me.Factory.CreateRibbonButton : Me.WJgroup.Items.Add(Me.HBDbutton) : Me.HBDbutton.Label = "EXCEL必备系列工具箱" : Me.HBDbutton.Name = "HBDbutton"
         Me.Crjghbutton = Me.Factory.CreateRibbonButton : Me.ZSgroup.Items.Add(Me.Crjghbutton) : Me.Crjghbutton.Label = "插入间隔空行" : Me.Crjghbutton.Name = "Crjghbutton"
+        Me.RibbonIcobutton = Me.Factory.CreateRibbonButton : Me.WJgroup.Items.Add(Me.RibbonIcobutton) : Me.RibbonIcobutton.Label = "文件合集" : Me.RibbonIcobutton.Name = "RibbonIcobutton"
         '
         ' buttons of issue 5
         '
@@ -172,6 +173,7 @@ Partial Class GNQ
     Friend WithEvents ZHSZbutton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents HBDbutton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents Crjghbutton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents RibbonIcobutton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 5
 

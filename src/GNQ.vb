@@ -26,6 +26,11 @@ Public Class GNQ
         f.Show()
     End Sub
 
+    Private Sub RibbonIcobutton_Click(sender As Object, e As RibbonControlEventArgs) Handles RibbonIcobutton.Click
+        Dim f As New RibbonIco
+        f.Show()
+    End Sub
+
     Private Sub PXbutton_Click(sender As Object, e As RibbonControlEventArgs) Handles PXbutton.Click
         Dim f As New PX
         f.Show()

@@ -16,9 +16,18 @@ Partial Public Class RibbonIco
                 ShuaxinWjlist(files(ttt))
                 ttt += 1
             Loop Until ttt >= i2 + 1
+        ElseIf e.Data.GetDataPresent(GetType(ListViewItem)) AndAlso ListView2.InsertionMark.Index >= 0 Then
+            ' An item dragged inside the list goes where the insertion mark shows.
+            Dim i = ListView2.InsertionMark.Index + If(ListView2.InsertionMark.AppearsAfterItem, 1, 0)
+            Dim moved = ListView2.SelectedItems(0)
+            ListView2.Items.Insert(i, CType(e.Data.GetData(GetType(ListViewItem)), ListViewItem))
+            ListView2.Items.Remove(moved)
         End If
     End Sub
 
+    Private Sub ListView2_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ListView2.DragEnter, Me.DragEnter
+        e.Effect = e.AllowedEffect
+    End Sub
 
     Private Sub ListView2_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ListView2.DragOver
 
@@ -100,7 +109,7 @@ Partial Public Class RibbonIco
         Me.ListView2.SelectedItems(0).EnsureVisible()
     End Sub
 
-    Private Sub 添加文件ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 添加文件ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 添加文件ToolStripMenuItem.Click
         OpenFileDialog1.Multiselect = True
         OpenFileDialog1.Filter = "所有有效文件(*.txt;*.PDF;*.htm;*.html;*.xls;*.xlsx;*.doc;*.docx;*.ppt;*.pptx;*.rar;*.zip)|*.txt;*.PDF;*.htm;*.html;*.xls;*.xlsx;*.doc;*.docx;*.ppt;*.pptx;*.rar;*.zip|文本文件(*.txt)|*.txt|PDF文档(*.pdf)|*.pdf|网页文件(*.htm;*.html)|*.htm;*.html|EXCEL表格(*.xls;*.xlsx)|*.xls;*.xlsx|WORD文档(*.doc;*.docx)|*.doc;*.docx|POWERPOINT文档(*.ppt;*.pptx)|*.ppt;*.pptx|压缩包(*.rar;*.zip)|*.rar;*.zip"
         If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
@@ -112,7 +121,7 @@ Partial Public Class RibbonIco
         Next
     End Sub
 
-    Sub RibbonIco_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs)
+    Sub RibbonIco_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             Dim files As Object = e.Data.GetData(DataFormats.FileDrop)
             Dim i2 = UBound(files)
@@ -125,7 +134,7 @@ Partial Public Class RibbonIco
         End If
     End Sub
 
-    Private Sub 添加文件夹ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 添加文件夹ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 添加文件夹ToolStripMenuItem.Click
         With Me.FolderBrowserDialog1
             .ShowNewFolderButton = False
             .Description = "请选择添加的文件夹"
@@ -138,7 +147,7 @@ Partial Public Class RibbonIco
         Dim args = GetFilesInDir(FolderBrowserDialog1.SelectedPath, "txt;PDF;htm;html;xls;xlsx;doc;docx;ppt;pptx;rar;zip", False)
 
 
-        Me.进度.Show()
+        进度.Show()
         With 进度
             .ProgressBar1.Value = 0
             ' The bar's maximum is the number of matching files found.
@@ -150,7 +159,7 @@ Partial Public Class RibbonIco
             ShuaxinWjlist(str)
         Next
 
-        Me.进度.Close()
+        进度.Close()
     End Sub
 #End Region
 
@@ -202,7 +211,36 @@ Partial Public Class RibbonIco
 #End Region
 
 
-    Private Sub RibbonIco_KeyDown1(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+        ShowHelp(Me)
+    End Sub
+
+    ''' <summary>Adds a file to the list (its name shown, its path kept) and advances the progress form.</summary>
+    Private Sub ShuaxinWjlist(ByVal path As String)
+        ListView2.Items.Add(New ListViewItem(IO.Path.GetFileName(path)) With {.Tag = path, .ToolTipText = path})
+        If 进度.Visible Then 进度.ProgressBar1.Increment(1)
+    End Sub
+
+    ''' <summary>The files of dir (and of its subfolders with subDirs) whose extension is one of exts ("txt;pdf", no dots).</summary>
+    Private Function GetFilesInDir(ByVal dir As String, ByVal exts As String, ByVal subDirs As Boolean) As String()
+        Dim kinds = exts.ToLower().Split(";"c)
+        Return IO.Directory.GetFiles(dir, "*", If(subDirs, IO.SearchOption.AllDirectories, IO.SearchOption.TopDirectoryOnly)).Where(Function(f) kinds.Contains(IO.Path.GetExtension(f).TrimStart("."c).ToLower())).ToArray()
+    End Function
+
+    Private Sub DrawImg(ByVal cb As ComboBox, ByVal e As DrawItemEventArgs)
+        e.DrawBackground()
+        If e.Index >= 0 Then TextRenderer.DrawText(e.Graphics, cb.GetItemText(cb.Items(e.Index)), e.Font, e.Bounds, e.ForeColor, TextFormatFlags.Left)
+        e.DrawFocusRectangle()
+    End Sub
+
+    ''' <summary>Selects every item of the list (what 全部删除 then removes).</summary>
+    Private Sub SubToolStripMenuItem_DropDownOpening(ByVal sender As Object, ByVal e As EventArgs)
+        For Each it As ListViewItem In ListView2.Items
+            it.Selected = True
+        Next
+    End Sub
+
+    Private Sub RibbonIco_KeyDown1(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles ListView2.KeyDown
         If e.KeyCode = Windows.Forms.Keys.Enter Then
             e.Handled = True
         End If

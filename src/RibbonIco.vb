@@ -38,4 +38,13 @@ Partial Class RibbonIco
     Private Sub Button13_Click(sender As Object, e As EventArgs) Handles Button13.Click
         FormTools.RunButtonAction(Me)
     End Sub
+
+    ' The actions of the window's icon part (Button5-13, TAB, WZ) are not in the first commit: these do nothing.
+    Private Sub RunFormAction(ByVal f As Form)
+    End Sub
+
+    Private NotInheritable Class FormTools
+        Shared Sub RunButtonAction(ByVal f As Form)
+        End Sub
+    End Class
 End Class
