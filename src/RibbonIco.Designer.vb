@@ -58,7 +58,7 @@ Partial Class RibbonIco
         '
         'RibbonIco
         '
-        Me.AllowDrop = True : Me.ClientSize = New System.Drawing.Size(584, 362) : Me.KeyPreview = True
+        Me.AllowDrop = True : Me.ClientSize = New System.Drawing.Size(584, 362)
         Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.ListView2, Me.Label1, Me.Label2, Me.Label3, Me.Label4, Me.Label5, Me.TAB, Me.WZ, Me.ComboBox1, Me.ListView1, Me.Button5, Me.Button6, Me.Button7, Me.Button8, Me.Button9, Me.Button10, Me.Button11, Me.Button12, Me.Button13, Me.WPStip, Me.LinkLabel1, Me.Label7, Me.缩小, Me.关闭, Me.StatusStrip1})
         Me.Name = "RibbonIco" : Me.Text = "文件合集"
         Me.ContextMenuStrip1.ResumeLayout(False) : Me.StatusStrip1.ResumeLayout(False) : Me.ResumeLayout(False) : Me.PerformLayout()

@@ -2,7 +2,7 @@ Imports System.IO
 
 Public Class MyTaskPaneTests
 
-    ''' <summary>A workbook with sheets A, B, C (C active), listed in the pane with sheet name selected.</summary>
+    ''' <summary>A workbook with sheets A, B, C listed in the pane, the sheet named selected chosen in the tree.</summary>
     Private Function Book(Optional selected As String = "B") As Excel.Workbook
         Start()
         Dim wb As Excel.Workbook = App.ActiveWorkbook
