@@ -39,6 +39,10 @@ Public Class GNQ
     ' buttons of issue 5
 
     ' buttons of issue 6
+    Private Sub PLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLButton.Click
+        Dim frm As New PL
+        frm.Show()
+    End Sub
 
     ' buttons of issue 7
 
@@ -65,6 +69,40 @@ Public Class GNQ
     End Sub
 
     ' buttons of issue 10
+    Private Sub WJHBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles WJHBButton.Click
+        Dim frm As New WJHB
+        frm.Show()
+    End Sub
+
+    Private Sub PLQCBHSTButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLQCBHSTButton.Click
+        Dim frm As New PLQCBHST
+        frm.Show()
+    End Sub
+
+    Private Sub SJSJButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles SJSJButton.Click
+        Dim frm As New SJSJ
+        frm.Show()
+    End Sub
+
+    Private Sub BGBJButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles BGBJButton.Click
+        Dim frm As New BGBJ
+        frm.Show()
+    End Sub
+
+    Private Sub BGHBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles BGHBButton.Click
+        Dim frm As New BGHB
+        frm.Show()
+    End Sub
+
+    Private Sub FLHZ_SJLYButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FLHZ_SJLYButton.Click
+        Dim frm As New FLHZ_SJLY
+        frm.Show()
+    End Sub
+
+    Private Sub DBHZButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles DBHZButton.Click
+        Dim frm As New DBHZ
+        frm.Show()
+    End Sub
 
     ' buttons of issue 11
 
@@ -89,14 +127,87 @@ Public Class GNQ
     End Sub
 
     ' buttons of issue 13
+    Private Sub TYRQButton_Click(sender As Object, e As RibbonControlEventArgs) Handles TYRQButton.Click
+        Dim f As New TYRQ
+        f.Show()
+    End Sub
+
+    Private Sub DWDTHButton_Click(sender As Object, e As RibbonControlEventArgs) Handles DWDTHButton.Click
+        Dim f As New DWDTH
+        f.Show()
+    End Sub
+
+    Private Sub RegExTestButton_Click(sender As Object, e As RibbonControlEventArgs) Handles RegExTestButton.Click
+        Dim f As New RegExTest
+        f.Tag = 规则.RedBold(263906)
+        f.Show()
+    End Sub
+
+    Private Sub APZSXButton_Click(sender As Object, e As RibbonControlEventArgs) Handles APZSXButton.Click
+        Dim f As New APZSX
+        f.Show()
+    End Sub
+
+    Private Sub CXHBDYGButton_Click(sender As Object, e As RibbonControlEventArgs) Handles CXHBDYGButton.Click
+        Dim f As New CXHBDYG
+        f.Show()
+    End Sub
+
+    Private Sub ZDCSButton_Click(sender As Object, e As RibbonControlEventArgs) Handles ZDCSButton.Click
+        Dim f As New ZDCS
+        f.Show()
+    End Sub
 
     ' buttons of issue 14
 
     ' buttons of issue 15
 
     ' buttons of issue 16
+    Private Sub MBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles MBButton.Click
+        Call New MB().Show()
+    End Sub
+    Private Sub MLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles MLButton.Click
+        Call New ML().Show()
+    End Sub
+    Private Sub GSZCZButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles GSZCZButton.Click
+        Call New GSZCZ().Show()
+    End Sub
+    Private Sub WDJFButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles WDJFButton.Click
+        Call New WDJF().Show()
+    End Sub
+    Private Sub CZGZBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles CZGZBButton.Click
+        Call New CZGZB().Show()
+    End Sub
+    Private Sub GSZSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles GSZSButton.Click
+        Call New GSZS().Show()
+    End Sub
 
     ' buttons of issue 17
+    Private Sub XZDYGButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles XZDYGButton.Click
+        CurrentXzdyg = New XZDYG
+        CurrentXzdyg.Show()
+    End Sub
+    Private Sub PLGZBMCButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLGZBMCButton.Click
+        Dim frm As New PLGZBMC
+        frm.Show()
+    End Sub
+    Private Sub FGBGButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FGBGButton.Click
+        Dim frm As New FGBG
+        frm.Show()
+    End Sub
+    Private Sub HBDYGButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles HBDYGButton.Click
+        Dim frm As New HBDYG
+        frm.Show()
+    End Sub
+    Private Sub XZFJButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles XZFJButton.Click
+        Dim frm As New XZFJ
+        frm.Show()
+    End Sub
+    Private Sub PLSCKHLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLSCKHLButton.Click
+        Dim frm As New PLSCKHL
+        frm.Instance(New PL)
+        frm.Show()
+    End Sub
 
     ' buttons of issue 18
 
