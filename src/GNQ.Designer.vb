@@ -102,6 +102,11 @@ Partial Class GNQ
         Me.BGGgroup.Label = "BGGgroup"
         Me.BGGgroup.Name = "BGGgroup"
         ' buttons of issue 4
+        Me.PXbutton = Me.Factory.CreateRibbonButton : Me.GZBgroup.Items.Add(Me.PXbutton) : Me.PXbutton.Label = "表格排序定位" : Me.PXbutton.Name = "PXbutton"
+        Me.ZHSZbutton = Me.Factory.CreateRibbonButton : Me.CSgroup.Items.Add(Me.ZHSZbutton) : Me.ZHSZbutton.Label = "EXCEL必备工具箱-设置" : Me.ZHSZbutton.Name = "ZHSZbutton"
+        Me.HBDbutton = Me.Factory.CreateRibbonButton : Me.WJgroup.Items.Add(Me.HBDbutton) : Me.HBDbutton.Label = "EXCEL必备系列工具箱" : Me.HBDbutton.Name = "HBDbutton"
+        Me.Crjghbutton = Me.Factory.CreateRibbonButton : Me.ZSgroup.Items.Add(Me.Crjghbutton) : Me.Crjghbutton.Label = "插入间隔空行" : Me.Crjghbutton.Name = "Crjghbutton"
+        Me.RibbonIcobutton = Me.Factory.CreateRibbonButton : Me.WJgroup.Items.Add(Me.RibbonIcobutton) : Me.RibbonIcobutton.Label = "文件合集" : Me.RibbonIcobutton.Name = "RibbonIcobutton"
         '
         ' buttons of issue 5
         '
@@ -320,6 +325,11 @@ Partial Class GNQ
     Friend WithEvents Autofilter As Microsoft.Office.Tools.Ribbon.RibbonGroup
     Friend WithEvents BGGgroup As Microsoft.Office.Tools.Ribbon.RibbonGroup
     ' buttons of issue 4
+    Friend WithEvents PXbutton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents ZHSZbutton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents HBDbutton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Crjghbutton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents RibbonIcobutton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 5
 
