@@ -2,7 +2,7 @@ Public Class CZJS
     Private Sub CZJS_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Me.Icon = GetFormIcon(Me)
     End Sub
-    Private Sub Frame2_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Frame2_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles Frame2.Enter
     End Sub
     Private Sub Command2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Command2.Click
         Me.Close()

@@ -114,6 +114,14 @@ Partial Class GNQ
         ' buttons of issue 7
         '
         ' buttons of issue 8
+        Me.CZJSButton = Me.Factory.CreateRibbonButton
+        Me.CSgroup.Items.Add(Me.CZJSButton)
+        Me.CZJSButton.Label = "唱唱锦霜"
+        Me.CZJSButton.Name = "CZJSButton"
+        Me.CJTHButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.CJTHButton)
+        Me.CJTHButton.Label = ""
+        Me.CJTHButton.Name = "CJTHButton"
         '
         ' buttons of issue 9
         Me.JMJMButton = Me.Factory.CreateRibbonButton
@@ -321,6 +329,8 @@ Partial Class GNQ
     ' buttons of issue 7
 
     ' buttons of issue 8
+    Friend WithEvents CZJSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents CJTHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 9
     Friend WithEvents JMJMButton As Microsoft.Office.Tools.Ribbon.RibbonButton

@@ -19,6 +19,12 @@ Public Class GNQ
     ' buttons of issue 7
 
     ' buttons of issue 8
+    Private Sub CZJSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles CZJSButton.Click
+        Call New CZJS().Show()
+    End Sub
+    Private Sub CJTHButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles CJTHButton.Click
+        Call New CJTH().Show()
+    End Sub
 
     ' buttons of issue 9
     Private Sub JMJMButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles JMJMButton.Click
