@@ -80,4 +80,13 @@ Public Class GLXS
     End Sub
 #End Region
 
+    ''' <summary>Colours the text of TextBox1 in the column FW names (全部: the used range of the sheet), keeps the colour for next time, and goes back as Cancel does.</summary>
+    Private Sub ConfirmForm(ByVal frm As GLXS)
+        If frm.TextBox1.Text = "" Then Exit Sub
+        WriteSetting("高亮颜色", CStr(ColorTranslator.ToOle(frm.YS.BackColor)))
+        Dim ws As Excel.Worksheet = ExcelApp.ActiveSheet
+        Dim PA As Excel.Range = If(frm.FW.SelectedIndex = 1, ws.Columns("J"), If(frm.FW.SelectedIndex = 2, ws.Columns("O"), ws.UsedRange))
+        f1(PA, frm.TextBox1.Text, frm.CheckBox1.Checked)
+        Button1_Click(frm, EventArgs.Empty)
+    End Sub
 End Class
