@@ -1,6 +1,9 @@
-''' <summary>Opens one of PL's dialogs: PL from its GNQ button (registered), then the panel's button on its own tab.</summary>
+''' <summary>Opens one of PL's dialogs (after closing what earlier tests left open): PL from its GNQ button (registered), then the panel's button on its own tab.</summary>
 Friend Module PLDialogs
     Friend Function FromPL(Of T As Form)(button As Func(Of PL, Button), Optional scope As Integer = 1) As T
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Close()
+        Next
         Start()
         Registration = "test"
         Ribbon.PLButton.PerformClick()
