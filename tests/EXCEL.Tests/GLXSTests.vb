@@ -1,9 +1,6 @@
-''' <summary>Opens one of PL's dialogs (after closing what earlier tests left open): PL from its GNQ button (registered), then the panel's button on its own tab.</summary>
+''' <summary>Opens one of PL's dialogs: PL from its GNQ button (registered), then the panel's button on its own tab.</summary>
 Friend Module PLDialogs
     Friend Function FromPL(Of T As Form)(button As Func(Of PL, Button), Optional scope As Integer = 1) As T
-        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-            f.Close()
-        Next
         Start()
         Registration = "test"
         Ribbon.PLButton.PerformClick()
@@ -17,7 +14,23 @@ Friend Module PLDialogs
     End Function
 End Module
 
+''' <summary>
+''' Tests of PL's dialogs: what a test leaves open (the hidden panel too) is closed after it, and the setting "" that
+''' PL's tab writes (other dialogs read their tab from it) is put back.
+''' </summary>
+Public MustInherit Class PLDialogTests
+    Implements IDisposable
+    Private ReadOnly savedTab As String = Setting("")
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Close()
+        Next
+        Setting("") = savedTab
+    End Sub
+End Class
+
 Public Class GLXSTests
+    Inherits PLDialogTests
 
     <Fact>
     Public Sub ColoursTheTextInColumnJAndKeepsTheColour()

@@ -1,4 +1,5 @@
 Public Class YSJSfrmTests
+    Inherits PLDialogTests
 
     <Fact>
     Public Sub CopiesTheSelectionToThePickedRowAndColumn()

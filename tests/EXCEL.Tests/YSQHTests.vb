@@ -1,4 +1,5 @@
 Public Class YSQHTests
+    Inherits PLDialogTests
 
     <Fact>
     Public Sub NumbersEveryCellPaddedToTheLength()
@@ -8,7 +9,6 @@ Public Class YSQHTests
         f.Button2.PerformClick()
         Assert.Equal({1.0, 2.0, 3.0, 4.0}, {Sheet.Range("A1").Value, Sheet.Range("B1").Value, Sheet.Range("A2").Value, Sheet.Range("B2").Value})
         Assert.Equal("003", Sheet.Range("A2").Text)
-        f.Close()
     End Sub
 
     <Fact>
@@ -20,6 +20,5 @@ Public Class YSQHTests
         f.Button2.PerformClick()
         Assert.Equal({1.0, 2.0, 1.0, 2.0}, Enumerable.Range(1, 4).Select(Function(r) Sheet.Cells(r, 1).Value))
         Assert.Null(Sheet.Range("B1").Value)
-        f.Close()
     End Sub
 End Class

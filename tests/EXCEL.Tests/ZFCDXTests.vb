@@ -1,4 +1,5 @@
 Public Class ZFCDXTests
+    Inherits PLDialogTests
 
     <Fact>
     Public Sub RowsMatchingAColumnFromEverySheetIntoANewSheet()
@@ -13,7 +14,6 @@ Public Class ZFCDXTests
         Assert.Equal(3, book.Worksheets.Count)
         Dim n = book.Name & "!Sheet"
         Assert.Equal({n & "1|k|1", n & "1|k|3", n & "2|k|4", "||"}, Enumerable.Range(1, 4).Select(Function(r) String.Join("|", Row(t, r, 3))))
-        f.Close()
     End Sub
 
     <Fact>
@@ -30,6 +30,5 @@ Public Class ZFCDXTests
         Assert.Equal("b.xlsx", t.Parent.Name)
         Assert.Equal({"r2", "r3", Nothing}, {t.Range("A1").Value, t.Range("A2").Value, t.Range("A3").Value})
         Assert.DoesNotContain("a.xlsx", App.Workbooks.Cast(Of Excel.Workbook).Select(Function(w) w.Name))
-        f.Close()
     End Sub
 End Class
