@@ -112,6 +112,14 @@ Partial Class GNQ
         Me.PLButton.Name = "PLButton"
         '
         ' buttons of issue 7
+        Me.QZFQZFButton = Me.Factory.CreateRibbonButton
+        Me.DYGCSgroup.Items.Add(Me.QZFQZFButton)
+        Me.QZFQZFButton.Label = "QZFQZF"
+        Me.QZFQZFButton.Name = "QZFQZFButton"
+        Me.DDBT_1Button = Me.Factory.CreateRibbonButton
+        Me.SJformat.Items.Add(Me.DDBT_1Button)
+        Me.DDBT_1Button.Label = "平方处理"
+        Me.DDBT_1Button.Name = "DDBT_1Button"
         '
         ' buttons of issue 8
         Me.CZJSButton = Me.Factory.CreateRibbonButton
@@ -327,6 +335,8 @@ Partial Class GNQ
     Friend WithEvents PLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 7
+    Friend WithEvents QZFQZFButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents DDBT_1Button As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 8
     Friend WithEvents CZJSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
