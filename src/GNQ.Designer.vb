@@ -127,6 +127,14 @@ Partial Class GNQ
         Me.DDBT_1Button.Name = "DDBT_1Button"
         '
         ' buttons of issue 8
+        Me.CZJSButton = Me.Factory.CreateRibbonButton
+        Me.CSgroup.Items.Add(Me.CZJSButton)
+        Me.CZJSButton.Label = "唱唱锦霜"
+        Me.CZJSButton.Name = "CZJSButton"
+        Me.CJTHButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.CJTHButton)
+        Me.CJTHButton.Label = ""
+        Me.CJTHButton.Name = "CJTHButton"
         '
         ' buttons of issue 9
         Me.JMJMButton = Me.Factory.CreateRibbonButton
@@ -341,6 +349,8 @@ Partial Class GNQ
     Friend WithEvents DDBT_1Button As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 8
+    Friend WithEvents CZJSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents CJTHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 9
     Friend WithEvents JMJMButton As Microsoft.Office.Tools.Ribbon.RibbonButton
