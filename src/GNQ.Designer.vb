@@ -166,6 +166,14 @@ Partial Class GNQ
         ' buttons of issue 13
         '
         ' buttons of issue 14
+        Me.TPDYGSXButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.TPDYGSXButton)
+        Me.TPDYGSXButton.Label = "图片大小设置"
+        Me.TPDYGSXButton.Name = "TPDYGSXButton"
+        Me.TPJSButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.TPJSButton)
+        Me.TPJSButton.Label = "图片统计"
+        Me.TPJSButton.Name = "TPJSButton"
         '
         ' buttons of issue 15
         '
@@ -263,6 +271,8 @@ Partial Class GNQ
     ' buttons of issue 13
 
     ' buttons of issue 14
+    Friend WithEvents TPDYGSXButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents TPJSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 15
 

@@ -63,6 +63,12 @@ Public Class GNQ
     ' buttons of issue 13
 
     ' buttons of issue 14
+    Private Sub TPDYGSXButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles TPDYGSXButton.Click
+        Call New TPDYGSX().Show()
+    End Sub
+    Private Sub TPJSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles TPJSButton.Click
+        Call New TPJS().Show()
+    End Sub
 
     ' buttons of issue 15
 

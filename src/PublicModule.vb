@@ -90,6 +90,12 @@ Public Module PublicModule
         Return ExcelApp.Intersect(rng, rng.Worksheet.UsedRange)
     End Function
 
+    ''' <summary>The cells two ranges share (Nothing when either is Nothing or they do not meet).</summary>
+    Public Function IntersectRange(ByVal r1 As Excel.Range, ByVal r2 As Excel.Range) As Excel.Range
+        If r1 Is Nothing OrElse r2 Is Nothing Then Return Nothing
+        Return ExcelApp.Intersect(r1, r2)
+    End Function
+
     ''' <summary>The last row holding a value: in column col, or in the whole sheet when col is 0.</summary>
     Public Function GetLastRow(ByVal ws As Excel.Worksheet, ByVal col As Integer) As Integer
         If col > 0 Then Return ws.Cells(ws.Rows.Count, col).End(Excel.XlDirection.xlUp).Row

@@ -2,6 +2,7 @@ Imports Excel = Microsoft.Office.Interop.Excel
 Imports Office = Microsoft.Office.Core
 Imports EXCEL必备工具箱.Util.Common
 Public Class TPJS
+    Private s1, s3, s4, s5, s6, s7, s8, tscx As String
     Private Sub TPJS_Load(sender As Object, e As EventArgs) Handles Me.Load
         Me.Icon = GetFormIcon(Me)
     End Sub
@@ -30,7 +31,7 @@ Public Class TPJS
 
         Try
             Dim sRange As String = ""
-            Dim xlSheet As Excel.Worksheet = CType(App.ActiveSheet, Excel.Worksheet)
+            Dim xlSheet As Excel.Worksheet = CType(ExcelApp.ActiveSheet, Excel.Worksheet)
             '预处理
             If CBool(FW1.Checked) Then
                 sRange = "选区内图片"
@@ -42,7 +43,7 @@ Public Class TPJS
                 sRange = "活动工作簿内所有图"
             End If
             Me.Hide()
-            With App
+            With ExcelApp
                 .ScreenUpdating = False
                 ' When the selection is not a cell range, such as a selected shape, this branch is
                 ' skipped and every total stays 0.
