@@ -174,6 +174,10 @@ Partial Class GNQ
         Me.SYgroup.Items.Add(Me.TPJSButton)
         Me.TPJSButton.Label = "图片统计"
         Me.TPJSButton.Name = "TPJSButton"
+        Me.TPSXButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.TPSXButton)
+        Me.TPSXButton.Label = "文本转图片"
+        Me.TPSXButton.Name = "TPSXButton"
         '
         ' buttons of issue 15
         '
@@ -273,6 +277,7 @@ Partial Class GNQ
     ' buttons of issue 14
     Friend WithEvents TPDYGSXButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents TPJSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents TPSXButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 15
 

@@ -69,6 +69,9 @@ Public Class GNQ
     Private Sub TPJSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles TPJSButton.Click
         Call New TPJS().Show()
     End Sub
+    Private Sub TPSXButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles TPSXButton.Click
+        Call New TPSX().Show()
+    End Sub
 
     ' buttons of issue 15
 

@@ -165,4 +165,30 @@ Partial Public Class TPSX
     Private Sub 非奇非偶(a As Object, b As EventArgs) Handles cOnlySelection.Click
         刷新(False)
     End Sub
+
+    Private Sub 类型_Click(a As Object, b As EventArgs) Handles C2.Click, C3.Click, C8.Click, C9.Click, TextBox1.TextChanged
+        刷新(False)
+    End Sub
+
+    ''' <summary>
+    ''' Lists the active sheet's shapes whose type has its box ticked (C + the type number), whose names hold
+    ''' TextBox1's text, only those in the selection or visible when asked; all checked unless keep, which
+    ''' keeps the checks of the items listed before.
+    ''' </summary>
+    Private Sub 刷新(keep As Boolean)
+        Dim kept = PicListBox.CheckedItems.Cast(Of Object)().ToList()
+        PicListBox.Items.Clear()
+        For Each shp As Excel.Shape In CType(ExcelApp.ActiveSheet, Excel.Worksheet).Shapes
+            Dim chk = TryCast(GroupBox2.Controls("C" & CInt(shp.Type)), CheckBox)
+            If chk Is Nothing OrElse Not chk.Checked OrElse Not shp.Name.Contains(TextBox1.Text) Then Continue For
+            If cOnlyVisible.Checked AndAlso shp.Visible = Office.MsoTriState.msoFalse Then Continue For
+            If cOnlySelection.Checked AndAlso (TypeName(ExcelApp.Selection) <> "Range" OrElse ExcelApp.Intersect(shp.TopLeftCell, ExcelApp.Selection) Is Nothing) Then Continue For
+            PicListBox.Items.Add(shp.Name, Not keep OrElse kept.Contains(shp.Name))
+        Next
+        YXSL.Text = cGennkiTZr() & "页，删除" & (cGennkiTZr() - PicListBox.CheckedItems.Count) & "页"
+    End Sub
+
+    Private Function cGennkiTZr() As Integer
+        Return PicListBox.Items.Count
+    End Function
 End Class

@@ -17,11 +17,11 @@ Partial Public Class TPSX
     Friend WithEvents cOnlySelection As System.Windows.Forms.CheckBox
     Friend WithEvents cOnlyVisible As System.Windows.Forms.CheckBox
 
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         Me.Close()
     End Sub
 
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         刷新(False)
     End Sub
 
