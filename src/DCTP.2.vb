@@ -10,23 +10,23 @@ Partial Public Class DCTP
     ''' either of them.
     ''' </summary>
     Dim formClosed As Boolean
-    Private Sub SetFormIcon(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SetFormIcon(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Icon = GetFormIcon(Me)
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         MouseDown_BackColor(Me)
     End Sub
-    Private Sub ExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click, Button4.Click
         ' The flag is set before Close because Close raises FormClosing synchronously, so anything
         ' that runs during closing already sees it as true.
-        xbHandle(Me, False)
+        SetTopMost(Me, False)
         formClosed = True
         ResetButtonBackColor()
         Me.Close()
         formClosed = True
         ResetButtonBackColor()
     End Sub
-    Private Sub DCTP_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub DCTP_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         formClosed = True
     End Sub
 #Region "焦点"
@@ -65,7 +65,7 @@ Partial Public Class DCTP
             nFDBL.Enabled = True
         End If
     End Sub
-    Private Sub HelpLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub HelpLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         MsgBox(我的语言_Data(14790), MsgBoxStyle.Information, 我的语言_Data(760))
     End Sub
     Private Sub Radio_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioFold.CheckedChanged, Radiofiles.CheckedChanged
@@ -80,10 +80,22 @@ Partial Public Class DCTP
         MsgBox(我的语言_Data(14790), MsgBoxStyle.Information, 我的语言_Data(760))
     End Sub
 #End Region
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
-        BackColorFadeOut(Me)
-    End Sub
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         RestoreFormDefaults(Me)
+    End Sub
+
+    Private Sub MouseDown_BackColor(ByVal f As Form)
+        If TypeOf f.ActiveControl Is Button Then f.ActiveControl.BackColor = SystemColors.ControlDark
+    End Sub
+
+    Private Sub ResetButtonBackColor()
+        For Each b In {Button1, Button2, Button3, Button4, Button5, Button6}
+            b.UseVisualStyleBackColor = True
+        Next
+    End Sub
+
+    Private Sub RestoreFormDefaults(ByVal f As Form)
+        P0.Checked = True : HasFNname.Checked = True : HasSheetName.Checked = False
+        RadioFold.Checked = True : Czml.Checked = False : PLfdbl.Value = 100
     End Sub
 End Class

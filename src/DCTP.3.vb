@@ -1,14 +1,13 @@
 Partial Public Class DCTP
     Inherits System.Windows.Forms.Form
 
-    Private StopFlag As Boolean
     Private IN1 As String
 
     ''' <summary>
     ''' Lets the user pick workbooks and a target folder, then saves the pictures from every
     ''' worksheet and reports the total count held in Q.
     ''' </summary>
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
 
         Dim APP As Microsoft.Office.Interop.Excel.Application
 
@@ -30,9 +29,9 @@ Partial Public Class DCTP
 
         Try
 
-            SelectFiles(FW1.Checked, Czml.Checked, True, "", "")
+            SelectFiles(RadioFold.Checked, Czml.Checked, True, "", "")
 
-            If TypeName(FileNames) = "" Then
+            If TypeName(FileNames) = "Boolean" Then
 
                 If FileNames = False Then
 
@@ -146,7 +145,7 @@ Partial Public Class DCTP
             ' been changed yet.
             If fP = "" Then Exit Sub
 
-            If Strings.Right(fP, 1) = "" Then
+            If Strings.Right(fP, 1) = "\" Then
 
                 fP = Strings.Left(fP, Len(fP) - 1)
 
@@ -156,7 +155,7 @@ Partial Public Class DCTP
 
             APP.AskToUpdateLinks = False
 
-            SetRunState(True)
+            SetControlsBusy(True)
 
             ProgressBar2.Value = 0
 
@@ -170,11 +169,11 @@ Partial Public Class DCTP
 
                 ProgressBar2.Value += 1
 
-                ' Processes pending clicks so Stop can set StopFlag. The flag is only checked
+                ' Processes pending clicks so closing the form can set formClosed. The flag is only checked
                 ' between files.
                 Application.DoEvents()
 
-                If StopFlag Then
+                If formClosed Then
 
                     ExcelApp.ScreenUpdating = True
 
@@ -226,7 +225,7 @@ Partial Public Class DCTP
 
             End With
 
-            SetRunState(False)
+            SetControlsBusy(False)
 
             FileNames = Nothing
 
@@ -292,9 +291,9 @@ Partial Public Class DCTP
 
                 WS.Activate()
 
-                SP = WS.Shapes.Count - 1
+                SP = WS.Shapes.Count
 
-                For ns = 0 To SP
+                For ns = 1 To SP
 
                     ' When acs(WS) is true, every shape on that sheet is skipped.
                     If acs(WS) Then Continue For
@@ -326,5 +325,38 @@ Partial Public Class DCTP
 
         End Try
 
+    End Sub
+
+    ''' <summary>The sheet that holds the chart through which CopyShapeToFile writes a picture.</summary>
+    Private ChartSheet As Microsoft.Office.Interop.Excel.Worksheet
+
+    Private Sub SetSheet(ByVal ws As Microsoft.Office.Interop.Excel.Worksheet, ByVal use As Boolean)
+        ChartSheet = If(use, ws, Nothing)
+    End Sub
+
+    ''' <summary>Whether the sheet is the one holding the export chart, whose shapes are not exported.</summary>
+    Private Function acs(ByVal ws As Microsoft.Office.Interop.Excel.Worksheet) As Boolean
+        Return ws Is ChartSheet
+    End Function
+
+    Private Function pic(ByVal shp As Microsoft.Office.Interop.Excel.Shape) As Boolean
+        Return shp.Type = Office.MsoShapeType.msoPicture OrElse shp.Type = Office.MsoShapeType.msoLinkedPicture
+    End Function
+
+    ''' <summary>
+    ''' Writes the shape as picture file n in folder fP, named IN1, n and sN: it is copied as a picture into a chart
+    ''' of its size on host (ChartSheet, or the shape's own sheet when none), which is exported and deleted.
+    ''' </summary>
+    Private Sub CopyShapeToFile(ByVal sN As String, ByVal shp As Microsoft.Office.Interop.Excel.Shape, ByVal fP As String, ByVal n As Integer, ByVal host As Microsoft.Office.Interop.Excel.Worksheet)
+        If host Is Nothing Then host = If(ChartSheet, shp.Parent)
+        Dim co As Microsoft.Office.Interop.Excel.ChartObject = host.ChartObjects.Add(0, 0, shp.Width, shp.Height)
+        shp.CopyPicture()
+        co.Chart.Paste()
+        co.Chart.Export(System.IO.Path.Combine(fP, IN1 & n & sN))
+        co.Delete()
+    End Sub
+
+    Private Sub OpenFolder(ByVal path As String)
+        Process.Start(path)
     End Sub
 End Class

@@ -1,6 +1,10 @@
 Partial Class DCTP
     Inherits System.Windows.Forms.Form
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
     Public WithEvents Frame2 As System.Windows.Forms.GroupBox
     Public WithEvents FW3 As System.Windows.Forms.RadioButton
     Public WithEvents FW2 As System.Windows.Forms.RadioButton

@@ -178,6 +178,10 @@ Partial Class GNQ
         Me.SYgroup.Items.Add(Me.TPSXButton)
         Me.TPSXButton.Label = "文本转图片"
         Me.TPSXButton.Name = "TPSXButton"
+        Me.DCTPButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.DCTPButton)
+        Me.DCTPButton.Label = "DCTP"
+        Me.DCTPButton.Name = "DCTPButton"
         '
         ' buttons of issue 15
         '
@@ -278,6 +282,7 @@ Partial Class GNQ
     Friend WithEvents TPDYGSXButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents TPJSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents TPSXButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents DCTPButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 15
 

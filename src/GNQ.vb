@@ -72,6 +72,9 @@ Public Class GNQ
     Private Sub TPSXButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles TPSXButton.Click
         Call New TPSX().Show()
     End Sub
+    Private Sub DCTPButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles DCTPButton.Click
+        Call New DCTP().Show()
+    End Sub
 
     ' buttons of issue 15
 
