@@ -182,6 +182,10 @@ Partial Class GNQ
         Me.SYgroup.Items.Add(Me.DCTPButton)
         Me.DCTPButton.Label = "DCTP"
         Me.DCTPButton.Name = "DCTPButton"
+        Me.KCHButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.KCHButton)
+        Me.KCHButton.Label = "添加水印"
+        Me.KCHButton.Name = "KCHButton"
         '
         ' buttons of issue 15
         '
@@ -283,6 +287,7 @@ Partial Class GNQ
     Friend WithEvents TPJSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents TPSXButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents DCTPButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents KCHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 15
 

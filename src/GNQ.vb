@@ -75,6 +75,9 @@ Public Class GNQ
     Private Sub DCTPButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles DCTPButton.Click
         Call New DCTP().Show()
     End Sub
+    Private Sub KCHButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles KCHButton.Click
+        Call New KCH().Show()
+    End Sub
 
     ' buttons of issue 15
 

@@ -124,4 +124,61 @@ Public Class KCH
             checkDHBJS.Enabled = True
         End If
     End Sub
+
+    Private Sub Button2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button2.Click
+        ColorDialog1.Color = tBKS.BackColor
+        If ColorDialog1.ShowDialog() = DialogResult.OK Then tBKS.BackColor = ColorDialog1.Color
+    End Sub
+
+    '添加文本水印：记下设置，把所选文字（金额/密封）按布局铺在选区（或整张已用区域）上
+    Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
+        Try
+            WriteSetting("KCH_tYS", CStr(ColorTranslator.ToOle(tYS.BackColor)))
+            WriteSetting("KCH_Mode", If(FW2.Checked, "密封", "排列"))
+            WriteSetting("KCH_FS", If(FS2.Checked, "艺术字", If(FS3.Checked, "未命名", "平铺")))
+            WriteSetting("KCH_BKstyle", comBKstyle.Text)
+            WriteSetting("KCH_HLBJS", If(CheckHLBJS.Checked, "1", ""))
+            WriteSetting("KCH_DHBJS", If(checkDHBJS.Checked, "", "D"))
+            WriteSetting("KCH_tBKS", CStr(ColorTranslator.ToOle(tBKS.BackColor)))
+            Dim text As String = If(Option1.Checked, Option1.Text, Option2.Text)
+            ' 九宫格 is 3 x 3; 排列 follows 水印分布: one row of 1, 3 or 6.
+            Dim cols As Integer = If(FW2.Checked, 3, {1, 3, 6}(Math.Max(comBKstyle.SelectedIndex, 0)))
+            Dim rows As Integer = If(FW2.Checked, 3, 1)
+            Dim ws As Excel.Worksheet = ExcelApp.ActiveSheet
+            Dim area As Excel.Range = If(CheckHLBJS.Checked, ws.UsedRange, ExcelApp.Selection)
+            Dim w As Double = area.Width / cols, h As Double = area.Height / rows
+            For r = 0 To rows - 1
+                For c = 0 To cols - 1
+                    AddWatermark(ws, text, area.Left + c * w, area.Top + r * h, w, h)
+                Next
+            Next
+            Me.Close()
+        Catch ex As Exception
+            HandleError()
+        End Try
+    End Sub
+
+    ''' <summary>One watermark in the box given in points: a picture of the text (图片水印), a text box (文字水印) or WordArt (艺术字水印), text in tYS's colour on tBKS's.</summary>
+    Private Sub AddWatermark(ByVal ws As Excel.Worksheet, ByVal text As String, ByVal l As Double, ByVal t As Double, ByVal w As Double, ByVal h As Double)
+        Dim shp As Excel.Shape
+        If FS1.Checked Then
+            Dim f As String = IO.Path.GetTempFileName()
+            Using bmp As New Bitmap(CInt(w / 0.75), CInt(h / 0.75)), g = Graphics.FromImage(bmp), br As New SolidBrush(tYS.BackColor)
+                g.Clear(tBKS.BackColor)
+                g.DrawString(text, Me.Font, br, 0, 0)
+                bmp.Save(f, Imaging.ImageFormat.Png)
+            End Using
+            ws.Shapes.AddPicture(f, Office.MsoTriState.msoFalse, Office.MsoTriState.msoTrue, l, t, w, h)
+            IO.File.Delete(f)
+            Return
+        End If
+        If FS3.Checked Then
+            shp = ws.Shapes.AddTextEffect(Office.MsoPresetTextEffect.msoTextEffect1, text, "宋体", 36, Office.MsoTriState.msoFalse, Office.MsoTriState.msoFalse, l, t)
+        Else
+            shp = ws.Shapes.AddTextbox(Office.MsoTextOrientation.msoTextOrientationHorizontal, l, t, w, h)
+            shp.TextFrame.Characters.Text = text
+        End If
+        shp.TextFrame.Characters.Font.Color = ColorTranslator.ToOle(tYS.BackColor)
+        shp.Fill.ForeColor.RGB = ColorTranslator.ToOle(tBKS.BackColor)
+    End Sub
 End Class

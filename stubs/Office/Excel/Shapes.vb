@@ -149,6 +149,7 @@ Namespace Microsoft.Office.Interop.Excel
         Public Property VerticalAlignment As Object = XlVAlign.xlVAlignTop
         Public Property AutoSize As Object = False
         Public Property Orientation As Object = 1
+        Friend ReadOnly Font As New ShapeFont
         Public Function Characters(Optional Start As Object = Nothing, Optional Length As Object = Nothing) As ShapeCharacters
             Return New ShapeCharacters(Me)
         End Function
@@ -180,7 +181,11 @@ Namespace Microsoft.Office.Interop.Excel
                 Frame.Value = value
             End Set
         End Property
-        Public ReadOnly Property Font As New ShapeFont
+        Public ReadOnly Property Font As ShapeFont
+            Get
+                Return Frame.Font
+            End Get
+        End Property
     End Class
 
     Public Class ShapeFont

@@ -122,6 +122,9 @@ Namespace Microsoft.Office.Interop.Excel
             Names = New Names(DirectCast(Me, Workbook), Nothing)
             CustomDocumentProperties = New Core.DocumentProperties()
             BuiltinDocumentProperties = New Core.DocumentProperties()
+            For Each n In {"Title", "Subject", "Author"}
+                BuiltinDocumentProperties.Add(n, False, Nothing, "")
+            Next
             WindowList = New List(Of Window) From {New Window(DirectCast(Me, Workbook))}
         End Sub
 
@@ -207,9 +210,30 @@ Namespace Microsoft.Office.Interop.Excel
         Public ReadOnly Property Names As Names
         Public ReadOnly Property CustomDocumentProperties As Object
         Public ReadOnly Property BuiltinDocumentProperties As Object
-        Public Property Title As String = ""
-        Public Property Author As String = ""
-        Public Property Subject As String = ""
+        Public Property Title As String
+            Get
+                Return BuiltinDocumentProperties("Title").Value
+            End Get
+            Set(value As String)
+                BuiltinDocumentProperties("Title").Value = value
+            End Set
+        End Property
+        Public Property Author As String
+            Get
+                Return BuiltinDocumentProperties("Author").Value
+            End Get
+            Set(value As String)
+                BuiltinDocumentProperties("Author").Value = value
+            End Set
+        End Property
+        Public Property Subject As String
+            Get
+                Return BuiltinDocumentProperties("Subject").Value
+            End Get
+            Set(value As String)
+                BuiltinDocumentProperties("Subject").Value = value
+            End Set
+        End Property
         Public Property HasPassword As Boolean
         Public Property Password As String
         Public Property CheckCompatibility As Boolean
