@@ -11,8 +11,20 @@ Public Class GNQ
     ' buttons of issue 5
 
     ' buttons of issue 6
+    Private Sub PLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLButton.Click
+        Dim frm As New PL
+        frm.Show()
+    End Sub
 
     ' buttons of issue 7
+    Private Sub DDBT_1Button_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles DDBT_1Button.Click
+        Dim frm As New DDBT_1
+        frm.Show()
+    End Sub
+    Private Sub QZFQZFButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles QZFQZFButton.Click
+        Dim frm As New QZFQZF
+        frm.Show()
+    End Sub
 
     ' buttons of issue 8
 
@@ -37,6 +49,40 @@ Public Class GNQ
     End Sub
 
     ' buttons of issue 10
+    Private Sub WJHBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles WJHBButton.Click
+        Dim frm As New WJHB
+        frm.Show()
+    End Sub
+
+    Private Sub PLQCBHSTButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLQCBHSTButton.Click
+        Dim frm As New PLQCBHST
+        frm.Show()
+    End Sub
+
+    Private Sub SJSJButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles SJSJButton.Click
+        Dim frm As New SJSJ
+        frm.Show()
+    End Sub
+
+    Private Sub BGBJButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles BGBJButton.Click
+        Dim frm As New BGBJ
+        frm.Show()
+    End Sub
+
+    Private Sub BGHBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles BGHBButton.Click
+        Dim frm As New BGHB
+        frm.Show()
+    End Sub
+
+    Private Sub FLHZ_SJLYButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FLHZ_SJLYButton.Click
+        Dim frm As New FLHZ_SJLY
+        frm.Show()
+    End Sub
+
+    Private Sub DBHZButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles DBHZButton.Click
+        Dim frm As New DBHZ
+        frm.Show()
+    End Sub
 
     ' buttons of issue 11
 
@@ -61,6 +107,36 @@ Public Class GNQ
     End Sub
 
     ' buttons of issue 13
+    Private Sub TYRQButton_Click(sender As Object, e As RibbonControlEventArgs) Handles TYRQButton.Click
+        Dim f As New TYRQ
+        f.Show()
+    End Sub
+
+    Private Sub DWDTHButton_Click(sender As Object, e As RibbonControlEventArgs) Handles DWDTHButton.Click
+        Dim f As New DWDTH
+        f.Show()
+    End Sub
+
+    Private Sub RegExTestButton_Click(sender As Object, e As RibbonControlEventArgs) Handles RegExTestButton.Click
+        Dim f As New RegExTest
+        f.Tag = 规则.RedBold(263906)
+        f.Show()
+    End Sub
+
+    Private Sub APZSXButton_Click(sender As Object, e As RibbonControlEventArgs) Handles APZSXButton.Click
+        Dim f As New APZSX
+        f.Show()
+    End Sub
+
+    Private Sub CXHBDYGButton_Click(sender As Object, e As RibbonControlEventArgs) Handles CXHBDYGButton.Click
+        Dim f As New CXHBDYG
+        f.Show()
+    End Sub
+
+    Private Sub ZDCSButton_Click(sender As Object, e As RibbonControlEventArgs) Handles ZDCSButton.Click
+        Dim f As New ZDCS
+        f.Show()
+    End Sub
 
     ' buttons of issue 14
     Private Sub TPDYGSXButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles TPDYGSXButton.Click
@@ -102,6 +178,31 @@ Public Class GNQ
     End Sub
 
     ' buttons of issue 17
+    Private Sub XZDYGButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles XZDYGButton.Click
+        CurrentXzdyg = New XZDYG
+        CurrentXzdyg.Show()
+    End Sub
+    Private Sub PLGZBMCButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLGZBMCButton.Click
+        Dim frm As New PLGZBMC
+        frm.Show()
+    End Sub
+    Private Sub FGBGButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FGBGButton.Click
+        Dim frm As New FGBG
+        frm.Show()
+    End Sub
+    Private Sub HBDYGButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles HBDYGButton.Click
+        Dim frm As New HBDYG
+        frm.Show()
+    End Sub
+    Private Sub XZFJButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles XZFJButton.Click
+        Dim frm As New XZFJ
+        frm.Show()
+    End Sub
+    Private Sub PLSCKHLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLSCKHLButton.Click
+        Dim frm As New PLSCKHL
+        frm.Instance(New PL)
+        frm.Show()
+    End Sub
 
     ' buttons of issue 18
 
