@@ -243,6 +243,26 @@ Partial Class GNQ
         Me.ZDCSButton.Name = "ZDCSButton"
         '
         ' buttons of issue 14
+        Me.TPDYGSXButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.TPDYGSXButton)
+        Me.TPDYGSXButton.Label = "图片大小设置"
+        Me.TPDYGSXButton.Name = "TPDYGSXButton"
+        Me.TPJSButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.TPJSButton)
+        Me.TPJSButton.Label = "图片统计"
+        Me.TPJSButton.Name = "TPJSButton"
+        Me.TPSXButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.TPSXButton)
+        Me.TPSXButton.Label = "文本转图片"
+        Me.TPSXButton.Name = "TPSXButton"
+        Me.DCTPButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.DCTPButton)
+        Me.DCTPButton.Label = "DCTP"
+        Me.DCTPButton.Name = "DCTPButton"
+        Me.KCHButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.KCHButton)
+        Me.KCHButton.Label = "添加水印"
+        Me.KCHButton.Name = "KCHButton"
         '
         ' buttons of issue 15
         '
@@ -387,6 +407,11 @@ Partial Class GNQ
     Friend WithEvents ZDCSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 14
+    Friend WithEvents TPDYGSXButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents TPJSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents TPSXButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents DCTPButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents KCHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 15
 

@@ -173,6 +173,21 @@ Public Class GNQ
     End Sub
 
     ' buttons of issue 14
+    Private Sub TPDYGSXButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles TPDYGSXButton.Click
+        Call New TPDYGSX().Show()
+    End Sub
+    Private Sub TPJSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles TPJSButton.Click
+        Call New TPJS().Show()
+    End Sub
+    Private Sub TPSXButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles TPSXButton.Click
+        Call New TPSX().Show()
+    End Sub
+    Private Sub DCTPButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles DCTPButton.Click
+        Call New DCTP().Show()
+    End Sub
+    Private Sub KCHButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles KCHButton.Click
+        Call New KCH().Show()
+    End Sub
 
     ' buttons of issue 15
 
