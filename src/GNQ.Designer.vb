@@ -164,6 +164,10 @@ Partial Class GNQ
         Me.DBHZButton.Name = "DBHZButton"
         '
         ' buttons of issue 11
+        Me.PLFYFButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.PLFYFButton)
+        Me.PLFYFButton.Label = "按行/列打印分页符"
+        Me.PLFYFButton.Name = "PLFYFButton"
         '
         ' buttons of issue 12
         Me.FLXSButton = Me.Factory.CreateRibbonButton
@@ -286,6 +290,7 @@ Partial Class GNQ
     Friend WithEvents DBHZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 11
+    Friend WithEvents PLFYFButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 12
     Friend WithEvents FLXSButton As Microsoft.Office.Tools.Ribbon.RibbonButton

@@ -73,6 +73,11 @@ Public Class GNQ
     End Sub
 
     ' buttons of issue 11
+    Private Sub PLFYFButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLFYFButton.Click
+        Dim frm As New PLFYF
+        frm.Show()
+    End Sub
+
 
     ' buttons of issue 12
     Private Sub FLXSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FLXSButton.Click

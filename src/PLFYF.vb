@@ -18,7 +18,7 @@ Public Class PLFYF
 
             Me.nJS.Value = i
 
-            Dim w() As String = (BaseX.VSTOObject.ALLH1(True)).Split(",")
+            Dim w() As String = (ALLH1(True)).Split(",")
 
 
             Me.cCOL.Items.AddRange(w)
@@ -63,7 +63,7 @@ Public Class PLFYF
             End If
             Dim row As Integer = Convert.ToInt32(Me.nMH.Value)
 
-            Dim col As Integer = BaseX.VSTOObject.ColumnLetterToNumber(Me.cCOL.Text)
+            Dim col As Integer = ColumnLetterToNumber(Me.cCOL.Text)
 
             ExcelApp.ScreenUpdating = False
 
@@ -138,5 +138,16 @@ Public Class PLFYF
         End Try
 
     End Sub
+
+    ''' <summary>The letters of the active sheet's columns, comma separated: up to its last used column (usedOnly) or all.</summary>
+    Private Function ALLH1(ByVal usedOnly As Boolean) As String
+        Dim ws As Excel.Worksheet = ExcelApp.ActiveSheet
+        Dim last As Integer = If(usedOnly, GetLastColumn(ws), ws.Columns.Count)
+        Return String.Join(",", Enumerable.Range(1, last).Select(Function(c) Split(ws.Cells(1, c).Address(True, False), "$")(0)))
+    End Function
+
+    Private Function ColumnLetterToNumber(ByVal letters As String) As Integer
+        Return CType(ExcelApp.ActiveSheet, Excel.Worksheet).Range(letters & "1").Column
+    End Function
 
 End Class
