@@ -168,6 +168,10 @@ Partial Class GNQ
         Me.GZBgroup.Items.Add(Me.PLFYFButton)
         Me.PLFYFButton.Label = "按行/列打印分页符"
         Me.PLFYFButton.Name = "PLFYFButton"
+        Me.TYZJFG1Button = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.TYZJFG1Button)
+        Me.TYZJFG1Button.Label = "页面设置"
+        Me.TYZJFG1Button.Name = "TYZJFG1Button"
         '
         ' buttons of issue 12
         Me.FLXSButton = Me.Factory.CreateRibbonButton
@@ -291,6 +295,7 @@ Partial Class GNQ
 
     ' buttons of issue 11
     Friend WithEvents PLFYFButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents TYZJFG1Button As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 12
     Friend WithEvents FLXSButton As Microsoft.Office.Tools.Ribbon.RibbonButton

@@ -78,6 +78,11 @@ Public Class GNQ
         frm.Show()
     End Sub
 
+    Private Sub TYZJFG1Button_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles TYZJFG1Button.Click
+        Dim frm As New TYZJFG1
+        frm.Show()
+    End Sub
+
 
     ' buttons of issue 12
     Private Sub FLXSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FLXSButton.Click
