@@ -172,6 +172,10 @@ Partial Class GNQ
         Me.GZBgroup.Items.Add(Me.TYZJFG1Button)
         Me.TYZJFG1Button.Label = "页面设置"
         Me.TYZJFG1Button.Name = "TYZJFG1Button"
+        Me.PLXGYMSZButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.PLXGYMSZButton)
+        Me.PLXGYMSZButton.Label = "PLXGYMSZ"
+        Me.PLXGYMSZButton.Name = "PLXGYMSZButton"
         '
         ' buttons of issue 12
         Me.FLXSButton = Me.Factory.CreateRibbonButton
@@ -296,6 +300,7 @@ Partial Class GNQ
     ' buttons of issue 11
     Friend WithEvents PLFYFButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents TYZJFG1Button As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents PLXGYMSZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 12
     Friend WithEvents FLXSButton As Microsoft.Office.Tools.Ribbon.RibbonButton

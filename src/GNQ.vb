@@ -83,6 +83,11 @@ Public Class GNQ
         frm.Show()
     End Sub
 
+    Private Sub PLXGYMSZButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLXGYMSZButton.Click
+        Dim frm As New PLXGYMSZ
+        frm.Show()
+    End Sub
+
 
     ' buttons of issue 12
     Private Sub FLXSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FLXSButton.Click

@@ -15,11 +15,11 @@ Partial Public Class PLXGYMSZ
     ''' </summary>
     Dim isSetting As Boolean
 
-    Private Sub BtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command2.Click
         Me.Close()
     End Sub
 
-    Private Sub Option1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Option1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Option1.CheckedChanged
         If isSetting Then
             If Option1.Checked Then
                 Me.Text2.Visible = False
@@ -28,7 +28,7 @@ Partial Public Class PLXGYMSZ
         End If
     End Sub
 
-    Private Sub Option2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Option2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Option2.CheckedChanged
         If isSetting Then
             If Option2.Checked Then
                 Me.Text2.Visible = False
@@ -37,9 +37,9 @@ Partial Public Class PLXGYMSZ
         End If
     End Sub
 
-    Private Sub Option4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Option4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Option3.CheckedChanged
         If isSetting Then
-            If Option4.Checked Then
+            If Option3.Checked Then
                 Me.Text2.Visible = True
                 MH.Visible = True
             End If
@@ -56,11 +56,11 @@ Partial Public Class PLXGYMSZ
 
         PS = sht.PageSetup
 
-        If ZM.Checked Then
+        If ZX.Checked Then
             PS.Orientation = VBA.XlPageOrientation.xlPortrait
         End If
 
-        If HP.Checked Then
+        If HX.Checked Then
             PS.Orientation = VBA.XlPageOrientation.xlLandscape
         End If
 
@@ -84,11 +84,11 @@ Partial Public Class PLXGYMSZ
         End If
 
         If YM.Checked Then
-            PS.HeaderMargin = ExcelApp.InchesToPoints(Val(YMtext.Text) / 2.54)
+            PS.HeaderMargin = ExcelApp.InchesToPoints(Val(vYM.Text) / 2.54)
         End If
 
         If YJ.Checked Then
-            PS.FooterMargin = ExcelApp.InchesToPoints(Val(TextBoxATG.Text) / 2.54)
+            PS.FooterMargin = ExcelApp.InchesToPoints(Val(vYJ.Text) / 2.54)
         End If
 
         If cSFBL.Checked Then
@@ -123,19 +123,19 @@ Partial Public Class PLXGYMSZ
 
         ' Centering and black-and-white are always written, so unticked boxes switch these off on
         ' every sheet.
-        If CXHX.Checked Then
+        If SPJZ.Checked Then
             PS.CenterHorizontally = True
         Else
             PS.CenterHorizontally = False
         End If
 
-        If CXVT.Checked Then
+        If CZJZ.Checked Then
             PS.CenterVertically = True
         Else
             PS.CenterVertically = False
         End If
 
-        If IsBWPrint.Checked Then
+        If DS.Checked Then
             PS.BlackAndWhite = True
         Else
             PS.BlackAndWhite = False
@@ -148,7 +148,7 @@ Partial Public Class PLXGYMSZ
 
             For Each size As PaperSize In prntDoc.PrinterSettings.PaperSizes
 
-                If ComboBoxzz.Text = size.PaperName Then
+                If ZZLX.Text = size.PaperName Then
                     PS.PaperSize = size.RawKind
                     Exit For
                 End If
@@ -163,9 +163,9 @@ Partial Public Class PLXGYMSZ
         PageSetupMode(sht, YJmiddle)
         PageSetupMode(sht, YJright)
 
-        If SetArea.Checked Then
+        If DYQY.Checked Then
             ' The text is passed unchanged as an address string, such as "$A$1:$H$40".
-            PS.PrintArea = TextBox2.Text
+            PS.PrintArea = tDYQY.Text
         End If
 
         If cDDBT.Checked Then
@@ -174,15 +174,45 @@ Partial Public Class PLXGYMSZ
         PS = Nothing
     End Sub
 
-    Private Sub MH_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    ''' <summary>
+    ''' Applies the page setup to the chosen sheets of the active workbook: all of them (Option1), those from the
+    ''' numbered one on (Option2), or the one named in Text2 (Option3; with MH, those whose name contains it).
+    ''' </summary>
+    Private Sub XGYMSZ_button12()
+        ExcelApp.ScreenUpdating = False
+        For Each sht As VBA.Worksheet In ExcelApp.ActiveWorkbook.Worksheets
+            If Option1.Checked OrElse (Option2.Checked AndAlso sht.Index >= NumericUpDown1.Value) OrElse
+               (Option3.Checked AndAlso If(MH.Checked, sht.Name.Contains(Text2.Text), sht.Name = Text2.Text)) Then SetPageSetup(sht)
+        Next
+        ExcelApp.ScreenUpdating = True
+        MsgBox("页面设置完成！", MsgBoxStyle.Information, "提示")
+    End Sub
+
+    ''' <summary>
+    ''' Writes one header/footer box (YMleft … YJright) into the part of the sheet's header or footer it stands for;
+    ''' a blank box leaves that part as it is, unless chkClearYMYJ asks to clear it.
+    ''' </summary>
+    Private Sub PageSetupMode(ByVal sht As VBA.Worksheet, ByVal box As TextBox)
+        If box.Text = "" AndAlso Not chkClearYMYJ.Checked Then Exit Sub
+        Dim side As String = StrConv(box.Name.Substring(2), VbStrConv.ProperCase).Replace("Middle", "Center")
+        CallByName(sht.PageSetup, side & If(box.Name.StartsWith("YM"), "Header", "Footer"), CallType.Let, box.Text)
+    End Sub
+
+    Private ReadOnly Property IsWPS As Boolean
+        Get
+            Return Not ExcelApp.Name.Contains("Excel")
+        End Get
+    End Property
+
+    Private Sub MH_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MH.CheckedChanged
         If MH.Checked Then
             Option3.Text = "页边距设置(&J)>>"
         Else
-            Option4.Text = "页边距设置(&J)<<"
+            Option3.Text = "页边距设置(&J)<<"
         End If
     End Sub
 
-    Private Sub FitPage_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FitPage_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SWK.CheckedChanged, SWG.CheckedChanged
         If isSetting Then
             If sender.Checked Then
                 cSFBL.Checked = False
@@ -191,7 +221,7 @@ Partial Public Class PLXGYMSZ
         End If
     End Sub
 
-    Private Sub cSFBL_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cSFBL_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cSFBL.CheckedChanged
         If isSetting Then
             If cSFBL.Checked Then
                 SWK.Checked = False
@@ -203,7 +233,7 @@ Partial Public Class PLXGYMSZ
         End If
     End Sub
 
-    Private Sub vSFBL_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub vSFBL_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles vSFBL.ValueChanged
         If isSetting Then
             ' Changing the zoom value ticks zoom mode, which through its handler also clears the
             ' fit options.
@@ -211,44 +241,44 @@ Partial Public Class PLXGYMSZ
         End If
     End Sub
 
-    Private Sub Option2Value_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Option2Value_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown1.ValueChanged
         If isSetting Then
             Option2.Checked = True
         End If
     End Sub
 
-    Private Sub vTOP_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub vTOP_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles vTOP.TextChanged
         If isSetting Then
             ' Typing a value opts that setting in, so the user need not tick the box too.
             cTOP.Checked = True
         End If
     End Sub
 
-    Private Sub vBOT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub vBOT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles vBOT.TextChanged
         If isSetting Then
             cBOT.Checked = True
         End If
     End Sub
 
-    Private Sub vLEFT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub vLEFT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles vLEFT.TextChanged
         If isSetting Then
             cLEFT.Checked = True
         End If
     End Sub
 
-    Private Sub vRIGHT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub vRIGHT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles vRIGHT.TextChanged
         If isSetting Then
             cRIGHT.Checked = True
         End If
     End Sub
 
-    Private Sub YMtext_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub YMtext_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles vYM.TextChanged
         If isSetting Then
             YM.Checked = True
         End If
     End Sub
 
-    Private Sub TextBoxATG_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxATG_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles vYJ.TextChanged
         If isSetting Then
             YJ.Checked = True
         End If
