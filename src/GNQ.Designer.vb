@@ -176,6 +176,10 @@ Partial Class GNQ
         Me.GZBgroup.Items.Add(Me.PLXGYMSZButton)
         Me.PLXGYMSZButton.Label = "PLXGYMSZ"
         Me.PLXGYMSZButton.Name = "PLXGYMSZButton"
+        Me.PLDYButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.PLDYButton)
+        Me.PLDYButton.Label = "PLDY"
+        Me.PLDYButton.Name = "PLDYButton"
         '
         ' buttons of issue 12
         Me.FLXSButton = Me.Factory.CreateRibbonButton
@@ -301,6 +305,7 @@ Partial Class GNQ
     Friend WithEvents PLFYFButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents TYZJFG1Button As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents PLXGYMSZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents PLDYButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 12
     Friend WithEvents FLXSButton As Microsoft.Office.Tools.Ribbon.RibbonButton

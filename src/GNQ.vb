@@ -88,6 +88,11 @@ Public Class GNQ
         frm.Show()
     End Sub
 
+    Private Sub PLDYButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLDYButton.Click
+        Dim frm As New PLDY
+        frm.Show()
+    End Sub
+
 
     ' buttons of issue 12
     Private Sub FLXSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FLXSButton.Click

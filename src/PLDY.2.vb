@@ -51,7 +51,7 @@ Partial Public Class PLDY
         End Try
     End Function
 
-    Private Sub Text2_Leave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Text2_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles Text2.Leave
         Text2.Visible = False
     End Sub
 
@@ -64,18 +64,18 @@ Partial Public Class PLDY
     End Sub
 
     Private Sub CheckBox3_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
-        If CheckBox3.Checked Then PrintAllPage.Checked = True : TextBox1.Enabled = False
+        If sender.Checked Then PrintAllPage.Checked = True : TextBox1.Enabled = False
     End Sub
 
-    Private Sub Option3_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Option3_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Option3.CheckedChanged
         If Option3.Checked Then EndPage.Enabled = True : TextBox1.Enabled = True
     End Sub
 
-    Private Sub Option1_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Option1_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Option1.CheckedChanged
         If Not suppressEvents Then Option2.Checked = True
     End Sub
 
-    Private Sub PrintSomePage_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub PrintSomePage_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles PrintSomePage.CheckedChanged
         ' This chains on: Option3 then enables EndPage and TextBox1.
         If Not suppressEvents Then Option3.Checked = True
     End Sub
@@ -97,6 +97,40 @@ Partial Public Class PLDY
     Private Sub TextBox1_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TextBox1.TextChanged
         ' Typing a page list selects the list option.
         If Not suppressEvents Then Option4.Checked = True
+    End Sub
+
+    ''' <summary>
+    ''' Lists the files that the typed patterns name (a folder and a mask such as D:\报表\*.xls, several split by ";"),
+    ''' with those of the subfolders when Search_Subdir is ticked: name in the first column, folder in the second.
+    ''' </summary>
+    Private Sub FileMask_Box_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles FileMask_Box.TextChanged
+        DG.Rows.Clear()
+        For Each pattern In Split(FileMask_Box.Text, ";").Select(Function(p) Trim(p)).Where(Function(p) p <> "")
+            Dim folder = IO.Path.GetDirectoryName(pattern)
+            If Not IO.Directory.Exists(folder) Then Continue For
+            For Each file In IO.Directory.GetFiles(folder, IO.Path.GetFileName(pattern), If(Search_Subdir.Checked, IO.SearchOption.AllDirectories, IO.SearchOption.TopDirectoryOnly))
+                Dim name = IO.Path.GetFileName(file), inFolder = IO.Path.GetDirectoryName(file)
+                If Not ExistFileName(DG.Rows.Cast(Of DataGridViewRow).ToArray(), name, inFolder) Then DG.Rows.Add(name, inFolder)
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Prints the listed workbooks in NumericUpDown2 copies: all their sheets, or the sheets numbered StartPage to
+    ''' EndPage (only StartPage while the end is not shown).
+    ''' </summary>
+    Private Sub Button3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button3.Click
+        Dim openBooks = GetOpenWorkbookNames()
+        Dim last = If(EndPage.Visible, EndPage.Value, StartPage.Value)
+        For Each r As DataGridViewRow In DG.Rows
+            If IsEmptyValue(r.Cells(0).Value) Then Continue For
+            Dim wb As Excel.Workbook = ExcelApp.Workbooks.Open(IO.Path.Combine(CStr(r.Cells(1).Value), CStr(r.Cells(0).Value)))
+            For Each ws As Excel.Worksheet In wb.Worksheets
+                If PrintAllPage.Checked OrElse (ws.Index >= StartPage.Value AndAlso ws.Index <= last) Then ws.PrintOut(Copies:=CInt(NumericUpDown2.Value))
+            Next
+            If Not openBooks.Contains(wb.Name) Then wb.Close(False)
+        Next
+        MsgBox("打印完成！", MsgBoxStyle.Information, "提示")
     End Sub
 
 End Class
