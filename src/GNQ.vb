@@ -11,6 +11,10 @@ Public Class GNQ
     ' buttons of issue 5
 
     ' buttons of issue 6
+    Private Sub PLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLButton.Click
+        Dim frm As New PL
+        frm.Show()
+    End Sub
 
     ' buttons of issue 7
 
@@ -115,6 +119,36 @@ Public Class GNQ
     End Sub
 
     ' buttons of issue 13
+    Private Sub TYRQButton_Click(sender As Object, e As RibbonControlEventArgs) Handles TYRQButton.Click
+        Dim f As New TYRQ
+        f.Show()
+    End Sub
+
+    Private Sub DWDTHButton_Click(sender As Object, e As RibbonControlEventArgs) Handles DWDTHButton.Click
+        Dim f As New DWDTH
+        f.Show()
+    End Sub
+
+    Private Sub RegExTestButton_Click(sender As Object, e As RibbonControlEventArgs) Handles RegExTestButton.Click
+        Dim f As New RegExTest
+        f.Tag = 规则.RedBold(263906)
+        f.Show()
+    End Sub
+
+    Private Sub APZSXButton_Click(sender As Object, e As RibbonControlEventArgs) Handles APZSXButton.Click
+        Dim f As New APZSX
+        f.Show()
+    End Sub
+
+    Private Sub CXHBDYGButton_Click(sender As Object, e As RibbonControlEventArgs) Handles CXHBDYGButton.Click
+        Dim f As New CXHBDYG
+        f.Show()
+    End Sub
+
+    Private Sub ZDCSButton_Click(sender As Object, e As RibbonControlEventArgs) Handles ZDCSButton.Click
+        Dim f As New ZDCS
+        f.Show()
+    End Sub
 
     ' buttons of issue 14
 
@@ -141,6 +175,31 @@ Public Class GNQ
     End Sub
 
     ' buttons of issue 17
+    Private Sub XZDYGButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles XZDYGButton.Click
+        CurrentXzdyg = New XZDYG
+        CurrentXzdyg.Show()
+    End Sub
+    Private Sub PLGZBMCButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLGZBMCButton.Click
+        Dim frm As New PLGZBMC
+        frm.Show()
+    End Sub
+    Private Sub FGBGButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FGBGButton.Click
+        Dim frm As New FGBG
+        frm.Show()
+    End Sub
+    Private Sub HBDYGButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles HBDYGButton.Click
+        Dim frm As New HBDYG
+        frm.Show()
+    End Sub
+    Private Sub XZFJButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles XZFJButton.Click
+        Dim frm As New XZFJ
+        frm.Show()
+    End Sub
+    Private Sub PLSCKHLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLSCKHLButton.Click
+        Dim frm As New PLSCKHL
+        frm.Instance(New PL)
+        frm.Show()
+    End Sub
 
     ' buttons of issue 18
 
