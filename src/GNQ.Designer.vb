@@ -184,6 +184,10 @@ Partial Class GNQ
         Me.WJgroup.Items.Add(Me.PLDYButton)
         Me.PLDYButton.Label = "PLDY"
         Me.PLDYButton.Name = "PLDYButton"
+        Me.PLDYwordButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.PLDYwordButton)
+        Me.PLDYwordButton.Label = "批量多页转单页"
+        Me.PLDYwordButton.Name = "PLDYwordButton"
         '
         ' buttons of issue 12
         Me.FLXSButton = Me.Factory.CreateRibbonButton
@@ -359,6 +363,7 @@ Partial Class GNQ
     Friend WithEvents TYZJFG1Button As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents PLXGYMSZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents PLDYButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents PLDYwordButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 12
     Friend WithEvents FLXSButton As Microsoft.Office.Tools.Ribbon.RibbonButton

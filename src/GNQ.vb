@@ -97,6 +97,11 @@ Public Class GNQ
         frm.Show()
     End Sub
 
+    Private Sub PLDYwordButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLDYwordButton.Click
+        Dim frm As New PLDYword
+        frm.Show()
+    End Sub
+
 
     ' buttons of issue 12
     Private Sub FLXSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FLXSButton.Click

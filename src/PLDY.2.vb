@@ -104,13 +104,16 @@ Partial Public Class PLDY
     ''' with those of the subfolders when Search_Subdir is ticked: name in the first column, folder in the second.
     ''' </summary>
     Private Sub FileMask_Box_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles FileMask_Box.TextChanged
-        DG.Rows.Clear()
-        For Each pattern In Split(FileMask_Box.Text, ";").Select(Function(p) Trim(p)).Where(Function(p) p <> "")
+        ListFiles(DG, FileMask_Box.Text, Search_Subdir.Checked)
+    End Sub
+
+    Friend Shared Sub ListFiles(ByVal grid As DataGridView, ByVal patterns As String, ByVal subFolders As Boolean)
+        grid.Rows.Clear()
+        For Each pattern In Split(patterns, ";").Select(Function(p) Trim(p)).Where(Function(p) p <> "")
             Dim folder = IO.Path.GetDirectoryName(pattern)
             If Not IO.Directory.Exists(folder) Then Continue For
-            For Each file In IO.Directory.GetFiles(folder, IO.Path.GetFileName(pattern), If(Search_Subdir.Checked, IO.SearchOption.AllDirectories, IO.SearchOption.TopDirectoryOnly))
-                Dim name = IO.Path.GetFileName(file), inFolder = IO.Path.GetDirectoryName(file)
-                If Not ExistFileName(DG.Rows.Cast(Of DataGridViewRow).ToArray(), name, inFolder) Then DG.Rows.Add(name, inFolder)
+            For Each file In IO.Directory.GetFiles(folder, IO.Path.GetFileName(pattern), If(subFolders, IO.SearchOption.AllDirectories, IO.SearchOption.TopDirectoryOnly))
+                If Not grid.Rows.Cast(Of DataGridViewRow).Any(Function(x) x.Cells(0).Value = IO.Path.GetFileName(file) And x.Cells(1).Value = IO.Path.GetDirectoryName(file)) Then grid.Rows.Add(IO.Path.GetFileName(file), IO.Path.GetDirectoryName(file))
             Next
         Next
     End Sub

@@ -5,7 +5,7 @@ Partial Class PLDYword
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub ApplyFolderBrowserDialog(a As Object, b As Object)
-        DirectCast(a, PLDYword).SetFolderBrowserDialog(DirectCast(b, FolderBrowserDialog))
+        DirectCast(a, PLDYword).FolderBrowserDialog1 = DirectCast(b, FolderBrowserDialog)
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>

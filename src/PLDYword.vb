@@ -23,6 +23,11 @@ Partial Public Class PLDYword
     Friend WithEvents FSR2 As System.Windows.Forms.RadioButton
     Friend WithEvents cPDFpath As System.Windows.Forms.CheckBox
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Private components As System.ComponentModel.IContainer
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
 
     ''' <summary>
     ''' 查找当前鼠标选择行的索引
@@ -39,12 +44,12 @@ Partial Public Class PLDYword
         GetCurrentCell = -1 '初始值为负，不选中任何行 
         '循环判断鼠标所在行号 
        
-        For i As Integer = 0 To Me.DataGridView.Rows.Count - 1
+        For i As Integer = 0 To Me.DG.Rows.Count - 1
 
             ' x and y must be in the grid's client coordinates. With False the full row rectangle
             ' is used, so a row only partly scrolled into view still matches. Rows not displayed
             ' give an empty rectangle and never match.
-            Dim dvColumns As Rectangle = Me.DataGridView.GetRowDisplayRectangle(i, False) '获取当前行所在位置和高度 
+            Dim dvColumns As Rectangle = Me.DG.GetRowDisplayRectangle(i, False) '获取当前行所在位置和高度 
             If dvColumns.Contains(x, y) Then '如果在y范围内，则判断为选中 
                 GetCurrentCell = i
                 Exit For '跳出循环 
@@ -81,5 +86,49 @@ Partial Public Class PLDYword
     ''' </summary>
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
         If SendKeyError = False Then RadioButton2.Checked = True
+    End Sub
+
+    ''' <summary>Lists the Word documents that the typed patterns name, as PLDY lists its workbooks.</summary>
+    Private Sub FileMask_Box_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileMask_Box.TextChanged
+        PLDY.ListFiles(DG, FileMask_Box.Text, Search_Subdir.Checked)
+    End Sub
+
+    ''' <summary>
+    ''' Splits each listed Word document into documents of NumericUpDown2 pages (single pages by default), saved as
+    ''' name_1.docx, name_2.docx … beside it, or in the folder that TextBox1 names when RadioButton2 is chosen.
+    ''' </summary>
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Dim wordApp As New Word.Application
+        Dim n As Integer = CInt(NumericUpDown2.Value)
+        For Each r As DataGridViewRow In DG.Rows
+            If r.IsNewRow Then Continue For
+            Dim file = IO.Path.Combine(CStr(r.Cells(1).Value), CStr(r.Cells(0).Value))
+            Dim folder = If(RadioButton2.Checked, TextBox1.Text, CStr(r.Cells(1).Value))
+            Dim doc As Word.Document = wordApp.Documents.Open(file)
+            Dim pages = doc.ComputeStatistics(Word.WdStatistic.wdStatisticPages)
+            For p = 1 To pages Step n
+                Dim a = doc.GoTo(Word.WdGoToItem.wdGoToPage, Word.WdGoToDirection.wdGoToAbsolute, p).Start
+                Dim b = If(p + n > pages, doc.Content.End, doc.GoTo(Word.WdGoToItem.wdGoToPage, Word.WdGoToDirection.wdGoToAbsolute, p + n).Start)
+                If b > a AndAlso doc.Range(b - 1, b).Text = ChrW(12) Then b -= 1
+                Dim part As Word.Document = wordApp.Documents.Add()
+                part.Content.FormattedText = doc.Range(a, b).FormattedText
+                part.SaveAs2(IO.Path.Combine(folder, IO.Path.GetFileNameWithoutExtension(file) & "_" & ((p - 1) \ n + 1) & ".docx"))
+                part.Close(False)
+            Next
+            doc.Close(False)
+        Next
+        wordApp.Quit()
+        MsgBox("完成！", MsgBoxStyle.Information, "提示")
+    End Sub
+
+    Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
+        ShowHelp(Me)
+    End Sub
+
+    ''' <summary>Takes the rows of the selected cells off the list.</summary>
+    Private Sub 清除_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 清除.Click
+        For Each row In DG.SelectedCells.Cast(Of DataGridViewCell).Select(Function(c) c.OwningRow).Distinct().Where(Function(x) Not x.IsNewRow).ToList()
+            DG.Rows.Remove(row)
+        Next
     End Sub
 End Class
