@@ -13,6 +13,78 @@ Partial Public Class FL
     Dim eindex As Integer
     Dim sheetindex As Integer
     Dim fenshu As Integer
+    ''' <summary>
+    ''' Bounds the inputs by the active sheet (rows up to its last used row, columns up to the sheet's width) and
+    ''' proposes its used columns, two bands a page, and its rows below the first as the span to split.
+    ''' </summary>
+    Private Sub FL_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim ws As Excel.Worksheet = ExcelApp.ActiveSheet
+        yshu = GetLastRow(ws, 0)
+        fenshu = ws.Columns.Count
+        Scroll每栏列数.Maximum = fenshu \ 2
+        Scroll每页栏数.Maximum = fenshu
+        Scroll每页行数.Maximum = yshu
+        Scroll起始行号.Maximum = yshu
+        Scroll终止行号.Maximum = yshu
+        Text每栏列数.Text = CStr(GetLastColumn(ws))
+        Text每页栏数.Text = "2"
+        Text每页行数.Text = "50"
+        Text起始行号.Text = CStr(ws.UsedRange.Row + 1)
+        Text终止行号.Text = CStr(yshu)
+    End Sub
+
+    Private Sub Command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command1.Click
+        SplitPages(True)
+    End Sub
+
+    Private Sub Command3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command3.Click
+        SplitPages(False)
+        MsgBox("完成！", MsgBoxStyle.Information, "提示")
+    End Sub
+
+    ''' <summary>
+    ''' Lays the rows 起始行号 to 终止行号 of the active sheet's first 每栏列数 columns out in pages of 每页栏数 bands side by
+    ''' side, 每页行数 rows each (with 每页独立表头 the rows above the start row head each band): a new sheet for each
+    ''' page, or one new sheet with a page break before each page. A trial run lays out the first page only.
+    ''' </summary>
+    Private Sub SplitPages(ByVal trial As Boolean)
+        Dim src As Excel.Worksheet = ExcelApp.ActiveSheet
+        Dim wb As Excel.Workbook = src.Parent
+        Dim head = If(Check每页独立表头.Checked, lshu - 1, 0)
+        Dim pages = If(trial, 1, (sheetindex - lshu) \ (rshu * eindex) + 1)
+        Dim dst As Excel.Worksheet = Nothing
+        ExcelApp.ScreenUpdating = False
+        If Check分页符.Checked Then src.ResetAllPageBreaks()
+        For p = 0 To pages - 1
+            If dst Is Nothing OrElse Check新增工作表.Checked Then dst = wb.Worksheets.Add(After:=wb.Worksheets(wb.Worksheets.Count))
+            Dim top = If(Check新增工作表.Checked, 1, p * (head + eindex) + 1)
+            If top > 1 Then dst.HPageBreaks.Add(dst.Cells(top, 1))
+            For b = 0 To rshu - 1
+                Dim first = lshu + (p * rshu + b) * eindex
+                If first > sheetindex Then Exit For
+                Dim rows = Math.Min(eindex, sheetindex - first + 1), left = b * sindex + 1
+                If head > 0 Then src.Range(src.Cells(1, 1), src.Cells(head, sindex)).Copy(dst.Cells(top, left))
+                Dim target As Excel.Range = dst.Range(dst.Cells(top + head, left), dst.Cells(top + head + rows - 1, left + sindex - 1))
+                If 链接方式.Checked Then
+                    For Each cell As Excel.Range In target.Cells
+                        cell.Formula = "='" & src.Name & "'!" & src.Cells(first + cell.Row - target.Row, cell.Column - left + 1).Address(False, False)
+                    Next
+                Else
+                    src.Range(src.Cells(first, 1), src.Cells(first + rows - 1, sindex)).Copy(target)
+                    If Check清除公式.Checked Then target.Value = target.Value
+                End If
+            Next
+            If Check缩放.Checked Then
+                dst.PageSetup.Zoom = False
+                dst.PageSetup.FitToPagesWide = 1
+                dst.PageSetup.FitToPagesTall = If(Check新增工作表.Checked, 1, p + 1)
+            End If
+        Next
+        ExcelApp.ScreenUpdating = True
+        src.Activate()
+        If trial AndAlso DYYL.Checked Then dst.PrintPreview()
+    End Sub
+
     Private Sub Check新增工作表_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check新增工作表.CheckStateChanged
 
         链接方式.Enabled = Not 链接方式.Enabled

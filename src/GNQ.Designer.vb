@@ -188,6 +188,10 @@ Partial Class GNQ
         Me.WJgroup.Items.Add(Me.PLDYwordButton)
         Me.PLDYwordButton.Label = "批量多页转单页"
         Me.PLDYwordButton.Name = "PLDYwordButton"
+        Me.FLButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.FLButton)
+        Me.FLButton.Label = "按页面分拆工作表"
+        Me.FLButton.Name = "FLButton"
         '
         ' buttons of issue 12
         Me.FLXSButton = Me.Factory.CreateRibbonButton
@@ -364,6 +368,7 @@ Partial Class GNQ
     Friend WithEvents PLXGYMSZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents PLDYButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents PLDYwordButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents FLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 12
     Friend WithEvents FLXSButton As Microsoft.Office.Tools.Ribbon.RibbonButton

@@ -102,6 +102,11 @@ Public Class GNQ
         frm.Show()
     End Sub
 
+    Private Sub FLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FLButton.Click
+        Dim frm As New FL
+        frm.Show()
+    End Sub
+
 
     ' buttons of issue 12
     Private Sub FLXSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FLXSButton.Click
