@@ -189,6 +189,30 @@ Partial Class GNQ
         Me.DBHZButton.Name = "DBHZButton"
         '
         ' buttons of issue 11
+        Me.PLFYFButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.PLFYFButton)
+        Me.PLFYFButton.Label = "按行/列打印分页符"
+        Me.PLFYFButton.Name = "PLFYFButton"
+        Me.TYZJFG1Button = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.TYZJFG1Button)
+        Me.TYZJFG1Button.Label = "页面设置"
+        Me.TYZJFG1Button.Name = "TYZJFG1Button"
+        Me.PLXGYMSZButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.PLXGYMSZButton)
+        Me.PLXGYMSZButton.Label = "PLXGYMSZ"
+        Me.PLXGYMSZButton.Name = "PLXGYMSZButton"
+        Me.PLDYButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.PLDYButton)
+        Me.PLDYButton.Label = "PLDY"
+        Me.PLDYButton.Name = "PLDYButton"
+        Me.PLDYwordButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.PLDYwordButton)
+        Me.PLDYwordButton.Label = "批量多页转单页"
+        Me.PLDYwordButton.Name = "PLDYwordButton"
+        Me.FLButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.FLButton)
+        Me.FLButton.Label = "按页面分拆工作表"
+        Me.FLButton.Name = "FLButton"
         '
         ' buttons of issue 12
         Me.FLXSButton = Me.Factory.CreateRibbonButton
@@ -389,6 +413,12 @@ Partial Class GNQ
     Friend WithEvents DBHZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 11
+    Friend WithEvents PLFYFButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents TYZJFG1Button As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents PLXGYMSZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents PLDYButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents PLDYwordButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents FLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 12
     Friend WithEvents FLXSButton As Microsoft.Office.Tools.Ribbon.RibbonButton

@@ -119,6 +119,36 @@ Public Class GNQ
     End Sub
 
     ' buttons of issue 11
+    Private Sub PLFYFButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLFYFButton.Click
+        Dim frm As New PLFYF
+        frm.Show()
+    End Sub
+
+    Private Sub TYZJFG1Button_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles TYZJFG1Button.Click
+        Dim frm As New TYZJFG1
+        frm.Show()
+    End Sub
+
+    Private Sub PLXGYMSZButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLXGYMSZButton.Click
+        Dim frm As New PLXGYMSZ
+        frm.Show()
+    End Sub
+
+    Private Sub PLDYButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLDYButton.Click
+        Dim frm As New PLDY
+        frm.Show()
+    End Sub
+
+    Private Sub PLDYwordButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLDYwordButton.Click
+        Dim frm As New PLDYword
+        frm.Show()
+    End Sub
+
+    Private Sub FLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FLButton.Click
+        Dim frm As New FL
+        frm.Show()
+    End Sub
+
 
     ' buttons of issue 12
     Private Sub FLXSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FLXSButton.Click
