@@ -224,6 +224,10 @@ Partial Class GNQ
         ' buttons of issue 14
         '
         ' buttons of issue 15
+        Me.PLTJTPButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.PLTJTPButton)
+        Me.PLTJTPButton.Label = "选择数据所在文件夹(如调用，别忘Rem 即可退出MyStart，返厚初中高三九年级数学学习)"
+        Me.PLTJTPButton.Name = "PLTJTPButton"
         '
         ' buttons of issue 16
         Me.MBButton = Me.Factory.CreateRibbonButton
@@ -359,6 +363,7 @@ Partial Class GNQ
     ' buttons of issue 14
 
     ' buttons of issue 15
+    Friend WithEvents PLTJTPButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 16
     Friend WithEvents MBButton As Microsoft.Office.Tools.Ribbon.RibbonButton

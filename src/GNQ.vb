@@ -133,6 +133,9 @@ Public Class GNQ
     ' buttons of issue 14
 
     ' buttons of issue 15
+    Private Sub PLTJTPButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLTJTPButton.Click
+        Call New PLTJTP().Show()
+    End Sub
 
     ' buttons of issue 16
     Private Sub MBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles MBButton.Click

@@ -16,7 +16,7 @@ Partial Public Class PLTJTP
     ''' <summary>
     ''' Stores the text as typed. A negative number is stored as an empty value.
     ''' </summary>
-    Private Sub tLeftRightBlank_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tLeftRightBlank_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tLeftRightBlank.TextChanged
         Dim MCZM As String
         MCZM = CStr(Trim(tLeftRightBlank.Text))
         ' Val reads only the leading number, so "abc" gives 0 and "-3cm" gives -3. Only the second
@@ -45,7 +45,7 @@ Partial Public Class PLTJTP
         Call WriteSetting(UserForm1.GetTextDRTP_MJ(359878), UserForm1.GetTextDRTP_MJ(35362))
     End Sub
 
-    Private Sub DRTP_MHPP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DRTP_MHPP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DRTP_MHPP.CheckedChanged
         If isLoading = True Then Exit Sub
         If (DRTP_MHPP.Checked) Then
             Call WriteSetting(UserForm1.GetTextDRTP_MJ(359802), UserForm1.GetTextDRTP_MJ(35362))
@@ -105,7 +105,7 @@ Partial Public Class PLTJTP
     ''' Option2, Option4, SDZHB, XZMLSDZ and SSXS are inverted: checked stores an empty value and
     ''' unchecked stores a value. The code that reads these keys must use the same polarity.
     ''' </summary>
-    Private Sub DRTP_Option2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DRTP_Option2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DRTP_Option2.CheckedChanged
         If isLoading = True Then Exit Sub
         If (DRTP_Option2.Checked = False) Then
             Call WriteSetting(UserForm1.GetTextDRTP_MJ(3178), UserForm1.GetTextDRTP_MJ(2220))
@@ -140,7 +140,7 @@ Partial Public Class PLTJTP
         Call WriteSetting(UserForm1.GetTextDRTP_MJ(358332), UserForm1.GetTextDRTP_MJ(35362))
     End Sub
 
-    Private Sub DRTP_LSDZYTS_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DRTP_LSDZYTS_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DRTP_LSDZYTS.CheckedChanged
         If isLoading = True Then Exit Sub
         If (DRTP_LSDZYTS.Checked) Then
             Call WriteSetting(UserForm1.GetTextDRTP_MJ(358446), UserForm1.GetTextDRTP_MJ(35362))
@@ -149,7 +149,7 @@ Partial Public Class PLTJTP
         End If
     End Sub
 
-    Private Sub DRTP_GD_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DRTP_GD_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DRTP_GD.TextChanged
         Dim MCZM As String
         MCZM = CStr(Trim(DRTP_GD.Text))
         ' A negative height is replaced by a fixed fallback text rather than cleared. Non-numeric
@@ -159,7 +159,7 @@ Partial Public Class PLTJTP
         Call WriteSetting(UserForm1.GetTextDRTP_MJ(358314), MCZM)
     End Sub
 
-    Private Sub DRTP_KD_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DRTP_KD_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DRTP_KD.TextChanged
         Dim MCZM As String
         MCZM = Trim(CStr(DRTP_KD.Text))
         ' Uses the same negative-value rule as DRTP_GD, so both size boxes store the same
@@ -169,7 +169,7 @@ Partial Public Class PLTJTP
         Call WriteSetting(UserForm1.GetTextDRTP_MJ(358296), MCZM)
     End Sub
 
-    Private Sub DRTP_SDZHB_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DRTP_SDZHB_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DRTP_SDZHB.CheckedChanged
         ' Repeats the enable rule from DRTP_Option3_CheckedChanged. Whichever box changes last
         ' decides the state of DRTP_KD.
         If (DRTP_Option3.Checked) Then
@@ -189,7 +189,7 @@ Partial Public Class PLTJTP
         End If
     End Sub
 
-    Private Sub DRTP_XZMLSDZ_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DRTP_XZMLSDZ_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DRTP_XZMLSDZ.CheckedChanged
         If isLoading = True Then Exit Sub
         If (DRTP_XZMLSDZ.Checked) Then
             Call WriteSetting(UserForm1.GetTextDRTP_MJ(358226), "")
@@ -198,7 +198,7 @@ Partial Public Class PLTJTP
         End If
     End Sub
 
-    Private Sub DRTP_SSXS_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DRTP_SSXS_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DRTP_SSXS.CheckedChanged
         ssxsChecked = DRTP_SSXS.Checked
         If isLoading = True Then Exit Sub
         If (DRTP_SSXS.Checked) Then
@@ -208,16 +208,16 @@ Partial Public Class PLTJTP
         End If
     End Sub
 
-    Private Sub DRTP_Option4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DRTP_Option4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Option4.CheckedChanged
         If isLoading = True Then Exit Sub
-        If (DRTP_Option4.Checked = False) Then
+        If (Option4.Checked = False) Then
             Call WriteSetting(UserForm1.GetTextDRTP_MJ(360968), UserForm1.GetTextDRTP_MJ(2220))
             Exit Sub
         End If
         Call WriteSetting(UserForm1.GetTextDRTP_MJ(360968), "")
     End Sub
 
-    Private Sub DRTP_JSBH_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DRTP_JSBH_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DRTP_JSBH.CheckedChanged
         If isLoading = True Then Exit Sub
         If (DRTP_JSBH.Checked = False) Then
             Call WriteSetting(UserForm1.GetTextDRTP_MJ(360930), "")

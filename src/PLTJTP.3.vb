@@ -15,7 +15,7 @@ Partial Public Class PLTJTP
     Public WithEvents Option4 As System.Windows.Forms.RadioButton
     Public WithEvents ToolTip1 As System.Windows.Forms.ToolTip
 
-    Private Sub AlertCheckBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AlertCheckBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DRTP_XSKZM.Click
         If BZWJ Then Exit Sub
         ' Unchecked is stored as an empty string and checked as "1"; the other option keys use the
         ' same pair of values.
@@ -37,7 +37,7 @@ Partial Public Class PLTJTP
     Private Sub Preview_Click(ByVal eventSender As System.Object, ByVal e As System.EventArgs) Handles 清除所有文件夹记录ToolStripMenuItem.Click
         Call DRTP_GD_Click(Me, e)
     End Sub
-    Private Sub Print_Renamed_ClickClick(ByVal eventSender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Print_Renamed_ClickClick(ByVal eventSender As System.Object, ByVal e As System.EventArgs) Handles DRTP_DBDR.Click
         If BZWJ Then Exit Sub
         If DRTP_DBDR.Checked = False Then
             WriteSetting("PLTJTP_DBDR", "")
@@ -45,7 +45,7 @@ Partial Public Class PLTJTP
             WriteSetting("PLTJTP_DBDR", "1")
         End If
     End Sub
-    Private Sub DRTP_ZBDR_Click(ByVal eventSender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DRTP_ZBDR_Click(ByVal eventSender As System.Object, ByVal e As System.EventArgs) Handles DRTP_ZBDR.Click
         If BZWJ Then Exit Sub
         If DRTP_ZBDR.Checked = True Then
             WriteSetting("PLTJTP_ZBDR", "1")
@@ -63,6 +63,12 @@ Partial Public Class PLTJTP
         ' The dialog is modal, so this handler does not return until it is dismissed.
         HzkToolStripMenuItem.ShowDialog()
 
+    End Sub
+
+    ''' <summary>Clears the folder records kept in the folder box.</summary>
+    Private Sub DRTP_GD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        tML.Items.Clear()
+        tML.Text = ""
     End Sub
 
 End Class

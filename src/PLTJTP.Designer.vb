@@ -52,6 +52,11 @@ Partial Class PLTJTP
         Me.DRTP_LEFT = New System.Windows.Forms.RadioButton()
         Me.LinkLabel1 = New System.Windows.Forms.LinkLabel()
         Me.Button2 = New System.Windows.Forms.Button()
+        Me.DRTP_OptionFrame = New System.Windows.Forms.GroupBox()
+        Me.DRTP_LSDZYTS = New System.Windows.Forms.CheckBox()
+        Me.DRTP_XZMLSDZ = New System.Windows.Forms.CheckBox()
+        Me.DRTP_JSBH = New System.Windows.Forms.CheckBox()
+        Me.DRTP_ICO = New System.Windows.Forms.TextBox()
         Me.Frame2.SuspendLayout()
         Me.Frame1.SuspendLayout()
         Me.ContextMenuStrip1.SuspendLayout()
@@ -698,12 +703,49 @@ Partial Class PLTJTP
         Me.ToolTip1.SetToolTip(Me.Button2, "学习交流区基地")
         Me.Button2.UseVisualStyleBackColor = True
         '
+        'DRTP_OptionFrame
+        '
+        Me.DRTP_OptionFrame.Controls.Add(Me.DRTP_LSDZYTS)
+        Me.DRTP_OptionFrame.Controls.Add(Me.DRTP_XZMLSDZ)
+        Me.DRTP_OptionFrame.Controls.Add(Me.DRTP_JSBH)
+        Me.DRTP_OptionFrame.Location = New System.Drawing.Point(5, 495)
+        Me.DRTP_OptionFrame.Name = "DRTP_OptionFrame"
+        Me.DRTP_OptionFrame.Size = New System.Drawing.Size(420, 40)
+        Me.DRTP_OptionFrame.Text = "DRTP_OptionFrame"
+        '
+        'DRTP_LSDZYTS
+        '
+        Me.DRTP_LSDZYTS.Location = New System.Drawing.Point(10, 16)
+        Me.DRTP_LSDZYTS.Name = "DRTP_LSDZYTS"
+        Me.DRTP_LSDZYTS.Size = New System.Drawing.Size(130, 18)
+        Me.DRTP_LSDZYTS.Text = "DRTP_LSDZYTS"
+        '
+        'DRTP_XZMLSDZ
+        '
+        Me.DRTP_XZMLSDZ.Location = New System.Drawing.Point(145, 16)
+        Me.DRTP_XZMLSDZ.Name = "DRTP_XZMLSDZ"
+        Me.DRTP_XZMLSDZ.Size = New System.Drawing.Size(130, 18)
+        Me.DRTP_XZMLSDZ.Text = "DRTP_XZMLSDZ"
+        '
+        'DRTP_JSBH
+        '
+        Me.DRTP_JSBH.Location = New System.Drawing.Point(280, 16)
+        Me.DRTP_JSBH.Name = "DRTP_JSBH"
+        Me.DRTP_JSBH.Size = New System.Drawing.Size(130, 18)
+        Me.DRTP_JSBH.Text = "DRTP_JSBH"
+        '
+        'DRTP_ICO
+        '
+        Me.DRTP_ICO.Location = New System.Drawing.Point(435, 508)
+        Me.DRTP_ICO.Name = "DRTP_ICO"
+        Me.DRTP_ICO.Size = New System.Drawing.Size(160, 21)
+        '
         'PLTJTP
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.Command2
-        Me.ClientSize = New System.Drawing.Size(602, 495)
+        Me.ClientSize = New System.Drawing.Size(602, 540)
         Me.Controls.Add(Me.DRTP_YS)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.LinkLabel1)
@@ -716,6 +758,8 @@ Partial Class PLTJTP
         Me.Controls.Add(Me.Frame1)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.DRTP_OptionFrame)
+        Me.Controls.Add(Me.DRTP_ICO)
         Me.Cursor = System.Windows.Forms.Cursors.Hand
         Me.MaximizeBox = False
         Me.MinimizeBox = False

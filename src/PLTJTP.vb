@@ -18,7 +18,7 @@ Partial Public Class PLTJTP
     Dim bC, bq As Boolean
 
 
-    Private Sub DRTP_ZSM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DRTP_ZSM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If bC Then
             If MsgBox("", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "提示") = MsgBoxResult.Yes Then
                 Had_Sort_Pic = True
@@ -30,22 +30,21 @@ Partial Public Class PLTJTP
 
 
     ''' <summary>
-    ''' Despite the name, this returns the text before the last backslash. For example,
-    ''' "C:\pic\a.jpg" gives "C:\pic".
+    ''' The text after the last backslash. For example, "C:\pic\a.jpg" gives "a.jpg".
     ''' </summary>
-    Public Function GetFileName(ByRef sFileName As String)
+    Public Shared Function GetFileName(ByRef sFileName As String)
         Dim k As Integer
         Dim s As String
         s = ""
         k = Len(sFileName)
         Do While k >= 1
             If Mid(sFileName, k, 1) = "\" Then
-                s = Strings.Left(sFileName, k - 1)
+                s = Mid(sFileName, k + 1)
                 Exit Do
             End If
             k = k - 1
         Loop
-        ' With no backslash, or only a leading one, the whole input comes back unchanged. Empty
+        ' With no backslash, or only a trailing one, the whole input comes back unchanged. Empty
         ' input returns "".
         If s = "" Then
             s = sFileName
@@ -60,14 +59,14 @@ Partial Public Class PLTJTP
 
     Private Sub ShowPictureFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If bIbox(Me) Then
-            Ps2lImgFrm(DRTP_ICO.DirName, 0)
+            Ps2lImgFrm(DRTP_ICO.Text, 0)
         End If
     End Sub
 
     Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub DRTP_DTML(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DRTP_DTML(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DRTP_TPWZ.SelectedIndexChanged
         ' While bq is set, changes are neither checked nor saved.
         If bq Then Exit Sub
         ' The ICO text is cleared only when both conditions hold. The position is saved either
@@ -81,7 +80,7 @@ Partial Public Class PLTJTP
         WriteSetting("DRTP_TPWZ", DRTP_TPWZ.Text)
     End Sub
 
-    Private Sub DRTP_BCSZML_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DRTP_BCSZML_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tUpDownBlank.TextChanged
         If bq Then Exit Sub
         Dim s1 As String
         s1 = CStr(tUpDownBlank.Text)
@@ -91,5 +90,20 @@ Partial Public Class PLTJTP
         End If
         WriteSetting("DRTP_XSFBL", s1)
 
+    End Sub
+
+    ''' <summary>Starts the import: the batch picture import dialog takes over from these settings.</summary>
+    Private Sub qkdy_Click(ByVal f As Form)
+        HzkToolStripMenuItem_Click(f, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Whether a control (or this form) is shown and usable.</summary>
+    Private Function bIbox(ByVal c As Control) As Boolean
+        Return c.Visible AndAlso c.Enabled
+    End Function
+
+    ''' <summary>Opens the picture folder.</summary>
+    Private Sub Ps2lImgFrm(ByVal folder As String, ByVal mode As Integer)
+        Process.Start("explorer.exe", folder)
     End Sub
 End Class

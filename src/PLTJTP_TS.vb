@@ -117,7 +117,7 @@ Public Class PLTJTP_TS
                     End If
 
                     WBFS = False
-                    StrWBF = GetFileName(FullName)
+                    StrWBF = PLTJTP.GetFileName(FullName)
                     ' Workbooks already open are reused and left open at the end. Others are
                     ' opened here and closed afterwards, saved only when WBFS shows a picture was
                     ' placed in them.
@@ -215,7 +215,7 @@ Public Class PLTJTP_TS
             ' Excel sizes shapes in points, so pixels are divided by DPI/72. At 96 DPI a
             ' 400-pixel-wide image becomes 400 / (96/72) = 300 points. A zero DPI value falls back
             ' to 72, which leaves sizes unscaled.
-            Dim 分辨率 As Integer = CInt(Registry.CurrentUser.OpenSubKey("Control Panel\Desktop").GetValue("LogPixels"))
+            Dim 分辨率 As Integer = CInt(Registry.CurrentUser.OpenSubKey("Control Panel\Desktop")?.GetValue("LogPixels"))
             If 分辨率 = 0 Then 分辨率 = 72
             单元格宽度 = PictureBox1.Image.Width / (分辨率 / 72)
             单元格长度 = PictureBox1.Image.Height / (分辨率 / 72)
@@ -250,12 +250,21 @@ Public Class PLTJTP_TS
                 单元格宽度 = 单元格长度 * 图片比例
             End If
             '插入图片
-            工作表.Shapes.AddPicture(图片全名, MsoTriState.msoFalse, MsoTriState.msoTrue, CSng(单元格左边上边的位置), CSng(单元格顶部位置), CSng(单元格宽度), CSng(单元格长度)).Name = GetFileName(图片全名)
+            工作表.Shapes.AddPicture(图片全名, MsoTriState.msoFalse, MsoTriState.msoTrue, CSng(单元格左边上边的位置), CSng(单元格顶部位置), CSng(单元格宽度), CSng(单元格长度)).Name = PLTJTP.GetFileName(图片全名)
             导入图片 = True
         Catch ex As Exception
             Call HandleError()
         End Try
     End Function
+
+    Private Sub ChaoJinForm(ByVal f As Form)
+        CloseForm(f)
+    End Sub
+
+    ''' <summary>Lifts the protection of a sheet when asked to.</summary>
+    Private Sub IsProtec(ByVal ws As Worksheet, ByVal unprotect As Boolean)
+        If unprotect AndAlso ws.ProtectContents Then ws.Unprotect()
+    End Sub
 
     ''' <summary>
     ''' Editing the match text or toggling cMH selects the name-match scope.
