@@ -228,6 +228,10 @@ Partial Class GNQ
         Me.SYgroup.Items.Add(Me.PLTJTPButton)
         Me.PLTJTPButton.Label = "选择数据所在文件夹(如调用，别忘Rem 即可退出MyStart，返厚初中高三九年级数学学习)"
         Me.PLTJTPButton.Name = "PLTJTPButton"
+        Me.XZWLTPButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.XZWLTPButton)
+        Me.XZWLTPButton.Label = "XZWLTP"
+        Me.XZWLTPButton.Name = "XZWLTPButton"
         '
         ' buttons of issue 16
         Me.MBButton = Me.Factory.CreateRibbonButton
@@ -364,6 +368,7 @@ Partial Class GNQ
 
     ' buttons of issue 15
     Friend WithEvents PLTJTPButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents XZWLTPButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 16
     Friend WithEvents MBButton As Microsoft.Office.Tools.Ribbon.RibbonButton

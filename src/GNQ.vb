@@ -136,6 +136,9 @@ Public Class GNQ
     Private Sub PLTJTPButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLTJTPButton.Click
         Call New PLTJTP().Show()
     End Sub
+    Private Sub XZWLTPButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles XZWLTPButton.Click
+        Call New XZWLTP().Show()
+    End Sub
 
     ' buttons of issue 16
     Private Sub MBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles MBButton.Click

@@ -128,7 +128,7 @@ Public Class XZWLTP
                 bNeedDownload = False
                 bNeedPanDuan = False
                 BCXianChengWenJianMing = Trim(CStr(nRng.Cells(lrow, 1).Value))
-                If Mid(BCXianChengWenJianMing.ToLower, 1, 7) = "http://" Or Mid(BCXianChengWenJianMing.ToLower, 1, 8) = "/" Then
+                If Mid(BCXianChengWenJianMing.ToLower, 1, 7) = "http://" Or Mid(BCXianChengWenJianMing.ToLower, 1, 8) = "https://" Then
                     bNeedDownload = True
                 Else
                     du = du + 1
@@ -316,6 +316,10 @@ LoopUp2:
             HandleError()
         End Try
     End Sub
+
+    Private Function GetParentFolder(ByVal FullName As String) As String
+        Return IO.Path.GetDirectoryName(FullName)
+    End Function
 
     Private Sub XZWLTP_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' Both wait loops in Button3_Click poll this flag between DoEvents calls.

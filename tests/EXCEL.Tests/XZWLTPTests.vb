@@ -1,0 +1,65 @@
+Imports System.IO
+
+Public Class XZWLTPTests
+
+    <Fact>
+    Public Sub DownloadsTheListedFilesAndReportsTheFailures()
+        Dim root = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())).FullName
+        Dim out = Directory.CreateDirectory(Path.Combine(root, "out")).FullName
+        File.WriteAllText(Path.Combine(root, "a.png"), "picture")
+        Using server As New LocalServer(root)
+            Start()
+            Sheet.Range("A1").Value = server.Url & "a.png"
+            Sheet.Range("A2").Value = server.Url & "none.png"
+            Sheet.Range("A1:A2").Select()
+            Ribbon.XZWLTPButton.PerformClick()
+            Dim frm = Application.OpenForms.OfType(Of XZWLTP)().Single()
+            frm.tML.Text = out
+            Using New Answering()
+                frm.Button3.PerformClick()
+            End Using
+        End Using
+        Assert.Equal("picture", File.ReadAllText(Path.Combine(out, "a.png")))
+        Assert.Contains("none.png", File.ReadAllText(Path.Combine(out, "抓取图片的结果.txt")))
+    End Sub
+End Class
+
+''' <summary>Serves the files of a folder over HTTP on 127.0.0.1 while it lives (404 for the others).</summary>
+Friend Class LocalServer
+    Implements IDisposable
+    Private ReadOnly Listener As New Net.HttpListener
+    Private ReadOnly Root As String
+    Friend ReadOnly Url As String
+
+    Friend Sub New(root As String)
+        Me.Root = root
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start() : Dim port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port : probe.Stop()
+        Url = "http://127.0.0.1:" & port & "/"
+        Listener.Prefixes.Add(Url)
+        Listener.Start()
+        Listener.BeginGetContext(AddressOf Serve, Nothing)
+    End Sub
+
+    Private Sub Serve(ar As IAsyncResult)
+        Dim ctx As Net.HttpListenerContext
+        Try
+            ctx = Listener.EndGetContext(ar)
+        Catch
+            Return
+        End Try
+        Listener.BeginGetContext(AddressOf Serve, Nothing)
+        Dim file = Path.Combine(Root, Uri.UnescapeDataString(ctx.Request.Url.AbsolutePath.TrimStart("/"c)))
+        If IO.File.Exists(file) Then
+            Dim bytes = IO.File.ReadAllBytes(file)
+            ctx.Response.OutputStream.Write(bytes, 0, bytes.Length)
+        Else
+            ctx.Response.StatusCode = 404
+        End If
+        ctx.Response.Close()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Listener.Close()
+    End Sub
+End Class
