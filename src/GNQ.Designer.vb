@@ -232,6 +232,10 @@ Partial Class GNQ
         Me.SYgroup.Items.Add(Me.XZWLTPButton)
         Me.XZWLTPButton.Label = "XZWLTP"
         Me.XZWLTPButton.Name = "XZWLTPButton"
+        Me.LXBZButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.LXBZButton)
+        Me.LXBZButton.Label = "光盘与软件下载/获取密码"
+        Me.LXBZButton.Name = "LXBZButton"
         '
         ' buttons of issue 16
         Me.MBButton = Me.Factory.CreateRibbonButton
@@ -369,6 +373,7 @@ Partial Class GNQ
     ' buttons of issue 15
     Friend WithEvents PLTJTPButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents XZWLTPButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents LXBZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 16
     Friend WithEvents MBButton As Microsoft.Office.Tools.Ribbon.RibbonButton

@@ -139,6 +139,9 @@ Public Class GNQ
     Private Sub XZWLTPButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles XZWLTPButton.Click
         Call New XZWLTP().Show()
     End Sub
+    Private Sub LXBZButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles LXBZButton.Click
+        Call New LXBZ().Show()
+    End Sub
 
     ' buttons of issue 16
     Private Sub MBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles MBButton.Click

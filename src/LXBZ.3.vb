@@ -11,7 +11,8 @@ Partial Public Class LXBZ
             Dim qxdz, wltext, nrtext As String
             Dim wz As Integer = 1
             Dim i As Integer
-            Dim str1 As String = "http://book.example/list/"
+            Dim str1 As String = ReadSetting("LXBZ列表网址")
+            If str1 = "" Then str1 = "http://book.example/list/"
             Dim Locstart As String = "[footer]"
             Dim mc(0) As String
             Dim nc(0) As String
@@ -121,7 +122,7 @@ Partial Public Class LXBZ
                 My.Computer.FileSystem.CreateDirectory(mypath & "分章\")
             Else
                 If gg Then
-                    Kill(mypath & "分章\")
+                    Kill(mypath & "分章\*")
                     Do
                     Loop While Dir(mypath & "分章\", FileAttribute.Normal) <> ""
                 End If
@@ -130,7 +131,7 @@ Partial Public Class LXBZ
                 My.Computer.FileSystem.CreateDirectory(mypath & "插图\")
             Else
                 If gg Then
-                    Kill(mypath & "插图\")
+                    Kill(mypath & "插图\*")
                     Do
                     Loop While Dir(mypath & "插图\", FileAttribute.Normal) <> ""
                 End If
@@ -138,7 +139,7 @@ Partial Public Class LXBZ
             Dim sum As Integer = 0
             For i = 1 To UBound(mc)
                 If Canle Then Exit Sub
-                DownloadWebPage(mc(i), nc(i), mypath, readTags)
+                nswb(mc(i), nc(i), mypath, readTags)
                 Application.DoEvents()
                 If readTags Then
                     If Dir(mypath & "分章\" & nc(i) & ".txt", FileAttribute.Normal) <> "" Then
@@ -157,7 +158,7 @@ Partial Public Class LXBZ
                 For i = 1 To UBound(mc)
                     If Canle Then Exit Sub
                     If Dir(mypath & "分章\" & nc(i) & ".txt", FileAttribute.Normal) = "" Then
-                        DownloadWebPage(mc(i), nc(i), mypath, readTags)
+                        nswb(mc(i), nc(i), mypath, readTags)
                         Application.DoEvents()
                         If readTags Then
                             If Dir(mypath & "分章\" & nc(i) & ".txt", FileAttribute.Normal) <> "" Then

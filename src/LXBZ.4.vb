@@ -5,8 +5,7 @@ Imports System.Drawing.Imaging
 Partial Public Class LXBZ
     Inherits System.Windows.Forms.Form
 
-    Dim zRbUlBkDbw As Boolean
-    Dim g4jUa6QfVs As System.Net.WebClient
+    Dim g4jUa6QfVs As New System.Net.WebClient
     Dim OkSU5Wgxev As Stream
     Dim KxLUigbCD8 As StreamReader
 
@@ -95,7 +94,7 @@ Partial Public Class LXBZ
         For i = 1 To PageCount
             OkSU5Wgxev = g4jUa6QfVs.OpenRead(mL1 & CStr(i) & "")
             KxLUigbCD8.Close()
-            If zRbUlBkDbw Then
+            If Canle Then
                 Exit Sub
             End If
             KxLUigbCD8 = New StreamReader(OkSU5Wgxev)
@@ -178,7 +177,7 @@ Partial Public Class LXBZ
         ProgressBar1.Maximum = UBound(TPDZ, 1)
 
         For i = 1 To Count
-            If zRbUlBkDbw Then
+            If Canle Then
                 Exit Sub
             End If
             Downloaders(i) = New MultiThreadDownFile()

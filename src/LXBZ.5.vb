@@ -4,7 +4,7 @@ Imports System.Net
 Partial Public Class LXBZ
     Inherits System.Windows.Forms.Form
 
-    Private client As WebClient
+    Private client As New WebClient
     Private myStream As Stream
     Private myreader As StreamReader
 
@@ -17,7 +17,7 @@ Partial Public Class LXBZ
 
             '#取得WEB文件流
             myStream = client.OpenRead(webname)
-            myreader.Close()
+            myreader?.Close()
             myreader = New StreamReader(myStream)
             Do Until myreader.EndOfStream
                 '#读取文件流的内容
@@ -42,11 +42,11 @@ Partial Public Class LXBZ
             filecontent = Mid(filecontent, p, l - p + Len("〔文本05〕"))
 
             If isc Then
-                FileOpen(1, dir & "\" & filename & "〔文本06〕", OpenMode.Output)
+                FileOpen(1, dir & "\" & filename & ".htm", OpenMode.Output)
             Else
                 ' The output name is the last path segment of the address once the separator
                 ' marker has been replaced.
-                FileOpen(1, dir & "\" & Path.GetFileName(Replace(webname, "〔文本37〕", "〔文本38〕")), OpenMode.Output)
+                FileOpen(1, dir & "\" & Path.GetFileName(Replace(webname, "/", "\")), OpenMode.Output)
             End If
             PrintLine(1, "〔文本07〕")
             PrintLine(1, "〔文本08〕" & titleStr & "〔文本09〕")
@@ -87,7 +87,7 @@ Partial Public Class LXBZ
                 ReDim Preserve TPDZ(UBound(TPDZ) + 1)
                 TPDZ(UBound(TPDZ)) = imgUrl
                 ' With no separator, InStrRev gives 0 and the whole address is kept.
-                fileName = Strings.Right(imgUrl, Len(imgUrl) - InStrRev(imgUrl, "〔文本37〕"))
+                fileName = Strings.Right(imgUrl, Len(imgUrl) - InStrRev(imgUrl, "/"))
                 newTag = Strings.Left(tagStr, InStr(tagStr, nameMark) - 1 + Len(nameMark)) & "〔文本22〕" & fileName & "〔文本23〕" & tagEnd
                 p = InStr(resultStr, tagStr)
                 If p > 0 Then
@@ -133,7 +133,7 @@ Partial Public Class LXBZ
                         linkStr = Mid(tagStr, InStr(tagStr, linkBegin), InStr(tagStr, linkEnd) - InStr(tagStr, linkBegin))
                         ReDim Preserve TPDZ(UBound(TPDZ) + 1)
                         TPDZ(UBound(TPDZ)) = Replace(linkStr, "〔文本33〕", "〔文本26〕" & titleStr & "〔文本34〕")
-                        fileName = Strings.Right(linkStr, Len(linkStr) - InStrRev(linkStr, "〔文本37〕"))
+                        fileName = Strings.Right(linkStr, Len(linkStr) - InStrRev(linkStr, "/"))
                         newTag = Strings.Left(tagStr, InStr(tagStr, fileMark) - 1 + Len(fileMark)) & "〔文本22〕" & fileName & lineEnd & "〔文本23〕" & attrName
                         newTag = newTag.Replace("〔文本33〕", "〔文本35〕")
                         newTag = Replace(newTag, "〔文本36〕", lineEnd & "〔文本36〕")

@@ -1,7 +1,7 @@
 Partial Public Class LXBZ
     Inherits System.Windows.Forms.Form
 
-    Dim 网页客户端 As Net.WebClient
+    Dim 网页客户端 As New Net.WebClient
     Dim 网页流 As IO.Stream
     Dim 网页读取器 As IO.StreamReader
     Dim 跳过加速提示 As Boolean
@@ -66,7 +66,7 @@ Partial Public Class LXBZ
                             ' here, or UBound throws.
                             ReDim Preserve TPDZ(UBound(TPDZ) + 1)
 
-                            TPDZ(UBound(TPDZ)) = "http://images.example/images/" & szName & Strings.Left(b, InStr(b, 图名标记) - 1)
+                            TPDZ(UBound(TPDZ)) = 图片网址() & szName & Strings.Left(b, InStr(b, 图名标记) - 1)
 
                             文件名 = Strings.Right(a, Len(a) - InStrRev(a, "/"))
                             替换串 = Strings.Left(b, InStr(b, 地址标记) - 1 + Len(地址标记)) & "images/" & 文件名 & 前缀 & """ onload=""ResizeImage(this)"" border=0 ></div>" & lbj
@@ -88,7 +88,7 @@ Partial Public Class LXBZ
     End Function
 
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
             '利用FolderBrowserDialog控件，选择文件所要保存的位置。
             Dim SelectPath As String = ""
@@ -107,7 +107,7 @@ Partial Public Class LXBZ
     End Sub
 
 
-    Private Sub Button1_Click1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command3.Click
         Dim SelectPath As String
         Me.TopMost = DD选择目录(Me)
         SelectPath = GetFolder("打开目录")
@@ -118,11 +118,11 @@ Partial Public Class LXBZ
         跳过加速提示 = False
     End Sub
 
-    Private Sub 关闭_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 关闭_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Close()
     End Sub
 
-    Private Sub TexbBox1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TexbBox1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Text1.KeyDown
         If e.Alt = True And e.KeyCode = Keys.D Then
             ll抓图Button1_Click(Me, e)
         End If
@@ -181,7 +181,7 @@ Partial Public Class LXBZ
             JD.Visible = True
             ProgressBar1.Visible = True
 
-            DownloadWebPage(DZ, BT, LJ, ChkUseBT.Checked)
+            下载网页(DZ, BT, LJ, ChkUseBT.Checked)
             WJ = LJ & "网页\" & IIf(ChkUseBT.Checked, BT & ".htm", IO.Path.GetFileName(Replace(DZ, "/", "\")))
             优化网页为本地阅读模式(WJ)
             下载图片(LJ & "图片\")
@@ -196,7 +196,7 @@ Partial Public Class LXBZ
 
     End Sub
 
-    Private Sub ChkUseBT_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ChkUseBT_CheckedChanged(sender As Object, e As EventArgs) Handles ChkUseBT.CheckedChanged
         ' This flag suppresses the prompt. Choosing a folder resets it to False.
         If 跳过加速提示 = True Then Exit Sub
         Try

@@ -65,6 +65,8 @@ Partial Public Class LXBZ
         Me.Button1 = New System.Windows.Forms.Button()
         Me.ChkUseBT = New System.Windows.Forms.CheckBox()
         Me.Button2 = New System.Windows.Forms.Button()
+        Me.需要读取tags = New System.Windows.Forms.CheckBox()
+        Me.是否覆盖已存在文档 = New System.Windows.Forms.CheckBox()
         Me.SuspendLayout()
         '
         '下载
@@ -195,12 +197,30 @@ Partial Public Class LXBZ
         Me.Button2.UseVisualStyleBackColor = True
         Me.Button2.Visible = False
         '
+        '需要读取tags
+        '
+        Me.需要读取tags.AutoSize = True
+        Me.需要读取tags.Location = New System.Drawing.Point(12, 152)
+        Me.需要读取tags.Name = "需要读取tags"
+        Me.需要读取tags.Size = New System.Drawing.Size(96, 16)
+        Me.需要读取tags.Text = "需要读取tags"
+        '
+        '是否覆盖已存在文档
+        '
+        Me.是否覆盖已存在文档.AutoSize = True
+        Me.是否覆盖已存在文档.Location = New System.Drawing.Point(175, 152)
+        Me.是否覆盖已存在文档.Name = "是否覆盖已存在文档"
+        Me.是否覆盖已存在文档.Size = New System.Drawing.Size(132, 16)
+        Me.是否覆盖已存在文档.Text = "是否覆盖已存在文档"
+        '
         'LXBZ
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.Button3
-        Me.ClientSize = New System.Drawing.Size(408, 154)
+        Me.ClientSize = New System.Drawing.Size(408, 176)
+        Me.Controls.Add(Me.需要读取tags)
+        Me.Controls.Add(Me.是否覆盖已存在文档)
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.ChkUseBT)
         Me.Controls.Add(Me.Button1)
