@@ -236,6 +236,14 @@ Partial Class GNQ
         Me.WJgroup.Items.Add(Me.LXBZButton)
         Me.LXBZButton.Label = "光盘与软件下载/获取密码"
         Me.LXBZButton.Name = "LXBZButton"
+        Me.WSJTButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.WSJTButton)
+        Me.WSJTButton.Label = "WSJT"
+        Me.WSJTButton.Name = "WSJTButton"
+        Me.QRTXMButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.QRTXMButton)
+        Me.QRTXMButton.Label = "QRTXM"
+        Me.QRTXMButton.Name = "QRTXMButton"
         '
         ' buttons of issue 16
         Me.MBButton = Me.Factory.CreateRibbonButton
@@ -374,6 +382,8 @@ Partial Class GNQ
     Friend WithEvents PLTJTPButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents XZWLTPButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents LXBZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents WSJTButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents QRTXMButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 16
     Friend WithEvents MBButton As Microsoft.Office.Tools.Ribbon.RibbonButton

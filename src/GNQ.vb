@@ -142,6 +142,12 @@ Public Class GNQ
     Private Sub LXBZButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles LXBZButton.Click
         Call New LXBZ().Show()
     End Sub
+    Private Sub WSJTButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles WSJTButton.Click
+        Call New WSJT().Show()
+    End Sub
+    Private Sub QRTXMButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles QRTXMButton.Click
+        Call New QRTXM().Show()
+    End Sub
 
     ' buttons of issue 16
     Private Sub MBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles MBButton.Click

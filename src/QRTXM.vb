@@ -68,4 +68,29 @@ Partial Public Class QRTXM
         imgSource.Dispose()
         Return thumb
     End Function
+
+    ''' <summary>Makes the text into the code picked in txmComboBox1 (width and height from txmComboBox2/3), shown in PicSB.</summary>
+    Private Sub Button12_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button12.Click
+        Try
+            Dim 写码器 As New BarcodeWriter With {.Format = CType([Enum].Parse(GetType(BarcodeFormat), txmComboBox1.Text), BarcodeFormat),
+                .Options = New EncodingOptions With {.Width = CInt(txmComboBox2.Text), .Height = CInt(txmComboBox3.Text)}}
+            写码器.Options.Hints(EncodeHintType.CHARACTER_SET) = "UTF-8"
+            PicSB.Image = 写码器.Write(txmTextBox1.Text)
+        Catch ex As Exception
+            HandleError()
+        End Try
+    End Sub
+
+    ''' <summary>Reads a code from the screen: a click in the capture window puts the screen in PicSB and reads it.</summary>
+    Private Sub txmCheckBox1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles txmCheckBox1.Click
+        工程计算.WSJT_Click(Me)
+    End Sub
+
+    ''' <summary>Reads the QR code or barcode in PicSB into txmTextBox1.</summary>
+    Public Sub 识别二维码条码()
+        Dim 读码器 As New BarcodeReader With {.AutoRotate = True}
+        读码器.Options.TryHarder = True
+        Dim 结果 As Result = 读码器.Decode(CType(PicSB.Image, Bitmap))
+        If 结果 IsNot Nothing Then txmTextBox1.Text = 结果.Text
+    End Sub
 End Class

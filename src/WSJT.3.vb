@@ -12,7 +12,7 @@ Partial Public Class WSJT
     Dim Ke0g2JD0pL As Boolean
 
 
-    Private Sub CX_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CX_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CX.SelectedIndexChanged
         If Not Ke0g2JD0pL Then
             ' Text is compared with a number, so a zero selection is never stored.
             If CX.Text <> 0 Then
@@ -21,7 +21,7 @@ Partial Public Class WSJT
         End If
     End Sub
 
-    Private Sub ZT_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ZT_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZT.SelectedIndexChanged
 
         ' Unlike the other lists, any selection here is stored, zero included.
         If Not Ke0g2JD0pL Then WriteSetting("实时消息", ZT.Text)
@@ -36,7 +36,7 @@ Partial Public Class WSJT
         End If
     End Sub
 
-    Private Sub JTMS_MinExcel_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub JTMS_MinExcel_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WSJT_JTMS_MinExcel.CheckedChanged
         If Not Ke0g2JD0pL Then
             ' Checked or not, a value is stored on every change after loading.
             If WSJT_JTMS_MinExcel.Checked Then
@@ -47,7 +47,7 @@ Partial Public Class WSJT
         End If
     End Sub
 
-    Private Sub JTMS_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub JTMS_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JTMS.CheckedChanged
         If Not Ke0g2JD0pL Then
             If JTMS.Checked Then
                 WriteSetting("热键JT", "")

@@ -48,6 +48,8 @@ Partial Public Class 截图窗体
 
     Private Sub topform_mousedown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
+            startPoint = e.Location
+            leftButtonIsPressed = True
             If f1 IsNot Nothing Then
                 Try
                     f1.PictureBox1.Image = Me.BackgroundImage
