@@ -289,6 +289,26 @@ Partial Class GNQ
         Me.KCHButton.Name = "KCHButton"
         '
         ' buttons of issue 15
+        Me.PLTJTPButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.PLTJTPButton)
+        Me.PLTJTPButton.Label = "选择数据所在文件夹(如调用，别忘Rem 即可退出MyStart，返厚初中高三九年级数学学习)"
+        Me.PLTJTPButton.Name = "PLTJTPButton"
+        Me.XZWLTPButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.XZWLTPButton)
+        Me.XZWLTPButton.Label = "XZWLTP"
+        Me.XZWLTPButton.Name = "XZWLTPButton"
+        Me.LXBZButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.LXBZButton)
+        Me.LXBZButton.Label = "光盘与软件下载/获取密码"
+        Me.LXBZButton.Name = "LXBZButton"
+        Me.WSJTButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.WSJTButton)
+        Me.WSJTButton.Label = "WSJT"
+        Me.WSJTButton.Name = "WSJTButton"
+        Me.QRTXMButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.QRTXMButton)
+        Me.QRTXMButton.Label = "QRTXM"
+        Me.QRTXMButton.Name = "QRTXMButton"
         '
         ' buttons of issue 16
         Me.MBButton = Me.Factory.CreateRibbonButton
@@ -444,6 +464,11 @@ Partial Class GNQ
     Friend WithEvents KCHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 15
+    Friend WithEvents PLTJTPButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents XZWLTPButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents LXBZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents WSJTButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents QRTXMButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 16
     Friend WithEvents MBButton As Microsoft.Office.Tools.Ribbon.RibbonButton

@@ -220,6 +220,21 @@ Public Class GNQ
     End Sub
 
     ' buttons of issue 15
+    Private Sub PLTJTPButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLTJTPButton.Click
+        Call New PLTJTP().Show()
+    End Sub
+    Private Sub XZWLTPButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles XZWLTPButton.Click
+        Call New XZWLTP().Show()
+    End Sub
+    Private Sub LXBZButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles LXBZButton.Click
+        Call New LXBZ().Show()
+    End Sub
+    Private Sub WSJTButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles WSJTButton.Click
+        Call New WSJT().Show()
+    End Sub
+    Private Sub QRTXMButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles QRTXMButton.Click
+        Call New QRTXM().Show()
+    End Sub
 
     ' buttons of issue 16
     Private Sub MBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles MBButton.Click
