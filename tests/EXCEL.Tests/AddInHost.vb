@@ -9,9 +9,12 @@ Friend Module AddInHost
 
     ''' <summary>
     ''' A new Excel stand-in with the add-in loaded (as the VSTO runtime does) and one new workbook. Each test starts
-    ''' as a new user would, with no saved settings, unless keepSettings (a restart).
+    ''' as a new user would: no window of an earlier test open and no saved settings, unless keepSettings (a restart).
     ''' </summary>
     Friend Function Start(Optional keepSettings As Boolean = False) As Excel.Application
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Dispose()
+        Next
         If Not keepSettings Then
             ' Values are deleted one by one: Mono writes a changed key back to disk later, which would bring back a deleted key.
             Using k = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\" & GetType(PublicModule).Namespace, True)

@@ -2,8 +2,8 @@ Imports System.Reflection
 
 Public Class CrjghTests
 
-    Private Function Open() As Crjgh
-        Start()
+    Private Function Open(Optional restart As Boolean = False) As Crjgh
+        Start(restart)
         Ribbon.Crjghbutton.PerformClick()
         Return Application.OpenForms.OfType(Of Crjgh)().Last()
     End Function
@@ -15,7 +15,7 @@ Public Class CrjghTests
         f.FLchk.Checked = True
         GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.插入间隔空行, {EventArgs.Empty})
         f.Button8.PerformClick()
-        f = Open()
+        f = Open(restart:=True)
         Assert.Equal(5D, f.NumericUpDown1.Value)
         Assert.True(f.FLchk.Checked)
         f.Button13.PerformClick()

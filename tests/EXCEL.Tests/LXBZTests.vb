@@ -13,8 +13,8 @@ Public Class LXBZTests
             File.WriteAllText(Path.Combine(root, "list", "1.txt"), "[footer]amq.==" & server.Url & "c1.htm~html---")
             File.WriteAllText(Path.Combine(root, "c1.htm"), "简体第一章<div class=x><a>function share_load_popup(p1remark.gif')"" style=""cursor:pointer"" onload=""x""></a>")
             bmp.Save(Path.Combine(root, "images", "&dz=function share_load_popup(p1"), System.Drawing.Imaging.ImageFormat.Png)
-            Setting("LXBZ列表网址") = server.Url & "list/" : Setting("LXBZ图片网址") = server.Url & "images/"
             Start()
+            Setting("LXBZ列表网址") = server.Url & "list/" : Setting("LXBZ图片网址") = server.Url & "images/"
             Ribbon.LXBZButton.PerformClick()
             Dim frm = Application.OpenForms.OfType(Of LXBZ)().Single()
             frm.Text1.Text = out
