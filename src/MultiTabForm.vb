@@ -39,14 +39,14 @@ Public Class MultiTabForm
             ' Below version 15 one shared listener is moved to each new child handle. From 15 on,
             ' each top window keeps its own listener, created only once per ExHwnd.
             If ExcelVersion < 15 Then
-                If ExcelNativeWindowListener Is Nothing Then
-                    ExcelNativeWindowListener = New NativeWindowListener
+                If a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.oTpK7SWTl5 Is Nothing Then
+                    a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.oTpK7SWTl5 = New NativeWindowListener
                 End If
-                ExcelNativeWindowListener.AssignHandle(CType(ChildHandle, IntPtr))
+                a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.oTpK7SWTl5.AssignHandle(CType(ChildHandle, IntPtr))
             Else
-                If Not NativeWindowListenerCollection.Keys.Contains(ExHwnd) Then
-                    NativeWindowListenerCollection(ExHwnd) = New NativeWindowListener
-                    NativeWindowListenerCollection(ExHwnd).AssignHandle(CType(ChildHandle, IntPtr))
+                If Not a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.dELK9yfUJQ.Keys.Contains(ExHwnd) Then
+                    a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.dELK9yfUJQ(ExHwnd) = New NativeWindowListener
+                    a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.dELK9yfUJQ(ExHwnd).AssignHandle(CType(ChildHandle, IntPtr))
                 End If
             End If
 
@@ -99,6 +99,99 @@ Public Class MultiTabForm
             _ParentHandle = value
         End Set
     End Property
+
+    Private Function FindChildWindow(ByVal ParentHwnd As Integer, ByVal ClassName As String) As Integer
+        Return FindWindowEx(ParentHwnd, 0, ClassName, Nothing)
+    End Function
+
+    ''' <summary>Puts one tab per open workbook on each tab bar (the menu YJmenu on each tab) and marks the active one.</summary>
+    Public Shared Sub FillTab()
+        For Each Bar In a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.B4nK1QrnJX.Values
+            For Each OldTab In Bar.Controls.OfType(Of ButtonEX)().ToList()
+                OldTab.Dispose()
+            Next
+            For Each Book As Excel.Workbook In ExcelApp.Workbooks
+                Dim NewTab As New ButtonEX With {.Text = Book.Name, .FullName = Book.FullName, .AutoSize = True, .Height = 22, .ContextMenuStrip = Bar.YJmenu}
+                AddHandler NewTab.Click, AddressOf Bar.Tab_Click
+                Bar.Controls.Add(NewTab)
+            Next
+            Bar.ArrangeTabs(Bar.Controls.OfType(Of ButtonEX)().ToList(), True)
+        Next
+    End Sub
+
+    '单击标签（或更多标签菜单中的一项）激活其工作簿
+    Private Sub Tab_Click(ByVal sender As Object, ByVal e As EventArgs)
+        CType(ExcelApp.Workbooks(sender.Text), Excel._Workbook).Activate()
+    End Sub
+
+    '右键菜单所在标签的工作簿
+    Private Function MenuBook() As Excel.Workbook
+        Return ExcelApp.Workbooks(YJmenu.SourceControl.Text)
+    End Function
+
+    Private Sub MultiTabForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+        FillTab()
+    End Sub
+
+    Private Sub MultiTabForm_Closed(ByVal sender As Object, ByVal e As EventArgs)
+        a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.B4nK1QrnJX.Remove(_ParentHandle)
+    End Sub
+
+    Private Sub MultiTab_Resize(ByVal sender As Object, ByVal e As EventArgs)
+        ArrangeTabs(Controls.OfType(Of ButtonEX)().ToList(), True)
+    End Sub
+
+    '显示更多标签：列出所有工作簿
+    Private Sub PictureBox1_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Books As New ContextMenuStrip
+        For Each Book As Excel.Workbook In ExcelApp.Workbooks
+            Books.Items.Add(Book.Name, Nothing, AddressOf Tab_Click)
+        Next
+        Books.Show(PictureBox1, 0, PictureBox1.Height)
+    End Sub
+
+    '打印此工作表
+    Private Sub PictureBox2_Click(ByVal sender As Object, ByVal e As EventArgs)
+        ExcelApp.ActiveSheet.PrintOut()
+    End Sub
+
+    Private Sub PicPrint_Click(ByVal sender As Object, ByVal e As EventArgs)
+        ExcelApp.ActiveSheet.PrintOut()
+    End Sub
+
+    Private Sub SX_Click(ByVal sender As Object, ByVal e As EventArgs)
+        FillTab()
+    End Sub
+
+    '改名：工作簿另存为新文件名，并删除原文件
+    Private Sub 改名ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Book As Excel.Workbook = MenuBook()
+        Dim OldName As String = Book.FullName
+        Dim NewName As String = InputBox("新的文件名:", "改名", Book.Name)
+        If NewName = "" Or NewName = Book.Name Then Exit Sub
+        Book.SaveAs(IO.Path.Combine(Book.Path, NewName))
+        If IO.File.Exists(OldName) Then Kill(OldName)
+        FillTab()
+    End Sub
+
+    Private Sub 关闭其他工作簿ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Keep As Excel.Workbook = MenuBook()
+        For Each Book As Excel.Workbook In ExcelApp.Workbooks
+            If Book IsNot Keep Then Book.Close()
+        Next
+        FillTab()
+    End Sub
+
+    Private Sub 关闭所有工作簿ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+        For Each Book As Excel.Workbook In ExcelApp.Workbooks
+            Book.Close()
+        Next
+        FillTab()
+    End Sub
+
+    Private Sub 打开文档所在文件夹ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Process.Start(MenuBook().Path)
+    End Sub
 
     '排列各选项卡位置
     Private Sub ArrangeTabs(ByRef ButtonList As List(Of ButtonEX), ByVal IsClick As Boolean)

@@ -140,7 +140,7 @@ Partial Module CFtyTT9bc3JXSYPSDy
     ''' <summary>Takes the tab bars down: the hook, each window's tab bar and its listener.</summary>
     Sub C04KoOQRNR()
         esPKFJenu4()
-        For Each f In B4nK1QrnJX.Values
+        For Each f In B4nK1QrnJX.Values.ToList()
             f.Close()
         Next
         For Each l In dELK9yfUJQ.Values

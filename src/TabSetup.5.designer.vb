@@ -1,4 +1,0 @@
-Partial Class TabSetup
-    Inherits System.Windows.Forms.Form
-
-End Class
