@@ -174,6 +174,10 @@ Partial Class GNQ
         ' buttons of issue 17
         '
         ' buttons of issue 18
+        Me.PTMailButton = Me.Factory.CreateRibbonButton
+        Me.YJgroup.Items.Add(Me.PTMailButton)
+        Me.PTMailButton.Label = "发送邮件"
+        Me.PTMailButton.Name = "PTMailButton"
         '
         '
         'GNQ
@@ -247,5 +251,6 @@ Partial Class GNQ
     ' buttons of issue 17
 
     ' buttons of issue 18
+    Friend WithEvents PTMailButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
 End Class

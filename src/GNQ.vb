@@ -71,5 +71,8 @@ Public Class GNQ
     ' buttons of issue 17
 
     ' buttons of issue 18
+    Private Sub PTMailButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PTMailButton.Click
+        Call New PTMail().Show()
+    End Sub
 
 End Class

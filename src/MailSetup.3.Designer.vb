@@ -4,7 +4,7 @@ Partial Class MailSetup
     Friend WithEvents LinkLabel2 As LinkLabel
     Friend WithEvents LinkLabel3 As LinkLabel
     Friend WithEvents LinkLabel4 As LinkLabel
-    Friend WithEvents cJQ As TextBox
+    Friend WithEvents cJQ As CheckBox
     Friend WithEvents LinkLabel5 As LinkLabel
     Friend WithEvents LinkLabel6 As LinkLabel
 End Class

@@ -7,7 +7,7 @@ Partial Class MailSetup
     ''' <summary>
     ''' Each field is saved as its own setting and the form closes only after every write has run.
     ''' </summary>
-    Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Command1.Click
         WriteSetting("", Trim(server.Text))
         WriteSetting("", Trim(UserName.Text))
         ' The password is encrypted rather than trimmed, so leading or trailing spaces stay part
@@ -23,7 +23,7 @@ Partial Class MailSetup
         WriteSetting("", CStr(IIf(SSL.Checked, "", "")))
         WriteSetting("", CStr(IIf(HTML.Checked, "", "")))
         ' This flag depends on whether YZ is null or empty, not on a control on this form.
-        WriteSetting("", CStr(IIf(String.IsNullOrEmpty(YZ), "", "")))
+        WriteSetting("", CStr(IIf(YZ.Checked, "", "")))
         WriteSetting("", CStr(IIf(cJQ.Checked, "", "")))
         Close()
     End Sub
@@ -31,17 +31,17 @@ Partial Class MailSetup
     ''' <summary>
     ''' Closing without saving writes nothing, so any edits on the form are dropped.
     ''' </summary>
-    Private Sub CloseButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CloseButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
         Me.Close()
     End Sub
 
-    Private Sub HelpLink_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub HelpLink_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         ' Process.Start hands the target to the Windows shell, which opens it with its associated
         ' program.
         System.Diagnostics.Process.Start("")
     End Sub
 
-    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Command2.Click
         Me.Close()
     End Sub
 
@@ -64,4 +64,19 @@ Partial Class MailSetup
     Private Sub LinkLabel6_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel6.LinkClicked
         System.Diagnostics.Process.Start("")
     End Sub
+
+    ''' <summary>Offers the SMTP server of the sender's mail domain when none is given.</summary>
+    Private Sub server_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles server.Enter
+        If Trim(server.Text) = "" AndAlso InStr(FJRmail.Text, "@") > 0 Then server.Text = "smtp." & Mid(Trim(FJRmail.Text), InStr(Trim(FJRmail.Text), "@") + 1)
+    End Sub
+
+    Friend Const PswKey As String = "MailSetu"
+
+    Friend Shared Function Encrypt(ByVal s As String) As String
+        Return rNnbHOCSjf2NDmJHIg.modDES.EncryptDES(s, PswKey)
+    End Function
+
+    Friend Shared Function Decrypt(ByVal s As String) As String
+        Return If(s = "", "", rNnbHOCSjf2NDmJHIg.modDES.DecryptDES(s, PswKey))
+    End Function
 End Class

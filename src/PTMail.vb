@@ -20,7 +20,66 @@ Partial Public Class PTMail
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        drabebex.取消(Me)
+        CloseForm(Me)
+    End Sub
+
+    Private Sub PTMail_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        Me.Icon = GetFormIcon(Me)
+    End Sub
+
+    Private Sub Command1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        SelectFiles(False, False, False, "", Command1.Text)
+        If TypeOf FileNames Is Boolean Then Exit Sub
+        For i = 1 To UBound(FileNames)
+            AddAttachment(FileNames(i))
+        Next
+    End Sub
+
+    Private Sub Command5_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim f As String = InputBox(Label3.Text, Command5.Text)
+        If f <> "" Then AddAttachment(f)
+    End Sub
+
+    Private Sub AddAttachment(ByVal f As String)
+        If FJM.Text <> "" Then FJM.AppendText(vbCrLf)
+        FJM.AppendText(f)
+    End Sub
+
+    Private Sub Command4_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim s As String = InputBox(Command4.Text, Text, ReadSetting("PTMail签名"))
+        If s <> "" Then WriteSetting("PTMail签名", s)
+    End Sub
+
+    ''' <summary>Sends the mail through the SMTP account of MailSetup; the signature is added below the body.</summary>
+    Private Sub Command6_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim smtp As New Net.Mail.SmtpClient
+        Dim mail As New Net.Mail.MailMessage
+        Try
+            SetSmtpHost(smtp, ReadSetting("server"))
+            SetSmtpPort(smtp, If(Val(ReadSetting("PORT")) > 0, CInt(Val(ReadSetting("PORT"))), 25))
+            If ReadSetting("UserName") <> "" Then SetSmtpCredentials(smtp, New Net.NetworkCredential(ReadSetting("UserName"), MailSetup.Decrypt(ReadSetting("PSW"))))
+            SetMailFrom(mail, New Net.Mail.MailAddress(ReadSetting("FJRmail"), ReadSetting("FJRname")))
+            AddAddresses(GetMailTo(mail), SJRYX.Text)
+            AddAddresses(mail.CC, tCC.Text)
+            AddAddresses(GetMailBcc(mail), tBCC.Text)
+            SetMailSubject(mail, ZT.Text)
+            mail.Body = ZW.Text & If(ReadSetting("PTMail签名") = "", "", vbCrLf & vbCrLf & ReadSetting("PTMail签名"))
+            For Each f As String In Split(FJM.Text, vbCrLf)
+                If Trim(f) <> "" Then GetMailAttachments(mail).Add(New Net.Mail.Attachment(Trim(f)))
+            Next
+            SmtpSendMessage(smtp, mail)
+            MsgBox(Command6.Text & " OK", MsgBoxStyle.Information, Text)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Text)
+        Finally
+            mail.Dispose() : smtp.Dispose()
+        End Try
+    End Sub
+
+    Private Sub AddAddresses(ByVal list As Net.Mail.MailAddressCollection, ByVal s As String)
+        For Each a As String In Split(s, ";")
+            If Trim(a) <> "" Then list.Add(Trim(a))
+        Next
     End Sub
 
     Private Sub Label_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
