@@ -178,6 +178,10 @@ Partial Class GNQ
         Me.YJgroup.Items.Add(Me.PTMailButton)
         Me.PTMailButton.Label = "发送邮件"
         Me.PTMailButton.Name = "PTMailButton"
+        Me.SJRGLButton = Me.Factory.CreateRibbonButton
+        Me.YJgroup.Items.Add(Me.SJRGLButton)
+        Me.SJRGLButton.Label = "短信管理"
+        Me.SJRGLButton.Name = "SJRGLButton"
         '
         '
         'GNQ
@@ -252,5 +256,6 @@ Partial Class GNQ
 
     ' buttons of issue 18
     Friend WithEvents PTMailButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents SJRGLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
 End Class

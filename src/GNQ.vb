@@ -74,5 +74,8 @@ Public Class GNQ
     Private Sub PTMailButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PTMailButton.Click
         Call New PTMail().Show()
     End Sub
+    Private Sub SJRGLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles SJRGLButton.Click
+        Call New SJRGL().Show()
+    End Sub
 
 End Class

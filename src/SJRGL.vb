@@ -80,6 +80,13 @@ Partial Public Class SJRGL
         Command1_Click(Command1, New EventArgs())
     End Sub
 
+    Private Sub Command1_Click(ByVal a As Object, ByVal B As EventArgs) Handles Command1.Click
+        For i = List1.Items.Count - 1 To 0 Step -1
+            If List1.GetSelected(i) Then List1.Items.RemoveAt(i)
+        Next
+        显示收件人数量()
+    End Sub
+
     Private Sub Button1_Click(ByVal a As Object, ByVal B As EventArgs) Handles Button1.Click
         bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.bllTeDmwJKC(Me)
     End Sub
