@@ -182,6 +182,10 @@ Partial Class GNQ
         Me.YJgroup.Items.Add(Me.SJRGLButton)
         Me.SJRGLButton.Label = "短信管理"
         Me.SJRGLButton.Name = "SJRGLButton"
+        Me.ZHWYDZDButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.ZHWYDZDButton)
+        Me.ZHWYDZDButton.Label = "交易对账单识别(无线研究版)"
+        Me.ZHWYDZDButton.Name = "ZHWYDZDButton"
         '
         '
         'GNQ
@@ -257,5 +261,6 @@ Partial Class GNQ
     ' buttons of issue 18
     Friend WithEvents PTMailButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents SJRGLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents ZHWYDZDButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
 End Class

@@ -77,5 +77,8 @@ Public Class GNQ
     Private Sub SJRGLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles SJRGLButton.Click
         Call New SJRGL().Show()
     End Sub
+    Private Sub ZHWYDZDButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles ZHWYDZDButton.Click
+        Call New ZHWYDZD().Show()
+    End Sub
 
 End Class

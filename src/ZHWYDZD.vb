@@ -52,7 +52,7 @@ Public Class ZHWYDZD
             If findletter = "GH" Then
                 targetFile = ""
                 openFilter = ""
-            ElseIf findletter = "" Then
+            ElseIf findletter = "JHJB" Then
                 targetFile = ""
             ElseIf findletter = "ZH" Then
                 targetFile = ""
@@ -82,12 +82,12 @@ Public Class ZHWYDZD
                 Exit Sub
             End If
 
-            If bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.GMJT3M2ROKf(DZDwenjian) <> "" Then
+            If PathGetDirectoryName(DZDwenjian) <> "" Then
                 ' The next dialog opens in this folder, because InitialDirectory is taken from
                 ' CurDir.
-                ChDir(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.GMJT3M2ROKf(DZDwenjian))
+                ChDir(PathGetDirectoryName(DZDwenjian))
             End If
-            RJZwenjian = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.GMJT3M2ROKf(DZDwenjian) & ""
+            RJZwenjian = PathGetDirectoryName(DZDwenjian) & "\日记账.txt"
             ' Each parser sets DTDowntown only after writing a line and catches its own errors.
             ' This flag alone picks the message shown below.
             DTDowntown = False
@@ -118,7 +118,7 @@ Public Class ZHWYDZD
             End If
 
             If DTDowntown = True Then
-                MsgBox("" & bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.GMJT3M2ROKf(DZDwenjian) & "", MsgBoxStyle.Information, "")
+                MsgBox("" & PathGetDirectoryName(DZDwenjian) & "", MsgBoxStyle.Information, "")
             Else
                 MsgBox("", MsgBoxStyle.Information, "")
             End If
@@ -332,7 +332,7 @@ Public Class ZHWYDZD
 
             monthNum = UpDown2.Value
             If monthNum < 10 Then
-                l1 = UpDown1.Value & "" & monthNum
+                l1 = UpDown1.Value & "0" & monthNum
             Else
                 l1 = CStr(UpDown1.Value) & CStr(monthNum)
             End If
