@@ -18,9 +18,8 @@ Public Class ZHWYDZDTests
             Ribbon.ZHWYDZDButton.PerformClick()
             Dim frm = Application.OpenForms.OfType(Of ZHWYDZD)().Single()
             frm.DT.Checked = True : frm.ZH.Checked = True
-            Using a As New Answering(ChooseFile(f))
+            Using New Answering(ChooseFile(f))
                 frm.Command1.PerformClick()
-                Console.WriteLine(String.Join(" / ", a.Seen)) : Console.WriteLine(String.Join(" / ", Directory.GetFiles(dir)))
             End Using
             frm.Close()
             Assert.Equal({"借:100" & vbTab, "200" & vbTab}, File.ReadAllLines(Path.Combine(dir, "日记账.txt")))
