@@ -59,7 +59,7 @@ Public Class CCBZ
             WriteSetting("表格4", JTF.Text)
 
             If InStr(B, ";") = 0 Then
-                D2 = Day(Now)
+                D2 = DateAndTime.Day(Now)
                 D1 = CInt(Val(B))
                 If D1 = 0 Then
                     QJ.Focus()
@@ -260,7 +260,7 @@ Public Class CCBZ
                 ' This counts only the days that are not working days, and Amount1 adds them on
                 ' top of Days. So 10 days with 8 working days gives Holidays 2, and 12 days are
                 ' priced.
-                Holidays = Days - DateHelper.DateFunctions.工作日天数(Date1, Date2, 3)
+                Holidays = Days - 工作日天数(Date1, Date2, 3)
             Else
                 Holidays = 0
             End If
@@ -269,8 +269,8 @@ Public Class CCBZ
             ' empty or non-numeric JTF into 0, which makes Amount2 zero.
             Amount2 = (Days - NumericUpDown1.Value) * Val(JTF.Text)
 
-            JG.Text = "" & Year(Date1) & "" & Month(Date1) & "" & Day(Date1) _
-                & "" & Year(Date2) & "" & Month(Date2) & "" & Day(Date2) _
+            JG.Text = "" & Year(Date1) & "" & Month(Date1) & "" & DateAndTime.Day(Date1) _
+                & "" & Year(Date2) & "" & Month(Date2) & "" & DateAndTime.Day(Date2) _
                 & "" & Days & "" & Holidays _
                 & "" & Days & "" & Holidays _
                 & "" & Rate & "" & Amount1 _
@@ -311,7 +311,7 @@ Public Class CCBZ
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        Common.CommonFunctions.FormAction(Me)
+        ShowHelp(Me)
     End Sub
 
     Private Sub Command2_Click(sender As Object, e As EventArgs) Handles Command2.Click
@@ -344,4 +344,37 @@ Public Class CCBZ
         End If
 
     End Sub
+
+    ''' <summary>The date part of a moment.</summary>
+    Private Function NYR(ByVal d As Date) As Date
+        Return d.Date
+    End Function
+
+    ''' <summary>The date of year, month and day; FromOADate(0) when there is no such day.</summary>
+    Private Function xNYR(ByVal y As Integer, ByVal m As Integer, ByVal d As Integer) As Date
+        Try
+            Return New Date(y, m, d)
+        Catch ex As ArgumentOutOfRangeException
+            Return DateTime.FromOADate(0)
+        End Try
+    End Function
+
+    ''' <summary>Day d of last month; FromOADate(0) when that month has no such day.</summary>
+    Private Function SYRQ(ByVal d As Integer) As Date
+        Dim m As Date = Now.AddMonths(-1)
+        Return xNYR(m.Year, m.Month, d)
+    End Function
+
+    ''' <summary>The working days from d1 to d2, both counted; weekend 1 takes Saturdays off, 2 Sundays, 3 both.</summary>
+    Private Function 工作日天数(ByVal d1 As Date, ByVal d2 As Date, ByVal weekend As Integer) As Integer
+        Dim n As Integer
+        For i = 0 To CInt((d2 - d1).TotalDays)
+            Select Case d1.AddDays(i).DayOfWeek
+                Case DayOfWeek.Saturday : If (weekend And 1) = 0 Then n += 1
+                Case DayOfWeek.Sunday : If (weekend And 2) = 0 Then n += 1
+                Case Else : n += 1
+            End Select
+        Next
+        Return n
+    End Function
 End Class

@@ -290,6 +290,10 @@ Partial Class GNQ
         Me.SJgroup.Items.Add(Me.ZHWYDZDButton)
         Me.ZHWYDZDButton.Label = "交易对账单识别(无线研究版)"
         Me.ZHWYDZDButton.Name = "ZHWYDZDButton"
+        Me.CCBZButton = Me.Factory.CreateRibbonButton
+        Me.CSgroup.Items.Add(Me.CCBZButton)
+        Me.CCBZButton.Label = ""
+        Me.CCBZButton.Name = "CCBZButton"
         '
         '
         'GNQ
@@ -392,5 +396,6 @@ Partial Class GNQ
     Friend WithEvents PTMailButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents SJRGLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents ZHWYDZDButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents CCBZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
 End Class

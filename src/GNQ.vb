@@ -191,5 +191,8 @@ Public Class GNQ
     Private Sub ZHWYDZDButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles ZHWYDZDButton.Click
         Call New ZHWYDZD().Show()
     End Sub
+    Private Sub CCBZButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles CCBZButton.Click
+        Call New CCBZ().Show()
+    End Sub
 
 End Class
