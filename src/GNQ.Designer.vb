@@ -294,6 +294,10 @@ Partial Class GNQ
         Me.CSgroup.Items.Add(Me.CCBZButton)
         Me.CCBZButton.Label = ""
         Me.CCBZButton.Name = "CCBZButton"
+        Me.RZZLButton = Me.Factory.CreateRibbonButton
+        Me.CSgroup.Items.Add(Me.RZZLButton)
+        Me.RZZLButton.Label = "                                                  "
+        Me.RZZLButton.Name = "RZZLButton"
         '
         '
         'GNQ
@@ -397,5 +401,6 @@ Partial Class GNQ
     Friend WithEvents SJRGLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents ZHWYDZDButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents CCBZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents RZZLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
 End Class

@@ -194,5 +194,8 @@ Public Class GNQ
     Private Sub CCBZButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles CCBZButton.Click
         Call New CCBZ().Show()
     End Sub
+    Private Sub RZZLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles RZZLButton.Click
+        Call New RZZL().Show()
+    End Sub
 
 End Class
