@@ -298,6 +298,10 @@ Partial Class GNQ
         Me.CSgroup.Items.Add(Me.RZZLButton)
         Me.RZZLButton.Label = "                                                  "
         Me.RZZLButton.Name = "RZZLButton"
+        Me.HSButton = Me.Factory.CreateRibbonButton
+        Me.ZSgroup.Items.Add(Me.HSButton)
+        Me.HSButton.Label = ""
+        Me.HSButton.Name = "HSButton"
         '
         '
         'GNQ
@@ -402,5 +406,6 @@ Partial Class GNQ
     Friend WithEvents ZHWYDZDButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents CCBZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents RZZLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents HSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
 End Class

@@ -197,5 +197,8 @@ Public Class GNQ
     Private Sub RZZLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles RZZLButton.Click
         Call New RZZL().Show()
     End Sub
+    Private Sub HSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles HSButton.Click
+        Call New HS().Show()
+    End Sub
 
 End Class

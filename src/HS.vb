@@ -24,11 +24,11 @@ Partial Public Class HS
             MsgBox(规则.RedBold(3747), MsgBoxStyle.Critical, 规则.Title)
         End If
         ' With the input method turned off, keystrokes arrive as direct characters.
-        Me.ImeMode = Windows.Forms.ImeMode.Off
+        Me.ImeMode = System.Windows.Forms.ImeMode.Off
 
     End Sub
 
-    Private Sub Command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command1.Click
         Me.Close()
     End Sub
 
@@ -36,7 +36,7 @@ Partial Public Class HS
         Shell(规则.RedBold(3749), vbMinimizedFocus)
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LinkLabel1.LinkClicked
         Shell(规则.RedBold(3757), vbMinimizedFocus)
     End Sub
 
@@ -56,7 +56,7 @@ Partial Public Class HS
         Call ShowHelp(Me)
     End Sub
 
-    Private Sub LinkLabel5_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel5_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
 
         Dim HS As New CJTH
         HS.Tag = 规则.RedBold(87841)
@@ -64,7 +64,7 @@ Partial Public Class HS
 
     End Sub
 
-    Private Sub LinkLabel6_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel6_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel6.LinkClicked
         Dim HS As New RegExTest
         ' Tag must be set before Show, because the new window's Load runs during Show.
         HS.Tag = 规则.RedBold(263906)
@@ -88,5 +88,11 @@ Partial Public Class HS
         ' exception if the command cannot be started.
         Shell(规则.RedBold(3869), vbMinimizedFocus)
     End Sub
+
+    ''' <summary>The place of a form at the bottom right of the screen's working area.</summary>
+    Private Function 窗体在右下角(ByVal f As Form) As System.Drawing.Point
+        Dim a As System.Drawing.Rectangle = Screen.PrimaryScreen.WorkingArea
+        Return New System.Drawing.Point(a.Right - f.Width, a.Bottom - f.Height)
+    End Function
 
 End Class
