@@ -70,7 +70,7 @@ Partial Class MailSetup
         If Trim(server.Text) = "" AndAlso InStr(FJRmail.Text, "@") > 0 Then server.Text = "smtp." & Mid(Trim(FJRmail.Text), InStr(Trim(FJRmail.Text), "@") + 1)
     End Sub
 
-    Friend Const PswKey As String = "MailSetu"
+    Private Const PswKey As String = "MailSetu"
 
     Friend Shared Function Encrypt(ByVal s As String) As String
         Return rNnbHOCSjf2NDmJHIg.modDES.EncryptDES(s, PswKey)
