@@ -113,7 +113,7 @@ Partial Class GNQ
         ' buttons of issue 6
         Me.PLButton = Me.Factory.CreateRibbonButton
         Me.DYGCSgroup.Items.Add(Me.PLButton)
-        Me.PLButton.Label = ""
+        Me.PLButton.Label = "PL"
         Me.PLButton.Name = "PLButton"
         '
         ' buttons of issue 7
@@ -133,7 +133,7 @@ Partial Class GNQ
         Me.CZJSButton.Name = "CZJSButton"
         Me.CJTHButton = Me.Factory.CreateRibbonButton
         Me.SJgroup.Items.Add(Me.CJTHButton)
-        Me.CJTHButton.Label = ""
+        Me.CJTHButton.Label = "CJTH"
         Me.CJTHButton.Name = "CJTHButton"
         '
         ' buttons of issue 9
@@ -229,7 +229,7 @@ Partial Class GNQ
         Me.SSWRButton.Name = "SSWRButton"
         Me.QNYCXJButton = Me.Factory.CreateRibbonButton
         Me.CSgroup.Items.Add(Me.QNYCXJButton)
-        Me.QNYCXJButton.Label = ""
+        Me.QNYCXJButton.Label = "QNYCXJ"
         Me.QNYCXJButton.Name = "QNYCXJButton"
         Me.FJQHButton = Me.Factory.CreateRibbonButton
         Me.SJgroup.Items.Add(Me.FJQHButton)

@@ -11,7 +11,7 @@ Namespace Microsoft.Office.Interop.Excel
         Private WithEvents App As Application
         Private ReadOnly AddIn As AddInBase
         Public ReadOnly MenuBar As New MenuStrip With {.Name = "MenuBar"}
-        Public ReadOnly Ribbon As New TabControl With {.Name = "Ribbon", .Dock = DockStyle.Top, .Height = 116}
+        Public ReadOnly Ribbon As New TabControl With {.Name = "Ribbon", .Dock = DockStyle.Top, .Height = 136}
         Public ReadOnly Grid As DataGridView = New SheetGrid With {.Name = "Grid", .Dock = DockStyle.Fill, .VirtualMode = True, .RowHeadersWidth = 56,
             .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .AllowUserToResizeRows = False, .SelectionMode = DataGridViewSelectionMode.CellSelect}
         Public ReadOnly SheetTabs As New ToolStrip With {.Name = "SheetTabs", .Dock = DockStyle.Bottom, .GripStyle = ToolStripGripStyle.Hidden}

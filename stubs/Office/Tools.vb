@@ -11,8 +11,16 @@ Namespace Microsoft.Office.Tools
             Try
                 raise()
             Catch ex As Exception
-                Console.Error.WriteLine("add-in error: " & ex.ToString())
+                Console.Error.WriteLine("add-in error: " & If(TypeOf ex Is System.Reflection.TargetInvocationException, ex.InnerException, ex).ToString())
             End Try
+        End Sub
+
+        ''' <summary>Calls each handler of an event on its own, so that one that throws does not keep the event from the others.</summary>
+        Public Sub RaiseEach(handlers As [Delegate], ParamArray args As Object())
+            If handlers Is Nothing Then Return
+            For Each h In handlers.GetInvocationList()
+                Guard(Sub() h.DynamicInvoke(args))
+            Next
         End Sub
     End Module
 
@@ -86,11 +94,11 @@ Namespace Microsoft.Office.Tools
         End Function
 
         Protected Overridable Sub OnStartup()
-            HostEvents.Guard(Sub() RaiseEvent Startup(Me, EventArgs.Empty))
+            HostEvents.RaiseEach(StartupEvent, Me, EventArgs.Empty)
         End Sub
 
         Protected Overridable Sub OnShutdown()
-            HostEvents.Guard(Sub() RaiseEvent Shutdown(Me, EventArgs.Empty))
+            HostEvents.RaiseEach(ShutdownEvent, Me, EventArgs.Empty)
         End Sub
 
         Protected Function GetHostItem(Of T)(type As Type, primaryCookie As String) As T
@@ -126,7 +134,7 @@ Namespace Microsoft.Office.Tools
             Set(value As Boolean)
                 If value = VisibleValue Then Return
                 VisibleValue = value
-                HostEvents.Guard(Sub() RaiseEvent VisibleChanged(Me, EventArgs.Empty))
+                HostEvents.RaiseEach(VisibleChangedEvent, Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -137,7 +145,7 @@ Namespace Microsoft.Office.Tools
             Set(value As Microsoft.Office.Core.MsoCTPDockPosition)
                 If value = Dock Then Return
                 Dock = value
-                HostEvents.Guard(Sub() RaiseEvent DockPositionChanged(Me, EventArgs.Empty))
+                HostEvents.RaiseEach(DockPositionChangedEvent, Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -149,7 +157,7 @@ Namespace Microsoft.Office.Tools
             End Get
             Set(value As Integer)
                 WidthValue = value
-                HostEvents.Guard(Sub() RaiseEvent DockPositionChanged(Me, EventArgs.Empty))
+                HostEvents.RaiseEach(DockPositionChangedEvent, Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -159,7 +167,7 @@ Namespace Microsoft.Office.Tools
             End Get
             Set(value As Integer)
                 HeightValue = value
-                HostEvents.Guard(Sub() RaiseEvent DockPositionChanged(Me, EventArgs.Empty))
+                HostEvents.RaiseEach(DockPositionChangedEvent, Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -315,7 +323,7 @@ Namespace Microsoft.Office.Tools.Ribbon
         Public Property Description As String = ""
         ''' <summary>Stand-in extra: a click, as the window (or a test) makes it.</summary>
         Public Sub PerformClick()
-            If Enabled Then HostEvents.Guard(Sub() RaiseEvent Click(Me, New RibbonControlEventArgs(Me)))
+            If Enabled Then HostEvents.RaiseEach(ClickEvent, Me, New RibbonControlEventArgs(Me))
         End Sub
     End Class
 
@@ -339,7 +347,7 @@ Namespace Microsoft.Office.Tools.Ribbon
         Public Sub PerformClick()
             If Not Enabled Then Return
             Checked = Not Checked
-            HostEvents.Guard(Sub() RaiseEvent Click(Me, New RibbonControlEventArgs(Me)))
+            HostEvents.RaiseEach(ClickEvent, Me, New RibbonControlEventArgs(Me))
         End Sub
     End Class
 
@@ -358,7 +366,7 @@ Namespace Microsoft.Office.Tools.Ribbon
         Public Sub PerformClick()
             If Not Enabled Then Return
             Checked = Not Checked
-            HostEvents.Guard(Sub() RaiseEvent Click(Me, New RibbonControlEventArgs(Me)))
+            HostEvents.RaiseEach(ClickEvent, Me, New RibbonControlEventArgs(Me))
         End Sub
     End Class
 
@@ -455,7 +463,7 @@ Namespace Microsoft.Office.Tools.Ribbon
             Me.Factory = factory
         End Sub
         Friend Sub RaiseLoad()
-            HostEvents.Guard(Sub() RaiseEvent Load(Me, New RibbonUIEventArgs))
+            HostEvents.RaiseEach(LoadEvent, Me, New RibbonUIEventArgs)
         End Sub
     End Class
 

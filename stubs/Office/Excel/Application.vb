@@ -41,15 +41,15 @@ Namespace Microsoft.Office.Interop.Excel
         End Property
 
         Friend Sub RaiseWorkbookOpen(wb As Workbook)
-            Microsoft.Office.Tools.HostEvents.Guard(Sub() RaiseEvent WorkbookOpen(wb))
-            Microsoft.Office.Tools.HostEvents.Guard(Sub() RaiseEvent WorkbookActivate(wb))
+            Microsoft.Office.Tools.HostEvents.RaiseEach(WorkbookOpenEvent, wb)
+            Microsoft.Office.Tools.HostEvents.RaiseEach(WorkbookActivateEvent, wb)
         End Sub
         Friend Sub RaiseNewWorkbook(wb As Workbook)
-            Microsoft.Office.Tools.HostEvents.Guard(Sub() RaiseEvent NewWorkbook(wb))
-            Microsoft.Office.Tools.HostEvents.Guard(Sub() RaiseEvent WorkbookActivate(wb))
+            Microsoft.Office.Tools.HostEvents.RaiseEach(NewWorkbookEvent, wb)
+            Microsoft.Office.Tools.HostEvents.RaiseEach(WorkbookActivateEvent, wb)
         End Sub
         Friend Sub RaiseWorkbookActivate(wb As Workbook)
-            Microsoft.Office.Tools.HostEvents.Guard(Sub() RaiseEvent WorkbookActivate(wb))
+            Microsoft.Office.Tools.HostEvents.RaiseEach(WorkbookActivateEvent, wb)
         End Sub
         Friend Sub RaiseWorkbookBeforeClose(wb As Workbook, ByRef cancel As Boolean)
             Dim c = cancel
@@ -57,17 +57,17 @@ Namespace Microsoft.Office.Interop.Excel
             cancel = c
         End Sub
         Friend Sub RaiseWorkbookClosed(wb As Workbook)
-            Microsoft.Office.Tools.HostEvents.Guard(Sub() RaiseEvent WorkbookClosed(wb))
+            Microsoft.Office.Tools.HostEvents.RaiseEach(WorkbookClosedEvent, wb)
         End Sub
         Friend Sub RaiseSheetActivate(sh As Worksheet)
-            If EnableEvents Then Microsoft.Office.Tools.HostEvents.Guard(Sub() RaiseEvent SheetActivate(sh))
+            If EnableEvents Then Microsoft.Office.Tools.HostEvents.RaiseEach(SheetActivateEvent, sh)
         End Sub
         Friend Sub RaiseSelectionChange(sh As Worksheet, target As Range)
-            If EnableEvents Then Microsoft.Office.Tools.HostEvents.Guard(Sub() RaiseEvent SheetSelectionChange(sh, target))
+            If EnableEvents Then Microsoft.Office.Tools.HostEvents.RaiseEach(SheetSelectionChangeEvent, sh, target)
         End Sub
         Friend Sub RaiseSheetChange(sh As Worksheet, target As Range)
             sh.Parent.Recalculate()
-            If EnableEvents Then Microsoft.Office.Tools.HostEvents.Guard(Sub() RaiseEvent SheetChange(sh, target))
+            If EnableEvents Then Microsoft.Office.Tools.HostEvents.RaiseEach(SheetChangeEvent, sh, target)
         End Sub
 
         Friend Sub SetClipboard(r As Range, mode As XlCutCopyMode)
