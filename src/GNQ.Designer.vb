@@ -102,13 +102,18 @@ Partial Class GNQ
         Me.BGGgroup.Label = "BGGgroup"
         Me.BGGgroup.Name = "BGGgroup"
         ' buttons of issue 4
+        Me.PXbutton = Me.Factory.CreateRibbonButton : Me.GZBgroup.Items.Add(Me.PXbutton) : Me.PXbutton.Label = "表格排序定位" : Me.PXbutton.Name = "PXbutton"
+        Me.ZHSZbutton = Me.Factory.CreateRibbonButton : Me.CSgroup.Items.Add(Me.ZHSZbutton) : Me.ZHSZbutton.Label = "EXCEL必备工具箱-设置" : Me.ZHSZbutton.Name = "ZHSZbutton"
+        Me.HBDbutton = Me.Factory.CreateRibbonButton : Me.WJgroup.Items.Add(Me.HBDbutton) : Me.HBDbutton.Label = "EXCEL必备系列工具箱" : Me.HBDbutton.Name = "HBDbutton"
+        Me.Crjghbutton = Me.Factory.CreateRibbonButton : Me.ZSgroup.Items.Add(Me.Crjghbutton) : Me.Crjghbutton.Label = "插入间隔空行" : Me.Crjghbutton.Name = "Crjghbutton"
+        Me.RibbonIcobutton = Me.Factory.CreateRibbonButton : Me.WJgroup.Items.Add(Me.RibbonIcobutton) : Me.RibbonIcobutton.Label = "文件合集" : Me.RibbonIcobutton.Name = "RibbonIcobutton"
         '
         ' buttons of issue 5
         '
         ' buttons of issue 6
         Me.PLButton = Me.Factory.CreateRibbonButton
         Me.DYGCSgroup.Items.Add(Me.PLButton)
-        Me.PLButton.Label = ""
+        Me.PLButton.Label = "PL"
         Me.PLButton.Name = "PLButton"
         '
         ' buttons of issue 7
@@ -122,6 +127,14 @@ Partial Class GNQ
         Me.DDBT_1Button.Name = "DDBT_1Button"
         '
         ' buttons of issue 8
+        Me.CZJSButton = Me.Factory.CreateRibbonButton
+        Me.CSgroup.Items.Add(Me.CZJSButton)
+        Me.CZJSButton.Label = "唱唱锦霜"
+        Me.CZJSButton.Name = "CZJSButton"
+        Me.CJTHButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.CJTHButton)
+        Me.CJTHButton.Label = "CJTH"
+        Me.CJTHButton.Name = "CJTHButton"
         '
         ' buttons of issue 9
         Me.JMJMButton = Me.Factory.CreateRibbonButton
@@ -176,6 +189,30 @@ Partial Class GNQ
         Me.DBHZButton.Name = "DBHZButton"
         '
         ' buttons of issue 11
+        Me.PLFYFButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.PLFYFButton)
+        Me.PLFYFButton.Label = "按行/列打印分页符"
+        Me.PLFYFButton.Name = "PLFYFButton"
+        Me.TYZJFG1Button = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.TYZJFG1Button)
+        Me.TYZJFG1Button.Label = "页面设置"
+        Me.TYZJFG1Button.Name = "TYZJFG1Button"
+        Me.PLXGYMSZButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.PLXGYMSZButton)
+        Me.PLXGYMSZButton.Label = "PLXGYMSZ"
+        Me.PLXGYMSZButton.Name = "PLXGYMSZButton"
+        Me.PLDYButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.PLDYButton)
+        Me.PLDYButton.Label = "PLDY"
+        Me.PLDYButton.Name = "PLDYButton"
+        Me.PLDYwordButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.PLDYwordButton)
+        Me.PLDYwordButton.Label = "批量多页转单页"
+        Me.PLDYwordButton.Name = "PLDYwordButton"
+        Me.FLButton = Me.Factory.CreateRibbonButton
+        Me.GZBgroup.Items.Add(Me.FLButton)
+        Me.FLButton.Label = "按页面分拆工作表"
+        Me.FLButton.Name = "FLButton"
         '
         ' buttons of issue 12
         Me.FLXSButton = Me.Factory.CreateRibbonButton
@@ -192,7 +229,7 @@ Partial Class GNQ
         Me.SSWRButton.Name = "SSWRButton"
         Me.QNYCXJButton = Me.Factory.CreateRibbonButton
         Me.CSgroup.Items.Add(Me.QNYCXJButton)
-        Me.QNYCXJButton.Label = ""
+        Me.QNYCXJButton.Label = "QNYCXJ"
         Me.QNYCXJButton.Name = "QNYCXJButton"
         Me.FJQHButton = Me.Factory.CreateRibbonButton
         Me.SJgroup.Items.Add(Me.FJQHButton)
@@ -230,8 +267,48 @@ Partial Class GNQ
         Me.ZDCSButton.Name = "ZDCSButton"
         '
         ' buttons of issue 14
+        Me.TPDYGSXButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.TPDYGSXButton)
+        Me.TPDYGSXButton.Label = "图片大小设置"
+        Me.TPDYGSXButton.Name = "TPDYGSXButton"
+        Me.TPJSButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.TPJSButton)
+        Me.TPJSButton.Label = "图片统计"
+        Me.TPJSButton.Name = "TPJSButton"
+        Me.TPSXButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.TPSXButton)
+        Me.TPSXButton.Label = "文本转图片"
+        Me.TPSXButton.Name = "TPSXButton"
+        Me.DCTPButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.DCTPButton)
+        Me.DCTPButton.Label = "DCTP"
+        Me.DCTPButton.Name = "DCTPButton"
+        Me.KCHButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.KCHButton)
+        Me.KCHButton.Label = "添加水印"
+        Me.KCHButton.Name = "KCHButton"
         '
         ' buttons of issue 15
+        Me.PLTJTPButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.PLTJTPButton)
+        Me.PLTJTPButton.Label = "选择数据所在文件夹(如调用，别忘Rem 即可退出MyStart，返厚初中高三九年级数学学习)"
+        Me.PLTJTPButton.Name = "PLTJTPButton"
+        Me.XZWLTPButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.XZWLTPButton)
+        Me.XZWLTPButton.Label = "XZWLTP"
+        Me.XZWLTPButton.Name = "XZWLTPButton"
+        Me.LXBZButton = Me.Factory.CreateRibbonButton
+        Me.WJgroup.Items.Add(Me.LXBZButton)
+        Me.LXBZButton.Label = "光盘与软件下载/获取密码"
+        Me.LXBZButton.Name = "LXBZButton"
+        Me.WSJTButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.WSJTButton)
+        Me.WSJTButton.Label = "WSJT"
+        Me.WSJTButton.Name = "WSJTButton"
+        Me.QRTXMButton = Me.Factory.CreateRibbonButton
+        Me.SYgroup.Items.Add(Me.QRTXMButton)
+        Me.QRTXMButton.Label = "QRTXM"
+        Me.QRTXMButton.Name = "QRTXMButton"
         '
         ' buttons of issue 16
         Me.MBButton = Me.Factory.CreateRibbonButton
@@ -344,6 +421,11 @@ Partial Class GNQ
     Friend WithEvents Autofilter As Microsoft.Office.Tools.Ribbon.RibbonGroup
     Friend WithEvents BGGgroup As Microsoft.Office.Tools.Ribbon.RibbonGroup
     ' buttons of issue 4
+    Friend WithEvents PXbutton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents ZHSZbutton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents HBDbutton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents Crjghbutton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents RibbonIcobutton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 5
 
@@ -355,6 +437,8 @@ Partial Class GNQ
     Friend WithEvents DDBT_1Button As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 8
+    Friend WithEvents CZJSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents CJTHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 9
     Friend WithEvents JMJMButton As Microsoft.Office.Tools.Ribbon.RibbonButton
@@ -373,6 +457,12 @@ Partial Class GNQ
     Friend WithEvents DBHZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 11
+    Friend WithEvents PLFYFButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents TYZJFG1Button As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents PLXGYMSZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents PLDYButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents PLDYwordButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents FLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 12
     Friend WithEvents FLXSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
@@ -391,8 +481,18 @@ Partial Class GNQ
     Friend WithEvents ZDCSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 14
+    Friend WithEvents TPDYGSXButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents TPJSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents TPSXButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents DCTPButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents KCHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 15
+    Friend WithEvents PLTJTPButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents XZWLTPButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents LXBZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents WSJTButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents QRTXMButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 16
     Friend WithEvents MBButton As Microsoft.Office.Tools.Ribbon.RibbonButton

@@ -7,6 +7,34 @@ Public Class GNQ
     End Sub
 
     ' buttons of issue 4
+    ''' <summary>The VSTO runtime runs custom task panes (ZHSZ enables its task-pane button by it).</summary>
+    Friend IsNewVSTO As Boolean = True
+
+    Private Sub ZHSZbutton_Click(sender As Object, e As RibbonControlEventArgs) Handles ZHSZbutton.Click
+        Dim f As New ZHSZ
+        f.Instance(Me)
+        f.Show()
+    End Sub
+
+    Private Sub HBDbutton_Click(sender As Object, e As RibbonControlEventArgs) Handles HBDbutton.Click
+        Dim f As New HBD
+        f.Show()
+    End Sub
+
+    Private Sub Crjghbutton_Click(sender As Object, e As RibbonControlEventArgs) Handles Crjghbutton.Click
+        Dim f As New Crjgh
+        f.Show()
+    End Sub
+
+    Private Sub RibbonIcobutton_Click(sender As Object, e As RibbonControlEventArgs) Handles RibbonIcobutton.Click
+        Dim f As New RibbonIco
+        f.Show()
+    End Sub
+
+    Private Sub PXbutton_Click(sender As Object, e As RibbonControlEventArgs) Handles PXbutton.Click
+        Dim f As New PX
+        f.Show()
+    End Sub
 
     ' buttons of issue 5
 
@@ -27,6 +55,12 @@ Public Class GNQ
     End Sub
 
     ' buttons of issue 8
+    Private Sub CZJSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles CZJSButton.Click
+        Call New CZJS().Show()
+    End Sub
+    Private Sub CJTHButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles CJTHButton.Click
+        Call New CJTH().Show()
+    End Sub
 
     ' buttons of issue 9
     Private Sub JMJMButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles JMJMButton.Click
@@ -85,6 +119,36 @@ Public Class GNQ
     End Sub
 
     ' buttons of issue 11
+    Private Sub PLFYFButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLFYFButton.Click
+        Dim frm As New PLFYF
+        frm.Show()
+    End Sub
+
+    Private Sub TYZJFG1Button_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles TYZJFG1Button.Click
+        Dim frm As New TYZJFG1
+        frm.Show()
+    End Sub
+
+    Private Sub PLXGYMSZButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLXGYMSZButton.Click
+        Dim frm As New PLXGYMSZ
+        frm.Show()
+    End Sub
+
+    Private Sub PLDYButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLDYButton.Click
+        Dim frm As New PLDY
+        frm.Show()
+    End Sub
+
+    Private Sub PLDYwordButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLDYwordButton.Click
+        Dim frm As New PLDYword
+        frm.Show()
+    End Sub
+
+    Private Sub FLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FLButton.Click
+        Dim frm As New FL
+        frm.Show()
+    End Sub
+
 
     ' buttons of issue 12
     Private Sub FLXSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FLXSButton.Click
@@ -139,8 +203,38 @@ Public Class GNQ
     End Sub
 
     ' buttons of issue 14
+    Private Sub TPDYGSXButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles TPDYGSXButton.Click
+        Call New TPDYGSX().Show()
+    End Sub
+    Private Sub TPJSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles TPJSButton.Click
+        Call New TPJS().Show()
+    End Sub
+    Private Sub TPSXButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles TPSXButton.Click
+        Call New TPSX().Show()
+    End Sub
+    Private Sub DCTPButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles DCTPButton.Click
+        Call New DCTP().Show()
+    End Sub
+    Private Sub KCHButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles KCHButton.Click
+        Call New KCH().Show()
+    End Sub
 
     ' buttons of issue 15
+    Private Sub PLTJTPButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLTJTPButton.Click
+        Call New PLTJTP().Show()
+    End Sub
+    Private Sub XZWLTPButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles XZWLTPButton.Click
+        Call New XZWLTP().Show()
+    End Sub
+    Private Sub LXBZButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles LXBZButton.Click
+        Call New LXBZ().Show()
+    End Sub
+    Private Sub WSJTButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles WSJTButton.Click
+        Call New WSJT().Show()
+    End Sub
+    Private Sub QRTXMButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles QRTXMButton.Click
+        Call New QRTXM().Show()
+    End Sub
 
     ' buttons of issue 16
     Private Sub MBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles MBButton.Click
