@@ -3,19 +3,12 @@ Public Class CCBZTests
     <Fact>
     Public Sub PricesADayRangeWithItsWeekendAddedOnTop()
         Start()
-        Try
-            Ribbon.CCBZButton.PerformClick()
-            Dim frm = Application.OpenForms.OfType(Of CCBZ)().Single()
-            frm.BZBZ.Text = "50" : frm.JTF.Text = "10" : frm.ZM.Checked = True
-            frm.QJ.Text = "20240101;20240110"
-            frm.QD.PerformClick()
-            ' 1-10 January 2024 holds one weekend: 10 days, 2 of them off; (10+2)*50 + 10*10.
-            Assert.Equal(String.Concat("2024", "1", "1", "2024", "1", "10", "10", "2", "10", "2", "50", "600", "10", "10", "100", "700"), frm.JG.Text)
-            frm.Close()
-        Finally
-            For Each k In {"表格1", "表格2", "表格3", "表格4"}
-                Setting(k) = ""
-            Next
-        End Try
+        Ribbon.CCBZButton.PerformClick()
+        Dim frm = Application.OpenForms.OfType(Of CCBZ)().Single()
+        frm.BZBZ.Text = "50" : frm.JTF.Text = "10" : frm.ZM.Checked = True
+        frm.QJ.Text = "20240101;20240110"
+        frm.QD.PerformClick()
+        ' 1-10 January 2024 holds one weekend: 10 days, 2 of them off; (10+2)*50 + 10*10.
+        Assert.Equal(String.Concat("2024", "1", "1", "2024", "1", "10", "10", "2", "10", "2", "50", "600", "10", "10", "100", "700"), frm.JG.Text)
     End Sub
 End Class

@@ -42,9 +42,6 @@ Public Class PTMailTests
             Assert.Contains("ZGF0YQ==", got)
         Finally
             server.Kill()
-            For Each k In {"server", "PORT", "FJRmail", "PTMail签名"}
-                Setting(k) = ""
-            Next
             File.Delete(att)
             If Directory.Exists(dir) Then Directory.Delete(dir, True)
         End Try
