@@ -377,15 +377,15 @@ Partial Class GNQ
         Me.ZHWYDZDButton.Name = "ZHWYDZDButton"
         Me.CCBZButton = Me.Factory.CreateRibbonButton
         Me.CSgroup.Items.Add(Me.CCBZButton)
-        Me.CCBZButton.Label = ""
+        Me.CCBZButton.Label = "CCBZ"
         Me.CCBZButton.Name = "CCBZButton"
         Me.RZZLButton = Me.Factory.CreateRibbonButton
         Me.CSgroup.Items.Add(Me.RZZLButton)
-        Me.RZZLButton.Label = "                                                  "
+        Me.RZZLButton.Label = "RZZL"
         Me.RZZLButton.Name = "RZZLButton"
         Me.HSButton = Me.Factory.CreateRibbonButton
         Me.ZSgroup.Items.Add(Me.HSButton)
-        Me.HSButton.Label = ""
+        Me.HSButton.Label = "HS"
         Me.HSButton.Name = "HSButton"
         '
         '
