@@ -1,6 +1,3 @@
-Imports System.IO
-Imports Microsoft.Win32
-
 ''' <summary>
 ''' The add-in's shared helpers: each role has its home here and the dialogs call it (Module11 holds the
 ''' Excel application as ExcelApp).
@@ -12,14 +9,14 @@ Public Module PublicModule
     Private ReadOnly SettingsKey As String = "Software\" & GetType(PublicModule).Namespace
 
     Public Function ReadSetting(ByVal key As String) As String
-        Using k As RegistryKey = Registry.CurrentUser.OpenSubKey(SettingsKey)
+        Using k As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(SettingsKey)
             If k Is Nothing Then Return ""
             Return CStr(k.GetValue(If(key, ""), ""))
         End Using
     End Function
 
     Public Sub WriteSetting(ByVal key As String, ByVal value As String)
-        Using k As RegistryKey = Registry.CurrentUser.CreateSubKey(SettingsKey)
+        Using k As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(SettingsKey)
             k.SetValue(If(key, ""), If(value, ""))
         End Using
     End Sub
@@ -141,7 +138,7 @@ Public Module PublicModule
         If pickFolder Then
             Dim folder = GetFolder(title, initialPath)
             If folder = "" Then FileNames = False : Return
-            For Each f In Directory.GetFiles(folder, "*", If(subFolders, SearchOption.AllDirectories, SearchOption.TopDirectoryOnly))
+            For Each f In System.IO.Directory.GetFiles(folder, "*", If(subFolders, System.IO.SearchOption.AllDirectories, System.IO.SearchOption.TopDirectoryOnly))
                 If Not excelOnly OrElse IsWorkbookFile(f) Then chosen.Add(f)
             Next
         Else

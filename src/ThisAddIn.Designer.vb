@@ -2,9 +2,6 @@
 ' The add-in's host item, as Visual Studio's Office tools generate it: the Excel application, the task-pane
 ' collection, the ribbons that Excel asks for and the Globals class.
 '------------------------------------------------------------------------------
-Option Strict Off
-Option Explicit On
-
 Partial Public NotInheritable Class ThisAddIn
     Inherits Global.Microsoft.Office.Tools.AddInBase
 
