@@ -113,7 +113,7 @@ Partial Class GNQ
         ' buttons of issue 6
         Me.PLButton = Me.Factory.CreateRibbonButton
         Me.DYGCSgroup.Items.Add(Me.PLButton)
-        Me.PLButton.Label = ""
+        Me.PLButton.Label = "PL"
         Me.PLButton.Name = "PLButton"
         '
         ' buttons of issue 7
@@ -133,7 +133,7 @@ Partial Class GNQ
         Me.CZJSButton.Name = "CZJSButton"
         Me.CJTHButton = Me.Factory.CreateRibbonButton
         Me.SJgroup.Items.Add(Me.CJTHButton)
-        Me.CJTHButton.Label = ""
+        Me.CJTHButton.Label = "CJTH"
         Me.CJTHButton.Name = "CJTHButton"
         '
         ' buttons of issue 9
@@ -229,7 +229,7 @@ Partial Class GNQ
         Me.SSWRButton.Name = "SSWRButton"
         Me.QNYCXJButton = Me.Factory.CreateRibbonButton
         Me.CSgroup.Items.Add(Me.QNYCXJButton)
-        Me.QNYCXJButton.Label = ""
+        Me.QNYCXJButton.Label = "QNYCXJ"
         Me.QNYCXJButton.Name = "QNYCXJButton"
         Me.FJQHButton = Me.Factory.CreateRibbonButton
         Me.SJgroup.Items.Add(Me.FJQHButton)
@@ -363,6 +363,30 @@ Partial Class GNQ
         Me.PLSCKHLButton.Name = "PLSCKHLButton"
         '
         ' buttons of issue 18
+        Me.PTMailButton = Me.Factory.CreateRibbonButton
+        Me.YJgroup.Items.Add(Me.PTMailButton)
+        Me.PTMailButton.Label = "发送邮件"
+        Me.PTMailButton.Name = "PTMailButton"
+        Me.SJRGLButton = Me.Factory.CreateRibbonButton
+        Me.YJgroup.Items.Add(Me.SJRGLButton)
+        Me.SJRGLButton.Label = "短信管理"
+        Me.SJRGLButton.Name = "SJRGLButton"
+        Me.ZHWYDZDButton = Me.Factory.CreateRibbonButton
+        Me.SJgroup.Items.Add(Me.ZHWYDZDButton)
+        Me.ZHWYDZDButton.Label = "交易对账单识别(无线研究版)"
+        Me.ZHWYDZDButton.Name = "ZHWYDZDButton"
+        Me.CCBZButton = Me.Factory.CreateRibbonButton
+        Me.CSgroup.Items.Add(Me.CCBZButton)
+        Me.CCBZButton.Label = "CCBZ"
+        Me.CCBZButton.Name = "CCBZButton"
+        Me.RZZLButton = Me.Factory.CreateRibbonButton
+        Me.CSgroup.Items.Add(Me.RZZLButton)
+        Me.RZZLButton.Label = "RZZL"
+        Me.RZZLButton.Name = "RZZLButton"
+        Me.HSButton = Me.Factory.CreateRibbonButton
+        Me.ZSgroup.Items.Add(Me.HSButton)
+        Me.HSButton.Label = "HS"
+        Me.HSButton.Name = "HSButton"
         '
         '
         'GNQ
@@ -487,5 +511,11 @@ Partial Class GNQ
     Friend WithEvents PLSCKHLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
     ' buttons of issue 18
+    Friend WithEvents PTMailButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents SJRGLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents ZHWYDZDButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents CCBZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents RZZLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
+    Friend WithEvents HSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
 End Class

@@ -1,5 +1,3 @@
-Imports Microsoft.Office.Tools.Ribbon
-
 Public Class GNQ
 
     Private Sub TaskPaneToggle_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles TaskPaneToggle.Click
@@ -284,5 +282,23 @@ Public Class GNQ
     End Sub
 
     ' buttons of issue 18
+    Private Sub PTMailButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PTMailButton.Click
+        Call New PTMail().Show()
+    End Sub
+    Private Sub SJRGLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles SJRGLButton.Click
+        Call New SJRGL().Show()
+    End Sub
+    Private Sub ZHWYDZDButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles ZHWYDZDButton.Click
+        Call New ZHWYDZD().Show()
+    End Sub
+    Private Sub CCBZButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles CCBZButton.Click
+        Call New CCBZ().Show()
+    End Sub
+    Private Sub RZZLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles RZZLButton.Click
+        Call New RZZL().Show()
+    End Sub
+    Private Sub HSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles HSButton.Click
+        Call New HS().Show()
+    End Sub
 
 End Class

@@ -8,7 +8,7 @@ Namespace Microsoft.Office.Interop.Excel
         Public Event WindowActivate As WindowEventHandler
 
         Friend Sub RaiseWindowActivate()
-            If ActiveWorkbook IsNot Nothing Then Microsoft.Office.Tools.HostEvents.Guard(Sub() RaiseEvent WindowActivate(ActiveWorkbook, ActiveWindow))
+            If ActiveWorkbook IsNot Nothing Then Microsoft.Office.Tools.HostEvents.RaiseEach(WindowActivateEvent, ActiveWorkbook, ActiveWindow)
         End Sub
     End Class
 
