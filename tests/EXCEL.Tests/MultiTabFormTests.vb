@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-
 Public Class MultiTabFormTests
     Implements IDisposable
 
@@ -27,7 +24,7 @@ Public Class MultiTabFormTests
     ''' <summary>Right-clicks a tab (the window message a right click sends) and clicks an item of the menu it opens.</summary>
     Private Shared Sub Menu(b As MultiTabForm, onTab As Integer, item As ToolStripMenuItem)
         Dim rightClick = Message.Create(Tabs(b)(onTab).Handle, &H7B, IntPtr.Zero, New IntPtr(-1))
-        GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Tabs(b)(onTab), {rightClick})
+        GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Tabs(b)(onTab), {rightClick})
         item.PerformClick()
     End Sub
 
@@ -62,18 +59,18 @@ Public Class MultiTabFormTests
     <Fact>
     Public Sub RenameSavesUnderTheNewNameAndRefreshRebuildsTheTabs()
         Dim b = Bar()
-        Dim dir = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "t5rename")).FullName
-        For Each f In Directory.GetFiles(dir)
-            File.Delete(f)
+        Dim dir = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "t5rename")).FullName
+        For Each f In IO.Directory.GetFiles(dir)
+            IO.File.Delete(f)
         Next
-        App.Workbooks(1).SaveAs(Path.Combine(dir, "old.xlsx"))
+        App.Workbooks(1).SaveAs(IO.Path.Combine(dir, "old.xlsx"))
         Tabs(b)(0).Dispose()
         Menu(b, 0, b.SX)
         Assert.Equal("old.xlsx", Tabs(b)(0).Text)
         Using New Answering(Type("new.xlsx"))
             Menu(b, 0, b.改名ToolStripMenuItem)
         End Using
-        Assert.Equal({"new.xlsx"}, Directory.GetFiles(dir).Select(Function(f) Path.GetFileName(f)))
+        Assert.Equal({"new.xlsx"}, IO.Directory.GetFiles(dir).Select(Function(f) IO.Path.GetFileName(f)))
         Assert.Equal("new.xlsx", Tabs(b)(0).Text)
     End Sub
 End Class

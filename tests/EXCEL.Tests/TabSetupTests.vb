@@ -1,6 +1,3 @@
-Imports System.Drawing
-Imports System.Reflection
-
 Public Class TabSetupTests
     Implements IDisposable
 
@@ -11,22 +8,22 @@ Public Class TabSetupTests
     End Function
 
     ''' <summary>Clicks a colour link (or button) and picks a colour in the dialog it opens.</summary>
-    Private Shared Sub PickWith(click As Action, c As Color)
+    Private Shared Sub PickWith(click As Action, c As Drawing.Color)
         Using New Answering(Pick(c))
             click()
         End Using
     End Sub
 
     ''' <summary>An answer to the colour dialog: picks this colour and presses OK.</summary>
-    Private Shared Function Pick(c As Color) As Action(Of Form)
+    Private Shared Function Pick(c As Drawing.Color) As Action(Of Form)
         Return Sub(f)
-                   DirectCast(f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ColorDialog).Color = c
+                   DirectCast(f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), ColorDialog).Color = c
                    f.DialogResult = DialogResult.OK
                End Sub
     End Function
 
     Private Shared Sub ClickLink(link As LinkLabel)
-        GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -37,16 +34,16 @@ Public Class TabSetupTests
     Public Sub ColourLinksAndButton2KeepThePickedColour()
         Dim f = Open(MultiTabFormTests.Bar())
         f.TabControl1.SelectedIndex = 1
-        PickWith(Sub() ClickLink(f.TabBorderColorLink), Color.Red)
-        PickWith(Sub() ClickLink(f.TabBackColorLink), Color.Green)
-        PickWith(Sub() ClickLink(f.TabBackColorDeActiveLink), Color.Blue)
-        PickWith(Sub() f.Button2.PerformClick(), Color.Yellow)
-        Assert.Equal(CStr(Color.Red.ToArgb()), Setting("标签边框颜色"))
-        Assert.Equal(Color.Green.ToArgb(), f.TabBackColor.BackColor.ToArgb())
-        Assert.Equal(CStr(Color.Blue.ToArgb()), Setting("TabBackColorDeActive"))
-        Assert.Equal(CStr(Color.Yellow.ToArgb()), Setting("TabFontColor"))
+        PickWith(Sub() ClickLink(f.TabBorderColorLink), Drawing.Color.Red)
+        PickWith(Sub() ClickLink(f.TabBackColorLink), Drawing.Color.Green)
+        PickWith(Sub() ClickLink(f.TabBackColorDeActiveLink), Drawing.Color.Blue)
+        PickWith(Sub() f.Button2.PerformClick(), Drawing.Color.Yellow)
+        Assert.Equal(CStr(Drawing.Color.Red.ToArgb()), Setting("标签边框颜色"))
+        Assert.Equal(Drawing.Color.Green.ToArgb(), f.TabBackColor.BackColor.ToArgb())
+        Assert.Equal(CStr(Drawing.Color.Blue.ToArgb()), Setting("TabBackColorDeActive"))
+        Assert.Equal(CStr(Drawing.Color.Yellow.ToArgb()), Setting("TabFontColor"))
         ClickLink(f.TabBackColorTip)
-        Assert.Equal(CStr(SystemColors.Control.ToArgb()), Setting("TabBackColor"))
+        Assert.Equal(CStr(Drawing.SystemColors.Control.ToArgb()), Setting("TabBackColor"))
     End Sub
 
     <Fact>
@@ -57,13 +54,13 @@ Public Class TabSetupTests
         f.MBQ_Print.Checked = True
         f.MBQ_SJ.Checked = False
         f.TabBackColorMode2.Checked = True
-        PickWith(Sub() ClickLink(f.TabBorderColorLink), Color.Red)
+        PickWith(Sub() ClickLink(f.TabBorderColorLink), Drawing.Color.Red)
         f.Button5.PerformClick()
         Assert.True(f.IsDisposed)
         f = Open(bar)
         Assert.Equal(1, f.TabControl1.SelectedIndex)
         Assert.Equal({True, False, True}, {f.MBQ_Print.Checked, f.MBQ_SJ.Checked, f.TabBackColorMode2.Checked})
         Assert.False(f.TabBackColor.Enabled)
-        Assert.Equal(Color.Red.ToArgb(), f.TabBorderColor.BackColor.ToArgb())
+        Assert.Equal(Drawing.Color.Red.ToArgb(), f.TabBorderColor.BackColor.ToArgb())
     End Sub
 End Class
