@@ -101,22 +101,17 @@ Partial Class GNQ
         Me.Autofilter.Name = "Autofilter"
         Me.BGGgroup.Label = "BGGgroup"
         Me.BGGgroup.Name = "BGGgroup"
-        ' buttons of issue 4
         Me.PXbutton = Me.Factory.CreateRibbonButton : Me.GZBgroup.Items.Add(Me.PXbutton) : Me.PXbutton.Label = "表格排序定位" : Me.PXbutton.Name = "PXbutton"
         Me.ZHSZbutton = Me.Factory.CreateRibbonButton : Me.CSgroup.Items.Add(Me.ZHSZbutton) : Me.ZHSZbutton.Label = "EXCEL必备工具箱-设置" : Me.ZHSZbutton.Name = "ZHSZbutton"
         Me.HBDbutton = Me.Factory.CreateRibbonButton : Me.WJgroup.Items.Add(Me.HBDbutton) : Me.HBDbutton.Label = "EXCEL必备系列工具箱" : Me.HBDbutton.Name = "HBDbutton"
         Me.Crjghbutton = Me.Factory.CreateRibbonButton : Me.ZSgroup.Items.Add(Me.Crjghbutton) : Me.Crjghbutton.Label = "插入间隔空行" : Me.Crjghbutton.Name = "Crjghbutton"
         Me.RibbonIcobutton = Me.Factory.CreateRibbonButton : Me.WJgroup.Items.Add(Me.RibbonIcobutton) : Me.RibbonIcobutton.Label = "文件合集" : Me.RibbonIcobutton.Name = "RibbonIcobutton"
         '
-        ' buttons of issue 5
-        '
-        ' buttons of issue 6
         Me.PLButton = Me.Factory.CreateRibbonButton
         Me.DYGCSgroup.Items.Add(Me.PLButton)
         Me.PLButton.Label = "PL"
         Me.PLButton.Name = "PLButton"
         '
-        ' buttons of issue 7
         Me.QZFQZFButton = Me.Factory.CreateRibbonButton
         Me.DYGCSgroup.Items.Add(Me.QZFQZFButton)
         Me.QZFQZFButton.Label = "QZFQZF"
@@ -126,7 +121,6 @@ Partial Class GNQ
         Me.DDBT_1Button.Label = "平方处理"
         Me.DDBT_1Button.Name = "DDBT_1Button"
         '
-        ' buttons of issue 8
         Me.CZJSButton = Me.Factory.CreateRibbonButton
         Me.CSgroup.Items.Add(Me.CZJSButton)
         Me.CZJSButton.Label = "唱唱锦霜"
@@ -136,7 +130,6 @@ Partial Class GNQ
         Me.CJTHButton.Label = "CJTH"
         Me.CJTHButton.Name = "CJTHButton"
         '
-        ' buttons of issue 9
         Me.JMJMButton = Me.Factory.CreateRibbonButton
         Me.GZBgroup.Items.Add(Me.JMJMButton)
         Me.JMJMButton.Label = "JMJM"
@@ -158,7 +151,6 @@ Partial Class GNQ
         Me.PLXGWJMButton.Label = "PLXGWJM"
         Me.PLXGWJMButton.Name = "PLXGWJMButton"
         '
-        ' buttons of issue 10
         Me.WJHBButton = Me.Factory.CreateRibbonButton
         Me.WJgroup.Items.Add(Me.WJHBButton)
         Me.WJHBButton.Label = "多文件移入总表"
@@ -188,7 +180,6 @@ Partial Class GNQ
         Me.DBHZButton.Label = "数据标签整理应用"
         Me.DBHZButton.Name = "DBHZButton"
         '
-        ' buttons of issue 11
         Me.PLFYFButton = Me.Factory.CreateRibbonButton
         Me.GZBgroup.Items.Add(Me.PLFYFButton)
         Me.PLFYFButton.Label = "按行/列打印分页符"
@@ -214,7 +205,6 @@ Partial Class GNQ
         Me.FLButton.Label = "按页面分拆工作表"
         Me.FLButton.Name = "FLButton"
         '
-        ' buttons of issue 12
         Me.FLXSButton = Me.Factory.CreateRibbonButton
         Me.CSgroup.Items.Add(Me.FLXSButton)
         Me.FLXSButton.Label = "复利系数"
@@ -240,7 +230,6 @@ Partial Class GNQ
         Me.GSJSButton.Label = "个税计算"
         Me.GSJSButton.Name = "GSJSButton"
         '
-        ' buttons of issue 13
         Me.TYRQButton = Me.Factory.CreateRibbonButton
         Me.SJformat.Items.Add(Me.TYRQButton)
         Me.TYRQButton.Label = "统一日期格式"
@@ -266,7 +255,6 @@ Partial Class GNQ
         Me.ZDCSButton.Label = "ZDCS"
         Me.ZDCSButton.Name = "ZDCSButton"
         '
-        ' buttons of issue 14
         Me.TPDYGSXButton = Me.Factory.CreateRibbonButton
         Me.SYgroup.Items.Add(Me.TPDYGSXButton)
         Me.TPDYGSXButton.Label = "图片大小设置"
@@ -288,7 +276,6 @@ Partial Class GNQ
         Me.KCHButton.Label = "添加水印"
         Me.KCHButton.Name = "KCHButton"
         '
-        ' buttons of issue 15
         Me.PLTJTPButton = Me.Factory.CreateRibbonButton
         Me.SYgroup.Items.Add(Me.PLTJTPButton)
         Me.PLTJTPButton.Label = "选择数据所在文件夹(如调用，别忘Rem 即可退出MyStart，返厚初中高三九年级数学学习)"
@@ -310,7 +297,6 @@ Partial Class GNQ
         Me.QRTXMButton.Label = "QRTXM"
         Me.QRTXMButton.Name = "QRTXMButton"
         '
-        ' buttons of issue 16
         Me.MBButton = Me.Factory.CreateRibbonButton
         Me.CSgroup.Items.Add(Me.MBButton)
         Me.MBButton.Label = "MB"
@@ -336,7 +322,6 @@ Partial Class GNQ
         Me.GSZSButton.Label = "工作表工具"
         Me.GSZSButton.Name = "GSZSButton"
         '
-        ' buttons of issue 17
         Me.XZDYGButton = Me.Factory.CreateRibbonButton
         Me.DYGCSgroup.Items.Add(Me.XZDYGButton)
         Me.XZDYGButton.Label = "多区域复制"
@@ -362,7 +347,6 @@ Partial Class GNQ
         Me.PLSCKHLButton.Label = "判断某行或列数据为零或空格则删除"
         Me.PLSCKHLButton.Name = "PLSCKHLButton"
         '
-        ' buttons of issue 18
         Me.PTMailButton = Me.Factory.CreateRibbonButton
         Me.YJgroup.Items.Add(Me.PTMailButton)
         Me.PTMailButton.Label = "发送邮件"
@@ -420,34 +404,26 @@ Partial Class GNQ
     Friend WithEvents PJ As Microsoft.Office.Tools.Ribbon.RibbonGroup
     Friend WithEvents Autofilter As Microsoft.Office.Tools.Ribbon.RibbonGroup
     Friend WithEvents BGGgroup As Microsoft.Office.Tools.Ribbon.RibbonGroup
-    ' buttons of issue 4
     Friend WithEvents PXbutton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents ZHSZbutton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents HBDbutton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents Crjghbutton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents RibbonIcobutton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
-    ' buttons of issue 5
-
-    ' buttons of issue 6
     Friend WithEvents PLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
-    ' buttons of issue 7
     Friend WithEvents QZFQZFButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents DDBT_1Button As Microsoft.Office.Tools.Ribbon.RibbonButton
 
-    ' buttons of issue 8
     Friend WithEvents CZJSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents CJTHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
-    ' buttons of issue 9
     Friend WithEvents JMJMButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents WJHB1Button As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents WJMLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents PLZHWJBBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents PLXGWJMButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
-    ' buttons of issue 10
     Friend WithEvents WJHBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents PLQCBHSTButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents SJSJButton As Microsoft.Office.Tools.Ribbon.RibbonButton
@@ -456,7 +432,6 @@ Partial Class GNQ
     Friend WithEvents FLHZ_SJLYButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents DBHZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
-    ' buttons of issue 11
     Friend WithEvents PLFYFButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents TYZJFG1Button As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents PLXGYMSZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
@@ -464,7 +439,6 @@ Partial Class GNQ
     Friend WithEvents PLDYwordButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents FLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
-    ' buttons of issue 12
     Friend WithEvents FLXSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents SJZHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents SSWRButton As Microsoft.Office.Tools.Ribbon.RibbonButton
@@ -472,7 +446,6 @@ Partial Class GNQ
     Friend WithEvents FJQHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents GSJSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
-    ' buttons of issue 13
     Friend WithEvents TYRQButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents DWDTHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents RegExTestButton As Microsoft.Office.Tools.Ribbon.RibbonButton
@@ -480,21 +453,18 @@ Partial Class GNQ
     Friend WithEvents CXHBDYGButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents ZDCSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
-    ' buttons of issue 14
     Friend WithEvents TPDYGSXButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents TPJSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents TPSXButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents DCTPButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents KCHButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
-    ' buttons of issue 15
     Friend WithEvents PLTJTPButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents XZWLTPButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents LXBZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents WSJTButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents QRTXMButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
-    ' buttons of issue 16
     Friend WithEvents MBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents MLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents GSZCZButton As Microsoft.Office.Tools.Ribbon.RibbonButton
@@ -502,7 +472,6 @@ Partial Class GNQ
     Friend WithEvents CZGZBButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents GSZSButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
-    ' buttons of issue 17
     Friend WithEvents XZDYGButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents PLGZBMCButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents FGBGButton As Microsoft.Office.Tools.Ribbon.RibbonButton
@@ -510,7 +479,6 @@ Partial Class GNQ
     Friend WithEvents XZFJButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents PLSCKHLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
 
-    ' buttons of issue 18
     Friend WithEvents PTMailButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents SJRGLButton As Microsoft.Office.Tools.Ribbon.RibbonButton
     Friend WithEvents ZHWYDZDButton As Microsoft.Office.Tools.Ribbon.RibbonButton

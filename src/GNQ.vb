@@ -4,7 +4,6 @@ Public Class GNQ
         TaskPane.Visible = TaskPaneToggle.Checked
     End Sub
 
-    ' buttons of issue 4
     ''' <summary>The VSTO runtime runs custom task panes (ZHSZ enables its task-pane button by it).</summary>
     Friend IsNewVSTO As Boolean = True
 
@@ -34,15 +33,11 @@ Public Class GNQ
         f.Show()
     End Sub
 
-    ' buttons of issue 5
-
-    ' buttons of issue 6
     Private Sub PLButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLButton.Click
         Dim frm As New PL
         frm.Show()
     End Sub
 
-    ' buttons of issue 7
     Private Sub DDBT_1Button_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles DDBT_1Button.Click
         Dim frm As New DDBT_1
         frm.Show()
@@ -52,7 +47,6 @@ Public Class GNQ
         frm.Show()
     End Sub
 
-    ' buttons of issue 8
     Private Sub CZJSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles CZJSButton.Click
         Call New CZJS().Show()
     End Sub
@@ -60,7 +54,6 @@ Public Class GNQ
         Call New CJTH().Show()
     End Sub
 
-    ' buttons of issue 9
     Private Sub JMJMButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles JMJMButton.Click
         Call New JMJM().Show()
     End Sub
@@ -80,7 +73,6 @@ Public Class GNQ
         Call New PLXGWJM().Show()
     End Sub
 
-    ' buttons of issue 10
     Private Sub WJHBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles WJHBButton.Click
         Dim frm As New WJHB
         frm.Show()
@@ -116,7 +108,6 @@ Public Class GNQ
         frm.Show()
     End Sub
 
-    ' buttons of issue 11
     Private Sub PLFYFButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLFYFButton.Click
         Dim frm As New PLFYF
         frm.Show()
@@ -147,8 +138,6 @@ Public Class GNQ
         frm.Show()
     End Sub
 
-
-    ' buttons of issue 12
     Private Sub FLXSButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles FLXSButton.Click
         Call New FLXS().Show()
     End Sub
@@ -168,7 +157,6 @@ Public Class GNQ
         Call New GSJS().Show()
     End Sub
 
-    ' buttons of issue 13
     Private Sub TYRQButton_Click(sender As Object, e As RibbonControlEventArgs) Handles TYRQButton.Click
         Dim f As New TYRQ
         f.Show()
@@ -200,7 +188,6 @@ Public Class GNQ
         f.Show()
     End Sub
 
-    ' buttons of issue 14
     Private Sub TPDYGSXButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles TPDYGSXButton.Click
         Call New TPDYGSX().Show()
     End Sub
@@ -217,7 +204,6 @@ Public Class GNQ
         Call New KCH().Show()
     End Sub
 
-    ' buttons of issue 15
     Private Sub PLTJTPButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PLTJTPButton.Click
         Call New PLTJTP().Show()
     End Sub
@@ -234,7 +220,6 @@ Public Class GNQ
         Call New QRTXM().Show()
     End Sub
 
-    ' buttons of issue 16
     Private Sub MBButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles MBButton.Click
         Call New MB().Show()
     End Sub
@@ -254,7 +239,6 @@ Public Class GNQ
         Call New GSZS().Show()
     End Sub
 
-    ' buttons of issue 17
     Private Sub XZDYGButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles XZDYGButton.Click
         CurrentXzdyg = New XZDYG
         CurrentXzdyg.Show()
@@ -281,7 +265,6 @@ Public Class GNQ
         frm.Show()
     End Sub
 
-    ' buttons of issue 18
     Private Sub PTMailButton_Click(ByVal sender As System.Object, ByVal e As RibbonControlEventArgs) Handles PTMailButton.Click
         Call New PTMail().Show()
     End Sub
