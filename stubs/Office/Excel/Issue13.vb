@@ -76,7 +76,7 @@ Namespace Microsoft.Office.Interop.Excel
 
     Partial Public Class Hyperlinks
         Public Function Add(Anchor As Shape, Address As String, Optional SubAddress As Object = Nothing, Optional ScreenTip As Object = Nothing, Optional TextToDisplay As Object = Nothing) As Object
-            Anchor.HyperlinkValue = New Hyperlink With {.Sheet = Anchor.Sheet, .Address = If(Address, ""), .SubAddress = If(IsMissing(SubAddress), "", CStr(SubAddress)),
+            Anchor.HyperlinkValue = New Hyperlink With {.Sheet = Anchor.Sheet, .OnShape = True, .Address = If(Address, ""), .SubAddress = If(IsMissing(SubAddress), "", CStr(SubAddress)),
                 .ScreenTip = If(IsMissing(ScreenTip), "", CStr(ScreenTip))}
             Return Anchor.HyperlinkValue
         End Function

@@ -2,10 +2,12 @@
 Namespace Microsoft.Office.Interop.Excel
 
     Partial Public Class Hyperlink
-        ''' <summary>MsoHyperlinkType: 0 for a link anchored on a range, 1 on a shape. Shapes here hold no links.</summary>
+        Friend OnShape As Boolean
+
+        ''' <summary>MsoHyperlinkType: 0 for a link anchored on a range, 1 on a shape.</summary>
         Public ReadOnly Property Type As Integer
             Get
-                Return 0
+                Return If(OnShape, 1, 0)
             End Get
         End Property
     End Class
