@@ -531,11 +531,6 @@ Namespace Microsoft.Office.Interop.Excel
         Public Property DifferentFirstPageHeaderFooter As Boolean
         Public Property OddAndEvenPagesHeaderFooter As Boolean
         Public Property PrintErrors As Object = 0
-        Public ReadOnly Property Pages As New PageCount
-    End Class
-
-    Public Class PageCount
-        Public ReadOnly Property Count As Integer = 1
     End Class
 
     Public Class PageBreak
