@@ -8,16 +8,16 @@ Partial Class MailSetup
     ''' Each field is saved as its own setting and the form closes only after every write has run.
     ''' </summary>
     Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Command1.Click
-        WriteSetting("", Trim(server.Text))
-        WriteSetting("", Trim(UserName.Text))
+        WriteSetting("server", Trim(server.Text))
+        WriteSetting("UserName", Trim(UserName.Text))
         ' The password is encrypted rather than trimmed, so leading or trailing spaces stay part
         ' of it.
-        WriteSetting("", Encrypt(PSW.Text))
-        WriteSetting("", Trim(FJRmail.Text))
-        WriteSetting("", Trim(FJRname.Text))
+        WriteSetting("PSW", Encrypt(PSW.Text))
+        WriteSetting("FJRmail", Trim(FJRmail.Text))
+        WriteSetting("FJRname", Trim(FJRname.Text))
         WriteSetting("", Trim(FSJG.Text))
         ' The port is stored as trimmed text; nothing here parses it as a number.
-        WriteSetting("", Trim(PORT.Text))
+        WriteSetting("PORT", Trim(PORT.Text))
         ' IIf evaluates both branches and returns Object, so CStr turns the chosen value into a
         ' setting string.
         WriteSetting("", CStr(IIf(SSL.Checked, "", "")))

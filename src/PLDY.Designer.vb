@@ -4,7 +4,9 @@ Partial Class PLDY
     Private components As System.ComponentModel.IContainer
 
     Public Sub New()
+        suppressEvents = True
         InitializeComponent()
+        suppressEvents = False
     End Sub
 
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox

@@ -145,16 +145,16 @@ Public Class XZWLTP
                             req2.UserAgent = ""
                             req2.CookieContainer = New CookieContainer()
 
-                            Dim respo As HttpWebResponse = CType(req2.GetResponse(), HttpWebResponse)
+                            Using respo As HttpWebResponse = CType(req2.GetResponse(), HttpWebResponse)
 
-                            '是不是过期的页面,删除的页面
-                            If Not respo.Headers("Status").ToLower.StartsWith("200") Then
-                                '不是200网页,过期页面
-                                bNeedDownload = False '不要再下载
-                                iFailCount = iFailCount + 1
-                                sFailUris = sFailUris & BCXianChengWenJianMing & vbCrLf
-                            End If
-                            respo.Close()
+                                '是不是过期的页面,删除的页面
+                                If Not respo.Headers("Status").ToLower.StartsWith("200") Then
+                                    '不是200网页,过期页面
+                                    bNeedDownload = False '不要再下载
+                                    iFailCount = iFailCount + 1
+                                    sFailUris = sFailUris & BCXianChengWenJianMing & vbCrLf
+                                End If
+                            End Using
                         Catch ex As Exception
 
                         End Try

@@ -4,7 +4,7 @@ Imports System.Net.Sockets
 Public Class PTMailTests
 
     <Fact>
-    Public Sub SendsWithCopiesAttachmentAndSignatureToTheSmtpServerOfTheSettings()
+    Public Sub SendsWithCopiesAttachmentAndSignatureToTheSmtpServerSavedInMailSetup()
         Start()
         Dim l As New TcpListener(Net.IPAddress.Loopback, 0)
         l.Start() : Dim port = CType(l.LocalEndpoint, Net.IPEndPoint).Port : l.Stop()
@@ -21,10 +21,17 @@ Public Class PTMailTests
                     Threading.Thread.Sleep(100)
                 End Try
             Next
-            Setting("server") = "127.0.0.1" : Setting("PORT") = CStr(port) : Setting("FJRmail") = "me@example.com"
             File.WriteAllText(att, "data")
             Ribbon.PTMailButton.PerformClick()
             Dim frm = Application.OpenForms.OfType(Of PTMail)().Single()
+            frm.Command3.PerformClick()
+            Dim ms = Application.OpenForms.OfType(Of MailSetup)().Single()
+            ms.FJRmail.Text = "me@example.com"
+            ms.ActiveControl = ms.server
+            Assert.Equal("smtp.example.com", ms.server.Text)
+            ms.server.Text = "127.0.0.1" : ms.PORT.Text = CStr(port)
+            ms.Command1.PerformClick()
+            Assert.Empty(Application.OpenForms.OfType(Of MailSetup)())
             Using New Answering(ChooseFile(att), Type("Regards"))
                 frm.Command1.PerformClick()
                 frm.Command4.PerformClick()
@@ -45,20 +52,5 @@ Public Class PTMailTests
             File.Delete(att)
             If Directory.Exists(dir) Then Directory.Delete(dir, True)
         End Try
-    End Sub
-
-    <Fact>
-    Public Sub MailSetupOffersTheServerOfTheSendersDomainAndClosesOnSave()
-        Start()
-        Ribbon.PTMailButton.PerformClick()
-        Dim frm = Application.OpenForms.OfType(Of PTMail)().Single()
-        frm.Command3.PerformClick()
-        Dim ms = Application.OpenForms.OfType(Of MailSetup)().Single()
-        ms.FJRmail.Text = "me@example.com"
-        ms.ActiveControl = ms.server
-        Assert.Equal("smtp.example.com", ms.server.Text)
-        ms.Command1.PerformClick()
-        Assert.Empty(Application.OpenForms.OfType(Of MailSetup)())
-        frm.Close()
     End Sub
 End Class

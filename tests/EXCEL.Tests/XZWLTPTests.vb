@@ -3,23 +3,31 @@ Imports System.IO
 Public Class XZWLTPTests
 
     <Fact>
-    Public Sub DownloadsTheListedFilesAndReportsTheFailures()
+    Public Sub WithThePageCheckOnDownloadsTheListedFilesAndReportsTheFailures()
         Dim root = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())).FullName
         Dim out = Directory.CreateDirectory(Path.Combine(root, "out")).FullName
-        File.WriteAllText(Path.Combine(root, "a.png"), "picture")
+        File.WriteAllText(Path.Combine(root, "a.png"), "picture a")
+        File.WriteAllText(Path.Combine(root, "b.png"), "picture b")
         Using server As New LocalServer(root)
             Start()
-            Sheet.Range("A1").Value = server.Url & "a.png"
-            Sheet.Range("A2").Value = server.Url & "none.png"
-            Sheet.Range("A1:A2").Select()
+            Sheet.Range("A1").Value = server.Url & "a.png" : Sheet.Range("B1").Value = "first"
+            Sheet.Range("A2").Value = server.Url & "b.png" : Sheet.Range("B2").Value = "second"
+            Sheet.Range("A3").Value = "text"
+            Sheet.Range("A4").Value = server.Url & "none.png"
+            Sheet.Range("A1:B4").Select()
             Ribbon.XZWLTPButton.PerformClick()
             Dim frm = Application.OpenForms.OfType(Of XZWLTP)().Single()
+            Assert.True(frm.CheckBox1.Checked)
             frm.tML.Text = out
-            Using New Answering()
+            ' A job that hangs is cancelled (its dialog closed) so that the test fails instead.
+            Using guard As New Timer With {.Interval = 20000}, answers As New Answering()
+                AddHandler guard.Tick, Sub() frm.Close()
+                guard.Start()
                 frm.Button3.PerformClick()
             End Using
         End Using
-        Assert.Equal("picture", File.ReadAllText(Path.Combine(out, "a.png")))
+        Assert.Equal("picture a", File.ReadAllText(Path.Combine(out, "first")))
+        Assert.Equal("picture b", File.ReadAllText(Path.Combine(out, "second")))
         Assert.Contains("none.png", File.ReadAllText(Path.Combine(out, "抓取图片的结果.txt")))
     End Sub
 End Class
