@@ -1,5 +1,5 @@
 ''' <summary>A tab of the workbook tab bar (MultiTabForm): it stands for one open workbook and is marked while that
-''' workbook is the active one.</summary>
+''' workbook is the active one. Its colours are those kept by TabSetup, where it has saved any.</summary>
 Public Class ButtonEX
     Inherits Button
 
@@ -11,7 +11,7 @@ Public Class ButtonEX
     Private IsSelected As Boolean
 
     Public Sub New()
-        ForeColor = SystemColors.ControlText
+        ForeColor = SavedColor("TabFontColor", SystemColors.ControlText)
     End Sub
 
     Public Property Selected As Boolean
@@ -20,7 +20,31 @@ Public Class ButtonEX
         End Get
         Set(value As Boolean)
             IsSelected = value
-            BackColor = If(value, Color.White, SystemColors.Control)
+            BackColor = TabBackColor(False)
         End Set
     End Property
+
+    ''' <summary>A colour that TabSetup keeps under this name, or the given one when it keeps none.</summary>
+    Private Shared Function SavedColor(ByVal Key As String, ByVal Fallback As Color) As Color
+        Return If(Val(ReadSetting(Key)) = 0, Fallback, Color.FromArgb(CInt(Val(ReadSetting(Key)))))
+    End Function
+
+    ''' <summary>The background: one colour for every tab (TabBackColorMode1), or the active, inactive and, under the
+    ''' pointer, hover colours (TabBackColorMode2).</summary>
+    Private Function TabBackColor(ByVal IsHover As Boolean) As Color
+        Dim Plain As Color = If(IsSelected, Color.White, SystemColors.Control)
+        If ReadSetting("TabBackColorMode2") <> CStr(True) Then Return SavedColor("TabBackColor", Plain)
+        If IsHover Then Return SavedColor("TabBackColorHove", BackColor)
+        Return SavedColor(If(IsSelected, "TabBackColorActive", "TabBackColorDeActive"), Plain)
+    End Function
+
+    Protected Overrides Sub OnMouseEnter(e As EventArgs)
+        MyBase.OnMouseEnter(e)
+        BackColor = TabBackColor(True)
+    End Sub
+
+    Protected Overrides Sub OnMouseLeave(e As EventArgs)
+        MyBase.OnMouseLeave(e)
+        BackColor = TabBackColor(False)
+    End Sub
 End Class

@@ -107,6 +107,11 @@ Namespace Microsoft.Office.Interop.Excel
             If App IsNot Nothing Then App.Hwnd = Handle.ToInt32()
         End Sub
 
+        Protected Overrides Sub OnShown(e As EventArgs)
+            MyBase.OnShown(e)
+            App?.RaiseWindowActivate()
+        End Sub
+
         Protected Overrides Sub OnVisibleChanged(e As EventArgs)
             MyBase.OnVisibleChanged(e)
             Ticker.Enabled = Visible

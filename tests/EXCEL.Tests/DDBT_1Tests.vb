@@ -2,7 +2,7 @@ Public Class DDBT_1Tests
     Implements IDisposable
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        CloseIssue7Forms()
+        ClosePLDialogs()
     End Sub
 
     <Fact>

@@ -1,4 +1,4 @@
-Friend Module Issue12Dialogs
+Friend Module RibbonDialogs
     ''' <summary>Clicks a GNQ button and answers the dialog it opened.</summary>
     Friend Function Open(Of T As Form)(button As Microsoft.Office.Tools.Ribbon.RibbonButton) As T
         button.PerformClick()

@@ -12,6 +12,26 @@ Friend Module PLDialogs
         Registration = ""
         Return Application.OpenForms.OfType(Of T)().Single()
     End Function
+
+    ''' <summary>As FromPL, with PL's own scope; the registered state stays until ClosePLDialogs.</summary>
+    Friend Function OpenFromPL(Of T As Form)(button As Func(Of PL, Button)) As T
+        Start()
+        Registration = "test"
+        Ribbon.PLButton.PerformClick()
+        Dim p = Application.OpenForms.OfType(Of PL)().Single()
+        Dim b = button(p)
+        If TypeOf b.Parent Is TabPage Then p.TabControl1.SelectedTab = b.Parent
+        b.PerformClick()
+        Return Application.OpenForms.OfType(Of T)().Single()
+    End Function
+
+    ''' <summary>Closes every open window and puts back the unregistered state.</summary>
+    Friend Sub ClosePLDialogs()
+        Registration = ""
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Close()
+        Next
+    End Sub
 End Module
 
 ''' <summary>

@@ -1,29 +1,8 @@
-''' <summary>Opens one of PL's dialogs as a user does: GNQ's PL button, then the panel's button on its own tab.</summary>
-Friend Module Issue7Dialogs
-    Friend Function OpenFromPL(Of T As Form)(button As Func(Of PL, Button)) As T
-        Start()
-        Registration = "test"
-        Ribbon.PLButton.PerformClick()
-        Dim p = Application.OpenForms.OfType(Of PL)().Single()
-        Dim b = button(p)
-        If TypeOf b.Parent Is TabPage Then p.TabControl1.SelectedTab = b.Parent
-        b.PerformClick()
-        Return Application.OpenForms.OfType(Of T)().Single()
-    End Function
-
-    Friend Sub CloseIssue7Forms()
-        Registration = ""
-        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-            f.Close()
-        Next
-    End Sub
-End Module
-
 Public Class PLTZDXXTests
     Implements IDisposable
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        CloseIssue7Forms()
+        ClosePLDialogs()
     End Sub
 
     <Fact>

@@ -2,7 +2,7 @@ Public Class QZFQZFTests
     Implements IDisposable
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        CloseIssue7Forms()
+        ClosePLDialogs()
     End Sub
 
     <Fact>

@@ -63,4 +63,26 @@ Public Class TabSetupTests
         Assert.False(f.TabBackColor.Enabled)
         Assert.Equal(Drawing.Color.Red.ToArgb(), f.TabBorderColor.BackColor.ToArgb())
     End Sub
+
+    <Fact>
+    Public Sub AfterSaveAndRefreshTheTabsShowTheChosenColours()
+        Dim bar = MultiTabFormTests.Bar()
+        Dim f = Open(bar)
+        f.TabControl1.SelectedIndex = 1
+        PickWith(Sub() f.Button2.PerformClick(), Drawing.Color.Yellow)
+        PickWith(Sub() ClickLink(f.TabBackColorLink), Drawing.Color.Green)
+        f.Button5.PerformClick()
+        bar.SX.PerformClick()
+        Dim tabs = bar.Controls.OfType(Of ButtonEX)().ToArray()
+        Assert.Equal({Drawing.Color.Green.ToArgb(), Drawing.Color.Green.ToArgb()}, tabs.Select(Function(t) t.BackColor.ToArgb()))
+        f = Open(bar)
+        f.TabBackColorMode2.Checked = True
+        PickWith(Sub() ClickLink(f.TabBackColorActiveLink), Drawing.Color.Red)
+        PickWith(Sub() ClickLink(f.TabBackColorDeActiveLink), Drawing.Color.Blue)
+        f.Button5.PerformClick()
+        bar.SX.PerformClick()
+        tabs = bar.Controls.OfType(Of ButtonEX)().ToArray()
+        Assert.Equal({Drawing.Color.Blue.ToArgb(), Drawing.Color.Red.ToArgb()}, tabs.Select(Function(t) t.BackColor.ToArgb()))
+        Assert.Equal(Drawing.Color.Yellow.ToArgb(), tabs(0).ForeColor.ToArgb())
+    End Sub
 End Class

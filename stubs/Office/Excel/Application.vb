@@ -8,6 +8,7 @@ Namespace Microsoft.Office.Interop.Excel
     Public Delegate Sub WorkbookBeforeCloseEventHandler(Wb As Workbook, ByRef Cancel As Boolean)
     Public Delegate Sub SheetEventHandler(Sh As Object)
     Public Delegate Sub SheetRangeEventHandler(Sh As Object, Target As Range)
+    Public Delegate Sub WindowEventHandler(Wb As Workbook, Wn As Window)
 
     Public Class _Application
         Private BookList As Workbooks
@@ -29,6 +30,8 @@ Namespace Microsoft.Office.Interop.Excel
         Public Event SheetActivate As SheetEventHandler
         Public Event SheetSelectionChange As SheetRangeEventHandler
         Public Event SheetChange As SheetRangeEventHandler
+        ''' <summary>Raised when the stand-in window is shown, active (its workbook windows all live in that one window).</summary>
+        Public Event WindowActivate As WindowEventHandler
 
         Public Sub New()
             BookList = New Workbooks(DirectCast(Me, Application))
@@ -43,6 +46,9 @@ Namespace Microsoft.Office.Interop.Excel
         Friend Sub RaiseWorkbookOpen(wb As Workbook)
             Microsoft.Office.Tools.HostEvents.RaiseEach(WorkbookOpenEvent, wb)
             Microsoft.Office.Tools.HostEvents.RaiseEach(WorkbookActivateEvent, wb)
+        End Sub
+        Friend Sub RaiseWindowActivate()
+            If ActiveWorkbook IsNot Nothing Then Microsoft.Office.Tools.HostEvents.RaiseEach(WindowActivateEvent, ActiveWorkbook, ActiveWindow)
         End Sub
         Friend Sub RaiseNewWorkbook(wb As Workbook)
             Microsoft.Office.Tools.HostEvents.RaiseEach(NewWorkbookEvent, wb)

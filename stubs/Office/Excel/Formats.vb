@@ -487,6 +487,7 @@ Namespace Microsoft.Office.Interop.Excel
     Public Class Hyperlink
         Friend Sheet As Worksheet
         Friend Anchor As Rect
+        Friend OnShape As Boolean
         Public Property Address As String = ""
         Public Property SubAddress As String = ""
         Public Property ScreenTip As String = ""
@@ -499,6 +500,12 @@ Namespace Microsoft.Office.Interop.Excel
         Public ReadOnly Property Range As Range
             Get
                 Return New Range(Sheet, Anchor)
+            End Get
+        End Property
+        ''' <summary>MsoHyperlinkType: 0 for a link anchored on a range, 1 on a shape.</summary>
+        Public ReadOnly Property Type As Integer
+            Get
+                Return If(OnShape, 1, 0)
             End Get
         End Property
         Public Function Delete() As Object
@@ -534,6 +541,11 @@ Namespace Microsoft.Office.Interop.Excel
                 Return List(CInt(Index) - 1)
             End Get
         End Property
+        Public Function Add(Anchor As Shape, Address As String, Optional SubAddress As Object = Nothing, Optional ScreenTip As Object = Nothing, Optional TextToDisplay As Object = Nothing) As Object
+            Anchor.HyperlinkValue = New Hyperlink With {.Sheet = Anchor.Sheet, .OnShape = True, .Address = If(Address, ""), .SubAddress = If(IsMissing(SubAddress), "", CStr(SubAddress)),
+                .ScreenTip = If(IsMissing(ScreenTip), "", CStr(ScreenTip))}
+            Return Anchor.HyperlinkValue
+        End Function
         Public Function Add(Anchor As Object, Address As String, Optional SubAddress As Object = Nothing, Optional ScreenTip As Object = Nothing, Optional TextToDisplay As Object = Nothing) As Object
             Dim cell = DirectCast(Anchor, Range)
             Dim target = cell.Sheet

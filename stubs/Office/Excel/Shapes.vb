@@ -10,6 +10,7 @@ Namespace Microsoft.Office.Interop.Excel
         Friend Sheet As Worksheet
         Friend ImageBytes As Byte()
         Friend OwnerComment As Comment
+        Friend HyperlinkValue As Hyperlink
         Private Shared NextId As Integer = 1
 
         Public Property Name As String
@@ -33,6 +34,13 @@ Namespace Microsoft.Office.Interop.Excel
         Public ReadOnly Property Fill As FillFormat = New FillFormat
         Public ReadOnly Property Line As LineFormat = New LineFormat
         Public ReadOnly Property Shadow As New Object
+
+        ''' <summary>The hyperlink put on the shape with Hyperlinks.Add (Nothing when it has none).</summary>
+        Public ReadOnly Property Hyperlink As Hyperlink
+            Get
+                Return HyperlinkValue
+            End Get
+        End Property
 
         Friend Sub New(sheet As Worksheet, type As MsoShapeType, name As String, left As Double, top As Double, width As Double, height As Double)
             Me.Sheet = sheet : Me.Type = type : Me.Name = name

@@ -116,6 +116,16 @@ Namespace Microsoft.Office.Interop.Excel
         Private Format As XlFileFormat = XlFileFormat.xlOpenXMLWorkbook
         Private WindowList As List(Of Window)
 
+        ''' <summary>A slot of the 56-colour palette (1-based). The stand-in keeps one palette for all workbooks.</summary>
+        Public Property Colors(Optional Index As Object = Nothing) As Object
+            Get
+                Return ColorOfIndex(CInt(Index))
+            End Get
+            Set(v As Object)
+                Palette(CInt(Index) - 1) = CInt(v)
+            End Set
+        End Property
+
         Friend Sub New(app As Application, name As String)
             Me.App = app
             BookName = name

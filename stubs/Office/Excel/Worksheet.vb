@@ -16,6 +16,14 @@ Namespace Microsoft.Office.Interop.Excel
         Friend SelectionRange As Range
         Friend ActiveCellPos As New Rect(1, 1, 1, 1)
         Friend LastFind As FindState
+        Private SortValue As Sort
+
+        Public ReadOnly Property Sort As Sort
+            Get
+                If SortValue Is Nothing Then SortValue = New Sort
+                Return SortValue
+            End Get
+        End Property
         Friend AutoFilterRange As Range
         Friend ProtectPassword As String
         Friend SelectedShape As Shape
