@@ -112,7 +112,14 @@ Partial Public Class PLDY
         For Each pattern In Split(patterns, ";").Select(Function(p) Trim(p)).Where(Function(p) p <> "")
             Dim folder = IO.Path.GetDirectoryName(pattern)
             If Not IO.Directory.Exists(folder) Then Continue For
-            For Each file In IO.Directory.GetFiles(folder, IO.Path.GetFileName(pattern), If(subFolders, IO.SearchOption.AllDirectories, IO.SearchOption.TopDirectoryOnly))
+            ' A pattern still being typed (a folder with no mask yet, or one whose subfolders cannot all be read) lists nothing.
+            Dim files As String()
+            Try
+                files = IO.Directory.GetFiles(folder, IO.Path.GetFileName(pattern), If(subFolders, IO.SearchOption.AllDirectories, IO.SearchOption.TopDirectoryOnly))
+            Catch ex As Exception
+                Continue For
+            End Try
+            For Each file In files
                 If Not grid.Rows.Cast(Of DataGridViewRow).Any(Function(x) x.Cells(0).Value = IO.Path.GetFileName(file) And x.Cells(1).Value = IO.Path.GetDirectoryName(file)) Then grid.Rows.Add(IO.Path.GetFileName(file), IO.Path.GetDirectoryName(file))
             Next
         Next

@@ -18,6 +18,7 @@ Public Class PLDYTests
             File.WriteAllText(Path.Combine(dir, "d.txt"), "")
             Ribbon.PLDYButton.PerformClick()
             Dim frm = Application.OpenForms.OfType(Of PLDY)().Single()
+            frm.FileMask_Box.Text = dir & "/"
             frm.FileMask_Box.Text = Path.Combine(dir, "*.xlsx")
             Assert.Equal({"a.xlsx", "b.xlsx", "c.xlsx"}, frm.DG.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value)).OrderBy(Function(n) n))
             Assert.True(frm.PrintAllPage.Checked)
