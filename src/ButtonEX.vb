@@ -26,16 +26,16 @@ Public Class ButtonEX
 
     ''' <summary>A colour that TabSetup keeps under this name, or the given one when it keeps none.</summary>
     Private Shared Function SavedColor(ByVal Key As String, ByVal Fallback As Color) As Color
-        Return If(Val(ReadSetting(Key)) = 0, Fallback, Color.FromArgb(CInt(Val(ReadSetting(Key)))))
+        Dim Code As Double = Val(ReadSetting(Key))
+        Return If(Code = 0, Fallback, Color.FromArgb(CInt(Code)))
     End Function
 
-    ''' <summary>The background: one colour for every tab (TabBackColorMode1), or the active, inactive and, under the
-    ''' pointer, hover colours (TabBackColorMode2).</summary>
+    ''' <summary>The background: one colour for the tabs that are not marked (TabBackColorMode1), or the active, inactive
+    ''' and, under the pointer, hover colours (TabBackColorMode2).</summary>
     Private Function TabBackColor(ByVal IsHover As Boolean) As Color
-        Dim Plain As Color = If(IsSelected, Color.White, SystemColors.Control)
-        If ReadSetting("TabBackColorMode2") <> CStr(True) Then Return SavedColor("TabBackColor", Plain)
+        If ReadSetting("TabBackColorMode2") <> CStr(True) Then Return If(IsSelected, Color.White, SavedColor("TabBackColor", SystemColors.Control))
         If IsHover Then Return SavedColor("TabBackColorHove", BackColor)
-        Return SavedColor(If(IsSelected, "TabBackColorActive", "TabBackColorDeActive"), Plain)
+        Return If(IsSelected, SavedColor("TabBackColorActive", Color.White), SavedColor("TabBackColorDeActive", SystemColors.Control))
     End Function
 
     Protected Overrides Sub OnMouseEnter(e As EventArgs)

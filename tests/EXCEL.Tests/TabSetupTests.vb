@@ -74,7 +74,7 @@ Public Class TabSetupTests
         f.Button5.PerformClick()
         bar.SX.PerformClick()
         Dim tabs = bar.Controls.OfType(Of ButtonEX)().ToArray()
-        Assert.Equal({Drawing.Color.Green.ToArgb(), Drawing.Color.Green.ToArgb()}, tabs.Select(Function(t) t.BackColor.ToArgb()))
+        Assert.Equal({Drawing.Color.Green.ToArgb(), Drawing.Color.White.ToArgb()}, tabs.Select(Function(t) t.BackColor.ToArgb()))
         f = Open(bar)
         f.TabBackColorMode2.Checked = True
         PickWith(Sub() ClickLink(f.TabBackColorActiveLink), Drawing.Color.Red)
