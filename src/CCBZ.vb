@@ -236,7 +236,7 @@ Public Class CCBZ
                 End If
             End If
 
-            If Date1 = DateTime.FromOADate(0) Then
+            If Date1 = DateTime.FromOADate(0) Or Date1 = Date.MinValue Then
                 MsgBox("", MsgBoxStyle.Critical, "出错啦")
                 QJ.Focus()
                 Return
@@ -267,7 +267,7 @@ Public Class CCBZ
             Amount1 = (Days + Holidays) * Rate
             ' The second rate applies to Days minus the allowance in NumericUpDown1. Val turns an
             ' empty or non-numeric JTF into 0, which makes Amount2 zero.
-            Amount2 = (Days - NumericUpDown1.Value) * Val(JTF.Text)
+            Amount2 = Math.Max(0D, Days - NumericUpDown1.Value) * Val(JTF.Text)
 
             JG.Text = "" & Year(Date1) & "" & Month(Date1) & "" & DateAndTime.Day(Date1) _
                 & "" & Year(Date2) & "" & Month(Date2) & "" & DateAndTime.Day(Date2) _
