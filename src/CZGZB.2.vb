@@ -271,7 +271,9 @@ Partial Public Class CZGZB
     Private Sub RadioFold_CheckedChanged(sender As Object, e As EventArgs) Handles RadioFold.CheckedChanged
         If RadioFold.Checked Then
             Czml.Visible = False
+            Button6.Visible = False
         Else
+            Czml.Visible = True
             Button6.Visible = True
         End If
     End Sub
