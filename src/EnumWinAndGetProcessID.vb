@@ -7,7 +7,7 @@ Public Class EnumWinAndGetProcessID
 	Private Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As Integer
 	Private Declare Function FindWindowEx Lib "user32" Alias "FindWindowExA" (ByVal HWnd1 As Integer, ByVal HWnd2 As Integer, ByVal lpsz1 As String, ByVal lpsz2 As String) As Integer
 	Private Declare Function EnumWindows Lib "user32" (ByVal AddressOfProc As EWP, ByVal lParam As Integer) As Integer
-	Private Delegate Function EWP(ByVal lhWnd As Integer) As Integer
+	Private Delegate Function EWP(ByVal lhWnd As Integer, ByVal lParam As Integer) As Integer
 	Private Declare Function GetClassName Lib "user32" Alias "GetClassNameA" (ByVal HWnd As Integer, ByVal lpClassName As String, ByVal nMaxCount As Integer) As Integer
 	Private Declare Function GetWindowText Lib "user32" Alias "GetWindowTextA" (ByVal HWnd As Integer, ByVal lpString As String, ByVal cch As Integer) As Integer
 	Private Declare Function GetWindow Lib "user32" Alias "GetWindow" (ByVal HWnd As Integer, ByVal wCmd As Integer) As Integer
@@ -37,7 +37,7 @@ Public Class EnumWinAndGetProcessID
 	''' <summary>
 	''' Returning True tells EnumWindows to continue, so every skip path returns True.
 	''' </summary>
-	Private Shared Function CheckWnd(ByVal WinWnd As Long) As Boolean
+	Private Shared Function CheckWnd(ByVal WinWnd As Long, ByVal lParam As Integer) As Boolean
 		Try
 			Dim MainGuid As Integer = GetCurrentProcessId()
 			Dim iProcess As Integer = 0
