@@ -80,9 +80,9 @@ Partial Public Class FJQH
                     CC = CC & "," & E
                 End If
             Else
-                For Each Cell As Excel.Range In D.Columns(E)
+                For Each Cell As Excel.Range In D.Columns(Replace(E, "-", ":"))
                     E = Cell.Address(False, False, Excel.XlReferenceStyle.xlA1)
-                    E = Strings.Left(E, InStr(E, "-") - 1)
+                    E = Strings.Left(E, InStr(E, ":") - 1)
                     If CC <> "" Then
                         CC = CC & "," & E
                     Else
