@@ -150,7 +150,7 @@ Partial Public Class FL
         objexc = ExcelApp
         ' The highlighted width is the current columns-per-band value, so the preview follows that
         ' box.
-        objexc.Range(objexc.Cells(lshu, 1), objexc.Cells(lshu, sindex)).Select()
+        If sindex >= 1 And sindex <= fenshu \ 2 Then objexc.Range(objexc.Cells(lshu, 1), objexc.Cells(lshu, sindex)).Select()
         objexc = Nothing
     End Sub
 
@@ -161,7 +161,7 @@ Partial Public Class FL
         If sheetindex < 1 Or sheetindex > yshu Then Exit Sub
         Scroll终止行号.Value = CInt(Val(Text终止行号.Text))
         objexc = ExcelApp
-        objexc.Range(objexc.Cells(sheetindex, 1), objexc.Cells(sheetindex, sindex)).Select()
+        If sindex >= 1 And sindex <= fenshu \ 2 Then objexc.Range(objexc.Cells(sheetindex, 1), objexc.Cells(sheetindex, sindex)).Select()
         objexc = Nothing
 
     End Sub
@@ -170,7 +170,7 @@ Partial Public Class FL
         Dim key As Short
 
         key = Asc(e.KeyChar)
-        If key < 48 Or key > 57 Then key = 0
+        If (key < 48 Or key > 57) And Not Char.IsControl(e.KeyChar) Then e.Handled = True
 
     End Sub
 
@@ -178,7 +178,7 @@ Partial Public Class FL
         Dim key As Short
 
         key = Asc(e.KeyChar)
-        If key < Asc("0") Or key > Asc("9") Then key = 0
+        If (key < Asc("0") Or key > Asc("9")) And Not Char.IsControl(e.KeyChar) Then e.Handled = True
 
     End Sub
 
@@ -186,7 +186,7 @@ Partial Public Class FL
         Dim key As Short
 
         key = Asc(e.KeyChar)
-        If key < 48 Or key > 57 Then key = 0
+        If (key < 48 Or key > 57) And Not Char.IsControl(e.KeyChar) Then e.Handled = True
 
     End Sub
 
@@ -194,7 +194,7 @@ Partial Public Class FL
         Dim key As Short
 
         key = Asc(e.KeyChar)
-        If key < 48 Or key > 57 Then key = 0
+        If (key < 48 Or key > 57) And Not Char.IsControl(e.KeyChar) Then e.Handled = True
 
     End Sub
 
@@ -202,7 +202,7 @@ Partial Public Class FL
         Dim key As Short
 
         key = Asc(e.KeyChar)
-        If key < Asc("0") Or key > Asc("9") Then key = 0
+        If (key < Asc("0") Or key > Asc("9")) And Not Char.IsControl(e.KeyChar) Then e.Handled = True
 
     End Sub
 
