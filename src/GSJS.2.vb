@@ -70,7 +70,7 @@ Partial Public Class GSJS
             Text3.Visible = False
             Label5.Visible = False
             Text4.Visible = False
-            JS.Text = "180"
+            Text4.Text = "180"
         End If
 
         ' The dialog recalculates only after something has been entered, so switching modes on an
