@@ -81,7 +81,7 @@ Partial Public Class GSJS
             Dim NX(7) As Decimal
             If NewOption3.Checked Then
                 R = Val(NewTextBox1.Text)
-                PP = Val(NewTextBox2.Text)
+                PP = Val(NewJS.Text)
                 NX(1) = 0.03
                 NX(2) = 0.1
                 NX(3) = 0.2
