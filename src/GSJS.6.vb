@@ -34,7 +34,7 @@ Partial Public Class GSJS
                 Call BackupRange(CType(.ActiveSheet, Excel.Worksheet).UsedRange, 0)
                 ' Every result goes one column to the right and overwrites what is there.
                 For Each cell As Excel.Range In rng
-                    If InStr(GetResourceText(382334), CStr(cell.Value)) > 0 Then
+                    If InStr(GetResourceText(382334), TypeName(cell.Value)) > 0 Then
                         If lx = 1 Then
                             s = CDec(cell.Value - p)
                             ' Zero or negative taxable amounts write nothing, so the next column
