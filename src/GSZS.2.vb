@@ -62,9 +62,9 @@ Partial Public Class GSZS
         ' closes.
         Select Case txt
             Case "乘法"
-                F = "=ROUND(ROUND(ActiveCell.Offset(,-3),2)*ROUND(ActiveCell.Offset(,-2),2),2)"
+                F = "=ROUND(ROUND(RC[-3],2)*ROUND(RC[-2],2),2)"
             Case "加法"
-                F = "=SUM(ActiveCell.Offset(,-10):ActiveCell.Offset(,-1))"
+                F = "=SUM(RC[-10]:RC[-1])"
         End Select
         If F <> "" Then
             ' InStr returns 0 only when the name is absent, so any full path that contains this
@@ -78,7 +78,7 @@ Partial Public Class GSZS
                 ' Clear removes the cell's formatting as well as its value before the formula is
                 ' written.
                 .Clear()
-                .Formula = F
+                .FormulaR1C1 = F
             End With
             ShowTip("公式已填入")
         End If
