@@ -85,7 +85,7 @@ Partial Public Class HBDYG
             ' CheckedChanged.
             Option4.Checked = Not Option2.Checked
             If Option3.Checked = True Then
-                Frame1.Visible = False
+                Me.Frame2.Visible = False
             Else
                 Me.Frame2.Visible = True
             End If
@@ -125,7 +125,13 @@ Partial Public Class HBDYG
             ComboBox1.Enabled = True
             HHF.Enabled = True
             CheckBox6.Enabled = True
+            CheckBox7.Enabled = True
+            ComboBox2.Enabled = True
+            CheckBox5.Enabled = True
         Else
+            Check2.Enabled = False
+            HHF.Enabled = False
+            CheckBox6.Enabled = False
             CheckBox7.Enabled = False
             ComboBox1.Enabled = False
             ComboBox2.Enabled = False
