@@ -36,9 +36,9 @@ Public Class KCH
             End If
             If sValue = "密封" Then
                 FW2.Checked = True
-                ' With no active workbook this call throws, and the outer Catch skips every
-                ' setting below.
-                If ExcelApp.ActiveWorkbook.BuiltinDocumentProperties("Author").Value = "密封" Then
+                ' With no active workbook the property check is skipped, so the settings below
+                ' are still restored.
+                If ExcelApp.ActiveWorkbook IsNot Nothing AndAlso ExcelApp.ActiveWorkbook.BuiltinDocumentProperties("Author").Value = "密封" Then
                     Option1.Checked = True
                 End If
             End If
