@@ -62,6 +62,8 @@ Partial Public Class LXBZ
             End If
             FileClose(1)
         Catch ex As Exception
+        Finally
+            If myStream IsNot Nothing Then myStream.Close()
         End Try
     End Sub
 
