@@ -148,6 +148,8 @@ Namespace Global.Lh33jBc07V37IOW6SL
                 isError = False
                 boxed = False
                 isPicture = False
+                pictureInserted = False
+                fieldIndex = 1
                 fieldText = WD1.Selection.Text
                 fieldText = Mid(fieldText, 2, Len(fieldText) - 2)
                 ' The 4-character boxed prefix is checked before the 2-character picture prefix,
@@ -191,7 +193,7 @@ Namespace Global.Lh33jBc07V37IOW6SL
                 If InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(195090)) > 0 Then
                     Mid(fieldText, InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(195090)), 1) = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(2506)
                 End If
-                If InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(17712)) > 0 Or InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(17718)) < 0 Then
+                If InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(17712)) > 0 Or InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(17718)) > 0 Then
                     isError = True
                 End If
                 ' Sheet-qualified fields are rejected in row mode. Otherwise the sheet name, with
