@@ -134,8 +134,9 @@ Module KeyboardPasteHook
                 End If
             End If
         Catch ex As Exception
-            ' For other errors, the flag is cleared so later presses are not blocked, and the key
-            ' is consumed.
+            ' The flag is always cleared so later presses are not blocked, and for other errors the
+            ' key is consumed.
+            isPasting = False
             If Not (Err.Number = 0 Or Err.Number = 5) Then
                 HandleError()
                 isPasting = False
