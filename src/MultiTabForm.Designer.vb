@@ -120,7 +120,7 @@ Partial Class MultiTabForm
         Me.改名ToolStripMenuItem.Name = "改名ToolStripMenuItem"
         Me.改名ToolStripMenuItem.Size = New System.Drawing.Size(184, 22)
         Me.改名ToolStripMenuItem.Text = "改名"
-        Me.改名ToolStripMenuItem.ToolTipText = "打开文档所在文件夹"
+        Me.改名ToolStripMenuItem.ToolTipText = "改名"
         '
         '关闭其他工作簿ToolStripMenuItem
         '
