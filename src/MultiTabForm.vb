@@ -351,9 +351,9 @@ Public Class MultiTabForm
             PicBorderColor = Color.FromArgb(CInt(Val(BorderCode)))
         End If
 
-        Dim PE As New System.Drawing.Pen(PicBorderColor)
+        Using PE As New System.Drawing.Pen(PicBorderColor), G As Graphics = Graphics.FromHwnd(Me.Handle)
 
-        With Graphics.FromHwnd(Me.Handle)
+        With G
 
             '绘制顶端边框
             .DrawLine(PE, Tab起始位置 + 2, Me.ClientRectangle.Height - 4, Me.ClientRectangle.Width, Me.ClientRectangle.Height - 4)
@@ -365,6 +365,7 @@ Public Class MultiTabForm
 
 
         End With
+        End Using
     End Sub
 
     '水平滚动条值发生更改
