@@ -27,10 +27,12 @@ Partial Public Class MultiThreadDownFile
 
             myWebclient.Headers.Add("X-Placeholder-Header", "placeholder")
 
-            ' A bad Url throws here and is swallowed, so no completion event fires and Finished
-            ' stays False.
+            ' A bad Url throws here; no completion event fires, so the catch records the error
+            ' and sets Finished.
             myWebclient.DownloadFileAsync(New Uri(Url), File)
         Catch ex As Exception
+            ErrUri = Url
+            Finished = True
         End Try
 
     End Sub
