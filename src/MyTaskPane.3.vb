@@ -36,18 +36,21 @@ Partial Public Class MyTaskPane
         st.Copy()
         ap = Globals.ThisAddIn.Application
         ap.DisplayAlerts = False
-        ' Uses the Excel 97-2003 format code 56 only when Excel 2007 or later holds the copy in an
-        ' Open XML format and the user picked the .xls filter. Otherwise the default SaveAs format
-        ' applies.
-        If Val(ap.Version) >= 12 And (ap.ActiveWorkbook.FileFormat = Excel.XlFileFormat.xlOpenXMLWorkbook Or ap.ActiveWorkbook.FileFormat = Excel.XlFileFormat.xlOpenXMLWorkbookMacroEnabled) And FilterIndex = 2 Then
-            ap.ActiveWorkbook.SaveAs(s, 56)
-        Else
-            ap.ActiveWorkbook.SaveAs(s)
-        End If
-        ap.ActiveWorkbook.ChangeFileAccess(Excel.XlFileAccess.xlReadOnly)
-        ' Closes the copy without saving it again. The source workbook stays open.
-        ap.ActiveWorkbook.Close(False)
-        ap.DisplayAlerts = True
+        Try
+            ' Uses the Excel 97-2003 format code 56 only when Excel 2007 or later holds the copy in an
+            ' Open XML format and the user picked the .xls filter. Otherwise the default SaveAs format
+            ' applies.
+            If Val(ap.Version) >= 12 And (ap.ActiveWorkbook.FileFormat = Excel.XlFileFormat.xlOpenXMLWorkbook Or ap.ActiveWorkbook.FileFormat = Excel.XlFileFormat.xlOpenXMLWorkbookMacroEnabled) And FilterIndex = 2 Then
+                ap.ActiveWorkbook.SaveAs(s, 56)
+            Else
+                ap.ActiveWorkbook.SaveAs(s)
+            End If
+            ap.ActiveWorkbook.ChangeFileAccess(Excel.XlFileAccess.xlReadOnly)
+        Finally
+            ' Closes the copy without saving it again. The source workbook stays open.
+            ap.ActiveWorkbook.Close(False)
+            ap.DisplayAlerts = True
+        End Try
         ap = Nothing
         FillTvw()
     End Sub
@@ -73,7 +76,7 @@ Partial Public Class MyTaskPane
             MsgBox("表" & st.Name & "再度取消隐藏.", vbInformation, Head)
             Exit Sub
         End If
-        st.Visible = Excel.XlSheetVisibility.xlSheetVisible '取消隐藏
+        st.Visible = Excel.XlSheetVisibility.xlSheetHidden '隐藏
         FillTvw()
     End Sub
 

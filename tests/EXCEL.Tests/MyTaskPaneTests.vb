@@ -29,11 +29,10 @@ Public Class MyTaskPaneTests
     End Sub
 
     <Fact>
-    Public Sub HideItemShowsTheHiddenSheetAgain()
+    Public Sub HideItemHidesTheSheet()
         Dim wb = Book()
-        wb.Sheets("B").Visible = Excel.XlSheetVisibility.xlSheetHidden
         Pane.隐藏表格ToolStripMenuItem.PerformClick()
-        Assert.Equal(Excel.XlSheetVisibility.xlSheetVisible, wb.Sheets("B").Visible)
+        Assert.Equal(Excel.XlSheetVisibility.xlSheetHidden, wb.Sheets("B").Visible)
     End Sub
 
     <Fact>
