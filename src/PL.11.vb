@@ -10,14 +10,14 @@ Partial Public Class PL
         N = InStrRev(LOC, Chr(12014))
         ' If the character is absent, the address is left unchanged.
         If N <= 0 Then Exit Sub
-        R.Hyperlinks(1).Address = Strings.Left(LOC, Len(LOC) - N)
+        R.Hyperlinks(1).Address = Strings.Right(LOC, Len(LOC) - N)
     End Sub
     Sub RemoveERR(ByRef R As Range)
         On Error Resume Next
         Dim str1 As String, a As Integer
-        ' TypeName reports "Error" for error values. Assigning one to an Integer yields its
-        ' numeric code for the check below.
-        If TypeName(R.Value) = "Error" Then
+        ' Interop returns error values as Integer, while numbers arrive as Double. Assigning one
+        ' to an Integer yields its numeric code for the check below.
+        If TypeOf R.Value Is Integer Then
             a = R.Value
             ' Only these error codes are wrapped; any other error is left as it is.
             If a = -2146826281 Or a = -2146826246 Or a = -2146826259 Or a = -2146826288 Or a = -2146826252 Or a = -2146826265 Or a = -2146826273 Then
