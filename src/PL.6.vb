@@ -238,7 +238,7 @@ Partial Public Class PL
 
                 ' The workbook backup is taken once, before the loop, because every sheet may
                 ' change.
-                For Each PLsht4 In xlapp3.ActiveWorkbook.Sheets
+                For Each PLsht4 In xlapp3.ActiveWorkbook.Worksheets
                     PLr5 = PLsht4.UsedRange
                     '-----
                     If PLr5 IsNot Nothing Then
