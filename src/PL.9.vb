@@ -56,10 +56,10 @@ Partial Public Class PL
             ' The last figure is every character in no class. For example, "a1中!" gives 4 − 1 − 1
             ' − 1 = 1.
             MsgBox("所选择的区域内字节易失:" & CStr(TotalCells) & vbCrLf &
-                   "所有数字个数为:" & CStr(CharCells) & vbCrLf &
+                   "所有数字个数为:" & CStr(FalseCells) & vbCrLf &
                    "英文字母个数为:" & CStr(NumberCells) & vbCrLf &
-                   "空文本个数为:" & CStr(FalseCells) & vbCrLf &
-                   "汉字个数为:" & CStr(TotalCells - NumberCells - FalseCells - CharCells), vbInformation, "提示")
+                   "汉字个数为:" & CStr(CharCells) & vbCrLf &
+                   "其他字符个数为:" & CStr(TotalCells - NumberCells - FalseCells - CharCells), vbInformation, "提示")
             If chk_PLnotClosing.Checked Then
                 EndThis(Me)
             Else

@@ -176,8 +176,8 @@ Public Class PLTests
         Sheet.Range("A1:A2").Select()
         Using answers As New Answering()
             Click(p, p.Command48)
-            Assert.Equal("提示|所选择的区域内字节易失:6" & vbCrLf & "所有数字个数为:3" & vbCrLf & "英文字母个数为:1" & vbCrLf &
-                         "空文本个数为:1" & vbCrLf & "汉字个数为:1", answers.Seen.Single())
+            Assert.Equal("提示|所选择的区域内字节易失:6" & vbCrLf & "所有数字个数为:1" & vbCrLf & "英文字母个数为:1" & vbCrLf &
+                         "汉字个数为:3" & vbCrLf & "其他字符个数为:1", answers.Seen.Single())
         End Using
     End Sub
 
