@@ -68,7 +68,7 @@ Partial Public Class PLDY
     End Sub
 
     Private Sub Option3_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Option3.CheckedChanged
-        If Option3.Checked Then EndPage.Enabled = True : TextBox1.Enabled = True
+        If Option3.Checked Then EndPage.Visible = True : EndPage.Enabled = True : TextBox1.Enabled = True
     End Sub
 
     Private Sub Option1_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Option1.CheckedChanged
@@ -77,7 +77,7 @@ Partial Public Class PLDY
 
     Private Sub PrintSomePage_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles PrintSomePage.CheckedChanged
         ' This chains on: Option3 then enables EndPage and TextBox1.
-        If Not suppressEvents Then Option3.Checked = True
+        If Not suppressEvents AndAlso PrintSomePage.Checked Then Option3.Checked = True
     End Sub
 
     Private Sub Option4_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Option4.CheckedChanged
