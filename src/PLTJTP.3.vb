@@ -62,6 +62,7 @@ Partial Public Class PLTJTP
         Me.Close()
         ' The dialog is modal, so this handler does not return until it is dismissed.
         HzkToolStripMenuItem.ShowDialog()
+        HzkToolStripMenuItem.Dispose()
 
     End Sub
 
