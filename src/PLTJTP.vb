@@ -85,7 +85,7 @@ Partial Public Class PLTJTP
         Dim s1 As String
         s1 = CStr(tUpDownBlank.Text)
         ' A negative spacing value is saved as an empty setting.
-        If s1 < 0 Then
+        If IsNumeric(s1) AndAlso CDbl(s1) < 0 Then
             s1 = ""
         End If
         WriteSetting("DRTP_XSFBL", s1)
