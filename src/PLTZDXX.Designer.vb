@@ -156,7 +156,7 @@ Partial Class PLTZDXX
         '
         Me.YW5.AutoSize = True
         Me.YW5.BackColor = System.Drawing.SystemColors.Control
-        Me.YW5.Checked = True
+        Me.YW5.Checked = False
         Me.YW5.Cursor = System.Windows.Forms.Cursors.Hand
         Me.YW5.ForeColor = System.Drawing.SystemColors.ControlText
         Me.YW5.Location = New System.Drawing.Point(13, 104)
