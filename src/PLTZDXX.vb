@@ -81,8 +81,8 @@ Public Class PLTZDXX
 
                 If FW3.Checked Then
                     BackupWorkbook(.ActiveWorkbook, 1)
-                    For i = 1 To .ActiveWorkbook.Sheets.Count
-                        ws = .ActiveWorkbook.Sheets(i)
+                    For i = 1 To .ActiveWorkbook.Worksheets.Count
+                        ws = .ActiveWorkbook.Worksheets(i)
                         If CBool(ws.ProtectContents) Then
                             MsgBox(ws.Name & "为受保护工作表,无法编辑!", MsgBoxStyle.Information, "提示")
                         Else
@@ -200,7 +200,9 @@ Public Class PLTZDXX
                 str1 = Replace(str1, "", "")
                 str1 = Replace(str1, "", "")
             End If
-            R.Value = str1
+            If Not CBool(R.HasFormula) Then
+                R.Value = str1
+            End If
         End If
     End Sub
 

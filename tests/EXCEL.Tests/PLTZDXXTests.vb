@@ -10,7 +10,8 @@ Public Class PLTZDXXTests
         Dim f = OpenFromPL(Of PLTZDXX)(Function(p) p.Command113)
         Sheet.Range("A1").Value = "hello WORLD"
         Sheet.Range("A2").Value = 12
-        Sheet.Range("A1:A2").Select()
+        Sheet.Range("A3").Formula = "=""abc"""
+        Sheet.Range("A1:A3").Select()
         f.FW1.Checked = True
         f.YW4.Checked = True
         f.CH4.Checked = True
@@ -21,6 +22,7 @@ Public Class PLTZDXXTests
         End Using
         Assert.Equal("Ｈｅｌｌｏ　Ｗｏｒｌｄ", Sheet.Range("A1").Value)
         Assert.Equal(12.0, Sheet.Range("A2").Value)
+        Assert.Equal("=""abc""", Sheet.Range("A3").Formula)
         f.YW3.Checked = True
         f.QJ3.Checked = True
         Using New Answering()
