@@ -62,7 +62,7 @@ Partial Public Class PLXGYMSZ
     End Sub
 
     Private Sub YMLC_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem5.Click
-        插入文本(YJmiddle, StringDecoder.GetString(107470))
+        插入文本(YMleft, StringDecoder.GetString(107470))
     End Sub
 
     Private Sub YMRLnum_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem6.Click
