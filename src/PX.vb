@@ -81,7 +81,7 @@ Partial Class PX
                     ' Maps each sorted value back to the sheet names that carry it, turning the
                     ' sort result into a list of sheet names.
                     For Each kv As KeyValuePair(Of String, String) In d.Where(Function(k) k.Value = 定位原sheet名).Select(Function(k) k)
-                        任务表名.Add(kv.Key)
+                        If Not 任务表名.Contains(kv.Key) Then 任务表名.Add(kv.Key)
                     Next
                 Next
                 keys = 任务表名.ToArray

@@ -35,6 +35,18 @@ Public Class PXTests
     End Sub
 
     <Fact>
+    Public Sub SortsByACellValueThatTwoSheetsShare()
+        Dim f = Open({"a", "b", "c"}, {"2", "1", "2"})
+        f.Option1.Checked = True
+        f.QYDZ.Text = "A1"
+        Using a As New Answering()
+            f.Command4.PerformClick()
+            Assert.Empty(a.Seen)
+        End Using
+        Assert.Equal({"b", "a", "c"}, Order())
+    End Sub
+
+    <Fact>
     Public Sub SortsByACustomList()
         Dim f = Open({"a", "b", "c"})
         f.Option3.Checked = True
