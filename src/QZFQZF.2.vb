@@ -76,7 +76,7 @@ Partial Public Class QZFQZF
             Case 具体操作.汉字全角
                 t600 = 半角汉字
             Case 具体操作.数字和汉字全角
-                t600 = "[半角汉字/半角数字]"
+                t600 = 半角汉字
             Case 具体操作.替换
                 t600 = 模式4
             Case 具体操作.斜体
@@ -86,7 +86,7 @@ Partial Public Class QZFQZF
         For n = 1 To CDS
             重复 = False
             字符 = Mid(ss, n, 1)
-            If 字符 Like t600 Then
+            If 字符 Like t600 Or (LX = 具体操作.数字和汉字全角 And 字符 Like 半角数字) Then
                 重复 = True
             End If
             ' In this mode 符号1 or 符号2 counts as kept only when the next character matches 模式4. As

@@ -23,5 +23,10 @@ Public Class QZFQZFTests
         f.RadioButton7.Checked = True
         f.Button2.PerformClick()
         Assert.Equal("x,y", Sheet.Range("A2").Value)
+        Sheet.Range("A2").Value = "a1中b汉"
+        f.RadioButton3.Checked = True
+        f.RadioButton6.Checked = True
+        f.Button2.PerformClick()
+        Assert.Equal("1中,汉", Sheet.Range("A2").Value)
     End Sub
 End Class
