@@ -16,6 +16,7 @@ Partial Public Class RegExTest
     Dim startChar As Integer = Integer.MinValue
     Dim num As Integer = 0
     Dim numOutOf As Integer = 0
+    Dim completed As Boolean = False
     Dim t As Date
     t = Date.Now
     Try
@@ -124,6 +125,7 @@ Partial Public Class RegExTest
         End If
       Next
 
+      completed = True
       Me.sbpStatus.Text = "Highlighted matches"
 
     Catch ex As ThreadAbortException
@@ -140,7 +142,7 @@ Partial Public Class RegExTest
       If startLine <> Integer.MinValue And startChar <> Integer.MinValue Then
         Me.textRichTextBox.Select(startLine, startChar)
       End If
-      If num = numOutOf Then
+      If completed OrElse num = numOutOf Then
         Me.sbpMatches.Text = String.Format("Found {0} matches", num)
       Else
 
