@@ -25,7 +25,6 @@ Public Class SCWBYYGS
         If QD = True Then
             If InStr(MyCell, "=%%%") = 0 Then Exit Sub
         Else
-            If InStr(MyCell, "=%%%") = 0 Then Exit Sub
             k = InStr(MyCell, "[")
             L = InStr(MyCell, "'")
             P = InStr(MyCell, "]")
