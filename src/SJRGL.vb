@@ -30,7 +30,7 @@ Partial Public Class SJRGL
 #Enable Warning IDE1006 ' 命名样式
         Dim Y As String, X As String
         Y = ""
-        If Strings.Left(S, 2) <> "收件人：" Then
+        If Strings.Left(S, 4) <> "收件人：" Then
             If InStr(S, "|") <> 0 Then
                 X = Strings.Right(S, Len(S) - InStr(S, "|"))
                 If InStr(X, "|") = 0 Then
