@@ -75,14 +75,14 @@ Public Class TJCLJ
                     IP_MC = NR
                 End If
                 If IP_MC <> "" And Strings.Left(IP_MC, 5) <> "" Then
-                    If Strings.Left(IP_MC.ToUpper(), 4) = "<A>" Then
+                    If Strings.Left(IP_MC.ToUpper(), 3) = "<A>" Then
                         IP_MC = "<连接/>" & IP_MC
                     End If
                     ' A backslash means a path, taken as is; a bare name is a file only if Dir
                     ' finds it as given or in the workbook's folder.
                     If InStr(IP_MC, "\") > 0 Then
                         TF = True
-                    ElseIf Strings.Left(IP_MC.ToUpper(), 7) <> "<连接/>" AndAlso Strings.Left(IP_MC.ToUpper(), 8) <> "<URL/DOS=" Then
+                    ElseIf Strings.Left(IP_MC.ToUpper(), 5) <> "<连接/>" AndAlso Strings.Left(IP_MC.ToUpper(), 9) <> "<URL/DOS=" Then
                         If Dir(IP_MC, FileAttribute.Normal) = IP_MC Or Dir(LJ & IP_MC, FileAttribute.Normal) = IP_MC Then
                             TF = True
                         End If
@@ -94,7 +94,6 @@ Public Class TJCLJ
                     '
                     If TF Then
                         SH.Hyperlinks.Add(dx, IP_MC, "")
-                        ER = True
                     Else
                         ' Targets that are not files go in as SubAddress, a place inside the
                         ' workbook.
