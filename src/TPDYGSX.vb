@@ -33,6 +33,7 @@ Public Class TPDYGSX
             End If
             If FS1.Checked AndAlso shc = 0 Then
                 MsgBox("当前工作表下没有图片", vbInformation, "提示")
+                Exit Sub
             End If
             Dim shf As Excel.Range = Nothing
             Dim sht As Excel.Shape
