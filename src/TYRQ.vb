@@ -76,29 +76,29 @@ Public Class TYRQ
                             GoTo TS
                         End If
                     End If
-                    If chkYSDY = "无" AndAlso IsNumeric(cValue) AndAlso (Len(cValue) = 6 Or Len(8)) Then
+                    If chkYSDY = "无" AndAlso IsNumeric(cValue) AndAlso (Len(cValue) = 6 Or Len(cValue) = 8) Then
 TS:
-                        If chkYSDY <> "无" Then
-                            Dim x() As String = cValue.Split(chkYSDY)
-                            '2023.11.24
-                            iYY = CInt(x(0))
-                            iMM = CInt(x(1))
-                            iDD = CInt(x(2))
-                            ' A leading four-digit year with a valid month and day sets blCheck.
-                            ' The text then stays as it is and is parsed later by IsDate.
-                            If iYY > 1000 AndAlso iYY < 9999 AndAlso iMM > 0 AndAlso iMM < 13 AndAlso iDD > 0 AndAlso iDD < 32 Then
-                                blCheck = True
-                            End If
-                        Else
-                            ' Without a separator, the fields are taken by position. iYY and iMM
-                            ' hold the first two fields and iDD holds the year. "120523" gives 12,
-                            ' 5 and 2023.
-                            iYY = CInt(Mid(cValue, 1, 2))
-                            iMM = CInt(Mid(cValue, 3, 2))
-                            If Len(cValue) = 6 Then iDD = CInt(2000 + CDbl(Strings.Right(cValue, 2)))
-                            If Len(cValue) = 8 Then iDD = CInt(Strings.Right(cValue, 4))
-                        End If
                         Try
+                            If chkYSDY <> "无" Then
+                                Dim x() As String = cValue.Split(chkYSDY)
+                                '2023.11.24
+                                iYY = CInt(x(0))
+                                iMM = CInt(x(1))
+                                iDD = CInt(x(2))
+                                ' A leading four-digit year with a valid month and day sets blCheck.
+                                ' The text then stays as it is and is parsed later by IsDate.
+                                If iYY > 1000 AndAlso iYY < 9999 AndAlso iMM > 0 AndAlso iMM < 13 AndAlso iDD > 0 AndAlso iDD < 32 Then
+                                    blCheck = True
+                                End If
+                            Else
+                                ' Without a separator, the fields are taken by position. iYY and iMM
+                                ' hold the first two fields and iDD holds the year. "120523" gives 12,
+                                ' 5 and 2023.
+                                iYY = CInt(Mid(cValue, 1, 2))
+                                iMM = CInt(Mid(cValue, 3, 2))
+                                If Len(cValue) = 6 Then iDD = CInt(2000 + CDbl(Strings.Right(cValue, 2)))
+                                If Len(cValue) = 8 Then iDD = CInt(Strings.Right(cValue, 4))
+                            End If
                             If Not blCheck Then
                                 If iDD > 1000 AndAlso iDD < 9999 Then
                                     ' Under 日/月/年 the first field is the day, otherwise it is the
@@ -165,7 +165,7 @@ TS:
 
                     If IsDate(strx) Then
                         YY(rg, GeShi, BLDM, IsStr, CDate(strx), IsCheckChk, IsZeroBY)
-                    ElseIf Len(strx) = 8 AndAlso IsNumeric(strx) AndAlso strx.IndexOf("/") <= 0 Then
+                    ElseIf Len(strx) = 8 AndAlso IsNumeric(strx) AndAlso strx.IndexOf("/") <= 0 AndAlso IsDate(Mid(strx, 1, 4) & "/" & Mid(strx, 5, 2) & "/" & Mid(strx, 7, 2)) Then
                         ' Eight digits are read as yyyymmdd, so "20230512" becomes 2023/05/12.
                         YY(rg, GeShi, BLDM, IsStr, CDate(Mid(strx, 1, 4) & "/" & Mid(strx, 5, 2) & "/" & Mid(strx, 7, 2)), IsCheckChk, IsZeroBY)
                     ElseIf Len(strx) = 6 AndAlso IsNumeric(strx) AndAlso Val(Mid(strx, 1, 4)) > 1000 AndAlso Val(Mid(strx, 1, 4)) < 9999 AndAlso Val(Mid(strx, 5, 2)) >= 1 AndAlso Val(Mid(strx, 5, 2)) <= 12 Then
