@@ -284,7 +284,10 @@ Public Class WDJF
                     ExcelApp.DisplayAlerts = True
                 Else
                     MsgBox("未定义的错误(" & Err.Number & ")：" & Err.Description)
+                    ExcelApp.ScreenUpdating = True
+                    ExcelApp.DisplayAlerts = True
                 End If
+                If Not Me.IsDisposed Then ChuanYeOpen()
             End Try
         End If
         If TabControl1.SelectedIndex = 1 Then
@@ -311,9 +314,15 @@ Public Class WDJF
             ' The workbook is opened as a zip archive, with entry names read in the system ANSI
             ' code page. Save writes the change back to the same file.
             Dim Zip As New Ionic.Zip.ZipFile(FILENAME, System.Text.Encoding.Default)
-            Zip.RemoveEntry("ENTRY_NAME")
-            Zip.Save()
-            Zip.Dispose()
+            Try
+                Zip.RemoveEntry("ENTRY_NAME")
+                Zip.Save()
+            Catch ex As Exception
+                MsgBox("未定义的错误：" & ex.Message)
+                Exit Sub
+            Finally
+                Zip.Dispose()
+            End Try
             Me.Close()
             MsgBox("文件" & ChrW(8220) & IO.Path.GetFileName(FILENAME) & ChrW(8221) & "处理完成。", vbInformation, "提示")
         End If
