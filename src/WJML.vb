@@ -29,7 +29,7 @@ Partial Public Class WJML
 
         objThisfolder = New System.IO.DirectoryInfo(strDirect)
         If strDirect IsNot Nothing Then
-            If Microsoft.VisualBasic.Right(strDirect, Len(strDirect) - 1) <> ":" And Microsoft.VisualBasic.Right(strDirect, Len(strDirect) - 1) <> "\" Then
+            If Microsoft.VisualBasic.Right(strDirect, 1) <> ":" And Microsoft.VisualBasic.Right(strDirect, 1) <> "\" Then
                 For Each objSubfolder In objThisfolder.GetDirectories
                     ' fs is a class field that is not cleared here, so entries pile up across
                     ' calls until the caller resets it.
@@ -89,7 +89,7 @@ Partial Public Class WJML
         FIList = My.Computer.FileSystem.GetFiles(strRootFolder)
         For Each tmpStr In FIList
             If Microsoft.VisualBasic.Right(tmpStr, Len(tmpStr) - InStrRev(tmpStr, "\")) <> "*.*" Then
-                str_size = Format(FileLen(tmpStr) / 1024 + IIf(FileLen(tmpStr) Mod 1024 = 0, 0, 1), "")
+                str_size = Format(FileLen(tmpStr) \ 1024 + IIf(FileLen(tmpStr) Mod 1024 = 0, 0, 1), "")
                 ' Left-pads the size to 9 characters so the column lines up. For example, "12"
                 ' gets 7 leading spaces.
                 If Len(str_size) < 9 Then
