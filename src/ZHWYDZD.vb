@@ -234,6 +234,8 @@ Public Class ZHWYDZD
             FileClose(1)
             FileClose(2)
         Catch ex As Exception
+            FileClose(1)
+            FileClose(2)
             MsgBox(ex.Message)
         End Try
 
@@ -307,6 +309,8 @@ Public Class ZHWYDZD
             FileClose(1)
             FileClose(2)
         Catch ex As Exception
+            FileClose(1)
+            FileClose(2)
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -346,6 +350,7 @@ Public Class ZHWYDZD
                     ' Only fields starting with the chosen year and month are written; for
                     ' example, 2011 and 11 give "201111".
                     If Strings.Left(inputString, 6) = l1 Then
+                        inputString = String.Join(vbTab, CType(strAy, String()), path25, UBound(strAy) - path25 + 1)
                         tab1 = InStr(inputString, vbTab)
                         tab2 = InStr(Strings.Right(inputString, Len(inputString) - tab1), vbTab) + tab1
                         tab3 = InStr(Strings.Right(inputString, Len(inputString) - tab2), vbTab) + tab2
@@ -367,6 +372,8 @@ Public Class ZHWYDZD
             FileClose(1)
             FileClose(2)
         Catch ex As Exception
+            FileClose(1)
+            FileClose(2)
             MsgBox(ex.Message)
         End Try
 
@@ -403,7 +410,7 @@ Public Class ZHWYDZD
                 ' A row matching neither test keeps l3 from the previous row, so that value is
                 ' written again.
                 If Strings.Left(ws.Cells(l1, 4), 2) = "借:" Or Strings.Left(ws.Cells(l1, 4), 2) = "贷:" Then
-                    l3 = "借:" & CStr(ws.Cells(l1, 6))
+                    l3 = Strings.Left(ws.Cells(l1, 4), 2) & CStr(ws.Cells(l1, 6))
                 End If
                 If Strings.Left(l3, 2) = "**" Then
                     l3 = Strings.Right(l3, Len(l3) - 2)
@@ -419,6 +426,9 @@ Public Class ZHWYDZD
             bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.ScreenUpdating = True
             FileClose(2)
         Catch ex As Exception
+            If l5 IsNot Nothing Then CType(l5, Excel._Workbook).Close(False)
+            bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.ScreenUpdating = True
+            FileClose(2)
             MsgBox(ex.Message)
         End Try
 
@@ -450,7 +460,7 @@ Public Class ZHWYDZD
                     ld2 = ws.Cells(rowHang, 7).Value
                     If Math.Abs(ld2) > 0 Then
                         ' Drops the last character of the column 7 text.
-                        l1 = "借:" & Strings.Left(ld2, Len(ld2) - 1)
+                        l1 = "借:" & Strings.Left(CStr(ld2), Len(CStr(ld2)) - 1)
                     End If
                     ' A nonzero column 8 overrides column 7. If both are zero, l1 keeps the value
                     ' from the previous qualifying row.
@@ -478,6 +488,9 @@ Public Class ZHWYDZD
             bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.ScreenUpdating = True
             FileClose(2)
         Catch ex As Exception
+            If l5 IsNot Nothing Then CType(l5, Excel._Workbook).Close(False)
+            bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.ScreenUpdating = True
+            FileClose(2)
             MsgBox(ex.Message)
         End Try
     End Sub
