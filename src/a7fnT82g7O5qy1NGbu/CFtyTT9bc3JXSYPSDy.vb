@@ -151,6 +151,16 @@ Partial Module CFtyTT9bc3JXSYPSDy
         yoVK80sLx0 = Nothing
     End Sub
 
+    Private Function PassToNextHook(nCode As Integer, wParam As Integer, info As fU3PD4jmwwic9eZV1w) As Integer
+        Dim record As IntPtr = Marshal.AllocHGlobal(Marshal.SizeOf(GetType(fU3PD4jmwwic9eZV1w)))
+        Try
+            Marshal.StructureToPtr(info, record, False)
+            Return CallNextHookEx(hookHandle, nCode, CType(wParam, IntPtr), record)
+        Finally
+            Marshal.FreeHGlobal(record)
+        End Try
+    End Function
+
     Private Function CallWndProcHook(nCode As Integer, wParam As Integer,
                                      ByRef info As fU3PD4jmwwic9eZV1w) As Integer
         Dim result As Integer
@@ -160,7 +170,7 @@ Partial Module CFtyTT9bc3JXSYPSDy
             ' A negative code means the hook must hand the call straight on without looking at the
             ' message record, so this test comes before any other work.
             If nCode < 0 Then
-                result = CallNextHookEx(hookHandle, nCode, CType(wParam, IntPtr), info.OtwTxWULEUT)
+                result = PassToNextHook(nCode, wParam, info)
                 Return result
             End If
             If nCode = 0 Then
@@ -175,11 +185,11 @@ Partial Module CFtyTT9bc3JXSYPSDy
                     End If
                 End If
             End If
-            result = CallNextHookEx(hookHandle, nCode, CType(wParam, IntPtr), info.OtwTxWULEUT)
+            result = PassToNextHook(nCode, wParam, info)
         Catch ex As Exception
             ' Even when handling fails, the call is still passed along so later hooks in the chain
             ' keep receiving messages.
-            result = CallNextHookEx(hookHandle, nCode, CType(wParam, IntPtr), info.OtwTxWULEUT)
+            result = PassToNextHook(nCode, wParam, info)
         End Try
         Return result
     End Function
