@@ -81,6 +81,9 @@ Partial Module sU6CKg6GoUbGaPjEw2
         Dim app As Excel.Application
         Dim areaCount As Integer
         result = Nothing
+        If excludeRange Is Nothing Then
+            Return sourceRange
+        End If
         ' Ranges from different Excel instances cannot be combined, so the result is Nothing.
         If sourceRange.Parent.Application <> excludeRange.Parent.Application Then
             Return result
