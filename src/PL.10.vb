@@ -89,9 +89,7 @@ Partial Public Class PL
             End If
             If FW3.Checked Then
                 BackupWorkbook(App.ActiveWorkbook, 1)
-                ' ash is typed as Worksheet, so a chart sheet in the workbook raises a cast error,
-                ' which is handled by the Catch below.
-                For Each ash In App.ActiveWorkbook.Sheets
+                For Each ash In App.ActiveWorkbook.Worksheets
                     ' This check runs sheet by sheet. Sheets earlier in the loop have already been
                     ' changed when a protected sheet ends the run.
                     If ash.ProtectContents Then

@@ -112,7 +112,7 @@ Partial Public Class PL
                 '--------------------------------------
                 If FW3.Checked Then
                     BackupWorkbook(.ActiveWorkbook, 1)
-                    For Each sht In .ActiveWorkbook.Sheets
+                    For Each sht In .ActiveWorkbook.Worksheets
                         U1 = sht.Hyperlinks.Count
                         For N = 1 To U1
                             If sht.Hyperlinks(N).Type = 0 Then

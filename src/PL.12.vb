@@ -112,7 +112,7 @@ Partial Public Class PL
                         BackupWorkbook(.ActiveWorkbook, 1)
                         ' The first protected sheet ends the whole run. Sheets handled before it
                         ' keep their replacements.
-                        For Each mysheet In .ActiveWorkbook.Sheets
+                        For Each mysheet In .ActiveWorkbook.Worksheets
                             If mysheet.ProtectContents Then
                                 MsgBox("表" & mysheet.Name & vbLf & "为空白表格,未执行任何操作", MsgBoxStyle.Information, "提示") : Exit Sub
                             End If

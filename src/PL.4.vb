@@ -49,7 +49,7 @@ Partial Public Class PL
             End If
             If FW3.Checked Then
                 BackupWorkbook(app.ActiveWorkbook, 1)
-                For Each sh As Excel.Worksheet In app.ActiveWorkbook.Sheets
+                For Each sh As Excel.Worksheet In app.ActiveWorkbook.Worksheets
                     For Each i As Excel.Range In sh.UsedRange
                         If TypeName(i.Value) = "String" Then
                             '仅对文本型
@@ -108,7 +108,7 @@ Partial Public Class PL
             End If
             If FW3.Checked Then
                 BackupWorkbook(app.ActiveWorkbook, 1)
-                For Each sh As Excel.Worksheet In app.ActiveWorkbook.Sheets
+                For Each sh As Excel.Worksheet In app.ActiveWorkbook.Worksheets
                     For Each i As Excel.Range In sh.UsedRange
                         If TypeName(i.Value) = "String" Then
                             i.Value = JT(i.Value)

@@ -65,7 +65,7 @@ Partial Public Class PL
                 ' ends the loop with earlier sheets already cleared, and SaveUndo is not
                 ' reached.
                 BackupWorkbook(x1.ActiveWorkbook, 1)
-                For Each ws In x1.ActiveWorkbook.Sheets
+                For Each ws In x1.ActiveWorkbook.Worksheets
 
                     If ws.ProtectContents Then
                         MsgBox(ws.Name & "工作表已锁定，请解锁后操作", vbInformation, "提示")
@@ -162,7 +162,7 @@ Partial Public Class PL
                 ' As with comments, the backup comes first. A protected sheet returns with
                 ' earlier sheets already stripped of hyperlinks and no SaveUndo call.
                 BackupWorkbook(Excel9mical.ActiveWorkbook, 1)
-                For Each ws In Excel9mical.ActiveWorkbook.Sheets
+                For Each ws In Excel9mical.ActiveWorkbook.Worksheets
 
                     If ws.ProtectContents Then
                         MsgBox(ws.Name & "工作表已锁定，请解锁后操作", vbInformation, Title:="提示")

@@ -58,7 +58,7 @@ Partial Public Class PL
                     BackupWorkbook(WB.ActiveWorkbook, 1)
                     ' This reuses SH, so after the loop it holds the last sheet rather than the
                     ' active one.
-                    For Each SH In WB.ActiveWorkbook.Sheets
+                    For Each SH In WB.ActiveWorkbook.Worksheets
                         For Each MR As Excel.Range In SH.UsedRange
                             If MR.Row > 1 Then
                                 If MR.Formula = "" And MR.Offset(-1, 0).Formula <> "" Then
@@ -83,7 +83,7 @@ Partial Public Class PL
                 End If
                 If Me.FW3.Checked Then
                     BackupWorkbook(WB.ActiveWorkbook, 1)
-                    For Each SH In WB.ActiveWorkbook.Sheets
+                    For Each SH In WB.ActiveWorkbook.Worksheets
                         向上填充(SH.UsedRange)
                     Next
                 End If

@@ -43,9 +43,7 @@ Partial Public Class PL
             End If
 
             If FW3.Checked Then
-                ' Sheets can include chart sheets. Converting one to Worksheet throws, and the
-                ' handler ends without a message.
-                For Each s In WBW.ActiveWorkbook.Sheets
+                For Each s In WBW.ActiveWorkbook.Worksheets
                     For Each RR0 In s.UsedRange
                         Call 字符统计(RR0, TotalCells, CharCells, NumberCells, FalseCells)
                     Next

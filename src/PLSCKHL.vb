@@ -240,9 +240,9 @@ Public Class PLSCKHL
 
             If FW3.Checked = True Then
                 Call BackupWorkbook(ExcelApp.ActiveWorkbook, 5)
-                ws_cunt = App.Sheets.Count
+                ws_cunt = App.Worksheets.Count
                 For w = 1 To ws_cunt
-                    objws = App.Sheets(w)
+                    objws = App.Worksheets(w)
                     ' A protected sheet gets a message with its name and is skipped. The loop goes
                     ' on to the next sheet.
                     If CBool(objws.ProtectContents) Then

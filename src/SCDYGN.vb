@@ -107,9 +107,9 @@ Partial Public Class SCDYGN
             If FW3.Checked Then
                 ' The whole workbook is backed up once, before any sheet is changed.
                 BackupWorkbook(ExcelApp.ActiveWorkbook, 1)
-                sheetLen = ExcelApp.ActiveWorkbook.Sheets.Count
+                sheetLen = ExcelApp.ActiveWorkbook.Worksheets.Count
                 For i = 1 To sheetLen
-                    删除内容(isFront, cc, pdd, ExcelApp.Sheets(i))
+                    删除内容(isFront, cc, pdd, ExcelApp.Worksheets(i))
                 Next
             End If
             SaveUndo("删除")
