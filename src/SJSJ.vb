@@ -24,8 +24,9 @@ Partial Public Class SJSJ
     End Sub
 
     Public Function V(ByVal R As Microsoft.Office.Interop.Excel.Range)
-        ' Error cells read as blank, the same as empty ones.
-        If IsEmptyValue(R.Value) = True Or TypeName(R.Value) = "Error" Then
+        ' Error cells read as blank, the same as empty ones. Interop gives an error value as an
+        ' Integer, while numbers arrive as Double.
+        If IsEmptyValue(R.Value) = True Or TypeOf R.Value Is Integer Then
             V = vbEmpty
         Else
             V = R.Value
