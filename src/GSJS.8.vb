@@ -66,9 +66,9 @@ Partial Public Class GSJS
                     BackupRange(CType(p.ActiveSheet, Excel.Worksheet).UsedRange, 0)
 
                     For Each CEL As Excel.Range In sl
-                        ' Only cells whose text occurs in the looked-up string are processed; the
-                        ' rest are skipped.
-                        If InStr(得到文字("382334"), CStr(CEL.Value)) <= 0 Then Continue For
+                        ' Only cells whose type name occurs in the looked-up string are processed;
+                        ' the rest are skipped.
+                        If InStr(得到文字("382334"), TypeName(CEL.Value)) <= 0 Then Continue For
 
                         If colc = 1 Then
 

@@ -43,14 +43,14 @@ Public Class GSJSTests
     End Sub
 
     <Fact>
-    Public Sub Cumulative2019OnCellsPassesOnlyValuesFoundInTheHiddenList()
+    Public Sub Cumulative2019OnCellsStopsAtItsHiddenTypeList()
         Dim ws = Cells(382334, 10000)
         f.TextBox2.Text = "5000"
         Using New Answering(Reply(DialogResult.Yes))
             f.TXBJS_GX.PerformClick()
         End Using
-        ' The filter list is a hidden string (its id, "382334"): 382334 − 5000 = 377334 → 25% − 31920.
-        Assert.Equal(62413.5, ws.Range("B1").Value)
+        ' The list of type names is a hidden string (its id, "382334"), so no cell's type is found in it.
+        Assert.Null(ws.Range("B1").Value)
         Assert.Null(ws.Range("B2").Value)
     End Sub
 
