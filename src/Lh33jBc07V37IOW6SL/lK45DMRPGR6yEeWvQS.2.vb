@@ -20,7 +20,7 @@ Namespace Global.Lh33jBc07V37IOW6SL
             Return False
         End Function
         Friend Function EoFtkoNpPd3l6FHsSvZ8(a As Int32) As Object
-            Return vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(a)
+            Return HiddenText.StringTable.GetText(a)
         End Function
         ''' <summary>
         ''' Late-bound read. The member name and arguments are resolved only at run time, so a

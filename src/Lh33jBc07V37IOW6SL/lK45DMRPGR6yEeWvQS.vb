@@ -37,9 +37,9 @@ Namespace Global.Lh33jBc07V37IOW6SL
                     ' The same seven strings are tested in the separator-run branch below. Keep
                     ' both lists identical: a string in only one list would end a separator run
                     ' and then start a token with that same character.
-                    If ch = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(43334) Or ch = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(5204) Or ch = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(63672) Or _
-                       ch = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(63678) Or ch = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(14742) Or ch = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(14736) Or _
-                       ch = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(5180) Then
+                    If ch = HiddenText.StringTable.GetText(43334) Or ch = HiddenText.StringTable.GetText(5204) Or ch = HiddenText.StringTable.GetText(63672) Or _
+                       ch = HiddenText.StringTable.GetText(63678) Or ch = HiddenText.StringTable.GetText(14742) Or ch = HiddenText.StringTable.GetText(14736) Or _
+                       ch = HiddenText.StringTable.GetText(5180) Then
                         inSeparator = True
                         ' part runs from start to i - 1, which is i - start characters. With start
                         ' = 5 and a separator at i = 8, part is characters 5 to 7. A separator at
@@ -48,28 +48,28 @@ Namespace Global.Lh33jBc07V37IOW6SL
                         If part <> "" And Not IsNumeric(part) Then
                             ' A run holding the 78434 string is split there into a sheet name and
                             ' an address. Other runs are resolved with Range on the same object.
-                            pos = InStr(1, part, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(78434))
+                            pos = InStr(1, part, HiddenText.StringTable.GetText(78434))
                             If pos > 0 Then
                                 ' Nothing here catches a failed sheet or address lookup, so any
                                 ' failure propagates to the caller.
-                                rngObj = CallByName(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.Sheets(Left(part, pos - 1)), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(2048), CallType.Get, Right(part, Len(part) - pos))
-                                m_LastNumFormat = CStr(CallByName(rngObj, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(286692), CallType.Get))
+                                rngObj = CallByName(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.Sheets(Left(part, pos - 1)), HiddenText.StringTable.GetText(2048), CallType.Get, Right(part, Len(part) - pos))
+                                m_LastNumFormat = CStr(CallByName(rngObj, HiddenText.StringTable.GetText(286692), CallType.Get))
                                 ' Only a number format whose first 8 characters equal the 24324
                                 ' string is applied, and then that string replaces the whole
                                 ' format, so anything past the 8 characters is dropped. Every
                                 ' other format falls back to CStr of the raw value.
-                                If Left(m_LastNumFormat, 8) = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(24324) Then
-                                    m_LastNumFormat = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(24324)
-                                    part = Format(CallByName(rngObj, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(718), CallType.Get), m_LastNumFormat)
+                                If Left(m_LastNumFormat, 8) = HiddenText.StringTable.GetText(24324) Then
+                                    m_LastNumFormat = HiddenText.StringTable.GetText(24324)
+                                    part = Format(CallByName(rngObj, HiddenText.StringTable.GetText(718), CallType.Get), m_LastNumFormat)
                                 Else
-                                    part = CStr(CallByName(rngObj, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(718), CallType.Get))
+                                    part = CStr(CallByName(rngObj, HiddenText.StringTable.GetText(718), CallType.Get))
                                 End If
                                 rngObj = Nothing
                             Else
                                 rng = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.Range(part)
                                 m_LastNumFormat = CStr(rng.NumberFormat)
-                                If Left(m_LastNumFormat, 8) = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(24324) Then
-                                    m_LastNumFormat = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(24324)
+                                If Left(m_LastNumFormat, 8) = HiddenText.StringTable.GetText(24324) Then
+                                    m_LastNumFormat = HiddenText.StringTable.GetText(24324)
                                     part = Format(rng.Value, m_LastNumFormat)
                                 Else
                                     part = CStr(rng.Value)
@@ -84,9 +84,9 @@ Namespace Global.Lh33jBc07V37IOW6SL
                 Else
                     ' Consecutive separators are copied one at a time. The first non-separator
                     ' character starts a new run at i.
-                    If ch = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(43334) Or ch = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(5204) Or ch = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(63672) Or _
-                       ch = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(63678) Or ch = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(14742) Or ch = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(14736) Or _
-                       ch = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(5180) Then
+                    If ch = HiddenText.StringTable.GetText(43334) Or ch = HiddenText.StringTable.GetText(5204) Or ch = HiddenText.StringTable.GetText(63672) Or _
+                       ch = HiddenText.StringTable.GetText(63678) Or ch = HiddenText.StringTable.GetText(14742) Or ch = HiddenText.StringTable.GetText(14736) Or _
+                       ch = HiddenText.StringTable.GetText(5180) Then
                         text = text & ch
                     Else
                         inSeparator = False
@@ -99,7 +99,7 @@ Namespace Global.Lh33jBc07V37IOW6SL
             m_LastNumFormat = CStr(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.ActiveCell.NumberFormat)
             ' One trailing 8120 character is cut from the trimmed format. Example: a trimmed
             ' 9-character format ending in it reaches Format as its first 8 characters.
-            If Right(Trim(m_LastNumFormat), 1) = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(8120) Then
+            If Right(Trim(m_LastNumFormat), 1) = HiddenText.StringTable.GetText(8120) Then
                 m_LastNumFormat = Left(Trim(m_LastNumFormat), Len(Trim(m_LastNumFormat)) - 1)
             End If
             result = text & Format(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.ActiveCell.Value, m_LastNumFormat)
@@ -141,7 +141,7 @@ Namespace Global.Lh33jBc07V37IOW6SL
             ' replace and step past each field.
             wdFind = WD1.Selection.Find
             wdFind.ClearFormatting()
-            wdFind.Text = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288326)
+            wdFind.Text = HiddenText.StringTable.GetText(288326)
             wdFind.MatchWildcards = True
 
             Do While wdFind.Execute()
@@ -154,59 +154,59 @@ Namespace Global.Lh33jBc07V37IOW6SL
                 fieldText = Mid(fieldText, 2, Len(fieldText) - 2)
                 ' The 4-character boxed prefix is checked before the 2-character picture prefix,
                 ' so a field can carry both. Boxed output takes precedence below.
-                If Left(fieldText, 4) = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288340) Then
+                If Left(fieldText, 4) = HiddenText.StringTable.GetText(288340) Then
                     boxed = True
                     fieldText = Right(fieldText, Len(fieldText) - 4)
                 End If
-                If Left(fieldText, 2) = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(61300) Then
+                If Left(fieldText, 2) = HiddenText.StringTable.GetText(61300) Then
                     isPicture = True
                     fieldText = Right(fieldText, Len(fieldText) - 2)
-                    If Left(fieldText, 2) = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288352) Then
+                    If Left(fieldText, 2) = HiddenText.StringTable.GetText(288352) Then
                         fieldText = Right(fieldText, Len(fieldText) - 2)
                     End If
-                    If InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288360)) > 0 Then
+                    If InStr(fieldText, HiddenText.StringTable.GetText(288360)) > 0 Then
                         ' Val reads only the leading number, so a non-numeric width gives 0 and
                         ' the picture keeps its natural size.
-                        picWidth = CSng(Val(Left(fieldText, InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288360)) - 1)))
+                        picWidth = CSng(Val(Left(fieldText, InStr(fieldText, HiddenText.StringTable.GetText(288360)) - 1)))
                         ' Drops the first InStr + 2 characters. Example: with the marker at
                         ' position 3, characters 1 to 5 are removed.
-                        fieldText = Right(fieldText, Len(fieldText) - InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288360)) - 2)
+                        fieldText = Right(fieldText, Len(fieldText) - InStr(fieldText, HiddenText.StringTable.GetText(288360)) - 2)
                     End If
                 End If
                 ' Text after the 86396 marker becomes fieldIndex through Val, so a non-numeric
                 ' index gives 0. Only the text before the marker is kept.
-                If InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(86396)) > 0 Then
-                    fieldIndex = CInt(Val(Right(fieldText, Len(fieldText) - InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(86396)))))
-                    fieldText = Left(fieldText, InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(86396)) - 1)
+                If InStr(fieldText, HiddenText.StringTable.GetText(86396)) > 0 Then
+                    fieldIndex = CInt(Val(Right(fieldText, Len(fieldText) - InStr(fieldText, HiddenText.StringTable.GetText(86396)))))
+                    fieldText = Left(fieldText, InStr(fieldText, HiddenText.StringTable.GetText(86396)) - 1)
                 End If
-                If InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288370)) > 0 Then
+                If InStr(fieldText, HiddenText.StringTable.GetText(288370)) > 0 Then
                     ' Each of these four replacements changes only the first occurrence. Later
                     ' occurrences stay as typed.
-                    Mid(fieldText, InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288370)), 1) = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(18810)
+                    Mid(fieldText, InStr(fieldText, HiddenText.StringTable.GetText(288370)), 1) = HiddenText.StringTable.GetText(18810)
                 End If
-                If InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288376)) > 0 Then
-                    Mid(fieldText, InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288376)), 1) = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(18810)
+                If InStr(fieldText, HiddenText.StringTable.GetText(288376)) > 0 Then
+                    Mid(fieldText, InStr(fieldText, HiddenText.StringTable.GetText(288376)), 1) = HiddenText.StringTable.GetText(18810)
                 End If
-                If InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288382)) > 0 Then
-                    Mid(fieldText, InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288382)), 1) = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(78434)
+                If InStr(fieldText, HiddenText.StringTable.GetText(288382)) > 0 Then
+                    Mid(fieldText, InStr(fieldText, HiddenText.StringTable.GetText(288382)), 1) = HiddenText.StringTable.GetText(78434)
                 End If
-                If InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(195090)) > 0 Then
-                    Mid(fieldText, InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(195090)), 1) = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(2506)
+                If InStr(fieldText, HiddenText.StringTable.GetText(195090)) > 0 Then
+                    Mid(fieldText, InStr(fieldText, HiddenText.StringTable.GetText(195090)), 1) = HiddenText.StringTable.GetText(2506)
                 End If
-                If InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(17712)) > 0 Or InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(17718)) > 0 Then
+                If InStr(fieldText, HiddenText.StringTable.GetText(17712)) > 0 Or InStr(fieldText, HiddenText.StringTable.GetText(17718)) > 0 Then
                     isError = True
                 End If
                 ' Sheet-qualified fields are rejected in row mode. Otherwise the sheet name, with
                 ' one 18810 character trimmed from each end, must match a worksheet.
-                If InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(78434)) > 0 And Not isError Then
+                If InStr(fieldText, HiddenText.StringTable.GetText(78434)) > 0 And Not isError Then
                     If rowText <> "" Then
                         isError = True
                     Else
-                        tmpText = Left(fieldText, InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(78434)) - 1)
-                        If Left(tmpText, 1) = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(18810) Then
+                        tmpText = Left(fieldText, InStr(fieldText, HiddenText.StringTable.GetText(78434)) - 1)
+                        If Left(tmpText, 1) = HiddenText.StringTable.GetText(18810) Then
                             tmpText = Right(tmpText, Len(tmpText) - 1)
                         End If
-                        If Right(tmpText, 1) = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(18810) Then
+                        If Right(tmpText, 1) = HiddenText.StringTable.GetText(18810) Then
                             tmpText = Left(tmpText, Len(tmpText) - 1)
                         End If
                         sheetFound = False
@@ -216,7 +216,7 @@ Namespace Global.Lh33jBc07V37IOW6SL
                         For i = 1 To sheetCount
                             ' Uses the same late-bound property that is read from the active sheet
                             ' further down as the Sheets key.
-                            If CallByName(wbk.Worksheets(i), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(1994), CallType.Get) = tmpText Then
+                            If CallByName(wbk.Worksheets(i), HiddenText.StringTable.GetText(1994), CallType.Get) = tmpText Then
                                 sheetFound = True
                                 Exit For
                             End If
@@ -228,12 +228,12 @@ Namespace Global.Lh33jBc07V37IOW6SL
                 End If
                 ' After the replacements above, any 2506 string still in the field marks the field
                 ' as an error.
-                If InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(2506)) > 0 And Not isError Then
+                If InStr(fieldText, HiddenText.StringTable.GetText(2506)) > 0 And Not isError Then
                     isError = True
                 End If
                 If Not isError Then
-                    If InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(78434)) > 0 Then
-                        tmpText = Right(fieldText, Len(fieldText) - InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(78434)))
+                    If InStr(fieldText, HiddenText.StringTable.GetText(78434)) > 0 Then
+                        tmpText = Right(fieldText, Len(fieldText) - InStr(fieldText, HiddenText.StringTable.GetText(78434)))
                     Else
                         tmpText = fieldText
                         If rowText <> "" Then
@@ -261,17 +261,17 @@ Namespace Global.Lh33jBc07V37IOW6SL
                 If isError Then
                     WD1.Selection.Range.HighlightColorIndex = Word.WdColorIndex.wdRed
                 Else
-                    If InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(78434)) > 0 Then
-                        sheetName = Left(fieldText, InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(78434)) - 1)
-                        If Left(sheetName, 1) = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(18810) Then
+                    If InStr(fieldText, HiddenText.StringTable.GetText(78434)) > 0 Then
+                        sheetName = Left(fieldText, InStr(fieldText, HiddenText.StringTable.GetText(78434)) - 1)
+                        If Left(sheetName, 1) = HiddenText.StringTable.GetText(18810) Then
                             sheetName = Right(sheetName, Len(sheetName) - 1)
                         End If
-                        If Right(sheetName, 1) = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(18810) Then
+                        If Right(sheetName, 1) = HiddenText.StringTable.GetText(18810) Then
                             sheetName = Left(sheetName, Len(sheetName) - 1)
                         End If
-                        address = Right(fieldText, Len(fieldText) - InStr(fieldText, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(78434)))
+                        address = Right(fieldText, Len(fieldText) - InStr(fieldText, HiddenText.StringTable.GetText(78434)))
                     Else
-                        sheetName = CStr(CallByName(wbk.ActiveSheet, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(1994), CallType.Get))
+                        sheetName = CStr(CallByName(wbk.ActiveSheet, HiddenText.StringTable.GetText(1994), CallType.Get))
                         address = fieldText
                         If rowText <> "" Then
                             ' Example with recordCount 3 and recordIndex 2: fields indexed 2 are
@@ -295,69 +295,69 @@ Namespace Global.Lh33jBc07V37IOW6SL
                     ' The value's type name must occur somewhere within the 288388 string (a
                     ' substring test), and W8LTeKNi4Mq must return False. Otherwise the field text
                     ' turns red and stays.
-                    If InStr(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288388), tmpText) > 0 And Not IsEmptyValue(rng.Value) Then
+                    If InStr(HiddenText.StringTable.GetText(288388), tmpText) > 0 And Not IsEmptyValue(rng.Value) Then
                         ' NumberFormatLocal is expressed in the language of the user's Excel
                         ' settings, so these case strings only match format names in that
                         ' language.
                         numFormat = CStr(rng.NumberFormatLocal)
                         Select Case numFormat
-                            Case vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288534)
-                                cellValue = Format(rng.Value, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288534))
-                            Case vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288542)
-                                cellValue = Format(rng.Value, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288542))
-                            Case vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288554)
-                                cellValue = Format(rng.Value, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288554))
-                            Case vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288570)
-                                cellValue = Format(rng.Value, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288570))
+                            Case HiddenText.StringTable.GetText(288534)
+                                cellValue = Format(rng.Value, HiddenText.StringTable.GetText(288534))
+                            Case HiddenText.StringTable.GetText(288542)
+                                cellValue = Format(rng.Value, HiddenText.StringTable.GetText(288542))
+                            Case HiddenText.StringTable.GetText(288554)
+                                cellValue = Format(rng.Value, HiddenText.StringTable.GetText(288554))
+                            Case HiddenText.StringTable.GetText(288570)
+                                cellValue = Format(rng.Value, HiddenText.StringTable.GetText(288570))
                             ' Several local formats share one output pattern. Format applies VB
                             ' rules rather than Excel's, so the text can differ from what the cell
                             ' shows.
-                            Case vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288588), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(12210), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288598)
-                                cellValue = Format(rng.Value, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(12210))
-                            Case vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288606), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288620), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288632)
-                                cellValue = Format(rng.Value, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288632))
-                            Case vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288642), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288658), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288672)
-                                cellValue = Format(rng.Value, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288672))
-                            Case vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288684), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288702), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288718)
-                                cellValue = Format(rng.Value, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288718))
-                            Case vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288732), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288752), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288770)
-                                cellValue = Format(rng.Value, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288770))
-                            Case vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288786), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288804), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(5308)
-                                cellValue = Format(rng.Value, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(5308))
-                            Case vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288820), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288842), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288862)
-                                cellValue = Format(rng.Value, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288862))
-                            Case vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288880), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(24324), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(23934)
-                                cellValue = Format(rng.Value, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(24324))
-                            Case vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288902), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288928), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288952)
-                                cellValue = Format(rng.Value, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288952))
-                            Case vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(288974), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(289002), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(289028)
-                                cellValue = Format(rng.Value, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(289028))
-                            Case vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(289052), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(289152)
-                                cellValue = Format(rng.Value, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(24324))
-                            Case vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(289258)
-                                cellValue = Format(rng.Value, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(289450))
-                            Case vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(289284)
-                                cellValue = Format(rng.Value, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(289468))
-                            Case vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(289318), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(289386)
+                            Case HiddenText.StringTable.GetText(288588), HiddenText.StringTable.GetText(12210), HiddenText.StringTable.GetText(288598)
+                                cellValue = Format(rng.Value, HiddenText.StringTable.GetText(12210))
+                            Case HiddenText.StringTable.GetText(288606), HiddenText.StringTable.GetText(288620), HiddenText.StringTable.GetText(288632)
+                                cellValue = Format(rng.Value, HiddenText.StringTable.GetText(288632))
+                            Case HiddenText.StringTable.GetText(288642), HiddenText.StringTable.GetText(288658), HiddenText.StringTable.GetText(288672)
+                                cellValue = Format(rng.Value, HiddenText.StringTable.GetText(288672))
+                            Case HiddenText.StringTable.GetText(288684), HiddenText.StringTable.GetText(288702), HiddenText.StringTable.GetText(288718)
+                                cellValue = Format(rng.Value, HiddenText.StringTable.GetText(288718))
+                            Case HiddenText.StringTable.GetText(288732), HiddenText.StringTable.GetText(288752), HiddenText.StringTable.GetText(288770)
+                                cellValue = Format(rng.Value, HiddenText.StringTable.GetText(288770))
+                            Case HiddenText.StringTable.GetText(288786), HiddenText.StringTable.GetText(288804), HiddenText.StringTable.GetText(5308)
+                                cellValue = Format(rng.Value, HiddenText.StringTable.GetText(5308))
+                            Case HiddenText.StringTable.GetText(288820), HiddenText.StringTable.GetText(288842), HiddenText.StringTable.GetText(288862)
+                                cellValue = Format(rng.Value, HiddenText.StringTable.GetText(288862))
+                            Case HiddenText.StringTable.GetText(288880), HiddenText.StringTable.GetText(24324), HiddenText.StringTable.GetText(23934)
+                                cellValue = Format(rng.Value, HiddenText.StringTable.GetText(24324))
+                            Case HiddenText.StringTable.GetText(288902), HiddenText.StringTable.GetText(288928), HiddenText.StringTable.GetText(288952)
+                                cellValue = Format(rng.Value, HiddenText.StringTable.GetText(288952))
+                            Case HiddenText.StringTable.GetText(288974), HiddenText.StringTable.GetText(289002), HiddenText.StringTable.GetText(289028)
+                                cellValue = Format(rng.Value, HiddenText.StringTable.GetText(289028))
+                            Case HiddenText.StringTable.GetText(289052), HiddenText.StringTable.GetText(289152)
+                                cellValue = Format(rng.Value, HiddenText.StringTable.GetText(24324))
+                            Case HiddenText.StringTable.GetText(289258)
+                                cellValue = Format(rng.Value, HiddenText.StringTable.GetText(289450))
+                            Case HiddenText.StringTable.GetText(289284)
+                                cellValue = Format(rng.Value, HiddenText.StringTable.GetText(289468))
+                            Case HiddenText.StringTable.GetText(289318), HiddenText.StringTable.GetText(289386)
                                 ' Only when the type name equals the 96952 string is the value
                                 ' written out by DateToChineseText. Other types under these
                                 ' formats fall back to CStr.
-                                If tmpText = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(96952) Then
+                                If tmpText = HiddenText.StringTable.GetText(96952) Then
                                     dateValue = CDate(rng.Value)
                                     cellValue = DateToChineseText(dateValue)
                                 Else
                                     cellValue = CStr(rng.Value)
                                 End If
-                            Case vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(23998)
-                                cellValue = Format(rng.Value, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(289468))
-                            Case vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(9678)
-                                cellValue = Format(rng.Value, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(9678))
+                            Case HiddenText.StringTable.GetText(23998)
+                                cellValue = Format(rng.Value, HiddenText.StringTable.GetText(289468))
+                            Case HiddenText.StringTable.GetText(9678)
+                                cellValue = Format(rng.Value, HiddenText.StringTable.GetText(9678))
                             Case Else
                                 cellValue = CStr(rng.Value)
                         End Select
                         ' For the 35264 type name, the raw value overrides whatever formatting was
                         ' chosen above.
-                        If tmpText = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(35264) Then
+                        If tmpText = HiddenText.StringTable.GetText(35264) Then
                             cellValue = rng.Value
                         End If
 
@@ -368,20 +368,20 @@ Namespace Global.Lh33jBc07V37IOW6SL
                             picPath = ""
                             ' An unsaved workbook has an empty Path, so a bare file name then
                             ' resolves against the process's current directory.
-                            If picFolder <> "" AndAlso Right(picFolder, 1) <> vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(12014) Then
-                                picFolder = picFolder & vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(12014)
+                            If picFolder <> "" AndAlso Right(picFolder, 1) <> HiddenText.StringTable.GetText(12014) Then
+                                picFolder = picFolder & HiddenText.StringTable.GetText(12014)
                             End If
                             picPath = Trim(CStr(cellValue))
                             ' A value without the 12014 string is taken as a file name inside the
                             ' workbook's folder.
-                            If Not picPath.Contains(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(12014)) Then
+                            If Not picPath.Contains(HiddenText.StringTable.GetText(12014)) Then
                                 picPath = picFolder & picPath
                             End If
                             If Not FileIO.FileSystem.FileExists(picPath) Then
                                 ' A missing file replaces the field with the 289490 message in
                                 ' red. The 2506 string and the path follow it only when the path
                                 ' is not empty.
-                                WD1.Selection.Text = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(289490) & IIf(picPath <> "", vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(2506) & picPath, "")
+                                WD1.Selection.Text = HiddenText.StringTable.GetText(289490) & IIf(picPath <> "", HiddenText.StringTable.GetText(2506) & picPath, "")
                                 WD1.Selection.Font.Color = Word.WdColor.wdColorRed
                             Else
                                 picShape = WD1.Selection.InlineShapes.AddPicture(picPath)
@@ -437,10 +437,10 @@ Namespace Global.Lh33jBc07V37IOW6SL
             i = 1
             textLen = Len(StrTemp)
             Do While i <= textLen
-                If Mid(StrTemp, i, 1) <> vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(14730) Then
+                If Mid(StrTemp, i, 1) <> HiddenText.StringTable.GetText(14730) Then
                     ' After an insertion, i also skips the new string, so each original character
                     ' receives exactly one.
-                    StrTemp = Left(StrTemp, i) & vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(14730) & Right(StrTemp, textLen - i)
+                    StrTemp = Left(StrTemp, i) & HiddenText.StringTable.GetText(14730) & Right(StrTemp, textLen - i)
                     textLen = textLen + 1
                     i = i + 1
                 End If
@@ -459,7 +459,7 @@ Namespace Global.Lh33jBc07V37IOW6SL
             For i = 1 To textLen
                 ' Each pass extends over one character, formats it, and then collapses past it.
                 WD7.Selection.MoveRight(Word.WdUnits.wdCharacter, 1, Word.WdMovementType.wdExtend)
-                If WD7.Selection.Text = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(14730) Then
+                If WD7.Selection.Text = HiddenText.StringTable.GetText(14730) Then
                     WD7.Selection.Font.Borders(1).LineStyle = Word.WdLineStyle.wdLineStyleNone
                     WD7.Selection.Font.Scaling = 100
                 Else
@@ -487,7 +487,7 @@ Namespace Global.Lh33jBc07V37IOW6SL
 
             ' The table is indexed by digit + 1, so it needs at least 10 characters, with digit 0
             ' as its first.
-            digits = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(289508)
+            digits = HiddenText.StringTable.GetText(289508)
             yearText = CStr(Year(dateValue))
             count = Len(yearText)
             For i = 1 To count
@@ -506,11 +506,11 @@ Namespace Global.Lh33jBc07V37IOW6SL
             Else
                 ' Months 10 to 12 use the 43394 prefix plus the units digit. Example: month 12
                 ' gives the prefix followed by table character 3.
-                monthText = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(43394) & Mid(digits, CInt(Val(monthText) + 1), 1)
+                monthText = HiddenText.StringTable.GetText(43394) & Mid(digits, CInt(Val(monthText) + 1), 1)
             End If
             ' For month 10 the units digit is 0. If table character 1 equals the 83548 string,
             ' only the prefix remains.
-            If Right(CStr(monthText), 1) = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(83548) Then
+            If Right(CStr(monthText), 1) = HiddenText.StringTable.GetText(83548) Then
                 monthText = Left(CStr(monthText), 1)
             End If
 
@@ -523,20 +523,20 @@ Namespace Global.Lh33jBc07V37IOW6SL
                 Case 1 To 9
                     dayText = Mid(digits, CInt(Val(dayText) + 1), 1)
                 Case 10
-                    dayText = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(43394)
+                    dayText = HiddenText.StringTable.GetText(43394)
                 Case 11 To 19
-                    dayText = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(43394) & Mid(digits, CInt(Val(Right(CStr(dayText), 1)) + 1), 1)
+                    dayText = HiddenText.StringTable.GetText(43394) & Mid(digits, CInt(Val(Right(CStr(dayText), 1)) + 1), 1)
                 Case 20
-                    dayText = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(289532)
+                    dayText = HiddenText.StringTable.GetText(289532)
                 Case 21 To 29
-                    dayText = Mid(digits, CInt(Val(Left(CStr(dayText), 1)) + 1), 1) + vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(43394) + Mid(digits, CInt(Val(Right(CStr(dayText), 1)) + 1), 1)
+                    dayText = Mid(digits, CInt(Val(Left(CStr(dayText), 1)) + 1), 1) + HiddenText.StringTable.GetText(43394) + Mid(digits, CInt(Val(Right(CStr(dayText), 1)) + 1), 1)
                 Case 30
-                    dayText = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(289540)
+                    dayText = HiddenText.StringTable.GetText(289540)
                 Case 31
-                    dayText = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(289548)
+                    dayText = HiddenText.StringTable.GetText(289548)
             End Select
 
-            result = yearText + vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(83648) + monthText + vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(83654) + dayText + vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(83660)
+            result = yearText + HiddenText.StringTable.GetText(83648) + monthText + HiddenText.StringTable.GetText(83654) + dayText + HiddenText.StringTable.GetText(83660)
             Return result
         End Function
 

@@ -61,7 +61,7 @@ Module KeyboardPasteHook
                 Return lResult
             End If
 
-            sHotKey = ReadSetting(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(252728))
+            sHotKey = ReadSetting(HiddenText.StringTable.GetText(252728))
             nHotKeyCode = 0
 
             ' A positive lParam means bit 31 is clear, so the key is going down rather than being
@@ -74,10 +74,10 @@ Module KeyboardPasteHook
                 End If
             End If
 
-            If sHotKey <> vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(2220) Then
-                sHotKey = ReadSetting(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(240910))
+            If sHotKey <> HiddenText.StringTable.GetText(2220) Then
+                sHotKey = ReadSetting(HiddenText.StringTable.GetText(240910))
                 If sHotKey = "" Then
-                    sHotKey = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(23396)
+                    sHotKey = HiddenText.StringTable.GetText(23396)
                 End If
                 ' The first character is dropped and the rest is read as a number. For example,
                 ' "F5" gives 5, and 111 + 5 = 116, the virtual-key code of F5. A setting that is
@@ -92,7 +92,7 @@ Module KeyboardPasteHook
                         isPasting = True
 
                         If Len(Clipboard.GetText()) = 0 Then
-                            MsgBox(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(240996), MsgBoxStyle.Information, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(760))
+                            MsgBox(HiddenText.StringTable.GetText(240996), MsgBoxStyle.Information, HiddenText.StringTable.GetText(760))
                             isPasting = False
                             ' Returning 1 consumes the key, so Excel never receives it.
                             lResult = 1
@@ -101,8 +101,8 @@ Module KeyboardPasteHook
 
                         A1 = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi
                         If A1.Workbooks.Count > 0 Then
-                            If TypeName(A1.Selection) = vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(2048) Then
-                                rngTarget = CType(NewLateBinding.LateGet(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.Selection, Nothing, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(3690), New Object() {1}, Nothing, Nothing, Nothing), Excel.Range)
+                            If TypeName(A1.Selection) = HiddenText.StringTable.GetText(2048) Then
+                                rngTarget = CType(NewLateBinding.LateGet(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.Selection, Nothing, HiddenText.StringTable.GetText(3690), New Object() {1}, Nothing, Nothing, Nothing), Excel.Range)
                                 wks_sheet = CType(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.ActiveSheet, Excel.Worksheet)
                                 ' The range is stretched from the selection's first cell to the
                                 ' sheet's last row and column. Starting at row 3, column 2 on a
@@ -114,15 +114,15 @@ Module KeyboardPasteHook
                                 ' The paste method is chosen by which formats the clipboard
                                 ' offers.
                                 If formats.Length > 0 Then
-                                    If formats.Contains(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(252776)) OrElse formats.Contains(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(252790)) OrElse formats.Contains(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(252804)) Then
-                                        NewLateBinding.LateCall(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.Selection, Nothing, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(87016), New Object() {Excel.XlPasteType.xlPasteValues}, New String() {vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(87044)}, Nothing, Nothing, True)
-                                    ElseIf formats.Contains(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(252820)) Then
-                                        NewLateBinding.LateCall(A1.ActiveSheet, Nothing, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(87016), New Object() {vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(252846), True}, New String() {vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(252858), vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(252874)}, Nothing, Nothing, True)
+                                    If formats.Contains(HiddenText.StringTable.GetText(252776)) OrElse formats.Contains(HiddenText.StringTable.GetText(252790)) OrElse formats.Contains(HiddenText.StringTable.GetText(252804)) Then
+                                        NewLateBinding.LateCall(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.Selection, Nothing, HiddenText.StringTable.GetText(87016), New Object() {Excel.XlPasteType.xlPasteValues}, New String() {HiddenText.StringTable.GetText(87044)}, Nothing, Nothing, True)
+                                    ElseIf formats.Contains(HiddenText.StringTable.GetText(252820)) Then
+                                        NewLateBinding.LateCall(A1.ActiveSheet, Nothing, HiddenText.StringTable.GetText(87016), New Object() {HiddenText.StringTable.GetText(252846), True}, New String() {HiddenText.StringTable.GetText(252858), HiddenText.StringTable.GetText(252874)}, Nothing, Nothing, True)
                                     Else
-                                        NewLateBinding.LateCall(A1.ActiveSheet, Nothing, vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(87044), New Object() {}, Nothing, Nothing, Nothing, True)
+                                        NewLateBinding.LateCall(A1.ActiveSheet, Nothing, HiddenText.StringTable.GetText(87044), New Object() {}, Nothing, Nothing, Nothing, True)
                                     End If
                                 End If
-                                SaveUndo(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(240964))
+                                SaveUndo(HiddenText.StringTable.GetText(240964))
                             End If
                         End If
 

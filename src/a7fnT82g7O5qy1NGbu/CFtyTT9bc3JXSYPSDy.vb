@@ -69,7 +69,7 @@ Partial Module CFtyTT9bc3JXSYPSDy
         Oe7KGEbPKB = New List(Of String)()
         EkBKch9vX4 = New List(Of String)()
         ' True unless the stored setting equals the looked-up string.
-        ySlKqLhTOi = CBool(IIf(CStr(ReadSetting(CStr(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(38988)))) = CStr(xahPv0Ot3gEWt5d5al8(2220)), False, True))
+        ySlKqLhTOi = CBool(IIf(CStr(ReadSetting(CStr(HiddenText.StringTable.GetText(38988)))) = CStr(TableText(2220)), False, True))
         pendingFlag = False
         g1NK2tZE4Q = Nothing
         hookHandle = 0
@@ -129,7 +129,7 @@ Partial Module CFtyTT9bc3JXSYPSDy
         Dim r As jEwtA4PuVvUqnDCYGL
         ignoreMoveSize = True
         For Each f In B4nK1QrnJX.Values
-            GetWindowRect(FindWindowExA(f.ParentHandle, 0, CStr(xahPv0Ot3gEWt5d5al8(15222)), Nothing), r)
+            GetWindowRect(FindWindowExA(f.ParentHandle, 0, CStr(TableText(15222)), Nothing), r)
             Dim p As New Point(r.YOdTx4MLKhL, r.b3TTxPgAgv7)
             ScreenToClient(f.ParentHandle, p)
             MoveWindow(CInt(f.Handle), p.X, p.Y + a, r.KBdTxJiwjTJ - r.YOdTx4MLKhL, f.Height, 1)
@@ -177,7 +177,7 @@ Partial Module CFtyTT9bc3JXSYPSDy
                 ' 3 and 5 are WM_MOVE and WM_SIZE. The reaction is skipped while ignoreMoveSize is
                 ' set.
                 If Not ignoreMoveSize AndAlso (info.XSdTxyYPJXr = CType(3, IntPtr) Or info.XSdTxyYPJXr = CType(5, IntPtr)) Then
-                    targetWindow = FindWindowExA(mxxotkO1ch8lDUStsae(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi), 0, CStr(xahPv0Ot3gEWt5d5al8(15222)), Nothing)
+                    targetWindow = FindWindowExA(mxxotkO1ch8lDUStsae(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi), 0, CStr(TableText(15222)), Nothing)
                     ' Only a move or resize of this child of the Excel main window triggers the
                     ' reaction; every other window's messages pass through untouched.
                     If info.a6aTxXpRjaZ = targetWindow Then
@@ -197,8 +197,8 @@ Partial Module CFtyTT9bc3JXSYPSDy
     Friend Sub Og9ZMSOhIVcPhgSO49D()
     End Sub
 
-    Friend Function xahPv0Ot3gEWt5d5al8(a As Integer) As Object
-        Return vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(a)
+    Friend Function TableText(a As Integer) As Object
+        Return HiddenText.StringTable.GetText(a)
     End Function
 
     Friend Function xq1P8tO56qXBCP74FVb(a As Object,

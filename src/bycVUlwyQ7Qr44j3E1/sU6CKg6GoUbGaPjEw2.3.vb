@@ -8,8 +8,8 @@ Partial Module sU6CKg6GoUbGaPjEw2
     Public qIyTeuO5USO As Integer
     Public ghfTxAnUGny As String
 
-    Friend Function h2ToYmkW8ADiHuTWHhT1(ByVal a As Integer) As Object
-        Return vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(a)
+    Friend Function TableText(ByVal a As Integer) As Object
+        Return HiddenText.StringTable.GetText(a)
     End Function
 
     Friend Function zIZuAyk147eUn4hkSa3M(ByVal a As Object) As Object
@@ -25,7 +25,7 @@ Partial Module sU6CKg6GoUbGaPjEw2
     End Sub
 
     Private Sub IFiTeI1fbD1(ByVal text As String, ByVal number As Integer)
-        PBIIaYkW42ERihbyBU57(g6brACkW6gvm4vBGESpq(My.Computer), CStr(h2ToYmkW8ADiHuTWHhT1(78702)) & qIyTeuO5USO & CStr(h2ToYmkW8ADiHuTWHhT1(283886)), text, number)
+        PBIIaYkW42ERihbyBU57(g6brACkW6gvm4vBGESpq(My.Computer), CStr(TableText(78702)) & qIyTeuO5USO & CStr(TableText(283886)), text, number)
     End Sub
 
     Public Function eVRTexOOhp8() As String
@@ -35,9 +35,9 @@ Partial Module sU6CKg6GoUbGaPjEw2
             For Each processor As ManagementObject In searcher.Get
                 ' Each trimmed processor ID is appended after a separator, so several processors
                 ' give one combined string.
-                processorIds = processorIds & CStr(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(14730)) & processor("ProcessorId").ToString().Trim()
+                processorIds = processorIds & CStr(HiddenText.StringTable.GetText(14730)) & processor("ProcessorId").ToString().Trim()
             Next processor
-            Return CStr(Replace(CStr(WaN3SHkUXVF2gKltuQ3n(processorIds)), CStr(h2ToYmkW8ADiHuTWHhT1(2506)), ""))
+            Return CStr(Replace(CStr(WaN3SHkUXVF2gKltuQ3n(processorIds)), CStr(TableText(2506)), ""))
         Catch ex As Exception
             eVRTexOOhp8 = ""
             Return eVRTexOOhp8
@@ -108,8 +108,8 @@ Partial Module sU6CKg6GoUbGaPjEw2
             Dim row As Integer
             ' The last row is the row count plus the start index from the first cell, minus 1; for
             ' example, 3 rows starting at row 5 end at row 7.
-            Dim lastRow As Integer = CInt(excludeRange.Areas(areaIndex).Rows.Count + CallByName(excludeRange.Areas(areaIndex).Cells(1), CStr(h2ToYmkW8ADiHuTWHhT1(708)), CallType.Get) - 1)
-            Dim lastColumn As Integer = CInt(excludeRange.Areas(areaIndex).Columns.Count + CallByName(excludeRange.Areas(areaIndex).Cells(1), CStr(h2ToYmkW8ADiHuTWHhT1(2474)), CallType.Get) - 1)
+            Dim lastRow As Integer = CInt(excludeRange.Areas(areaIndex).Rows.Count + CallByName(excludeRange.Areas(areaIndex).Cells(1), CStr(TableText(708)), CallType.Get) - 1)
+            Dim lastColumn As Integer = CInt(excludeRange.Areas(areaIndex).Columns.Count + CallByName(excludeRange.Areas(areaIndex).Cells(1), CStr(TableText(2474)), CallType.Get) - 1)
             ' These are reset on every pass so that pieces from one area never carry into the
             ' next.
             outside = Nothing
@@ -117,15 +117,15 @@ Partial Module sU6CKg6GoUbGaPjEw2
             below = Nothing
             leftColumns = Nothing
             rightColumns = Nothing
-            row = CInt(CallByName(excludeRange.Areas(areaIndex).Cells(1), CStr(h2ToYmkW8ADiHuTWHhT1(708)), CallType.Get))
+            row = CInt(CallByName(excludeRange.Areas(areaIndex).Cells(1), CStr(TableText(708)), CallType.Get))
             If row > 1 Then
-                above = CType(sheet.Rows(CStr(h2ToYmkW8ADiHuTWHhT1(86848)) & (row - 1)), Excel.Range)
+                above = CType(sheet.Rows(CStr(TableText(86848)) & (row - 1)), Excel.Range)
             End If
             row = lastRow
             If row < rowCount Then
-                below = CType(sheet.Rows((row + 1) & CStr(h2ToYmkW8ADiHuTWHhT1(2506)) & rowCount), Excel.Range)
+                below = CType(sheet.Rows((row + 1) & CStr(TableText(2506)) & rowCount), Excel.Range)
             End If
-            col = CInt(CallByName(excludeRange.Areas(areaIndex).Cells(1), CStr(vgLkeW49tlbFAXKGNRJ.KAanC04O0CFW6rAF63C.J66TLCHYW3J(2474)), CallType.Get))
+            col = CInt(CallByName(excludeRange.Areas(areaIndex).Cells(1), CStr(HiddenText.StringTable.GetText(2474)), CallType.Get))
             If col > 1 Then
                 leftColumns = sheet.Range(sheet.Cells(1, 1), sheet.Cells(1, col - 1)).EntireColumn
             End If
@@ -180,12 +180,12 @@ Partial Module sU6CKg6GoUbGaPjEw2
     End Function
 
     Public Sub R4GTeFSBA9P()
-        ghfTxAnUGny = ReadSetting(CStr(h2ToYmkW8ADiHuTWHhT1(255820)))
+        ghfTxAnUGny = ReadSetting(CStr(TableText(255820)))
         If ghfTxAnUGny = "" Then
             Exit Sub
         End If
         ' The setting is written back as empty, so the value is returned only on the first read.
-        WriteSetting(CStr(h2ToYmkW8ADiHuTWHhT1(255820)), "")
+        WriteSetting(CStr(TableText(255820)), "")
     End Sub
 End Module
 End Namespace

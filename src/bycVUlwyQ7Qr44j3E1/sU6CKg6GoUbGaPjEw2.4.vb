@@ -1,6 +1,6 @@
 Imports EXCEL必备工具箱
 Imports Microsoft.Office.Interop.Excel
-Imports vgLkeW49tlbFAXKGNRJ
+Imports HiddenText
 
 Namespace Global.bycVUlwyQ7Qr44j3E1
 Partial Module sU6CKg6GoUbGaPjEw2
@@ -9,7 +9,7 @@ Partial Module sU6CKg6GoUbGaPjEw2
     ''' </summary>
     Public Sub 保存()
         If ghfTxAnUGny <> "" Then
-                WriteSetting(KAanC04O0CFW6rAF63C.J66TLCHYW3J(255820), ghfTxAnUGny)
+                WriteSetting(StringTable.GetText(255820), ghfTxAnUGny)
         End If
     End Sub
     ''' <summary>
@@ -19,34 +19,34 @@ Partial Module sU6CKg6GoUbGaPjEw2
     Private Function 数值规范(ByVal C As Integer) As String
         Dim Num As String = ""
         ' Each range is half-open and the ranges are disjoint, so at most one If assigns Num.
-        If C >= 1601 And C < 1637 Then Num = KAanC04O0CFW6rAF63C.J66TLCHYW3J(18354)
-        If C >= 1637 And C < 1833 Then Num = KAanC04O0CFW6rAF63C.J66TLCHYW3J(7136)
-        If C >= 1833 And C < 2078 Then Num = KAanC04O0CFW6rAF63C.J66TLCHYW3J(25098)
-        If C >= 2078 And C < 2274 Then Num = KAanC04O0CFW6rAF63C.J66TLCHYW3J(25026)
-        If C >= 2274 And C < 2302 Then Num = KAanC04O0CFW6rAF63C.J66TLCHYW3J(25000)
-        If C >= 2302 And C < 2433 Then Num = KAanC04O0CFW6rAF63C.J66TLCHYW3J(25062)
-        If C >= 2433 And C < 2594 Then Num = KAanC04O0CFW6rAF63C.J66TLCHYW3J(106764)
-        If C >= 2594 And C < 2787 Then Num = KAanC04O0CFW6rAF63C.J66TLCHYW3J(286856)
-        If C >= 2787 And C < 3106 Then Num = KAanC04O0CFW6rAF63C.J66TLCHYW3J(25068)
-        If C >= 3106 And C < 3212 Then Num = KAanC04O0CFW6rAF63C.J66TLCHYW3J(320540)
-        If C >= 3212 And C < 3472 Then Num = KAanC04O0CFW6rAF63C.J66TLCHYW3J(43622)
-        If C >= 3472 And C < 3635 Then Num = KAanC04O0CFW6rAF63C.J66TLCHYW3J(43628)
-        If C >= 3635 And C < 3722 Then Num = KAanC04O0CFW6rAF63C.J66TLCHYW3J(106684)
-        If C >= 3722 And C < 3730 Then Num = KAanC04O0CFW6rAF63C.J66TLCHYW3J(304708)
-        If C >= 3730 And C < 3858 Then Num = KAanC04O0CFW6rAF63C.J66TLCHYW3J(57450)
-        If C >= 3858 And C < 4027 Then Num = KAanC04O0CFW6rAF63C.J66TLCHYW3J(57456)
-        If C >= 4027 And C < 4086 Then Num = KAanC04O0CFW6rAF63C.J66TLCHYW3J(320546)
-        If C >= 4086 And C < 4390 Then Num = KAanC04O0CFW6rAF63C.J66TLCHYW3J(320552)
-        If C >= 4390 And C < 4558 Then Num = KAanC04O0CFW6rAF63C.J66TLCHYW3J(106714)
-        If C >= 4558 And C < 4684 Then Num = KAanC04O0CFW6rAF63C.J66TLCHYW3J(320564)
-        If C >= 4684 And C < 4925 Then Num = KAanC04O0CFW6rAF63C.J66TLCHYW3J(43586)
-        If C >= 4925 And C < 5249 Then Num = KAanC04O0CFW6rAF63C.J66TLCHYW3J(320570)
+        If C >= 1601 And C < 1637 Then Num = StringTable.GetText(18354)
+        If C >= 1637 And C < 1833 Then Num = StringTable.GetText(7136)
+        If C >= 1833 And C < 2078 Then Num = StringTable.GetText(25098)
+        If C >= 2078 And C < 2274 Then Num = StringTable.GetText(25026)
+        If C >= 2274 And C < 2302 Then Num = StringTable.GetText(25000)
+        If C >= 2302 And C < 2433 Then Num = StringTable.GetText(25062)
+        If C >= 2433 And C < 2594 Then Num = StringTable.GetText(106764)
+        If C >= 2594 And C < 2787 Then Num = StringTable.GetText(286856)
+        If C >= 2787 And C < 3106 Then Num = StringTable.GetText(25068)
+        If C >= 3106 And C < 3212 Then Num = StringTable.GetText(320540)
+        If C >= 3212 And C < 3472 Then Num = StringTable.GetText(43622)
+        If C >= 3472 And C < 3635 Then Num = StringTable.GetText(43628)
+        If C >= 3635 And C < 3722 Then Num = StringTable.GetText(106684)
+        If C >= 3722 And C < 3730 Then Num = StringTable.GetText(304708)
+        If C >= 3730 And C < 3858 Then Num = StringTable.GetText(57450)
+        If C >= 3858 And C < 4027 Then Num = StringTable.GetText(57456)
+        If C >= 4027 And C < 4086 Then Num = StringTable.GetText(320546)
+        If C >= 4086 And C < 4390 Then Num = StringTable.GetText(320552)
+        If C >= 4390 And C < 4558 Then Num = StringTable.GetText(106714)
+        If C >= 4558 And C < 4684 Then Num = StringTable.GetText(320564)
+        If C >= 4684 And C < 4925 Then Num = StringTable.GetText(43586)
+        If C >= 4925 And C < 5249 Then Num = StringTable.GetText(320570)
         ' Unlike the ranges above, this upper bound is inclusive.
-        If C >= 5249 And C <= 5589 Then Num = KAanC04O0CFW6rAF63C.J66TLCHYW3J(106732)
+        If C >= 5249 And C <= 5589 Then Num = StringTable.GetText(106732)
         If C >= 5601 And C <= 8794 Then
             ' Uses the first two and last two digits of a four-digit code to pick one character:
             ' (56 - 56) * 94 + 1 = 1 for 5601, and (57 - 56) * 94 + 1 = 95 for 5701.
-            Num = Mid(KAanC04O0CFW6rAF63C.J66TLCHYW3J(434004), (Left(CStr(C), 2) - 56) * 94 + Right(CStr(C), 2), 1)
+            Num = Mid(StringTable.GetText(434004), (Left(CStr(C), 2) - 56) * 94 + Right(CStr(C), 2), 1)
         End If
         数值规范 = Num
     End Function
@@ -96,26 +96,26 @@ Partial Module sU6CKg6GoUbGaPjEw2
                 STR1 = STR1.ToUpper : STR2 = STR2.ToUpper()
             End If
             If (忽略标点 = True) Then
-                STR1 = STR1.Replace(KAanC04O0CFW6rAF63C.J66TLCHYW3J(2320), "")
-                STR1 = STR1.Replace(KAanC04O0CFW6rAF63C.J66TLCHYW3J(5360), "")
-                STR1 = STR1.Replace(KAanC04O0CFW6rAF63C.J66TLCHYW3J(2570), "")
-                STR1 = STR1.Replace(KAanC04O0CFW6rAF63C.J66TLCHYW3J(28936), "")
-                STR1 = STR1.Replace(KAanC04O0CFW6rAF63C.J66TLCHYW3J(274676), "")
-                STR1 = STR1.Replace(KAanC04O0CFW6rAF63C.J66TLCHYW3J(385730), "")
-                STR1 = STR1.Replace(KAanC04O0CFW6rAF63C.J66TLCHYW3J(195090), "")
-                STR1 = STR1.Replace(KAanC04O0CFW6rAF63C.J66TLCHYW3J(14754), "")
-                STR1 = STR1.Replace(KAanC04O0CFW6rAF63C.J66TLCHYW3J(78434), "")
-                STR1 = STR1.Replace(KAanC04O0CFW6rAF63C.J66TLCHYW3J(288382), "")
-                STR2 = STR2.Replace(KAanC04O0CFW6rAF63C.J66TLCHYW3J(2320), "")
-                STR2 = STR2.Replace(KAanC04O0CFW6rAF63C.J66TLCHYW3J(5360), "")
-                STR2 = STR2.Replace(KAanC04O0CFW6rAF63C.J66TLCHYW3J(2570), "")
-                STR2 = STR2.Replace(KAanC04O0CFW6rAF63C.J66TLCHYW3J(28936), "")
-                STR2 = STR2.Replace(KAanC04O0CFW6rAF63C.J66TLCHYW3J(274676), "")
-                STR2 = STR2.Replace(KAanC04O0CFW6rAF63C.J66TLCHYW3J(385730), "")
-                STR2 = STR2.Replace(KAanC04O0CFW6rAF63C.J66TLCHYW3J(195090), "")
-                STR2 = STR2.Replace(KAanC04O0CFW6rAF63C.J66TLCHYW3J(14754), "")
-                STR2 = STR2.Replace(KAanC04O0CFW6rAF63C.J66TLCHYW3J(78434), "")
-                STR2 = STR2.Replace(KAanC04O0CFW6rAF63C.J66TLCHYW3J(288382), "")
+                STR1 = STR1.Replace(StringTable.GetText(2320), "")
+                STR1 = STR1.Replace(StringTable.GetText(5360), "")
+                STR1 = STR1.Replace(StringTable.GetText(2570), "")
+                STR1 = STR1.Replace(StringTable.GetText(28936), "")
+                STR1 = STR1.Replace(StringTable.GetText(274676), "")
+                STR1 = STR1.Replace(StringTable.GetText(385730), "")
+                STR1 = STR1.Replace(StringTable.GetText(195090), "")
+                STR1 = STR1.Replace(StringTable.GetText(14754), "")
+                STR1 = STR1.Replace(StringTable.GetText(78434), "")
+                STR1 = STR1.Replace(StringTable.GetText(288382), "")
+                STR2 = STR2.Replace(StringTable.GetText(2320), "")
+                STR2 = STR2.Replace(StringTable.GetText(5360), "")
+                STR2 = STR2.Replace(StringTable.GetText(2570), "")
+                STR2 = STR2.Replace(StringTable.GetText(28936), "")
+                STR2 = STR2.Replace(StringTable.GetText(274676), "")
+                STR2 = STR2.Replace(StringTable.GetText(385730), "")
+                STR2 = STR2.Replace(StringTable.GetText(195090), "")
+                STR2 = STR2.Replace(StringTable.GetText(14754), "")
+                STR2 = STR2.Replace(StringTable.GetText(78434), "")
+                STR2 = STR2.Replace(StringTable.GetText(288382), "")
             End If
             Dim n, M As Integer
             Dim A, B As Char
@@ -173,15 +173,15 @@ Partial Module sU6CKg6GoUbGaPjEw2
             If TSheet Is Nothing Then Return False
             ' Empty means the used range equals one fixed address and that property of the first
             ' cell returns Nothing.
-            If TSheet.UsedRange.Address = KAanC04O0CFW6rAF63C.J66TLCHYW3J(17680) AndAlso CallByName(TSheet.Cells(1, 1), KAanC04O0CFW6rAF63C.J66TLCHYW3J(718), CallType.Get) Is Nothing Then
+            If TSheet.UsedRange.Address = StringTable.GetText(17680) AndAlso CallByName(TSheet.Cells(1, 1), StringTable.GetText(718), CallType.Get) Is Nothing Then
                 为空 = True
             End If
             If 为空 Then
                 If 清空 Then
                     ' When clearing is requested, a value is written to the first cell and then
                     ' replaced with "", and the sheet is then reported as not empty.
-                    CallByName(TSheet.Cells(1, 1), KAanC04O0CFW6rAF63C.J66TLCHYW3J(718), CallType.Let, KAanC04O0CFW6rAF63C.J66TLCHYW3J(14730))
-                    CallByName(TSheet.Cells(1, 1), KAanC04O0CFW6rAF63C.J66TLCHYW3J(718), CallType.Let, "")
+                    CallByName(TSheet.Cells(1, 1), StringTable.GetText(718), CallType.Let, StringTable.GetText(14730))
+                    CallByName(TSheet.Cells(1, 1), StringTable.GetText(718), CallType.Let, "")
                     为空 = False
                 End If
             End If
@@ -210,7 +210,7 @@ Partial Module sU6CKg6GoUbGaPjEw2
                 ' stops at the first match.
                 For i As Integer = 1 To TBook.Sheets.Count
                     ' The element is late-bound, so the property is read through CallByName.
-                    If CallByName(TBook.Sheets(i), KAanC04O0CFW6rAF63C.J66TLCHYW3J(1994), CallType.Get) = 表名 Then
+                    If CallByName(TBook.Sheets(i), StringTable.GetText(1994), CallType.Get) = 表名 Then
                         存在 = True
                         Exit For
                     End If
