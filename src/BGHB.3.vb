@@ -137,7 +137,7 @@ Partial Public Class BGHB
     End Function
 
     Friend Shared Function QuerySheet(a As Object) As Integer
-        Return bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.beTTeqFl2ki(CType(a, Excel.Worksheet))
+        Return AddInShared.SharedHelpers.GetLastUsedRow(CType(a, Excel.Worksheet))
     End Function
 
     Friend Shared Function IntegerToText(a As Integer) As Object
@@ -264,6 +264,6 @@ Partial Public Class BGHB
     End Sub
 
     Friend Shared Sub RunHelperWith(a As Object)
-        bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.bllTeDmwJKC(a)
+        AddInShared.SharedHelpers.SelectAllListItems(a)
     End Sub
 End Class

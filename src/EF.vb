@@ -45,7 +45,7 @@ Partial Public Class EF
 
     ''' <summary>Shows this computer's id, the drives to bind to, and the serial of the chosen disk.</summary>
     Private Sub UpdateDisplay()
-        TextBox13.Text = sU6CKg6GoUbGaPjEw2.eVRTexOOhp8()
+        TextBox13.Text = SharedHelpers.eVRTexOOhp8()
         If Udriver.Items.Count = 0 Then Udriver.Items.AddRange(New USClass().GetAllUsbDrive())
         If Ydriver.Items.Count = 0 Then Ydriver.Items.AddRange(IO.DriveInfo.GetDrives().Select(Function(d) d.Name.TrimEnd("\"c)).ToArray())
         If Ydriver.Text <> "" Then Yxlh.Text = CStr(GetYDLetter(Ydriver.Text))

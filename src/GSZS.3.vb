@@ -22,11 +22,11 @@ Partial Class GSZS
             ' InStr returns 0 when the text does not occur in the active workbook's full name. The
             ' user is told why and the cell is not touched. Exit Sub also skips Close, so the
             ' dialog stays open.
-            If InStr(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.ActiveWorkbook.FullName, "", CompareMethod.Binary) = 0 Then
+            If InStr(AddInShared.SharedHelpers.ExcelApplication.ActiveWorkbook.FullName, "", CompareMethod.Binary) = 0 Then
                 MsgBox("", MsgBoxStyle.Information, "")
                 Exit Sub
             End If
-            Dim 单元格 As Microsoft.Office.Interop.Excel.Range = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.ActiveCell
+            Dim 单元格 As Microsoft.Office.Interop.Excel.Range = AddInShared.SharedHelpers.ExcelApplication.ActiveCell
             ' This runs before Formula is assigned, so it sees the cell as it was before the
             ' write.
             BackupRange(单元格)

@@ -149,7 +149,7 @@ Partial Public Class LXBZ
             If bT Then
                 Print(1, "<img src=""" & url(i) & """ data-lazy-src=""" & d(i) & """ alt=""" & d(i) & """/>")
             Else
-                Print(1, "<img src=""" & d(i) & """ data-lazy-src=""" & Global.bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.oNRT3QYlgor(url(i).Replace("/", "/")) & """" & d(i) & """/>")
+                Print(1, "<img src=""" & d(i) & """ data-lazy-src=""" & Global.AddInShared.SharedHelpers.StripSheetPrefix(url(i).Replace("/", "/")) & """" & d(i) & """/>")
             End If
         Next
         Print(1, "")

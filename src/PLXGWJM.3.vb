@@ -126,7 +126,7 @@ Partial Public Class PLXGWJM
         Dim hm = 列出()
         Dim rng As Excel.Range = ExcelApp.ActiveCell
         For i = 0 To hm.Count - 1
-            rng.Offset(i, 0).Value = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.Bm1T3Px4s9b(hm(i))
+            rng.Offset(i, 0).Value = AddInShared.SharedHelpers.FileNameFromPath(hm(i))
         Next
         DZBqy.Text = rng.Resize(hm.Count, 2).Address(False, False)
     End Sub
@@ -157,7 +157,7 @@ Partial Public Class PLXGWJM
                 hm.Sort()
                 hm.Reverse()
                 For Each lj As String In hm
-                    Dim mc As String = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.Bm1T3Px4s9b(lj)
+                    Dim mc As String = AddInShared.SharedHelpers.FileNameFromPath(lj)
                     Dim wj As String = If(.TabWJJ.SelectedIndex = 1, mc, .WJM(mc))
                     Dim kz As String = If(.TabWJJ.SelectedIndex = 1, "", .KZM(mc))
                     Dim n As Integer

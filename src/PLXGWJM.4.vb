@@ -21,7 +21,7 @@ Partial Public Class PLXGWJM
             For i = hm.Count - 1 To 0 Step -1
                 ' CompareMethod.Binary makes the keyword match case-sensitive, so "Abc" does not
                 ' match "abc".
-                If InStr(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.Bm1T3Px4s9b(hm(i)), gjc, CompareMethod.Binary) = 0 Then
+                If InStr(AddInShared.SharedHelpers.FileNameFromPath(hm(i)), gjc, CompareMethod.Binary) = 0 Then
                     hm.RemoveAt(i)
                 End If
             Next
@@ -34,7 +34,7 @@ Partial Public Class PLXGWJM
                 Exit Sub
             End If
             For i = hm.Count - 1 To 0 Step -1
-                If InStr(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.Bm1T3Px4s9b(hm(i)), gjc, CompareMethod.Binary) > 0 Then
+                If InStr(AddInShared.SharedHelpers.FileNameFromPath(hm(i)), gjc, CompareMethod.Binary) > 0 Then
                     hm.RemoveAt(i)
                 End If
             Next

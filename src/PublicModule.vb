@@ -1,5 +1,5 @@
 ''' <summary>
-''' The add-in's shared helpers: each role has its home here and the dialogs call it (Module11 holds the
+''' The add-in's shared helpers: each role has its home here and the dialogs call it (SharedState holds the
 ''' Excel application as ExcelApp).
 ''' </summary>
 Public Module PublicModule

@@ -88,7 +88,7 @@ Partial Public Class SJRGL
     End Sub
 
     Private Sub Button1_Click(ByVal a As Object, ByVal B As EventArgs) Handles Button1.Click
-        bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.bllTeDmwJKC(Me)
+        AddInShared.SharedHelpers.SelectAllListItems(Me)
     End Sub
 
 End Class

@@ -4,8 +4,8 @@ Public Class ThisAddIn
         ' The module holders are set here, so that each start (and each test) sees this Excel.
         ExcelApp = Me.Application
         ExcelVersion = CInt(Val(Me.Application.Version))
-        sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi = Me.Application
-        sU6CKg6GoUbGaPjEw2.qIyTeuO5USO = ExcelVersion
+        SharedHelpers.ExcelApplication = Me.Application
+        SharedHelpers.ExcelMajorVersion = ExcelVersion
         PaneControl = New MyTaskPane
         TaskPane = Me.CustomTaskPanes.Add(PaneControl, "工作簿和工作表")
         MN3wNYvhMB1q2bnWCD.KeyboardPasteHook.StartKeyboardHook()

@@ -391,10 +391,10 @@ Public Class ZHWYDZD
         Try
             l1 = 0
             l3 = ""
-            bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.ScreenUpdating = False
+            AddInShared.SharedHelpers.ExcelApplication.ScreenUpdating = False
             ' Opens without updating links and read-only, so the statement workbook is not
             ' changed.
-            l5 = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.Workbooks.Open(DZDwenjian, False, True)
+            l5 = AddInShared.SharedHelpers.ExcelApplication.Workbooks.Open(DZDwenjian, False, True)
             FileOpen(2, RJZwenjian, OpenMode.Output)
 
             ws = l5.Sheets(1)
@@ -423,11 +423,11 @@ Public Class ZHWYDZD
             ' The cast to _Workbook picks the Close method over the Close event of the same name.
             ' False discards changes.
             CType(l5, Excel._Workbook).Close(False)
-            bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.ScreenUpdating = True
+            AddInShared.SharedHelpers.ExcelApplication.ScreenUpdating = True
             FileClose(2)
         Catch ex As Exception
             If l5 IsNot Nothing Then CType(l5, Excel._Workbook).Close(False)
-            bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.ScreenUpdating = True
+            AddInShared.SharedHelpers.ExcelApplication.ScreenUpdating = True
             FileClose(2)
             MsgBox(ex.Message)
         End Try
@@ -446,8 +446,8 @@ Public Class ZHWYDZD
 
         Try
             l1 = ""
-            bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.ScreenUpdating = False
-            l5 = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.Workbooks.Open(DZDwenjian, False, True)
+            AddInShared.SharedHelpers.ExcelApplication.ScreenUpdating = False
+            l5 = AddInShared.SharedHelpers.ExcelApplication.Workbooks.Open(DZDwenjian, False, True)
             FileOpen(2, RJZwenjian, OpenMode.Output)
 
             ws = l5.Sheets(1)
@@ -485,11 +485,11 @@ Public Class ZHWYDZD
 
             ws = Nothing
             CType(l5, Excel._Workbook).Close(False)   '关闭文件，但不保存
-            bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.ScreenUpdating = True
+            AddInShared.SharedHelpers.ExcelApplication.ScreenUpdating = True
             FileClose(2)
         Catch ex As Exception
             If l5 IsNot Nothing Then CType(l5, Excel._Workbook).Close(False)
-            bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.ScreenUpdating = True
+            AddInShared.SharedHelpers.ExcelApplication.ScreenUpdating = True
             FileClose(2)
             MsgBox(ex.Message)
         End Try

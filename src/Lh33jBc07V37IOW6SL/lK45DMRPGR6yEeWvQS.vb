@@ -52,7 +52,7 @@ Namespace Global.Lh33jBc07V37IOW6SL
                             If pos > 0 Then
                                 ' Nothing here catches a failed sheet or address lookup, so any
                                 ' failure propagates to the caller.
-                                rngObj = CallByName(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.Sheets(Left(part, pos - 1)), HiddenText.StringTable.GetText(2048), CallType.Get, Right(part, Len(part) - pos))
+                                rngObj = CallByName(AddInShared.SharedHelpers.ExcelApplication.Sheets(Left(part, pos - 1)), HiddenText.StringTable.GetText(2048), CallType.Get, Right(part, Len(part) - pos))
                                 m_LastNumFormat = CStr(CallByName(rngObj, HiddenText.StringTable.GetText(286692), CallType.Get))
                                 ' Only a number format whose first 8 characters equal the 24324
                                 ' string is applied, and then that string replaces the whole
@@ -66,7 +66,7 @@ Namespace Global.Lh33jBc07V37IOW6SL
                                 End If
                                 rngObj = Nothing
                             Else
-                                rng = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.Range(part)
+                                rng = AddInShared.SharedHelpers.ExcelApplication.Range(part)
                                 m_LastNumFormat = CStr(rng.NumberFormat)
                                 If Left(m_LastNumFormat, 8) = HiddenText.StringTable.GetText(24324) Then
                                     m_LastNumFormat = HiddenText.StringTable.GetText(24324)
@@ -96,13 +96,13 @@ Namespace Global.Lh33jBc07V37IOW6SL
             Next
 
             ' The active cell always supplies the final value, whatever a contains.
-            m_LastNumFormat = CStr(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.ActiveCell.NumberFormat)
+            m_LastNumFormat = CStr(AddInShared.SharedHelpers.ExcelApplication.ActiveCell.NumberFormat)
             ' One trailing 8120 character is cut from the trimmed format. Example: a trimmed
             ' 9-character format ending in it reaches Format as its first 8 characters.
             If Right(Trim(m_LastNumFormat), 1) = HiddenText.StringTable.GetText(8120) Then
                 m_LastNumFormat = Left(Trim(m_LastNumFormat), Len(Trim(m_LastNumFormat)) - 1)
             End If
-            result = text & Format(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.ActiveCell.Value, m_LastNumFormat)
+            result = text & Format(AddInShared.SharedHelpers.ExcelApplication.ActiveCell.Value, m_LastNumFormat)
             Return result
         End Function
 

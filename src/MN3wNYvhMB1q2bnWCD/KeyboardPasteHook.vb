@@ -99,11 +99,11 @@ Module KeyboardPasteHook
                             Return lResult
                         End If
 
-                        A1 = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi
+                        A1 = AddInShared.SharedHelpers.ExcelApplication
                         If A1.Workbooks.Count > 0 Then
                             If TypeName(A1.Selection) = HiddenText.StringTable.GetText(2048) Then
-                                rngTarget = CType(NewLateBinding.LateGet(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.Selection, Nothing, HiddenText.StringTable.GetText(3690), New Object() {1}, Nothing, Nothing, Nothing), Excel.Range)
-                                wks_sheet = CType(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.ActiveSheet, Excel.Worksheet)
+                                rngTarget = CType(NewLateBinding.LateGet(AddInShared.SharedHelpers.ExcelApplication.Selection, Nothing, HiddenText.StringTable.GetText(3690), New Object() {1}, Nothing, Nothing, Nothing), Excel.Range)
+                                wks_sheet = CType(AddInShared.SharedHelpers.ExcelApplication.ActiveSheet, Excel.Worksheet)
                                 ' The range is stretched from the selection's first cell to the
                                 ' sheet's last row and column. Starting at row 3, column 2 on a
                                 ' 1,048,576-row sheet gives 1,048,574 rows.
@@ -115,7 +115,7 @@ Module KeyboardPasteHook
                                 ' offers.
                                 If formats.Length > 0 Then
                                     If formats.Contains(HiddenText.StringTable.GetText(252776)) OrElse formats.Contains(HiddenText.StringTable.GetText(252790)) OrElse formats.Contains(HiddenText.StringTable.GetText(252804)) Then
-                                        NewLateBinding.LateCall(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi.Selection, Nothing, HiddenText.StringTable.GetText(87016), New Object() {Excel.XlPasteType.xlPasteValues}, New String() {HiddenText.StringTable.GetText(87044)}, Nothing, Nothing, True)
+                                        NewLateBinding.LateCall(AddInShared.SharedHelpers.ExcelApplication.Selection, Nothing, HiddenText.StringTable.GetText(87016), New Object() {Excel.XlPasteType.xlPasteValues}, New String() {HiddenText.StringTable.GetText(87044)}, Nothing, Nothing, True)
                                     ElseIf formats.Contains(HiddenText.StringTable.GetText(252820)) Then
                                         NewLateBinding.LateCall(A1.ActiveSheet, Nothing, HiddenText.StringTable.GetText(87016), New Object() {HiddenText.StringTable.GetText(252846), True}, New String() {HiddenText.StringTable.GetText(252858), HiddenText.StringTable.GetText(252874)}, Nothing, Nothing, True)
                                     Else

@@ -62,7 +62,7 @@ Partial Module CFtyTT9bc3JXSYPSDy
     Sub New()
         Og9ZMSOhIVcPhgSO49D()
         ignoreMoveSize = False
-        startupSetting = bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.qIyTeuO5USO
+        startupSetting = AddInShared.SharedHelpers.ExcelMajorVersion
         B4nK1QrnJX = New Dictionary(Of Integer, EXCEL必备工具箱.MultiTabForm)()
         dELK9yfUJQ = New Dictionary(Of Integer, EXCEL必备工具箱.NativeWindowListener)()
         BEcKrXl6Yj = False
@@ -177,7 +177,7 @@ Partial Module CFtyTT9bc3JXSYPSDy
                 ' 3 and 5 are WM_MOVE and WM_SIZE. The reaction is skipped while ignoreMoveSize is
                 ' set.
                 If Not ignoreMoveSize AndAlso (info.XSdTxyYPJXr = CType(3, IntPtr) Or info.XSdTxyYPJXr = CType(5, IntPtr)) Then
-                    targetWindow = FindWindowExA(mxxotkO1ch8lDUStsae(bycVUlwyQ7Qr44j3E1.sU6CKg6GoUbGaPjEw2.IFSTe0gn5vi), 0, CStr(TableText(15222)), Nothing)
+                    targetWindow = FindWindowExA(mxxotkO1ch8lDUStsae(AddInShared.SharedHelpers.ExcelApplication), 0, CStr(TableText(15222)), Nothing)
                     ' Only a move or resize of this child of the Excel main window triggers the
                     ' reaction; every other window's messages pass through untouched.
                     If info.a6aTxXpRjaZ = targetWindow Then

@@ -38,8 +38,8 @@ Friend Module AddInHost
         End Get
     End Property
 
-    ' Module11 is touched only from here, after Start: Mono runs a module's initialiser when it compiles the
-    ' first method that names it, and Module11's reads Globals.ThisAddIn.
+    ' SharedState is touched only from here, after Start: Mono runs a module's initialiser when it compiles the
+    ' first method that names it, and SharedState's reads Globals.ThisAddIn.
     Friend ReadOnly Property Pane As MyTaskPane
         Get
             Return PaneControl

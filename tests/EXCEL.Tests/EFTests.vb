@@ -6,7 +6,7 @@ Public Class EFTests
         Ribbon.ZHSZbutton.PerformClick()
         ZHSZTests.Clicks(Application.OpenForms.OfType(Of ZHSZ)().Last().ZCHE)
         Dim f = Application.OpenForms.OfType(Of EF)().Single()
-        Assert.Equal(sU6CKg6GoUbGaPjEw2.eVRTexOOhp8(), f.TextBox13.Text)
+        Assert.Equal(SharedHelpers.eVRTexOOhp8(), f.TextBox13.Text)
         Using a As New Answering()
             ZHSZTests.Clicks(f.Button4)
             Assert.Equal("|注册失败。", a.Seen.Single().Substring(f.Text.Length))

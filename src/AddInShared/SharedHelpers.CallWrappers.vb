@@ -3,8 +3,8 @@ Imports System.Runtime.CompilerServices
 Imports Microsoft.VisualBasic.CompilerServices
 Imports Microsoft.Office.Interop
 
-Namespace Global.bycVUlwyQ7Qr44j3E1
-Partial Module sU6CKg6GoUbGaPjEw2
+Namespace Global.AddInShared
+Partial Module SharedHelpers
     ''' <summary>
     ''' NoInlining keeps each wrapper as its own frame, so a failing cast is reported at the
     ''' wrapper. Every DirectCast below throws InvalidCastException when its argument has a
@@ -239,7 +239,7 @@ Partial Module sU6CKg6GoUbGaPjEw2
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Function Xgvu4SkUZYZ6fDP4S37g(text As Object) As Object
-        Return oNRT3QYlgor(DirectCast(text, String))
+        Return StripSheetPrefix(DirectCast(text, String))
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
@@ -636,7 +636,7 @@ Partial Module sU6CKg6GoUbGaPjEw2
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Sub P3mwxok1DtuwvJ7iWP6j(text As Object, value As Integer)
-        IFiTeI1fbD1(DirectCast(text, String), value)
+        WriteVersionedRegistryValue(DirectCast(text, String), value)
     End Sub
 
 End Module

@@ -2,8 +2,8 @@ Imports EXCEL必备工具箱
 Imports Microsoft.Office.Core
 Imports Microsoft.Office.Interop.Excel
 
-Namespace Global.bycVUlwyQ7Qr44j3E1
-Partial Module Module11
+Namespace Global.AddInShared
+Partial Module SharedState
     Public ExcelApp As Microsoft.Office.Interop.Excel.Application = Globals.ThisAddIn.Application
     ''' <summary>
     ''' Val keeps only the leading number of the version string, and CInt rounds it.

@@ -19,7 +19,7 @@ Imports System.Net.NetworkInformation
 Imports Microsoft.VisualBasic.CompilerServices
 Imports Microsoft.VisualBasic.MyServices
 
-Namespace Global.bycVUlwyQ7Qr44j3E1
+Namespace Global.AddInShared
 Partial Module CallHelpers
     ''' <summary>The add-in's toolbar (Excel's command bars, before the ribbon), named after the add-in.</summary>
     Private ReadOnly ToolbarName As String = GetType(PublicModule).Namespace

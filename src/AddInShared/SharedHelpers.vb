@@ -1,13 +1,13 @@
 Imports EXCEL必备工具箱
 Imports Excel = Microsoft.Office.Interop.Excel
 
-Namespace Global.bycVUlwyQ7Qr44j3E1
-Partial Friend Module sU6CKg6GoUbGaPjEw2
+Namespace Global.AddInShared
+Partial Friend Module SharedHelpers
 
-    Public IFSTe0gn5vi As Excel.Application
+    Public ExcelApplication As Excel.Application
     Public rRbTezmxtyI As Boolean
 
-    Function GMJT3M2ROKf(ByVal a As String) As String
+    Function GetSheetPrefix(ByVal a As String) As String
         Dim S As Integer
         Dim Re As String = ""
         Try
@@ -26,7 +26,7 @@ Partial Friend Module sU6CKg6GoUbGaPjEw2
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
-        GMJT3M2ROKf = Re
+        GetSheetPrefix = Re
     End Function
 
     Function hVXT3WrRtFd(ByVal a As String) As String
@@ -35,7 +35,7 @@ Partial Friend Module sU6CKg6GoUbGaPjEw2
         S = UCase(a)
         Re = ""
         Try
-            If Left(oNRT3QYlgor(S), 2) = "R1" Then
+            If Left(StripSheetPrefix(S), 2) = "R1" Then
                 hVXT3WrRtFd = ""
                 Exit Function
             End If
@@ -81,7 +81,7 @@ Partial Friend Module sU6CKg6GoUbGaPjEw2
         End Try
     End Function
 
-    Function L4oT3JY4GSN(ByVal a As String, Optional ByVal B As Boolean = True) As String
+    Function GetRangeEndAddress(ByVal a As String, Optional ByVal B As Boolean = True) As String
         Dim Re As String
         Dim i As Integer
         Dim k As Integer
@@ -101,10 +101,10 @@ Partial Friend Module sU6CKg6GoUbGaPjEw2
             Re = Right(Re, Len(Re) - i + k)
         End If
 
-        L4oT3JY4GSN = Re
+        GetRangeEndAddress = Re
     End Function
 
-    Function oNRT3QYlgor(ByVal a As String) As String
+    Function StripSheetPrefix(ByVal a As String) As String
         Dim S As String
         Dim i As Integer
         S = a
@@ -112,42 +112,42 @@ Partial Friend Module sU6CKg6GoUbGaPjEw2
         If i > 0 Then
             S = Right(a, Len(a) - i)
         End If
-        oNRT3QYlgor = S
+        StripSheetPrefix = S
     End Function
 
     ''' <summary>The file name of a path, without its folder.</summary>
-    Function Bm1T3Px4s9b(ByVal a As String) As String
+    Function FileNameFromPath(ByVal a As String) As String
         Return IO.Path.GetFileName(a)
     End Function
 
     ''' <summary>Selects every item of the lists on a form (全选).</summary>
-    Sub bllTeDmwJKC(ByVal f As Control)
+    Sub SelectAllListItems(ByVal f As Control)
         For Each c As Control In f.Controls
             If TypeOf c Is ListBox Then
                 For i = 0 To CType(c, ListBox).Items.Count - 1
                     CType(c, ListBox).SetSelected(i, True)
                 Next
             End If
-            bllTeDmwJKC(c)
+            SelectAllListItems(c)
         Next
     End Sub
 
     ''' <summary>The last row of a sheet that holds a value.</summary>
-    Function beTTeqFl2ki(ByVal ws As Excel.Worksheet) As Integer
+    Function GetLastUsedRow(ByVal ws As Excel.Worksheet) As Integer
         Return GetLastRow(ws, 0)
     End Function
 
-    Function qXXT36HIk51(Optional ByVal Rng As Excel.Worksheet = Nothing) As Excel.Range
+    Function GetClippedSelection(Optional ByVal Rng As Excel.Worksheet = Nothing) As Excel.Range
         Dim S As Excel.Range
         Dim Ar As Excel.Range
         Dim Re As Excel.Range = Nothing
         Dim i As Integer, Rip As Integer, Cip As Integer
         Dim Rlimit As Integer, Climit As Integer
         Try
-            With IFSTe0gn5vi
+            With ExcelApplication
                 ' A non-range selection, such as a shape, returns Nothing.
                 If TypeName(.Selection) <> "Range" Then
-                    qXXT36HIk51 = Nothing
+                    GetClippedSelection = Nothing
                     Exit Function
                 End If
                 S = .Selection
@@ -182,11 +182,11 @@ Partial Friend Module sU6CKg6GoUbGaPjEw2
                 Next
             End With
         Catch ex As Exception
-            qXXT36HIk51 = Nothing
+            GetClippedSelection = Nothing
             MsgBox(ex.Message, MsgBoxStyle.Information, "已取消选中！")
             Exit Function
         End Try
-        qXXT36HIk51 = Re
+        GetClippedSelection = Re
     End Function
 
 End Module

@@ -2,10 +2,10 @@ Imports EXCEL必备工具箱
 Imports Microsoft.Office.Interop
 Imports Microsoft.Office.Core
 Imports System.Management
-Namespace Global.bycVUlwyQ7Qr44j3E1
-Partial Module sU6CKg6GoUbGaPjEw2
+Namespace Global.AddInShared
+Partial Module SharedHelpers
 
-    Public qIyTeuO5USO As Integer
+    Public ExcelMajorVersion As Integer
     Public ghfTxAnUGny As String
 
     Friend Function TableText(ByVal a As Integer) As Object
@@ -20,12 +20,12 @@ Partial Module sU6CKg6GoUbGaPjEw2
         If rRbTezmxtyI Then
             Exit Sub
         End If
-        IFSTe0gn5vi.SendKeys("{F10}")
-        IFSTe0gn5vi.CommandBars.FindControl(, 3627).Execute()
+        ExcelApplication.SendKeys("{F10}")
+        ExcelApplication.CommandBars.FindControl(, 3627).Execute()
     End Sub
 
-    Private Sub IFiTeI1fbD1(ByVal text As String, ByVal number As Integer)
-        PBIIaYkW42ERihbyBU57(g6brACkW6gvm4vBGESpq(My.Computer), CStr(TableText(78702)) & qIyTeuO5USO & CStr(TableText(283886)), text, number)
+    Private Sub WriteVersionedRegistryValue(ByVal text As String, ByVal number As Integer)
+        PBIIaYkW42ERihbyBU57(g6brACkW6gvm4vBGESpq(My.Computer), CStr(TableText(78702)) & ExcelMajorVersion & CStr(TableText(283886)), text, number)
     End Sub
 
     Public Function eVRTexOOhp8() As String
@@ -65,7 +65,7 @@ Partial Module sU6CKg6GoUbGaPjEw2
     ''' Returns the cells of sourceRange that lie outside every area of excludeRange, or Nothing
     ''' when no cell qualifies.
     ''' </summary>
-    Public Function HFYTefPadMu(ByVal sourceRange As Excel.Range, ByVal excludeRange As Excel.Range) As Excel.Range
+    Public Function SubtractRange(ByVal sourceRange As Excel.Range, ByVal excludeRange As Excel.Range) As Excel.Range
         Dim result As Excel.Range
         Dim sheet As Excel.Worksheet
         Dim outside As Excel.Range
@@ -94,7 +94,7 @@ Partial Module sU6CKg6GoUbGaPjEw2
         End If
         sheet = CType(excludeRange.Parent, Excel.Worksheet)
         remaining = Nothing
-        app = IFSTe0gn5vi
+        app = ExcelApplication
         If excludeRange Is Nothing Then
             If sourceRange Is Nothing Then
                 Return Nothing

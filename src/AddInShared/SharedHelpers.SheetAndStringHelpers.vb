@@ -2,8 +2,8 @@ Imports EXCEL必备工具箱
 Imports Microsoft.Office.Interop.Excel
 Imports HiddenText
 
-Namespace Global.bycVUlwyQ7Qr44j3E1
-Partial Module sU6CKg6GoUbGaPjEw2
+Namespace Global.AddInShared
+Partial Module SharedHelpers
     ''' <summary>
     ''' Runs only when the stored text is non-empty; an empty value leaves the call out entirely.
     ''' </summary>
@@ -51,7 +51,7 @@ Partial Module sU6CKg6GoUbGaPjEw2
         数值规范 = Num
     End Function
     ''' <summary>The screen's resolution in dots per inch: across, or with vertical set, down.</summary>
-    Private Function ITMTei6J24G(ByVal vertical As Boolean) As Integer
+    Private Function GetScreenDpi(ByVal vertical As Boolean) As Integer
         Using g As Graphics = Graphics.FromHwnd(IntPtr.Zero)
             Return CInt(If(vertical, g.DpiY, g.DpiX))
         End Using
@@ -59,7 +59,7 @@ Partial Module sU6CKg6GoUbGaPjEw2
     Public Function 获取程序进度() As Integer
         Dim Res As Integer = 100
         Try
-            Res = ITMTei6J24G(False)
+            Res = GetScreenDpi(False)
             ' Values above 96 are scaled against 96, so 120 becomes 125. Anything up to 96, or a
             ' failed call, gives 100.
             If Res > 96 Then
@@ -194,8 +194,8 @@ Partial Module sU6CKg6GoUbGaPjEw2
         Dim 名称列表 As New List(Of String)
         Try
             ' Workbooks is 1-based. On an error, the names collected so far are returned.
-            For i As Integer = 1 To IFSTe0gn5vi.Workbooks.Count
-                名称列表.Add(IFSTe0gn5vi.Workbooks(i).Name)
+            For i As Integer = 1 To ExcelApplication.Workbooks.Count
+                名称列表.Add(ExcelApplication.Workbooks(i).Name)
             Next
         Catch ex As Exception
             HandleError()
