@@ -25,7 +25,7 @@ Partial Module SharedHelpers
     End Sub
 
     Private Sub WriteVersionedRegistryValue(ByVal text As String, ByVal number As Integer)
-        PBIIaYkW42ERihbyBU57(g6brACkW6gvm4vBGESpq(My.Computer), CStr(TableText(78702)) & ExcelMajorVersion & CStr(TableText(283886)), text, number)
+        SetRegistryValue(ComputerRegistry(My.Computer), CStr(TableText(78702)) & ExcelMajorVersion & CStr(TableText(283886)), text, number)
     End Sub
 
     Public Function eVRTexOOhp8() As String

@@ -68,7 +68,7 @@ Partial Module SharedHelpers
                 Res = 100
             End If
         Catch ex As Exception
-            pZV8h3kU0c6AlhKdh0dQ()
+            ShowCurrentError()
         End Try
         获取程序进度 = Res
     End Function
@@ -186,7 +186,7 @@ Partial Module SharedHelpers
                 End If
             End If
         Catch ex As Exception
-            pZV8h3kU0c6AlhKdh0dQ()
+            ShowCurrentError()
         End Try
         Return 为空
     End Function

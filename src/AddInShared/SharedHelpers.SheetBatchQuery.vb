@@ -16,8 +16,8 @@ Partial Module SharedHelpers
     Public Sub 单个工作表批量查询_forselection()
         Try
             Dim i As Integer = 0
-            Dim byz As String = n70hwfkWFFQcJMJBI0bi("标题1")
-            Dim summaryMode As String = n70hwfkWFFQcJMJBI0bi("不显示查询表标志列")
+            Dim byz As String = ReadSettingText("标题1")
+            Dim summaryMode As String = ReadSettingText("不显示查询表标志列")
             Dim xlsApp As Microsoft.Office.Interop.Excel.Application = ExcelApplication
             If xlsApp.Workbooks.Count = 0 Then Exit Sub
             Dim 源工作簿 As Microsoft.Office.Interop.Excel.Workbook = xlsApp.ActiveWorkbook
@@ -57,17 +57,17 @@ Partial Module SharedHelpers
             If summaryMode <> "" Then
                 summarySheet.Range("A1").Value = "筛选结果表"
                 summarySheet.Range("A2").Value = mc
-                If n70hwfkWFFQcJMJBI0bi("行标题") = "True" Then
+                If ReadSettingText("行标题") = "True" Then
                     summarySheet.Range("A17").Value = "事实表行标题位置"
-                    If n70hwfkWFFQcJMJBI0bi("事实表行标题位置") <> "" Then
-                        rowTitleColumn = UCase(n70hwfkWFFQcJMJBI0bi("事实表行标题位置"))
+                    If ReadSettingText("事实表行标题位置") <> "" Then
+                        rowTitleColumn = UCase(ReadSettingText("事实表行标题位置"))
                     Else
                         rowTitleColumn = "A"
                     End If
                 End If
-                If n70hwfkWFFQcJMJBI0bi("列标题") = "True" Then
+                If ReadSettingText("列标题") = "True" Then
                     summarySheet.Range("A4").Value = "事实表列标题位置"
-                    If ReadSetting("事实表列标题位置") <> "" Then columnTitleRow = CInt(n70hwfkWFFQcJMJBI0bi("事实表列标题位置")) Else columnTitleRow = 1
+                    If ReadSetting("事实表列标题位置") <> "" Then columnTitleRow = CInt(ReadSettingText("事实表列标题位置")) Else columnTitleRow = 1
                 End If
                 ' Layout of the summary sheet: row 1 holds cell addresses, row 2 row titles, row 3
                 ' column titles, and row 4 this workbook's values. Columns from C on follow the
@@ -106,9 +106,9 @@ Partial Module SharedHelpers
                             ExcelApplication.DisplayAlerts = True : ExcelApplication.ScreenUpdating = True
                             If Err.Number = 5 AndAlso Err.Description.Contains("文件已经打开") Then
                                 Dim xleiqrs As String = Replace(rRbTezmxtyI, "查询结果", "")
-                                If MsgBox("查询结果中，以下文件已被打开:" & Err.Description & "；" & xleiqrs & "将关闭已打开的文件并继续查询吗？", vbYesNo) = vbYes Then HCnC1akUHFg91KT0IwcE("为避免数据丢失，建议先另存或保存文件，再进行本操作！")
+                                If MsgBox("查询结果中，以下文件已被打开:" & Err.Description & "；" & xleiqrs & "将关闭已打开的文件并继续查询吗？", vbYesNo) = vbYes Then StartFileProcess("为避免数据丢失，建议先另存或保存文件，再进行本操作！")
                             Else
-                                pZV8h3kU0c6AlhKdh0dQ()
+                                ShowCurrentError()
                             End If
                             Exit Sub
                         End Try
@@ -215,7 +215,7 @@ Partial Module SharedHelpers
                 queryValue = 查询区域.Value
                 If IsNothing(queryValue) Then queryValue = "空值"
                 reportText = vbCrLf & reportText & "；" & CStr(queryValue) & vbCrLf
-                If IsNumeric(queryValue) Then numericTotal = numericTotal + xY6lC5k1V3kQAEniFNIh(queryValue)
+                If IsNumeric(queryValue) Then numericTotal = numericTotal + ValueAsDecimal(queryValue)
                 reportText = reportText & "的值之和为：" & CStr(numericTotal) & "；"
                 ' The temp file is overwritten on every run.
                 IO.File.WriteAllText(ls, reportText)
@@ -225,7 +225,7 @@ Partial Module SharedHelpers
             End If
             xlsApp.ScreenUpdating = True : xlsApp.DisplayAlerts = True : xlsApp = Nothing
         Catch ex As Exception
-            pZV8h3kU0c6AlhKdh0dQ()
+            ShowCurrentError()
         End Try
 
     End Sub
