@@ -2,10 +2,10 @@ Imports EXCEL必备工具箱
 Imports Excel = Microsoft.Office.Interop.Excel
 Imports Word = Microsoft.Office.Interop.Word
 
-Namespace Global.Lh33jBc07V37IOW6SL
-    Partial Module lK45DMRPGR6yEeWvQS
+Namespace Global.WordFill
+    Partial Module WordFieldFiller
         ''' <summary>
-        ''' Shared scratch value that every lookup in G1cImQEgjd7 overwrites. The last assignment
+        ''' Shared scratch value that every lookup in ReplaceCellRefsWithValues overwrites. The last assignment
         ''' there always reads the active cell, so after each call it holds the active cell's
         ''' format.
         ''' </summary>
@@ -19,7 +19,7 @@ Namespace Global.Lh33jBc07V37IOW6SL
         ''' Instead, the active cell's value, formatted by its own number format, ends the result. a
         ''' is only read.
         ''' </summary>
-        Public Function G1cImQEgjd7(ByRef a As String) As String
+        Public Function ReplaceCellRefsWithValues(ByRef a As String) As String
             Dim result As String, text As String
             Dim i As Integer, start As Integer, pos As Integer
             Dim inSeparator As Boolean
@@ -112,7 +112,7 @@ Namespace Global.Lh33jBc07V37IOW6SL
         ''' field is a column-only address that rowText completes, and only fields whose index
         ''' equals recordIndex are filled.
         ''' </summary>
-        Public Sub DPTImSHt9y8(ByRef WD1 As Word.Application, ByRef wdDoc As Word.Document, _
+        Public Sub FillWordFields(ByRef WD1 As Word.Application, ByRef wdDoc As Word.Document, _
         ByRef wbk As Excel.Workbook, _
         Optional ByVal rowText As String = "", Optional ByVal recordIndex As Integer = 1, Optional ByVal recordCount As Integer = 1)
 
@@ -240,9 +240,9 @@ Namespace Global.Lh33jBc07V37IOW6SL
                             tmpText = tmpText & rowText
                         End If
                     End If
-                    ' An empty result from c7fImZW05Wx for the address marks the field as an
+                    ' An empty result from AddressOnActiveSheet for the address marks the field as an
                     ' error. In row mode that address has rowText appended.
-                    If c7fImZW05Wx(wbk, tmpText) = "" Then
+                    If AddressOnActiveSheet(wbk, tmpText) = "" Then
                         isError = True
                     End If
                 End If
@@ -293,7 +293,7 @@ Namespace Global.Lh33jBc07V37IOW6SL
                     rng = CType(wbk.Sheets(sheetName), Excel.Worksheet).Range(address)
                     tmpText = TypeName(rng.Value)
                     ' The value's type name must occur somewhere within the 288388 string (a
-                    ' substring test), and W8LTeKNi4Mq must return False. Otherwise the field text
+                    ' substring test), and IsEmptyValue must return False. Otherwise the field text
                     ' turns red and stays.
                     If InStr(HiddenText.StringTable.GetText(288388), tmpText) > 0 And Not IsEmptyValue(rng.Value) Then
                         ' NumberFormatLocal is expressed in the language of the user's Excel
@@ -414,7 +414,7 @@ Namespace Global.Lh33jBc07V37IOW6SL
         End Sub
 
         ''' <summary>The address of a reference on the workbook's active sheet; "" when the text is none.</summary>
-        Private Function c7fImZW05Wx(ByVal wbk As Excel.Workbook, ByVal address As String) As String
+        Private Function AddressOnActiveSheet(ByVal wbk As Excel.Workbook, ByVal address As String) As String
             Try
                 Return CType(wbk.ActiveSheet, Excel.Worksheet).Range(address).Address
             Catch
