@@ -39,14 +39,14 @@ Public Class MultiTabForm
             ' Below version 15 one shared listener is moved to each new child handle. From 15 on,
             ' each top window keeps its own listener, created only once per ExHwnd.
             If ExcelVersion < 15 Then
-                If a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.oTpK7SWTl5 Is Nothing Then
-                    a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.oTpK7SWTl5 = New NativeWindowListener
+                If TabBarDocking.TabBarHook.SharedWindowListener Is Nothing Then
+                    TabBarDocking.TabBarHook.SharedWindowListener = New NativeWindowListener
                 End If
-                a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.oTpK7SWTl5.AssignHandle(CType(ChildHandle, IntPtr))
+                TabBarDocking.TabBarHook.SharedWindowListener.AssignHandle(CType(ChildHandle, IntPtr))
             Else
-                If Not a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.dELK9yfUJQ.Keys.Contains(ExHwnd) Then
-                    a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.dELK9yfUJQ(ExHwnd) = New NativeWindowListener
-                    a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.dELK9yfUJQ(ExHwnd).AssignHandle(CType(ChildHandle, IntPtr))
+                If Not TabBarDocking.TabBarHook.ListenersByWindow.Keys.Contains(ExHwnd) Then
+                    TabBarDocking.TabBarHook.ListenersByWindow(ExHwnd) = New NativeWindowListener
+                    TabBarDocking.TabBarHook.ListenersByWindow(ExHwnd).AssignHandle(CType(ChildHandle, IntPtr))
                 End If
             End If
 
@@ -106,7 +106,7 @@ Public Class MultiTabForm
 
     ''' <summary>Puts one tab per open workbook on each tab bar (the menu YJmenu on each tab) and marks the active one.</summary>
     Public Shared Sub FillTab()
-        For Each Bar In a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.B4nK1QrnJX.Values
+        For Each Bar In TabBarDocking.TabBarHook.TabBarsByWindow.Values
             For Each OldTab In Bar.Controls.OfType(Of ButtonEX)().ToList()
                 OldTab.Dispose()
             Next
@@ -134,7 +134,7 @@ Public Class MultiTabForm
     End Sub
 
     Private Sub MultiTabForm_Closed(ByVal sender As Object, ByVal e As EventArgs)
-        a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.B4nK1QrnJX.Remove(_ParentHandle)
+        TabBarDocking.TabBarHook.TabBarsByWindow.Remove(_ParentHandle)
     End Sub
 
     Private Sub MultiTab_Resize(ByVal sender As Object, ByVal e As EventArgs)

@@ -8,11 +8,11 @@ Public Class ThisAddIn
         SharedHelpers.ExcelMajorVersion = ExcelVersion
         PaneControl = New MyTaskPane
         TaskPane = Me.CustomTaskPanes.Add(PaneControl, "工作簿和工作表")
-        MN3wNYvhMB1q2bnWCD.KeyboardPasteHook.StartKeyboardHook()
+        PasteHotKey.KeyboardPasteHook.StartKeyboardHook()
     End Sub
 
     Private Sub ThisAddIn_Shutdown() Handles Me.Shutdown
-        a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.GwhKfSupVt()
+        TabBarDocking.TabBarHook.ShutdownTabBars()
     End Sub
 
     ''' <summary>The object that VBA gets from COMAddIns(…).Object: it undoes the add-in's last job.</summary>
@@ -29,13 +29,13 @@ Public Class ThisAddIn
     ' With the tab bar on, each Excel window gets its bar (kept by window handle) as it is first activated; the hook
     ' then keeps the bars along the top of their windows.
     Private Sub Application_WindowActivate(ByVal Wb As Excel.Workbook, ByVal Wn As Excel.Window) Handles Application.WindowActivate
-        If Not a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.ySlKqLhTOi OrElse a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.B4nK1QrnJX.ContainsKey(Wn.Hwnd) Then Exit Sub
+        If Not TabBarDocking.TabBarHook.TabBarEnabled OrElse TabBarDocking.TabBarHook.TabBarsByWindow.ContainsKey(Wn.Hwnd) Then Exit Sub
         Dim Bar As New MultiTabForm(Wn.Hwnd)
-        a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.B4nK1QrnJX(Wn.Hwnd) = Bar
-        a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.yoVK80sLx0 = Bar
+        TabBarDocking.TabBarHook.TabBarsByWindow(Wn.Hwnd) = Bar
+        TabBarDocking.TabBarHook.LatestTabBar = Bar
         Bar.Show()
-        a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.acSKeCk25Z(0)
-        a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.W0kKBNf7mG(0)
+        TabBarDocking.TabBarHook.InstallWndProcHook(0)
+        TabBarDocking.TabBarHook.DockTabBars(0)
     End Sub
 
     Private Sub Application_SheetActivate(ByVal Sh As Object) Handles Application.SheetActivate

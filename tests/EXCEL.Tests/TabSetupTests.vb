@@ -27,7 +27,7 @@ Public Class TabSetupTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.C04KoOQRNR()
+        TabBarDocking.TabBarHook.TearDownTabBars()
     End Sub
 
     <Fact>

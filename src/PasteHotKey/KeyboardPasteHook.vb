@@ -3,7 +3,7 @@ Imports System.Runtime.InteropServices
 Imports Microsoft.VisualBasic.CompilerServices
 Imports Microsoft.Office.Interop
 
-Namespace Global.MN3wNYvhMB1q2bnWCD
+Namespace Global.PasteHotKey
 Module KeyboardPasteHook
     Private Const WH_KEYBOARD As Integer = 2
 
@@ -66,11 +66,11 @@ Module KeyboardPasteHook
 
             ' A positive lParam means bit 31 is clear, so the key is going down rather than being
             ' released.
-            If lParam > 0 AndAlso a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.yoVK80sLx0 IsNot Nothing Then
-                ' If the window in yoVK80sLx0 is active and its parent still exists, activation is
+            If lParam > 0 AndAlso TabBarDocking.TabBarHook.LatestTabBar IsNot Nothing Then
+                ' If the window in LatestTabBar is active and its parent still exists, activation is
                 ' handed back to the parent.
-                If New IntPtr(GetActiveWindow()) = a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.yoVK80sLx0.Handle AndAlso IsWindow(a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.yoVK80sLx0.ParentHandle) <> 0 Then
-                    SetActiveWindow(a7fnT82g7O5qy1NGbu.CFtyTT9bc3JXSYPSDy.yoVK80sLx0.ParentHandle)
+                If New IntPtr(GetActiveWindow()) = TabBarDocking.TabBarHook.LatestTabBar.Handle AndAlso IsWindow(TabBarDocking.TabBarHook.LatestTabBar.ParentHandle) <> 0 Then
+                    SetActiveWindow(TabBarDocking.TabBarHook.LatestTabBar.ParentHandle)
                 End If
             End If
 
