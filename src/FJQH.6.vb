@@ -8,39 +8,39 @@ Partial Class FJQH
     ''' </summary>
     Private Sub SetControlsEnabled(Optional ByVal 工作表存在个数 As Boolean = False)
         Me.TabControl1.Enabled = Not 工作表存在个数
-        Vsh1tWrRkKYBIUipRqW9(mFroYGreHSNVd7G3ipGl(Me), Not 工作表存在个数)
-        BjHdNZrNf11usI31JWUf(mvh7ARrNpoSVxrxNwuPe(Me), 工作表存在个数)
-        Vsh1tWrRkKYBIUipRqW9(zDxsiKreSPJhvPeGhUVu(Me), Not 工作表存在个数)
+        SetControlEnabled(GetButton5(Me), Not 工作表存在个数)
+        SetEnabledState(GetButton6(Me), 工作表存在个数)
+        SetControlEnabled(GetExitButton(Me), Not 工作表存在个数)
     End Sub
 
-    Private GnYY46F9RV As Boolean
+    Private IsClosing As Boolean
 
     ' Obfuscated shims of SetControlsEnabled, in the style of PLDYword.2.vb: an Enabled setter and the
     ' controls it reached (which ones is lost; the buttons beside the tab control are taken).
-    Friend Shared Sub Vsh1tWrRkKYBIUipRqW9(a As Object, b As Boolean)
+    Friend Shared Sub SetControlEnabled(a As Object, b As Boolean)
         DirectCast(a, Control).Enabled = b
     End Sub
 
-    Friend Shared Sub BjHdNZrNf11usI31JWUf(a As Object, b As Boolean)
+    Friend Shared Sub SetEnabledState(a As Object, b As Boolean)
         DirectCast(a, Control).Enabled = b
     End Sub
 
-    Friend Shared Function mFroYGreHSNVd7G3ipGl(a As Object) As Object
+    Friend Shared Function GetButton5(a As Object) As Object
         Return DirectCast(a, FJQH).Button5
     End Function
 
-    Friend Shared Function mvh7ARrNpoSVxrxNwuPe(a As Object) As Object
+    Friend Shared Function GetButton6(a As Object) As Object
         Return DirectCast(a, FJQH).Button6
     End Function
 
-    Friend Shared Function zDxsiKreSPJhvPeGhUVu(a As Object) As Object
+    Friend Shared Function GetExitButton(a As Object) As Object
         Return DirectCast(a, FJQH).FY_EXIT
     End Function
 
     Private Sub FJQH_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' The flag is set on every close, whatever the close reason. Nothing in this class sets it
         ' back to False.
-        GnYY46F9RV = True
+        IsClosing = True
     End Sub
 
     ''' <summary>

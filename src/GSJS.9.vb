@@ -3,7 +3,7 @@ Imports Microsoft.Office.Interop
 Partial Public Class GSJS
     Inherits System.Windows.Forms.Form
 
-    Private B5LTT1hMHCC As Boolean
+    Private SuppressRefresh As Boolean
 
     Private Sub BTN32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN32.Click
         Dim Selects As Excel.Range, RRR As Excel.Range, Rates As Decimal, YDKS As Decimal, Calculate As Decimal, UseInput As Decimal, MonthAverage As Decimal
@@ -131,8 +131,8 @@ Partial Public Class GSJS
     End Sub
 
     Private Sub GSJS_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.TextChanged
-        ' While B5LTT1hMHCC is True, text changes do not recalculate.
-        If Not B5LTT1hMHCC Then
+        ' While SuppressRefresh is True, text changes do not recalculate.
+        If Not SuppressRefresh Then
             Call CalculateTax(Me, e)
         End If
     End Sub
@@ -144,8 +144,8 @@ Partial Public Class GSJS
     End Sub
 
     Private Sub RadioButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.Click
-        ' While B5LTT1hMHCC is True, switching modes leaves the layout unchanged.
-        If B5LTT1hMHCC Then Exit Sub
+        ' While SuppressRefresh is True, switching modes leaves the layout unchanged.
+        If SuppressRefresh Then Exit Sub
         If Me.NOption1.Checked Then
             Me.NLabel1.Text = "请选中一个或多个纳税人员工资所在的单元格"
             Me.NewLabel3.Text = "计算月应缴个人所得税额："

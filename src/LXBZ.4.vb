@@ -5,9 +5,9 @@ Imports System.Drawing.Imaging
 Partial Public Class LXBZ
     Inherits System.Windows.Forms.Form
 
-    Dim g4jUa6QfVs As New System.Net.WebClient
-    Dim OkSU5Wgxev As Stream
-    Dim KxLUigbCD8 As StreamReader
+    Dim PageClient As New System.Net.WebClient
+    Dim PageStream As Stream
+    Dim PageReader As StreamReader
 
     Public Function ChangePicKZM(ByVal FN As String) As String
         ChangePicKZM = ""
@@ -49,7 +49,7 @@ Partial Public Class LXBZ
         MsgBox(Err.Description, MsgBoxStyle.OkOnly)
     End Sub
 
-    Private Sub McTULlAnBZ(ByVal mL1 As String, ByVal Line1 As String, ByVal bT As Boolean)
+    Private Sub SaveImageLinks(ByVal mL1 As String, ByVal Line1 As String, ByVal bT As Boolean)
         Dim Line2 As String
         Dim Line3 As String
         Dim Line4 As String
@@ -76,10 +76,10 @@ Partial Public Class LXBZ
         FileName = Strings.Left(FileName, InStr(FileName, "") - 1)
 
         '连接到服务器
-        OkSU5Wgxev = g4jUa6QfVs.OpenRead(mL1 & "")
-        KxLUigbCD8 = New StreamReader(OkSU5Wgxev)
-        Do While Not KxLUigbCD8.EndOfStream
-            Line2 = Line2 & KxLUigbCD8.ReadLine()
+        PageStream = PageClient.OpenRead(mL1 & "")
+        PageReader = New StreamReader(PageStream)
+        Do While Not PageReader.EndOfStream
+            Line2 = Line2 & PageReader.ReadLine()
         Loop
 
         If InStr(Line2, "") > 0 Then
@@ -92,14 +92,14 @@ Partial Public Class LXBZ
         Line2 = ""
 
         For i = 1 To PageCount
-            OkSU5Wgxev = g4jUa6QfVs.OpenRead(mL1 & CStr(i) & "")
-            KxLUigbCD8.Close()
+            PageStream = PageClient.OpenRead(mL1 & CStr(i) & "")
+            PageReader.Close()
             If Canle Then
                 Exit Sub
             End If
-            KxLUigbCD8 = New StreamReader(OkSU5Wgxev)
-            Do While Not KxLUigbCD8.EndOfStream
-                Line2 = Line2 & KxLUigbCD8.ReadLine()
+            PageReader = New StreamReader(PageStream)
+            Do While Not PageReader.EndOfStream
+                Line2 = Line2 & PageReader.ReadLine()
             Loop
 
             Do While InStr(Line2, ImgKey) > 0
@@ -111,12 +111,12 @@ Partial Public Class LXBZ
                 ReDim Preserve url(UBound(url) + 1)
                 url(UBound(url)) = Line4
 
-                OkSU5Wgxev = g4jUa6QfVs.OpenRead(Line4)
-                KxLUigbCD8.Close()
+                PageStream = PageClient.OpenRead(Line4)
+                PageReader.Close()
                 Line1s = ""
-                KxLUigbCD8 = New StreamReader(OkSU5Wgxev)
-                Do While Not KxLUigbCD8.EndOfStream
-                    Line1s = Line1s & KxLUigbCD8.ReadLine()
+                PageReader = New StreamReader(PageStream)
+                Do While Not PageReader.EndOfStream
+                    Line1s = Line1s & PageReader.ReadLine()
                 Loop
                 Line1s = Strings.Right(Line1s, Len(Line1s) - (InStr(UCase(Line1s), "") + Len("") - 1))
                 Line1s = Strings.Left(Line1s, InStr(UCase(Line1s), "") - 1)
@@ -140,8 +140,8 @@ Partial Public Class LXBZ
             Loop
         Next
 
-        KxLUigbCD8.Close()
-        OkSU5Wgxev.Close()
+        PageReader.Close()
+        PageStream.Close()
 
         FileOpen(1, Line1, OpenMode.Output)
         Print(1, "")

@@ -73,10 +73,10 @@ Partial Class MailSetup
     Private Const PswKey As String = "MailSetu"
 
     Friend Shared Function Encrypt(ByVal s As String) As String
-        Return rNnbHOCSjf2NDmJHIg.modDES.EncryptDES(s, PswKey)
+        Return DesEncryption.modDES.EncryptDES(s, PswKey)
     End Function
 
     Friend Shared Function Decrypt(ByVal s As String) As String
-        Return If(s = "", "", rNnbHOCSjf2NDmJHIg.modDES.DecryptDES(s, PswKey))
+        Return If(s = "", "", DesEncryption.modDES.DecryptDES(s, PswKey))
     End Function
 End Class

@@ -119,17 +119,17 @@ Partial Public Class PL
         Try
             Dim r As Excel.Range
             Dim ws As Excel.Worksheet
-            Dim Excel9mical As Excel.Application = ExcelApp
+            Dim xlApp As Excel.Application = ExcelApp
             If Me.FW1.Checked Then
                 ' This uses the same used-range limit as deleting comments. No overlap returns
                 ' without a message.
-                r = Excel9mical.Intersect(Excel9mical.Selection, Excel9mical.ActiveSheet.UsedRange)
+                r = xlApp.Intersect(xlApp.Selection, xlApp.ActiveSheet.UsedRange)
 
                 If r Is Nothing Then
                     Return
                 End If
 
-                ws = Excel9mical.ActiveSheet
+                ws = xlApp.ActiveSheet
 
                 If ws.ProtectContents Then
                     MsgBox("工作表已锁定，请解锁后操作", vbInformation, "提示")
@@ -145,7 +145,7 @@ Partial Public Class PL
 
             If Me.FW2.Checked Then
 
-                ws = Excel9mical.ActiveSheet
+                ws = xlApp.ActiveSheet
 
                 If ws.ProtectContents Then
                     MsgBox("工作表已锁定，请解锁后操作", vbInformation, "提示")
@@ -153,7 +153,7 @@ Partial Public Class PL
                 End If
 
                 BackupRange(ws.UsedRange, 0)
-                For Each rt As Excel.Range In Excel9mical.ActiveSheet.UsedRange
+                For Each rt As Excel.Range In xlApp.ActiveSheet.UsedRange
                     rt.Hyperlinks.Delete()
                 Next
             End If
@@ -161,8 +161,8 @@ Partial Public Class PL
             If Me.FW3.Checked Then
                 ' As with comments, the backup comes first. A protected sheet returns with
                 ' earlier sheets already stripped of hyperlinks and no SaveUndo call.
-                BackupWorkbook(Excel9mical.ActiveWorkbook, 1)
-                For Each ws In Excel9mical.ActiveWorkbook.Worksheets
+                BackupWorkbook(xlApp.ActiveWorkbook, 1)
+                For Each ws In xlApp.ActiveWorkbook.Worksheets
 
                     If ws.ProtectContents Then
                         MsgBox(ws.Name & "工作表已锁定，请解锁后操作", vbInformation, Title:="提示")
@@ -174,7 +174,7 @@ Partial Public Class PL
                     Next
                 Next
             End If
-            Excel9mical = Nothing
+            xlApp = Nothing
             SaveUndo("所有操作已成功完成！")
             MsgBox("完成！", vbInformation, Title:="提示")
 

@@ -43,21 +43,21 @@ Partial Public Class PLGZBMM
     ''' call still sees the dialog as open.
     ''' </summary>
     Private Sub Cancels_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancels.Click
-        hg1Jd5eyvd40pXUPRuSU(Me, GetFormIcon(Me))
+        CloseWithIcon(Me, GetFormIcon(Me))
         FormOpen = False
     End Sub
     Private Sub PLGZBMM_FormClosing(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosing
-        jFQg1teyPDpajgCv4OOO(Me)
+        MarkClosed(Me)
     End Sub
 
     ''' <summary>Cancels: the dialog closes with its icon.</summary>
-    Private Sub hg1Jd5eyvd40pXUPRuSU(ByVal f As Form, ByVal ico As Icon)
+    Private Sub CloseWithIcon(ByVal f As Form, ByVal ico As Icon)
         f.Icon = ico
         CloseForm(f)
     End Sub
 
     ''' <summary>On closing the dialog no longer counts as open.</summary>
-    Private Sub jFQg1teyPDpajgCv4OOO(ByVal f As Form)
+    Private Sub MarkClosed(ByVal f As Form)
         FormOpen = False
     End Sub
 

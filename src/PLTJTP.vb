@@ -59,7 +59,7 @@ Partial Public Class PLTJTP
 
     Private Sub ShowPictureFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If bIbox(Me) Then
-            Ps2lImgFrm(DRTP_ICO.Text, 0)
+            OpenPictureFolder(DRTP_ICO.Text, 0)
         End If
     End Sub
 
@@ -103,7 +103,7 @@ Partial Public Class PLTJTP
     End Function
 
     ''' <summary>Opens the picture folder.</summary>
-    Private Sub Ps2lImgFrm(ByVal folder As String, ByVal mode As Integer)
+    Private Sub OpenPictureFolder(ByVal folder As String, ByVal mode As Integer)
         Process.Start("explorer.exe", folder)
     End Sub
 End Class

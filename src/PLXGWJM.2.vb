@@ -15,8 +15,8 @@ Partial Public Class PLXGWJM
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
             ' Finalizer calls skip releasing the container.
-            If disposing AndAlso lvuIG9Pn7qb IsNot Nothing Then
-                lvuIG9Pn7qb.Dispose()
+            If disposing AndAlso ComponentContainer IsNot Nothing Then
+                ComponentContainer.Dispose()
             End If
         Finally
             ' In Finally so the base form is disposed even if releasing the container throws.
@@ -24,5 +24,5 @@ Partial Public Class PLXGWJM
         End Try
     End Sub
 
-    Dim lvuIG9Pn7qb As IContainer
+    Dim ComponentContainer As IContainer
 End Class

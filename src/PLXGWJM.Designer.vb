@@ -3,7 +3,7 @@ Partial Class PLXGWJM
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.lvuIG9Pn7qb = New System.ComponentModel.Container()
+        Me.ComponentContainer = New System.ComponentModel.Container()
         Me.TabWJJ = New System.Windows.Forms.TabControl()
         Me.按所选文件改名 = New System.Windows.Forms.TabPage()
         Me.按所选文件夹改名 = New System.Windows.Forms.TabPage()
@@ -150,7 +150,7 @@ Partial Class PLXGWJM
         Me.Frame2 = New System.Windows.Forms.GroupBox()
         Me.Command2 = New System.Windows.Forms.Button()
         Me.Command5 = New System.Windows.Forms.Button()
-        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.lvuIG9Pn7qb)
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.ComponentContainer)
         Me.SuspendLayout()
         '
         'TabWJJ

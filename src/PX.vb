@@ -35,7 +35,7 @@ Partial Class PX
     '对工作表排序
     Public Sub SheetPX(ByVal Is升序 As Boolean)
         Try
-            Dim jj123abc As Integer
+            Dim sheetNo As Integer
             Dim newvalue As String = Trim(QYDZ.Text)
             Dim 定位原sheet名 As String
 
@@ -57,17 +57,17 @@ Partial Class PX
             If Me.Option1.Checked Or option4.Checked Then
                 If Option1.Checked Then
 
-                    For jj123abc = 1 To xlApp.Sheets.Count
+                    For sheetNo = 1 To xlApp.Sheets.Count
                         ' Keyed by sheet name, which is unique in a workbook. An empty cell gives
                         ' a Nothing value, so ToString throws and the Catch shows the message.
-                        d.Add(xlApp.Sheets(jj123abc).Name.ToString, UCase(xlApp.Sheets(jj123abc).Range(newvalue).Value.ToString))
+                        d.Add(xlApp.Sheets(sheetNo).Name.ToString, UCase(xlApp.Sheets(sheetNo).Range(newvalue).Value.ToString))
                     Next
                 End If
 
                 If option4.Checked Then
 
-                    For jj123abc = 1 To xlApp.Sheets.Count
-                        d.Add(xlApp.Sheets(jj123abc).Name, UCase(xlApp.Sheets(jj123abc).Name))
+                    For sheetNo = 1 To xlApp.Sheets.Count
+                        d.Add(xlApp.Sheets(sheetNo).Name, UCase(xlApp.Sheets(sheetNo).Name))
                     Next
                 End If
 
@@ -114,8 +114,8 @@ Partial Class PX
                     Exit Sub
                 End If
                 定位原sheet名 = ""
-                For jj123abc = 1 To xlApp.Sheets.Count
-                    keys(jj123abc - 1) = xlApp.Sheets(jj123abc).Name
+                For sheetNo = 1 To xlApp.Sheets.Count
+                    keys(sheetNo - 1) = xlApp.Sheets(sheetNo).Name
                 Next
                 For Each rc1 As Excel.Range In xz1
                     Dim n1 As Object = rc1.Value
@@ -152,18 +152,18 @@ Partial Class PX
             nn = 0
             If Is升序 = True Then
                 ' nn is the target position, from 1 up, so keys(0) ends up first.
-                For jj123abc = 0 To UBound(keys)
+                For sheetNo = 0 To UBound(keys)
                     nn += 1
-                    PXaction(当前阅读工作表, keys(jj123abc), nn)
+                    PXaction(当前阅读工作表, keys(sheetNo), nn)
                 Next
             End If
             nn = 0
             If Is升序 = False Then
                 ' Walks keys from the end, so the last key takes position 1 and the order is
                 ' reversed.
-                For jj123abc = UBound(keys) To 0 Step -1
+                For sheetNo = UBound(keys) To 0 Step -1
                     nn += 1
-                    PXaction(当前阅读工作表, keys(jj123abc), nn)
+                    PXaction(当前阅读工作表, keys(sheetNo), nn)
                 Next
             End If
             xlApp.ScreenUpdating = True

@@ -55,7 +55,7 @@ Partial Public Class TPSX
         Dim total As Integer
         Dim n As Integer
         Dim i As Integer
-        ' An empty list only shows the import prompt and returns before cGennkiTZr is called.
+        ' An empty list only shows the import prompt and returns before GetPicCount is called.
         If PicListBox.Items.Count = 0 Then
             YXSL.Text = "单击导入PDF"
             Exit Sub
@@ -64,9 +64,9 @@ Partial Public Class TPSX
         For i = 0 To n
             PicListBox.SetItemChecked(i, True)
         Next
-        ' The count shown as removed is the value from cGennkiTZr minus the checked items, so 10
+        ' The count shown as removed is the value from GetPicCount minus the checked items, so 10
         ' with 7 checked shows 3.
-        total = cGennkiTZr()
+        total = GetPicCount()
         YXSL.Text = total & "页，删除" & (total - PicListBox.CheckedItems.Count) & "页"
     End Sub
 
@@ -101,7 +101,7 @@ Partial Public Class TPSX
             sel = PicListBox.GetItemChecked(i)
             PicListBox.SetItemChecked(i, Not sel)
         Next
-        total = cGennkiTZr()
+        total = GetPicCount()
         YXSL.Text = total & "页，删除" & (total - PicListBox.CheckedItems.Count) & "页"
     End Sub
 
@@ -185,10 +185,10 @@ Partial Public Class TPSX
             If cOnlySelection.Checked AndAlso (TypeName(ExcelApp.Selection) <> "Range" OrElse ExcelApp.Intersect(shp.TopLeftCell, ExcelApp.Selection) Is Nothing) Then Continue For
             PicListBox.Items.Add(shp.Name, Not keep OrElse kept.Contains(shp.Name))
         Next
-        YXSL.Text = cGennkiTZr() & "页，删除" & (cGennkiTZr() - PicListBox.CheckedItems.Count) & "页"
+        YXSL.Text = GetPicCount() & "页，删除" & (GetPicCount() - PicListBox.CheckedItems.Count) & "页"
     End Sub
 
-    Private Function cGennkiTZr() As Integer
+    Private Function GetPicCount() As Integer
         Return PicListBox.Items.Count
     End Function
 End Class

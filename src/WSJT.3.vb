@@ -9,11 +9,11 @@ Partial Public Class WSJT
     ''' Set while the window loads its values. Every handler stores nothing while it is True, so
     ''' filling the controls does not write back to the settings.
     ''' </summary>
-    Dim Ke0g2JD0pL As Boolean
+    Dim IsInitializing As Boolean
 
 
     Private Sub CX_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CX.SelectedIndexChanged
-        If Not Ke0g2JD0pL Then
+        If Not IsInitializing Then
             ' Text is compared with a number, so a zero selection is never stored.
             If CX.Text <> 0 Then
                 WriteSetting("", CX.Text)
@@ -24,11 +24,11 @@ Partial Public Class WSJT
     Private Sub ZT_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZT.SelectedIndexChanged
 
         ' Unlike the other lists, any selection here is stored, zero included.
-        If Not Ke0g2JD0pL Then WriteSetting("实时消息", ZT.Text)
+        If Not IsInitializing Then WriteSetting("实时消息", ZT.Text)
     End Sub
 
     Private Sub DX_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DX.SelectedIndexChanged
-        If Not Ke0g2JD0pL Then
+        If Not IsInitializing Then
             ' A zero selection is skipped, so no value is written for it.
             If DX.Text <> 0 Then
                 WriteSetting("启动", DX.Text)
@@ -37,7 +37,7 @@ Partial Public Class WSJT
     End Sub
 
     Private Sub JTMS_MinExcel_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WSJT_JTMS_MinExcel.CheckedChanged
-        If Not Ke0g2JD0pL Then
+        If Not IsInitializing Then
             ' Checked or not, a value is stored on every change after loading.
             If WSJT_JTMS_MinExcel.Checked Then
                 WriteSetting("", "")
@@ -48,7 +48,7 @@ Partial Public Class WSJT
     End Sub
 
     Private Sub JTMS_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JTMS.CheckedChanged
-        If Not Ke0g2JD0pL Then
+        If Not IsInitializing Then
             If JTMS.Checked Then
                 WriteSetting("热键JT", "")
             Else

@@ -78,9 +78,9 @@ Partial Public Class WSJT
     ''' </summary>
     Public Sub New()
         ' 此调用是设计器所必需的。
-        Ke0g2JD0pL = True
+        IsInitializing = True
         InitializeComponent()
-        Ke0g2JD0pL = False
+        IsInitializing = False
 
     End Sub
 

@@ -31,27 +31,27 @@ Partial Public Class ZHSZ
         End If
     End Sub
     '功能设置-工具栏以及工作簿列表
-    Private Sub LKLIhp8NTJH(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
+    Private Sub ToggleCSgroup(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
         YCribbon(sender, MAIN.CSgroup)
     End Sub
     'RDC栏设置：对象打开设置解除等
-    Private Sub EbcIhMZIhR2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
+    Private Sub ToggleDXgroup(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
         YCribbon(sender, MAIN.DXgroup)
     End Sub
     '表格编辑设置
-    Private Sub CfwIhWSQfMl(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox5.CheckedChanged
+    Private Sub ToggleZSgroup(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox5.CheckedChanged
         YCribbon(sender, MAIN.ZSgroup)
     End Sub
     '字符编辑设置：含函数类
-    Private Sub IT9IhgQsZKK(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox6.CheckedChanged
+    Private Sub ToggleSJgroup(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox6.CheckedChanged
         YCribbon(sender, MAIN.SJgroup)
     End Sub
     '单元格文本设置
-    Private Sub xCWIhyhJtEk(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox9.CheckedChanged
+    Private Sub ToggleSJformat(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox9.CheckedChanged
         YCribbon(sender, MAIN.SJformat)
     End Sub
     '快捷提示栏设置设置
-    Private Sub CcLIhXBYKCw(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox7.CheckedChanged
+    Private Sub ToggleKJgroup(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox7.CheckedChanged
         YCribbon(sender, MAIN.KJgroup)
         ' Button9 follows IsNewVSTO, not this box, and is re-evaluated every time the box changes.
         If MAIN.IsNewVSTO = False Then
@@ -61,43 +61,43 @@ Partial Public Class ZHSZ
         End If
     End Sub
     '关闭按钮
-    Private Sub LxiIh46b51P(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub CloseDialog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Me.Close()
     End Sub
     '邮件组
-    Private Sub WUCIhPe4sqE(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox10.CheckedChanged
+    Private Sub ToggleYJgroup(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox10.CheckedChanged
         YCribbon(sender, MAIN.YJgroup)
     End Sub
     '文件操作
-    Private Sub yCOIhJ7m3C2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox11.CheckedChanged
+    Private Sub ToggleWJgroup(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox11.CheckedChanged
         YCribbon(sender, MAIN.WJgroup)
     End Sub
     '实用工具组
-    Private Sub ojcIhQt1Trf(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox4.CheckedChanged
+    Private Sub ToggleSYgroup(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox4.CheckedChanged
         YCribbon(sender, MAIN.SYgroup)
     End Sub
     '工作表
-    Private Sub NTtIhULVL11(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox12.CheckedChanged
+    Private Sub ToggleGZBgroup(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox12.CheckedChanged
         YCribbon(sender, MAIN.GZBgroup)
     End Sub
     '注释
-    Private Sub aDWIhSepO2I(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox15.CheckedChanged
+    Private Sub ToggleZSgroup2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox15.CheckedChanged
         YCribbon(sender, MAIN.ZSgroup_2)
     End Sub
     '单元格测试
-    Private Sub xqYIh6xRCaJ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox13.CheckedChanged
+    Private Sub ToggleDYGCSgroup(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox13.CheckedChanged
         YCribbon(sender, MAIN.DYGCSgroup)
     End Sub
-    Private Sub VsJIhZwL3Z3(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox14.CheckedChanged
+    Private Sub TogglePJ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox14.CheckedChanged
         YCribbon(sender, MAIN.PJ)
     End Sub
-    Private Sub roFIhbEKsw6(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
+    Private Sub ToggleAutofilter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
         YCribbon(sender, MAIN.Autofilter)
     End Sub
-    Private Sub cZUIh08RhkN(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox17.CheckedChanged
+    Private Sub ToggleBGGgroup(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox17.CheckedChanged
         YCribbon(sender, MAIN.BGGgroup)
     End Sub
-    Private Sub fZKIpI8pyql(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HFMR.Click
+    Private Sub HFMR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HFMR.Click
         ' Only direct children of the form are visited, so boxes inside containers such as
         ' SF_group are not reached.
         For Each obj As Object In Me.Controls
@@ -110,7 +110,7 @@ Partial Public Class ZHSZ
     ''' <summary>
     ''' This handles Click, so setting LJ's state in code does not retitle the window.
     ''' </summary>
-    Private Sub i74IpTPjQeZ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LJ.Click
+    Private Sub LJ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LJ.Click
         With Globals.ThisAddIn.Application
             If LJ.CheckState = CheckState.Checked Then
                 WriteSetting("", "")

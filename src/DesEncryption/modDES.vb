@@ -3,7 +3,7 @@ Imports System.Text
 Imports System.Security.Cryptography
 Imports System.IO
 
-Namespace Global.rNnbHOCSjf2NDmJHIg
+Namespace Global.DesEncryption
 Module modDES
     Function EncryptDES(ByVal a As String, ByVal b As String) As String
         Dim des As DESCryptoServiceProvider

@@ -1,5 +1,5 @@
 Imports EXCEL必备工具箱
-Namespace Global.AwS6qlpyaUrOq9odbS
+Namespace Global.PictureConversion
 ''' <summary>
 ''' Inherits AxHost only to reach its protected shared picture conversion methods; never
 ''' instantiated outside this class.
