@@ -15,7 +15,7 @@ Partial Class FJQH
 
     Private IsClosing As Boolean
 
-    ' Obfuscated shims of SetControlsEnabled, in the style of PLDYword.2.vb: an Enabled setter and the
+    ' Obfuscated shims of SetControlsEnabled, in the style of PLDYword.DesignerAccessors.vb: an Enabled setter and the
     ' controls it reached (which ones is lost; the buttons beside the tab control are taken).
     Friend Shared Sub SetControlEnabled(a As Object, b As Boolean)
         DirectCast(a, Control).Enabled = b

@@ -1,4 +1,0 @@
-Partial Public Class GSZS
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Public Class PLXGWJM
-    Inherits System.Windows.Forms.Form
-
-End Class

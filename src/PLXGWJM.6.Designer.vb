@@ -1,4 +1,0 @@
-Partial Class PLXGWJM
-    Inherits System.Windows.Forms.Form
-
-End Class

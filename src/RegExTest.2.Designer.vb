@@ -1,4 +1,0 @@
-Partial Class RegExTest
-    Inherits System.Windows.Forms.Form
-
-End Class
