@@ -635,7 +635,7 @@ Partial Module SharedHelpers
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Sub P3mwxok1DtuwvJ7iWP6j(text As Object, value As Integer)
+    Friend Sub CallWriteVersionedRegistryValue(text As Object, value As Integer)
         WriteVersionedRegistryValue(DirectCast(text, String), value)
     End Sub
 

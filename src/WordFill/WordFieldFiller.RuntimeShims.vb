@@ -19,7 +19,7 @@ Namespace Global.WordFill
         Friend Function AlwaysFalse() As Boolean
             Return False
         End Function
-        Friend Function EoFtkoNpPd3l6FHsSvZ8(a As Int32) As Object
+        Friend Function TableText(a As Int32) As Object
             Return HiddenText.StringTable.GetText(a)
         End Function
         ''' <summary>
