@@ -156,8 +156,8 @@ Partial Public Class APZSX
 
     Private Sub CX(Style As String)
         Try
-            If tPZ.Text = "" Then MsgBox("请指定箱条件列...", 64, "提示") : Exit Sub
-            If tNR.Text = "" Then MsgBox("请指定箱条件...", 64, "提示") : tNR.Focus() : Exit Sub
+            If tPZ.Text = "" Then MsgBox("请指定箱条件列...", vbInformation, "提示") : Exit Sub
+            If tNR.Text = "" Then MsgBox("请指定箱条件...", vbInformation, "提示") : tNR.Focus() : Exit Sub
 
             ' TJ equals the checked radio button's number and is saved so the load step can
             ' restore it.
@@ -197,7 +197,7 @@ Partial Public Class APZSX
             Dim icf = Me.CheckBox1.Checked '大小写
             Dim lastrow = GetLastRow(mysheet, 0)
             ' At least four data rows are required. With lineStart 2, lastrow must be 5 or more.
-            If lastrow - lineStart < 3 Then MsgBox("无有效数据内容", 64, "提示") : Exit Sub
+            If lastrow - lineStart < 3 Then MsgBox("无有效数据内容", vbInformation, "提示") : Exit Sub
 
             Dim myCount As New Dictionary(Of String, String)
             Dim nowkey As String = ""

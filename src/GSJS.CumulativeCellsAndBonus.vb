@@ -60,8 +60,8 @@ Partial Public Class GSJS
                     tcq = MsgBox(得到文字("422068") & pc & 得到文字("422130"), MsgBoxStyle.Question + MsgBoxStyle.YesNo, 得到文字("760"))
 
                     SetTopMost(Me, True)
-                    ' 7 is the No answer, which leaves the sheet unchanged.
-                    If tcq = 7 Then Exit Sub
+                    ' No leaves the sheet unchanged.
+                    If tcq = vbNo Then Exit Sub
                     Me.Close()
                     BackupRange(CType(p.ActiveSheet, Excel.Worksheet).UsedRange, 0)
 
