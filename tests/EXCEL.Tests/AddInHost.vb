@@ -25,6 +25,8 @@ Friend Module AddInHost
                 End If
             End Using
         End If
+        ' Mono's file dialog opens in the folder that ~/.mono/mwf_config names, and hangs if an earlier run deleted it.
+        GetType(FileDialog).Assembly.GetType("System.Windows.Forms.MWFConfig").GetMethod("RemoveClassValue").Invoke(Nothing, {"FileDialog", "LastFolder"})
         App = New Excel.Application
         AddIn = New ThisAddIn(New Microsoft.Office.Tools.Excel.ApplicationFactory, Nothing)
         AddIn.Load(App)
