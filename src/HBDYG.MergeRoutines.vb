@@ -51,13 +51,13 @@ Partial Public Class HBDYG
                     If Option8.Checked = True Then
                         c_Old = r_Area.Cells(1).Text
                         r = 1
-                        ' Running to i_RowCount + 1 reads the cell just below the area, so the
-                        ' last run is closed by comparing against it.
+                        ' Running to i_RowCount + 1 reaches the row just below the area, where the
+                        ' last run is closed.
                         For c = 2 To i_RowCount + 1
                             c_New = r_Area.Cells(c, 1).Text
                             ' Comparison is on displayed text, so cells that show the same string
                             ' are joined even if their values differ.
-                            If Not (TypeName(c_New) = TypeName(c_Old) AndAlso c_New = c_Old) Then
+                            If c > i_RowCount OrElse Not (TypeName(c_New) = TypeName(c_Old) AndAlso c_New = c_Old) Then
 
                                 m_Excel.Range(r_Area.Cells(r, 1), r_Area.Cells(c - 1, i_ColumnCount)).Merge()
                                 m_Excel.Range(r_Area.Cells(r, 1), r_Area.Cells(c - 1, i_ColumnCount)).WrapText = True
@@ -72,8 +72,8 @@ Partial Public Class HBDYG
                     If Radio1.Checked = True Then
                         For r = 1 To i_RowCount Step t_Step
                             Dim r_Rng3 As Excel.Range
-                            ' Each block spans t_Step rows; step 3 gives rows 1-3, 4-6, 7-9.
-                            r_Rng3 = m_Excel.Range(r_Area.Cells(r, 1), r_Area.Cells(r - 1 + t_Step, i_ColumnCount))
+                            ' Each block spans t_Step rows; step 3 gives rows 1-3, 4-6, 7-9, and the last block ends with the area.
+                            r_Rng3 = m_Excel.Range(r_Area.Cells(r, 1), r_Area.Cells(Math.Min(r - 1 + t_Step, i_RowCount), i_ColumnCount))
                             超级合并(r_Rng3)
                         Next
                     End If
@@ -87,7 +87,7 @@ Partial Public Class HBDYG
                         ' Same as the row case, with r used as a column index.
                         For c = 2 To i_ColumnCount + 1
                             c_New = r_Area.Cells(1, c).Text
-                            If Not (TypeName(c_New) = TypeName(c_Old) AndAlso c_New = c_Old) Then
+                            If c > i_ColumnCount OrElse Not (TypeName(c_New) = TypeName(c_Old) AndAlso c_New = c_Old) Then
 
                                 m_Excel.Range(r_Area.Cells(1, r), r_Area.Cells(i_RowCount, c - 1)).Merge()
                                 m_Excel.Range(r_Area.Cells(1, r), r_Area.Cells(i_RowCount, c - 1)).WrapText = True
@@ -99,7 +99,7 @@ Partial Public Class HBDYG
                     If Radio1.Checked = True Then
                         For r = 1 To i_ColumnCount Step t_Step
                             Dim r_Rng3 As Excel.Range
-                            r_Rng3 = m_Excel.Range(r_Area.Cells(1, r), r_Area.Cells(i_RowCount, r - 1 + t_Step))
+                            r_Rng3 = m_Excel.Range(r_Area.Cells(1, r), r_Area.Cells(i_RowCount, Math.Min(r - 1 + t_Step, i_ColumnCount)))
                             超级合并(r_Rng3)
                         Next
                     End If
@@ -112,6 +112,8 @@ Partial Public Class HBDYG
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "EXCEL必备工具箱")
             撤销上一步操作()
+        Finally
+            Globals.ThisAddIn.Application.DisplayAlerts = True
         End Try
     End Sub
 
@@ -178,7 +180,7 @@ Partial Public Class HBDYG
         BackupRange(r_Area, 0)
         Dim r = 1
         For c = 2 To r_Area.Rows.Count + 1
-            If CStr(r_Area.Cells(c, 1).Text) <> CStr(r_Area.Cells(r, 1).Text) Then
+            If c > r_Area.Rows.Count OrElse CStr(r_Area.Cells(c, 1).Text) <> CStr(r_Area.Cells(r, 1).Text) Then
                 For k = 1 To r_Area.Columns.Count
                     ExcelApp.Range(r_Area.Cells(r, k), r_Area.Cells(c - 1, k)).Merge()
                 Next

@@ -28,6 +28,30 @@ Public Class HBDYGTests
     End Sub
 
     <Fact>
+    Public Sub PlainMergeClosesTheLastRunAndTurnsAlertsBackOn()
+        Dim frm = Open(0, "A1:A3", "x", "y", "y")
+        Sheet.Range("A4").Value = "y"
+        frm.Option8.Checked = True
+        Run(frm)
+        Assert.Equal("$A$2:$A$3", Sheet.Range("A2").MergeArea.Address)
+        ' A selection holding merged cells is refused.
+        frm = Open(0, "A1:A3")
+        Sheet.Range("A1:A2").Merge()
+        Run(frm)
+        Assert.True(App.DisplayAlerts)
+    End Sub
+
+    <Fact>
+    Public Sub PlainMergeByStepStaysInsideTheSelection()
+        Dim frm = Open(0, "A1:A4", "1", "2", "3", "4")
+        Sheet.Range("A5").Value = "5"
+        frm.Radio1.Checked = True
+        frm.NumericUpDown1.Value = 3
+        Run(frm)
+        Assert.Equal({"$A$4", "5"}, {Sheet.Range("A4").MergeArea.Address, Sheet.Range("A5").Text})
+    End Sub
+
+    <Fact>
     Public Sub StepMergeKeepsEveryText()
         Dim frm = Open(1, "A1:A4", "1", "2", "3", "4")
         frm.nBCH.Value = 2
