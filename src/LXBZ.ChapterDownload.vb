@@ -157,7 +157,7 @@ Partial Public Class LXBZ
             While sum < UBound(mc)
                 For i = 1 To UBound(mc)
                     If Canle Then Exit Sub
-                    If Dir(mypath & "分章\" & nc(i) & ".txt", FileAttribute.Normal) = "" Then
+                    If Dir(mypath & "分章\" & If(readTags, nc(i) & ".txt", FilterFileName(mc(i).Replace(".", "\"))), FileAttribute.Normal) = "" Then
                         nswb(mc(i), nc(i), mypath, readTags)
                         Application.DoEvents()
                         If readTags Then
@@ -229,9 +229,11 @@ Partial Public Class LXBZ
                         If httpWebResp.StatusCode = System.Net.HttpStatusCode.OK Then
                             filelenth = CInt(httpWebResp.ContentLength)                  '获取要下载文件大小
                         End If
-                        Dim img As Image = Image.FromStream(httpWebResp.GetResponseStream())
+                        Dim data As New MemoryStream()
+                        httpWebResp.GetResponseStream().CopyTo(data)
+                        Dim img As Image = Image.FromStream(data)
                         imgFile = mypath & "插图\" & Path.GetFileName(url) & fn
-                        img.Save(imgFile)    '将数据写入文件
+                        File.WriteAllBytes(imgFile, data.ToArray())    '将数据写入文件
                         If filelenth > 0 Then
                             If filelenth <> My.Computer.FileSystem.GetFileInfo(imgFile).Length Then
                                 ht.Add(url)

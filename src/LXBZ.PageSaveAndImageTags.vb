@@ -27,8 +27,8 @@ Partial Public Class LXBZ
 
             p = InStr(filecontent, "〔文本01〕")
             l = InStr(filecontent, "〔文本02〕")
-            ' InStr returns 0 when a marker is missing, so Mid fails and the Catch ends the
-            ' call before any file is opened.
+            ' InStr returns 0 when a marker is missing, so Mid fails before any file is opened
+            ' and the Catch hands the error to the caller.
             titleStr = Mid(filecontent, p, l - p + Len("〔文本02〕"))
             titleStr = Replace(titleStr, "〔文本03〕", "")
             ' This drops the first 7 and last 8 characters. For a 30-character string it keeps
@@ -62,6 +62,7 @@ Partial Public Class LXBZ
             End If
             FileClose(1)
         Catch ex As Exception
+            Throw
         Finally
             If myStream IsNot Nothing Then myStream.Close()
         End Try

@@ -28,15 +28,15 @@ Partial Public Class LXBZ
                 If thisFormat.Equals(ImageFormat.Jpeg) Then myExt = ".Jpg"
                 If thisFormat.Equals(ImageFormat.Png) Then myExt = ".Png"
                 If thisFormat.Equals(ImageFormat.Bmp) Then myExt = ".Bmp"
-                If Not String.Equals(Path.GetExtension(FN), myExt, StringComparison.OrdinalIgnoreCase) Then
+                If myExt <> "" AndAlso Not String.Equals(Path.GetExtension(FN), myExt, StringComparison.OrdinalIgnoreCase) Then
                     ' RenameFile fails when the target name already exists, so any file with that
                     ' name is removed first.
                     If File.Exists(Path.ChangeExtension(FN, myExt)) Then File.Delete(Path.ChangeExtension(FN, myExt))
                     ' RenameFile takes a bare file name, not a path. The renamed file stays in the
                     ' same folder.
                     My.Computer.FileSystem.RenameFile(FN, Path.GetFileNameWithoutExtension(FN) & myExt)
-                    ' The new full path is returned only when a rename happened. Otherwise the
-                    ' result stays empty.
+                    ' The new full path is returned only when a rename happened. Otherwise, as for
+                    ' a format without an extension here, the result stays empty.
                     ChangePicKZM = Path.Combine(Path.GetDirectoryName(FN), Path.GetFileNameWithoutExtension(FN) & myExt)
                 End If
             End If

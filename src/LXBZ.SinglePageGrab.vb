@@ -153,6 +153,10 @@ Partial Public Class LXBZ
             Do While Not 网页读取器.EndOfStream
                 sLine = 网页读取器.ReadLine
                 If sLine.Contains("<title>") Then
+                    ' A title whose closing tag sits on a later line is joined into one line first.
+                    Do While Not sLine.Contains("</title>") AndAlso Not 网页读取器.EndOfStream
+                        sLine = sLine & 网页读取器.ReadLine
+                    Loop
                     ' For "<title>Abc</title>", the start is 1+7=8 and InStrRev gives 11, so the
                     ' length is 11-8=3 and the result is "Abc".
                     BT = Mid(sLine, InStr(sLine, "<title>") + Len("<title>"), InStrRev(sLine, "</title>") - (InStr(sLine, "<title>") + Len("<title>")))

@@ -33,7 +33,8 @@ Public Class LXBZTests
     <Fact>
     Public Sub AltDSavesOnePageForLocalReading()
         Dim root = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())).FullName
-        File.WriteAllText(Path.Combine(root, "p.html"), "<title>Abc</title>" & vbLf & "〔文本01〕Page〔文本02〕〔文本04〕body〔文本05〕")
+        File.WriteAllText(Path.Combine(root, "p.html"), "<title>Abc" & vbLf & "</title>" & vbLf & "〔文本01〕Page〔文本02〕〔文本04〕body〔文本05〕")
+        File.WriteAllText(Path.Combine(root, "q.html"), "<title>Q</title>")
         Using server As New LocalServer(root)
             Start()
             Ribbon.LXBZButton.PerformClick()
@@ -42,6 +43,11 @@ Public Class LXBZTests
             Using answers As New Answering(Type(server.Url & "p.html"))
                 GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.Text1, {New KeyEventArgs(Keys.Alt Or Keys.D)})
                 Assert.Equal("EXCEL必备工具箱|操作完成，文件保存在：Abc。", answers.Seen.Last())
+            End Using
+            ' A page without the body's markers is reported as an error, not as done.
+            Using answers As New Answering(Type(server.Url & "q.html"))
+                GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.Text1, {New KeyEventArgs(Keys.Alt Or Keys.D)})
+                Assert.StartsWith("错误|", answers.Seen.Last())
             End Using
             frm.Close()
         End Using
