@@ -62,13 +62,13 @@ Partial Public Class PL
             If Me.FW3.Checked Then
 
                 ' The workbook backup is taken before any sheet is checked. A protected sheet
-                ' ends the loop with earlier sheets already cleared, and SaveUndo is not
-                ' reached.
+                ' ends the loop with earlier sheets already cleared, and SaveUndo records them.
                 BackupWorkbook(x1.ActiveWorkbook, 1)
                 For Each ws In x1.ActiveWorkbook.Worksheets
 
                     If ws.ProtectContents Then
                         MsgBox(ws.Name & "工作表已锁定，请解锁后操作", vbInformation, "提示")
+                        SaveUndo("开始显示批注：")
                         Return
                     End If
 
@@ -160,12 +160,13 @@ Partial Public Class PL
 
             If Me.FW3.Checked Then
                 ' As with comments, the backup comes first. A protected sheet returns with
-                ' earlier sheets already stripped of hyperlinks and no SaveUndo call.
+                ' earlier sheets already stripped of hyperlinks, which SaveUndo records.
                 BackupWorkbook(xlApp.ActiveWorkbook, 1)
                 For Each ws In xlApp.ActiveWorkbook.Worksheets
 
                     If ws.ProtectContents Then
                         MsgBox(ws.Name & "工作表已锁定，请解锁后操作", vbInformation, Title:="提示")
+                        SaveUndo("所有操作已成功完成！")
                         Return
                     End If
 

@@ -111,10 +111,17 @@ Partial Public Class PL
                     If FW3.Checked = True Then
                         BackupWorkbook(.ActiveWorkbook, 1)
                         ' The first protected sheet ends the whole run. Sheets handled before it
-                        ' keep their replacements.
+                        ' keep their replacements, which SaveUndo records.
                         For Each mysheet In .ActiveWorkbook.Worksheets
                             If mysheet.ProtectContents Then
-                                MsgBox("表" & mysheet.Name & vbLf & "为空白表格,未执行任何操作", MsgBoxStyle.Information, "提示") : Exit Sub
+                                MsgBox("表" & mysheet.Name & vbLf & "为空白表格,未执行任何操作", MsgBoxStyle.Information, "提示")
+                                SaveUndo("")
+                                If chk_PLnotClosing.Checked Then
+                                    Me.Show()
+                                Else
+                                    Close()
+                                End If
+                                Exit Sub
                             End If
                             CC = HasComment(mysheet.UsedRange)
                             If CC IsNot Nothing Then

@@ -143,6 +143,24 @@ Public Class PLTests
     End Sub
 
     <Fact>
+    Public Sub ReplaceInTheWorkbooksCommentsStopsAtAProtectedSheetAndShowsThePanelAgain()
+        Dim p = OpenPL()
+        App.ActiveWorkbook.Worksheets.Add().Protect()
+        p.FW3.Checked = True
+        p.chk_PLnotClosing.Checked = True
+        Dim find = Sub(f As Form)
+                       Dim t = DirectCast(f, THPZ)
+                       t.TextBox1.Text = "note" : t.TextBox2.Text = "memo"
+                       t.Button1.PerformClick()
+                   End Sub
+        Using answers As New Answering(find)
+            Click(p, p.Button3)
+            Assert.Equal(2, answers.Seen.Count)
+        End Using
+        Assert.True(p.Visible)
+    End Sub
+
+    <Fact>
     Public Sub HyperlinkAddressesIntoTheRightHandCell()
         Dim p = OpenPL()
         Sheet.Hyperlinks.Add(Sheet.Range("A1"), "book.xlsx", "Sheet1!A1")
