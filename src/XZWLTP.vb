@@ -94,9 +94,8 @@ Public Class XZWLTP
                 MsgBox("请选择区域", MsgBoxStyle.Information, "Ehsy官网图片抓取")
                 Exit Sub
             End If
-            ' Names come from column 2 only when more than one column is selected. Once a row
-            ' yields an empty name, the flag stays False, so every later row takes its name from
-            ' the URL.
+            ' Names come from column 2 only when more than one column is selected. A row with an
+            ' empty name takes its name from the URL.
             Dim 依次读取到的保存在某行的文件名是不是为空 As Boolean = CBool(IIf(nRng.Columns.Count > 1, True, False))
             Dim 同时线程数 As Integer = Convert.ToInt32(NumericUpDown1.Value)
             Dim TotalRows As Integer = nRng.Rows.Count
@@ -127,6 +126,7 @@ Public Class XZWLTP
             For lrow = 1 To TotalRows
                 bNeedDownload = False
                 bNeedPanDuan = False
+                依次读取到的保存在某行的文件名是不是为空 = nRng.Columns.Count > 1
                 BCXianChengWenJianMing = Trim(CStr(nRng.Cells(lrow, 1).Value))
                 If Mid(BCXianChengWenJianMing.ToLower, 1, 7) = "http://" Or Mid(BCXianChengWenJianMing.ToLower, 1, 8) = "https://" Then
                     bNeedDownload = True
@@ -137,7 +137,7 @@ Public Class XZWLTP
                 If bNeedDownload Then
                     ' This check runs one row at a time on the UI thread, up to 5000 ms each,
                     ' before the row is queued. Any exception leaves the row queued. Only a Status
-                    ' header not starting with 200 skips it and adds it to the report.
+                    ' header (else the status code) not starting with 200 skips it and adds it to the report.
                     If bUserPanDuan Then '检查打开这个页面是不是过期页面(删除了的页面)
                         Try
                             Dim req2 As HttpWebRequest = CType(WebRequest.Create(BCXianChengWenJianMing), HttpWebRequest)
@@ -148,7 +148,7 @@ Public Class XZWLTP
                             Using respo As HttpWebResponse = CType(req2.GetResponse(), HttpWebResponse)
 
                                 '是不是过期的页面,删除的页面
-                                If Not respo.Headers("Status").ToLower.StartsWith("200") Then
+                                If Not If(respo.Headers("Status"), CStr(CInt(respo.StatusCode))).ToLower.StartsWith("200") Then
                                     '不是200网页,过期页面
                                     bNeedDownload = False '不要再下载
                                     iFailCount = iFailCount + 1
@@ -180,9 +180,9 @@ Public Class XZWLTP
                         依次读取到的保存在某行的文件名是不是为空 = False
                     Else
                         If Len(sTemp2) > 3 Then
-                            ' A name with a letter followed by two backslashes is taken as a full
+                            ' A name with a drive letter, a colon and a backslash is taken as a full
                             ' path and keeps its backslashes and dots.
-                            If Mid(sTemp2, 2, 2) = "\\" AndAlso InStr("ABCDEFGHIJKLMNOPQRSTUVWXYZ", Mid(sTemp2, 1, 1).ToUpper) > 0 Then
+                            If Mid(sTemp2, 2, 2) = ":\" AndAlso InStr("ABCDEFGHIJKLMNOPQRSTUVWXYZ", Mid(sTemp2, 1, 1).ToUpper) > 0 Then
                                 bNeedPanDuan = True '是包含路径名称的文件呢
                             End If
                         End If
@@ -207,6 +207,7 @@ Public Class XZWLTP
 
                     If 依次读取到的保存在某行的文件名是不是为空 = False Then
                         sTemp2 = Strings.Right(BCXianChengWenJianMing, Len(BCXianChengWenJianMing) - InStrRev(BCXianChengWenJianMing, "/"))
+                        For Each c As Char In "\:*?""<>|" : sTemp2 = sTemp2.Replace(c, "") : Next
                     End If
 
                     If bNeedPanDuan Then

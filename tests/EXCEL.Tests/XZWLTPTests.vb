@@ -11,10 +11,11 @@ Public Class XZWLTPTests
         Using server As New LocalServer(root)
             Start()
             Sheet.Range("A1").Value = server.Url & "a.png" : Sheet.Range("B1").Value = "first"
-            Sheet.Range("A2").Value = server.Url & "b.png" : Sheet.Range("B2").Value = "second"
-            Sheet.Range("A3").Value = "text"
-            Sheet.Range("A4").Value = server.Url & "none.png"
-            Sheet.Range("A1:B4").Select()
+            Sheet.Range("A2").Value = server.Url & "b.png?v=1"
+            Sheet.Range("A3").Value = server.Url & "b.png" : Sheet.Range("B3").Value = "second"
+            Sheet.Range("A4").Value = "text"
+            Sheet.Range("A5").Value = server.Url & "none.png"
+            Sheet.Range("A1:B5").Select()
             Ribbon.XZWLTPButton.PerformClick()
             Dim frm = Application.OpenForms.OfType(Of XZWLTP)().Single()
             Assert.True(frm.CheckBox1.Checked)
@@ -28,6 +29,8 @@ Public Class XZWLTPTests
         End Using
         Assert.Equal("picture a", File.ReadAllText(Path.Combine(out, "first")))
         Assert.Equal("picture b", File.ReadAllText(Path.Combine(out, "second")))
+        ' A row without a name takes it from the address, less what a file name cannot hold.
+        Assert.Equal("picture b", File.ReadAllText(Path.Combine(out, "b.pngv=1")))
         Assert.Contains("none.png", File.ReadAllText(Path.Combine(out, "抓取图片的结果.txt")))
     End Sub
 End Class
