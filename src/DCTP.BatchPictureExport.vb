@@ -255,6 +255,12 @@ Partial Public Class DCTP
 
         Catch ex As Exception
 
+            RestoreExcelState()
+
+            ExcelApp.AskToUpdateLinks = True
+
+            SetControlsBusy(False)
+
             HandleError()
 
         End Try

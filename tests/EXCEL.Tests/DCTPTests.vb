@@ -32,4 +32,21 @@ Public Class DCTPTests
             Directory.Delete(src, True)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub Button6GivesExcelAndTheFormBackAfterAWorkbookThatCannotOpen()
+        Start()
+        Dim src = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())).FullName
+        File.WriteAllText(Path.Combine(src, "bad.xlsx"), "not a workbook")
+        Ribbon.DCTPButton.PerformClick()
+        Dim frm = Application.OpenForms.OfType(Of DCTP)().Single()
+        frm.TabControl1.SelectedTab = frm.TabPage2
+        Using answers As New Answering(ChooseFolder(src), ChooseFolder(src))
+            frm.Button6.PerformClick()
+            Assert.StartsWith("错误|", answers.Seen.Last())
+        End Using
+        Assert.True(App.ScreenUpdating AndAlso App.AskToUpdateLinks AndAlso frm.Button6.Enabled)
+        frm.Close()
+        Directory.Delete(src, True)
+    End Sub
 End Class
