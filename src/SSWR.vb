@@ -146,7 +146,7 @@ Public Class SSWR
                             Case "FS1"
                                 结果 = CDec(app.WorksheetFunction.Round(CDbl(值), 前置位数))
                             Case "FS2"
-                                结果 = CDec(Math.Truncate(CDbl(值) * 10 ^ 前置位数) / 10 ^ 前置位数)
+                                结果 = Math.Truncate(值 * CDec(10 ^ 前置位数)) / CDec(10 ^ 前置位数)
                         End Select
                     Case "FW2"
                         Select Case 取舍方式

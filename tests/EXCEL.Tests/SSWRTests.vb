@@ -27,6 +27,19 @@ Public Class SSWRTests
     End Sub
 
     <Fact>
+    Public Sub TruncatesToDecimalsKeepingTheLastPlace()
+        Start()
+        Sheet.Range("A1").Value = 1.15
+        Sheet.Range("A1").Select()
+        Dim f = Open(Of SSWR)(Ribbon.SSWRButton)
+        f.N2.Value = 2 : f.FW1.Checked = True : f.FS2.Checked = True
+        Using New Answering()
+            f.Button1.PerformClick()
+        End Using
+        Assert.Equal(1.15, Sheet.Range("A1").Value)
+    End Sub
+
+    <Fact>
     Public Sub ChooseSelectsTheCellsTyped()
         Start()
         Dim f = Open(Of SSWR)(Ribbon.SSWRButton)
