@@ -92,8 +92,8 @@ Public Class PLSCKHL
                 Next
             End If
         Catch ex As Exception
-            ' Any error makes the range count as empty, so the caller deletes it.
-            Return False
+            ' Any error makes the range count as holding data, so the caller keeps it.
+            Return True
         End Try
     End Function
 

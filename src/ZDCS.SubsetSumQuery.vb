@@ -233,9 +233,9 @@ Partial Public Class ZDCS
 
                         b = b \ 2
 
-                        ' Stops early once no higher bits are left, or once the sum reaches the
+                        ' Stops early once no higher bits are left, or once the sum passes the
                         ' target. Any bits not yet read are ignored for this candidate.
-                        If b = 0 Or sum >= N Then Exit For
+                        If b = 0 Or sum > N Then Exit For
                     Next
 
                     ' The loop only runs to completion when bits remain past the last item,

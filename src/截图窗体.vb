@@ -136,6 +136,8 @@ Partial Public Class 截图窗体
 
         Dim myGraphics As Graphics = Me.CreateGraphics()
         myGraphics.DrawImage(myImg, startPoint)
+        myGraphics.Dispose()
+        myImg.Dispose()
     End Sub
 
 End Class
