@@ -231,6 +231,7 @@ Partial Public Class LXBZ
                         End If
                         Dim data As New MemoryStream()
                         httpWebResp.GetResponseStream().CopyTo(data)
+                        data.Position = 0
                         Dim img As Image = Image.FromStream(data)
                         imgFile = mypath & "插图\" & Path.GetFileName(url) & fn
                         File.WriteAllBytes(imgFile, data.ToArray())    '将数据写入文件
