@@ -123,18 +123,19 @@ Public Class PLTests
         Assert.Equal(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, Sheet.Range("A1").Comment.Shape.AutoShapeType)
     End Sub
 
+    Private Shared Sub ReplaceNoteWithMemo(f As Form)
+        Dim t = DirectCast(f, THPZ)
+        t.TextBox1.Text = "note" : t.TextBox2.Text = "memo"
+        t.Button1.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub ReplaceTextInCommentsAskedByThpz()
         Dim p = OpenPL()
         Sheet.Range("A1").AddComment("Note note")
         Sheet.Range("C5").AddComment("none")
         p.FW2.Checked = True
-        Dim find = Sub(f As Form)
-                       Dim t = DirectCast(f, THPZ)
-                       t.TextBox1.Text = "note" : t.TextBox2.Text = "memo"
-                       t.Button1.PerformClick()
-                   End Sub
-        Using answers As New Answering(find)
+        Using answers As New Answering(AddressOf ReplaceNoteWithMemo)
             Click(p, p.Button3)
             Assert.Equal({"替换批注内容|", "提示|替换完成"}, answers.Seen)
         End Using
@@ -148,12 +149,7 @@ Public Class PLTests
         App.ActiveWorkbook.Worksheets.Add().Protect()
         p.FW3.Checked = True
         p.chk_PLnotClosing.Checked = True
-        Dim find = Sub(f As Form)
-                       Dim t = DirectCast(f, THPZ)
-                       t.TextBox1.Text = "note" : t.TextBox2.Text = "memo"
-                       t.Button1.PerformClick()
-                   End Sub
-        Using answers As New Answering(find)
+        Using answers As New Answering(AddressOf ReplaceNoteWithMemo)
             Click(p, p.Button3)
             Assert.Equal(2, answers.Seen.Count)
         End Using
